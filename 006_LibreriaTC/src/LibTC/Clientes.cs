@@ -1,0 +1,128 @@
+using System;
+using System.Collections.Generic;
+using System.Net.Http;
+using System.Threading.Tasks;
+using Newtonsoft.Json;
+
+using LibreriaTC.Models.TCCloud;
+using LibreriaTC.Models.LibTC;
+using LibreriaTC.Tools;
+using System.Collections.ObjectModel;
+using System.Linq;
+
+namespace LibreriaTC.LibTC
+{
+    public class Clientes
+    {
+        TCRespuesta _respuesta;
+
+        public Clientes()
+        {
+            this._respuesta = new TCRespuesta();
+        }
+
+        /// <summary>
+        /// Obtiene el token de un cliente segun su numero de serie
+        /// </summary>
+        /// <param name="NSTC">Numero de serie del cliente</param>
+        /// <returns>string</returns>
+        public async Task<string> GetTokenCliente(string NSTC)
+        {
+                string _token = string.Empty;
+
+            HttpClient objCliente = new HttpClient();
+            string url = string.Empty;
+
+            try
+            {
+                url = @"http://203.0.113.10:82/TC/api/Clientes/NS?NS_TalviVan=" + NSTC;
+                    
+                HttpResponseMessage _Response = await objCliente.PostAsync(url, new JsonContent(NSTC));
+
+                _Response.EnsureSuccessStatusCode();
+                    
+                string _Result = await _Response.Content.ReadAsStringAsync();
+
+                this._respuesta = JsonConvert.DeserializeObject<TCRespuesta>(_Result);
+
+                if (this._respuesta.Respuesta == 1 && this._respuesta.Registros == 1)
+                {
+                    _token = this._respuesta.Tipo;
+                    return _token;
+                }
+            }
+            catch (Exception e)
+            {
+                string Error = e.Message;
+            }
+            return _token;
+        }
+
+        /// <summary>
+        /// Obtiene la lista de terminales de un cliente definido
+        /// </summary>
+        /// <param name="Parametros">Parametros para el filtrado de las terminales</param>
+        /// <returns>IEnumerable<TCTerminales></returns>
+        public async Task<IEnumerable<TCTerminales>> GetTerminalesCliente(PetTerminalesCliente Parametros)
+        {
+            Collection<TCTerminales> _lt = new Collection<TCTerminales>();
+
+            HttpClient objCliente = new HttpClient();
+
+            try
+            {
+                HttpResponseMessage _Response = await objCliente.PostAsync(@"http://203.0.113.10:82/TC/api/Terminales/Cliente", new JsonContent(Parametros));
+                _Response.EnsureSuccessStatusCode();
+                string _Result = await _Response.Content.ReadAsStringAsync();
+
+                this._respuesta = JsonConvert.DeserializeObject<TCRespuesta>(_Result);
+
+                if (this._respuesta.Respuesta == 1 && this._respuesta.Registros > 0)
+                {
+                    _lt = JsonConvert.DeserializeObject<Collection<TCTerminales>>(this._respuesta.Tipo);
+                    return _lt;
+                }
+            }
+            catch (Exception e)
+            {
+                string Error = e.Message;
+            }
+            return _lt;
+        }
+
+        /// <summary>
+        /// Obtiene la lista de clientes
+        /// </summary>
+        /// <returns>IEnumerable<TCClientes></returns>
+        public async Task<IEnumerable<TCClientes>> GetClientes()
+        {
+            IEnumerable<TCClientes> _ic = new HashSet<TCClientes>();
+
+            HttpClient objCliente = new HttpClient();
+            string url = string.Empty;
+
+            url = @"http://203.0.113.10:82/TC/api/Clientes";
+
+            try
+            {
+                HttpResponseMessage response = await objCliente.GetAsync(url);
+
+                response.EnsureSuccessStatusCode();
+
+                string sJson = await response.Content.ReadAsStringAsync();
+
+                _ic = JsonConvert.DeserializeObject<IEnumerable<TCClientes>>(sJson);
+
+                if (_ic.Count() > 0)
+                {
+                    return _ic;
+                }
+            }
+            catch (Exception e)
+            {
+                string error = e.Message;
+            }
+            return _ic;
+        }       
+    }
+}

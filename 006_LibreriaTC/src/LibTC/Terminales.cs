@@ -1,0 +1,180 @@
+namespace LibreriaTC.LibTC
+{
+    using LibTC;
+    using Models.TCCloud;
+    using Models.LibTC;
+    using System;
+    using System.Collections.Generic;
+    using System.Collections.ObjectModel;
+    using System.Net.Http;
+    using System.Threading.Tasks;
+    using Tools;
+    using Newtonsoft.Json;
+
+    /// <summary>
+    /// Metodos para realizar las acciones en la tabla Terminales
+    /// </summary>
+    public class Terminales
+    {
+        /// <summary>
+        /// Holds the envelope parsed by the most recent GetTerminal or GetTerminalToken call; both
+        /// methods overwrite it, so concurrent calls on one instance share this field.
+        /// </summary>
+        TCRespuesta _respuesta;
+
+        /// <summary>
+        /// Construictor de la libreria
+        /// </summary>
+        public Terminales()
+        {
+            _respuesta = new TCRespuesta();
+        }
+
+        /// <summary>
+        /// Obtiene la terminal
+        /// </summary>
+        /// <param name="Parametros">Parámetros de la terminal</param>
+        /// <returns>Terminal encontrada</returns>
+        public async Task<TCTerminales> GetTerminal(PetTerminal Parametros)
+        {
+            TCTerminales obtTerminal = new TCTerminales();
+            HttpClient c = new HttpClient();
+            try
+            {
+                HttpResponseMessage _response = await c.PostAsync("http://203.0.113.18:82/TC/api/Terminales/NS", new JsonContent(Parametros));
+                _response.EnsureSuccessStatusCode();
+                string tRespuesta = await _response.Content.ReadAsStringAsync();
+
+                _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tRespuesta);
+                // Only a success flag of 1 with exactly one record counts as found; zero or
+                // several matches fall through and return an empty TCTerminales instead of null.
+                if (_respuesta.Respuesta == 1 && _respuesta.Registros == 1)
+                {
+                    // The envelope's Tipo field carries the terminal as a nested JSON string, so
+                    // it is deserialized a second time into TCTerminales.
+                    obtTerminal = JsonConvert.DeserializeObject<TCTerminales>(_respuesta.Tipo);
+                    return obtTerminal;
+                }
+            }
+            catch (Exception ex)
+            {
+                // Network, non-success status and JSON errors all end here, so callers cannot tell
+                // a failure from a terminal that was not found.
+                string msg = ex.Message;
+            }
+            return obtTerminal;
+        }
+
+        /// <summary>
+        /// Obtiene un token de BrileRix 
+        /// </summary>
+        /// <param name="Parametros">Parámetros de configuración de la tabla</param>
+        /// <returns>Token de la tabla</returns>
+        public async Task<string> GetTerminalToken(PetTerminal Parametros)
+        {
+            string tRespuesta = string.Empty;
+            HttpClient c = new HttpClient();
+            try
+            {
+                HttpResponseMessage _response = await c.PostAsync("http://203.0.113.18:82/TC/api/Terminales/NS", new JsonContent(Parametros));
+                _response.EnsureSuccessStatusCode();
+                string tJson = await _response.Content.ReadAsStringAsync();
+                _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
+                // Same found rule as GetTerminal; any other outcome, including an exception,
+                // yields string.Empty rather than null.
+                if (_respuesta.Respuesta == 1 && _respuesta.Registros == 1)
+                {
+                    // Tipo is returned as-is, so whatever text the service puts there becomes the
+                    // token.
+                    tRespuesta = _respuesta.Tipo;
+                    return tRespuesta;
+                }
+            }
+            catch (Exception ex)
+            {
+                string msg = ex.Message;
+            }
+            return tRespuesta;
+        }
+
+        /// <summary>
+        /// Obtienes las terminales por tipo de ID
+        /// </summary>
+        /// <param name="Tipo">Tipo de ID</param>
+        /// <returns>Lista de terminales que coinciden con el tipo</returns>
+        public async Task<IEnumerable<TCTerminales>> GetTerminalesTipo(int Tipo)
+        {
+            Collection<TCTerminales> tRespuesta = new Collection<TCTerminales>();
+            HttpClient c = new HttpClient();
+            UriBuilder tUri = new UriBuilder("http://203.0.113.18:82/TC/api/Terminales");
+            // Replaces any existing query; for Tipo 3 the request is
+            // ".../Terminales?tipoTerminal=3".
+            tUri.Query = "tipoTerminal=" + Tipo.ToString();
+            try
+            {
+                HttpResponseMessage _response = await c.GetAsync(tUri.Uri);
+                _response.EnsureSuccessStatusCode();
+                string tJson = await _response.Content.ReadAsStringAsync();
+                // A JSON body of null would make this null, so callers should not assume a
+                // non-null result; on an exception the empty collection is returned.
+                tRespuesta = JsonConvert.DeserializeObject<Collection<TCTerminales>>(tJson);
+                return tRespuesta;
+            }
+            catch (Exception ex)
+            {
+                string msg = ex.Message;
+            }
+            return tRespuesta;
+        }
+
+        /// <summary>
+        /// Actualiza la terminal dado el id del mismo
+        /// </summary>
+        /// <param name="id">Id de la terminal</param>
+        /// <param name="terminal">Terminal con la información</param>
+        /// <returns>Objeto de respuesta de la operación</returns>
+        public async Task<TCRespuesta> PutTerminal(int id, TCTerminales terminal)
+        {
+            HttpClient c = new HttpClient();
+            string tUri = "http://203.0.113.18:82/TC/api/Terminales";
+            TCRespuesta tRespuesta = new TCRespuesta();
+            // Rejects before any request when the route id and the body id differ, reporting 400
+            // with Registros 1 in the response object.
+            if (id != terminal.Id)
+            {
+                tRespuesta.Respuesta = 400;
+                tRespuesta.Registros = 1;
+                tRespuesta.Tipo = "El requerimiento no es correcto.";
+                return tRespuesta;
+            }
+            tUri += "/" + id.ToString();
+
+            try
+            {
+                HttpResponseMessage _response = await c.PutAsync(tUri, new JsonContent(terminal));
+                _response.EnsureSuccessStatusCode();
+                string tJson = await _response.Content.ReadAsStringAsync();
+                // EnsureSuccessStatusCode has already thrown for non-2xx, so the code below only
+                // runs for other 2xx codes such as 204.
+                if (_response.StatusCode == System.Net.HttpStatusCode.OK)
+                {
+                    tRespuesta.Respuesta = (int)System.Net.HttpStatusCode.OK;
+                    tRespuesta.Registros = 1;
+                    tRespuesta.Tipo = "Terminal actualizada correctamente.";
+                    return tRespuesta;
+                }
+                tRespuesta.Respuesta = (int)_response.StatusCode;
+                tRespuesta.Registros = 1;
+                tRespuesta.Tipo = "La actualización no se pudo realizar.";
+                return tRespuesta;
+            }
+            catch (Exception ex)
+            {
+                string msg = ex.Message;
+                // On failure the response object is returned with its default values, so Respuesta
+                // is neither 200 nor 400.
+                return tRespuesta;
+            }
+        }
+    }
+}

@@ -1,0 +1,157 @@
+Namespace TalviVan
+''' <summary>
+''' Dialog that applies the meal-service categories ticked here to the employees picked for the
+''' selected schedule, one employee row at a time.
+''' </summary>
+Public Class FrmCambioIncidenciasComedor
+    Private dsHorariodec As DataSet
+    Private dvHorarios As DataView
+    ''' <summary>
+    ''' Collects one identifier per employee row that stopped at some step: Numero, Empleado or
+    ''' idEmpleado, depending on which step returned 0. Nothing in this class clears it between
+    ''' clicks.
+    ''' </summary>
+    Private empleadosPorID As List(Of String) = New List(Of String)
+
+    Private Sub FrmComedorCambioHorario_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        CargarHorarios()
+    End Sub
+
+    Private Sub CargarHorarios()
+
+        Dim query As String = ""
+        query = SELECT_Extraccion("EhorariosComedor", "WHERE IdEmpresaRegistrada = " & gl_Ad.IdEmpresaRegistradaSeleccionada & in_sql_usuario, "", ini_Ad.NombreDelSistemaChecador)
+
+        dsHorariodec = Obtener_dsDeSQL(query, "", "",
+                                  "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+
+        ' Only schedules not marked Borrado are listed, sorted by Nombre.
+        dvHorarios = New DataView(dsHorariodec.Tables(0), "Borrado = 0", "Nombre", DataViewRowState.CurrentRows)
+
+        dgvHorariosComedor.DataSource = dvHorarios
+
+        ' Runs after binding, because the grid's columns exist only once DataSource is set.
+        ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvHorariosComedor, "dgvHorariosComedor")
+    End Sub
+
+    Private Sub cbxTodos_CheckedChanged(sender As Object, e As EventArgs) Handles cbxTodos.CheckedChanged
+        If cbxTodos.Checked Then
+            cbxCCG.Checked = True
+            cbxCCP.Checked = True
+            cbxCCC.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Procesar stays enabled only while at least one category is ticked.
+    ''' </summary>
+    Private Sub CheckedChanged(sender As Object, e As EventArgs) Handles cbxCCC.CheckedChanged, cbxCCG.CheckedChanged, cbxCCP.CheckedChanged
+        If cbxCCC.Checked Or cbxCCG.Checked Or cbxCCP.Checked Then
+            btnProcesar.Enabled = True
+        Else
+            btnProcesar.Enabled = False
+        End If
+    End Sub
+
+    Private Sub btnProcesar_Click(sender As Object, e As EventArgs) Handles btnProcesar.Click
+        Dim cont As Integer = 0
+        ' Needs a current row and the columns IdMAC and Nombre from the bound view.
+        Dim idHorario As String = dgvHorariosComedor.CurrentRow.Cells("IdMAC").Value.ToString
+        Dim nombre As String = dgvHorariosComedor.CurrentRow.Cells("Nombre").Value.ToString
+
+        Dim formSeleccion As FrmComedorSeleccionEmpleados = New FrmComedorSeleccionEmpleados
+
+        formSeleccion.iniciarForma(idHorario)
+        formSeleccion.ShowDialog()
+        formSeleccion.Close()
+
+
+        Dim dstAux As DataTable = formSeleccion.dsSeleccionado
+        If Not dstAux Is Nothing Then
+            ' The three steps run in order, each only if the previous one returned more than 0.
+            For Each row As DataRow In dstAux.Rows
+                Dim rowcambio As Integer = actualizaEmpleadoAcambio(row, idHorario)
+                If rowcambio > 0 Then
+                    Dim idEmpleado As Integer = actualizaEmpleados(rowcambio)
+                    If idEmpleado > 0 Then
+                        Dim idMAC As Integer = actualizaHorarioEmpleado(row("IdEmpleado"), idHorario)
+                        If idMAC > 0 Then
+                            ' Each success adds at least 1, so the message shows only if some
+                            ' employee got through.
+                            cont += idMAC
+                        Else
+                            empleadosPorID.Add(row("idEmpleado").ToString.Trim)
+                        End If
+                    Else
+                        empleadosPorID.Add(row("Empleado").ToString.Trim)
+                    End If
+                Else
+                    empleadosPorID.Add(row("Numero").ToString.Trim)
+                End If
+            Next
+
+            If cont > 0 Then
+
+                MessageBox.Show("Incidencias modificadas, para visualizar el log verificar el escritorio.", "TalviVan", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Else
+            MessageBox.Show("No existen registros para procesar.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' idHorario arrives as text and is converted implicitly, so a non-numeric value throws here.
+    ''' </summary>
+    Private Function actualizaEmpleadoAcambio(row As DataRow, idHorario As Integer) As Integer
+        Dim cad As String = SELECT_Extraccion("EempleadoACambio", "WHERE IndiceEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND IdEmpleado = " & row("IdEmpleado") & " AND IdHorario = " & idHorario, "", ini_Ad.NombreDelSistemaChecador)
+
+        Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
+
+        Return rowAfectados
+    End Function
+
+    Private Function actualizaEmpleados(idMAC As Integer) As Integer
+
+        Dim cad As String = "update EmpleadoACambio SET IdEmpleado = t.IdEmpleadoNueva FROM EmpleadoACambio a, EmpleadoTraslado " & idMAC & " t WHERE t.IdEmpleadoTraslado = " & idMAC & " AND a.IdEmpleadoACambio = t.IdEmpleadoCambioAfecta;"
+
+        Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoTraslado", True)
+
+        If rowAfectados > 0 Then
+            Return rowAfectados
+        Else
+            Return 0
+        End If
+
+
+    End Function
+
+    Private Function actualizaHorarioEmpleado(Pin As Integer, IdHorario As Integer) As Integer
+        Dim cad As String = "update EmpleadoACambio SET Borrado = 1 WHERE IndiceEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Pin = " & Pin & " AND IdHorario = " & IdHorario & " AND IdUsuario = " & gl_Ad.idUsuario & " AND FHA = " & Date.Today & ";"
+        Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
+
+        If rowAfectados > 0 Then
+            cad = "update EmpleadoCambio set Departamento = 0, "
+            If cbxCCG.Checked Then
+                cad &= "IdHorarioCCG = " & rowAfectados & ", "
+            End If
+            If cbxCCC.Checked Then
+                cad &= "IdHorarioCCC = " & rowAfectados & ", "
+            End If
+            If cbxCCP.Checked Then
+                cad &= "IdHorarioCCP = " & rowAfectados & ", "
+            End If
+
+            cad &= " where IdEmpleadoACambio = dbo.IdEmpleadoACambio;"
+
+            ' The +1 makes the call count as a success even when this update touches no rows. For
+            ' example, 0 rows affected returns 1.
+            Return Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True) + 1
+        Else
+            Return 0
+        End If
+    End Function
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace TalviVan
+Partial Class FrmIntegracionEmpleados
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

@@ -1,0 +1,39 @@
+Imports LibreriaTC.Models.TCCloud
+Imports LibreriaTC.Models.LibTC
+Namespace TalviVan
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FrmMovilSeleccionTerminales
+    Inherits System.Windows.Forms.Form
+
+    Private Async Function GetTerminales_Cliente() As Task
+        Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminalesCliente
+        Dim oCliente As New LibreriaTC.LibTC.Clientes
+        Dim lstConsulta As IEnumerable(Of TCTerminales)
+        Dim lst_terminales As New List(Of TCTerminales)
+
+        oPeticion.Token = gkh
+        oPeticion.TipoTerminal = gkg
+
+        lstConsulta = Await oCliente.GetTerminalesCliente(oPeticion)
+        lst_terminales = lstConsulta.ToList
+
+        gkn.Clear()
+        gkn = toDatatable(lst_terminales).Copy
+
+        ' A DataTable can belong to only one DataSet, so a copy is added, leaving gkn outside gkk.
+        gkk.Tables.Add(gkn.Copy)
+
+        DataGridView_Terminales_Inactivas.DataSource = gkk.Tables(0)
+
+        Formato_dgvSeleccionTerminales()
+        ' Tables(0) above is the new table only if gkk was empty; removing it keeps that true, and
+        ' the grid still holds its table.
+        gkk.Tables.RemoveAt(0)
+
+
+        ComparacionTerminales_NubeGeneral(False)
+
+    End Function
+End Class
+
+End Namespace

@@ -1,0 +1,76 @@
+Imports System.Data.OleDb
+Imports System.Data.SqlClient
+Imports PdfSharp.Drawing
+
+Namespace TalviVan
+Partial Public Class FrmTimbrado
+    Inherits System.Windows.Forms.Form
+
+    Private _dataView As DataView
+    Private _dataSet As DataSet
+    Private _isReady As Boolean
+    Private _isInitializing As Boolean
+
+    Private Sub LblTiposDeHorarioSeleccionado_Click(sender As Object, e As EventArgs) Handles LblTiposDeHorarioSeleccionado.Click
+        ' Late-bound read of a property of the clicked label, cast to Color; the filter is
+        ' launched only when that colour is not black.
+        If Not (CType(CallByName(sender, ResourceTextLookup.GetDecryptedValue(131817901, 1945070249, 1095826119), CallType.Get), Color) = Color.Black) Then
+            LanzarFiltro(ResourceTextLookup.GetDecryptedValue(988599486, 1945070213, 1095826121))
+        End If
+    End Sub
+
+    Sub IniciaForma()
+        Try
+            ' _isReady stays False while the grid, combo and working tables are set up, and turns
+            ' True only just before LlenarDatosDGV.
+            _isReady = False
+            RefrescaDataSetTimbrado()
+
+            ' RefrescaDataSetTimbrado must leave at least one table in _dataSet, or this throws.
+            _dataView = New DataView(_dataSet.Tables(0))
+            dgvEmpleadosTimbrables.DataSource = _dataView
+            dgvEmpleadosTimbrables.RowTemplate.Height = 18
+            ' Columns are chosen by position, so the first three columns of Tables(0) must be
+            ' number, name and the extra field.
+            For RA = 0 To dgvEmpleadosTimbrables.Columns.Count - 1
+                If RA = 0 Or RA = 1 Or RA = 2 Then
+                    dgvEmpleadosTimbrables.Columns(RA).Visible = True
+                    Select Case RA
+                        Case 0
+                            dgvEmpleadosTimbrables.Columns(RA).Width = 78
+                        Case 1
+                            dgvEmpleadosTimbrables.Columns(RA).Width = 200
+                        Case 2
+                            dgvEmpleadosTimbrables.Columns(RA).Width = 46
+                    End Select
+                Else
+                    dgvEmpleadosTimbrables.Columns(RA).Visible = False
+                End If
+            Next
+            ' Throws ArgumentOutOfRangeException if the combo has no items.
+            cmbContratacion.SelectedIndex = 0
+
+            IniciaDatatables()
+            _isInitializing = False
+            _isReady = True
+
+            LlenarDatosDGV()
+
+            ' The comparison is exact and case-sensitive; a Nothing licence type throws here and
+            ' lands in the Catch.
+            If Not (ini_Ad.LicTipoLicencia.Equals("TRABAJADORES")) Then
+                ' Any other licence forces test mode and locks the checkbox, after the grid has
+                ' already been filled.
+                chkPrueba.Checked = True
+                chkPrueba.Enabled = False
+            End If
+
+        Catch exc As Exception
+            ' Any failure above is reported with the form name and skips the remaining steps, so
+            ' _isReady can stay False.
+            LanzarFormaDeExcepciones(exc, Me.Name)
+        End Try
+    End Sub
+
+End Class
+End Namespace

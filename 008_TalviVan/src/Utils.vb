@@ -1,0 +1,152 @@
+Imports System.Net
+
+Namespace TalviVan
+Public Class TCSerieDto
+    Public Property id As Integer
+    Public Property clienteId As Integer
+    Public Property NumeroSerie As String
+    Public Property tokenCliente As String
+    Public Property numeroVerificador As String
+    Public Property claveActivacion As String
+    Public Property numeroSitio As String
+End Class
+Public Class UbicaGPSDto
+    Public Property Id As Integer
+    Public Property IdDetAccMovil As Integer
+    Public Property idTCSerie As Integer
+    Public Property Nombre As String
+    Public Property DescripcionLarga As String
+    Public Property Longitud As Single
+    Public Property Latitud As Single
+    Public Property Radio As Integer
+    Public Property Status As String
+End Class
+Public Class urlPaths
+    Public Property urlBase As String
+    Public Property url_SadCli As String
+    Public Property url_SadLic As String
+    Public Property url_Comandos As String
+
+    Public Property V1_Usuarios As String
+    Public Property V1_Usuarios_LogIn As String
+    Public Property V1_Usuarios_RegistroUsuario As String
+    Public Property v1_Usuarios_EliminarUsuario As String
+    Public Property v1_Usuarios_AcIn As String
+    Public Property V1_AccMoviles As String
+    Public Property V1_Empleados As String
+    Public Property V1_Evidencias As String
+    Public Property V2_Clientes As String
+    Public Property V2_TCCFacturas As String
+    Public Property V2_TCSeries As String
+    Public Property V2_Licencias As String
+    Public Property V2_TCLEventos As String
+    Public Property V2_Terminales As String
+    Public Property V2_AccMovil As String
+    Public Property V2_DetAccMovil As String
+    Public Property V2_Asistencias As String
+    Public Property V2_UbicaGPS As String
+    Public Property V1_Comando As String
+
+    ''' <summary>
+    ''' Devuelve solo el url base de las peticiones
+    ''' </summary>
+    ''' <returns></returns>
+    Public Function SetUrl_Bases() As String
+        ' Host and port settings are joined with nothing in between, so any ":" or "/" must
+        ' already be part of the stored values.
+        Dim s1Local As String = My.Settings.S1D + My.Settings.SDPort1
+        Dim s1Serv As String = My.Settings.S1 + My.Settings.SPort1
+        Dim Ctrl1 As String
+
+        ' Desarrollo is read on every call, so changing it affects the next URL built. The other
+        ' three SetUrl functions follow the same rule.
+        If My.Settings.Desarrollo Then
+            Ctrl1 = s1Local
+        Else
+            Ctrl1 = s1Serv
+        End If
+
+        Return Ctrl1
+
+    End Function
+
+    ''' <summary>
+    ''' Devuelve el url de SadCli
+    ''' </summary>
+    ''' <returns></returns>
+    Public Function SetUrl_SadCli() As String
+        Dim s2Local As String = My.Settings.S2D + My.Settings.SDPort2
+        Dim s2Serv As String = My.Settings.S2 + My.Settings.SPort2
+        Dim Ctrl2 As String
+
+        If My.Settings.Desarrollo Then
+            Ctrl2 = s2Local
+        Else
+            Ctrl2 = s2Serv
+        End If
+
+        Return Ctrl2
+    End Function
+
+    ''' <summary>
+    ''' Devuelve el url de SadLic
+    ''' </summary>
+    ''' <returns></returns>
+    Public Function SetUrl_SadLic() As String
+        Dim s3Local As String = My.Settings.S3D + My.Settings.SDPort3
+        Dim s3Serv As String = My.Settings.S3 + My.Settings.SPort3
+        Dim Ctrl3 As String
+
+        If My.Settings.Desarrollo Then
+            Ctrl3 = s3Local
+        Else
+            Ctrl3 = s3Serv
+        End If
+
+        Return Ctrl3
+
+    End Function
+
+    ''' <summary>
+    ''' Devuelve url de Comandos
+    ''' </summary>
+    ''' <returns></returns>
+    Public Function SetUrl_Comandos() As String
+        Dim s4Local As String = My.Settings.S4D + My.Settings.SDPort4
+        Dim s4Serv As String = My.Settings.S4 + My.Settings.SPort4
+        Dim Ctrl4
+
+        If My.Settings.Desarrollo Then
+            Ctrl4 = s4Local
+        Else
+            Ctrl4 = s4Serv
+        End If
+
+        Return Ctrl4
+    End Function
+End Class
+
+
+Module WebRequestExtensions
+
+    ''' <summary>
+    ''' Not marked &lt;Extension()&gt;, so it is called as a plain module function. The caller owns
+    ''' the returned response and must dispose it.
+    ''' </summary>
+    Public Function GetResponseWithoutException(request As WebRequest) As WebResponse
+        If request Is Nothing Then
+            Throw New ArgumentNullException(NameOf(request))
+        End If
+
+        ' An HTTP error status such as 404 or 500 raises WebException with the server's reply
+        ' attached, and returning that reply lets callers read the error body. When no reply
+        ' arrived (timeout, name resolution failure) e.Response is Nothing, so callers must check
+        ' for it. Other exception types still propagate.
+        Try
+            Return request.GetResponse()
+        Catch e As WebException
+            Return e.Response
+        End Try
+    End Function
+End Module
+End Namespace

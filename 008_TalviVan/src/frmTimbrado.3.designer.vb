@@ -1,0 +1,6 @@
+Namespace TalviVan
+Partial Class FrmTimbrado
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace
