@@ -34,7 +34,7 @@ namespace LibreriaTC.LibTC
 
             try
             {
-                HttpResponseMessage _Response = await objCliente.PostAsync(@"http://203.0.113.10:82/TC/api/Entradas/ClienteTerminal", new JsonContent(Parametros));
+                HttpResponseMessage _Response = await objCliente.PostAsync(Constantes.API_ENTRADAS_CLIENTETERMINAL, new JsonContent(Parametros));
                 _Response.EnsureSuccessStatusCode();
                 string _Result = await _Response.Content.ReadAsStringAsync();
 
@@ -78,7 +78,7 @@ namespace LibreriaTC.LibTC
 
             HttpClient objCliente = new HttpClient();
 
-            string ruta = @"http://203.0.113.10:84/api/Recursos/v100/Asistencias/AsistenciasEvidencias";
+            string ruta = Constantes.API_ASISTENCIAS_EVIDENCIAS;
 
             if (String.IsNullOrEmpty(token))
             {
@@ -142,7 +142,7 @@ namespace LibreriaTC.LibTC
 
             try
             {
-                HttpResponseMessage _Response = await objCliente.PostAsync(@"http://203.0.113.10:82/TC/api/Entradas/EliminarAsistencias", new JsonContent(Parametros));
+                HttpResponseMessage _Response = await objCliente.PostAsync(Constantes.API_ENTRADAS_ELIMINARASISTENCIAS, new JsonContent(Parametros));
                 _Response.EnsureSuccessStatusCode();
                 string _Result = await _Response.Content.ReadAsStringAsync();
 

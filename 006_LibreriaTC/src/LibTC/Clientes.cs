@@ -7,6 +7,7 @@ using Newtonsoft.Json;
 using LibreriaTC.Models.TCCloud;
 using LibreriaTC.Models.LibTC;
 using LibreriaTC.Tools;
+using LibreriaTC.Comunicaciones;
 using System.Collections.ObjectModel;
 using System.Linq;
 
@@ -26,18 +27,20 @@ namespace LibreriaTC.LibTC
         /// </summary>
         /// <param name="NSTC">Numero de serie del cliente</param>
         /// <returns>string</returns>
-        public async Task<string> GetTokenCliente(string NSTC)
+        public Task<string> GetTokenCliente(string NSTC)
+        {
+            return GetTokenCliente(new TCC_Ruta { Url = Constantes.API_CLIENTES_NS + NSTC, Contenido = NSTC });
+        }
+
+        internal async Task<string> GetTokenCliente(TCC_Ruta ruta)
         {
                 string _token = string.Empty;
 
             HttpClient objCliente = new HttpClient();
-            string url = string.Empty;
 
             try
             {
-                url = @"http://203.0.113.10:82/TC/api/Clientes/NS?NS_TalviVan=" + NSTC;
-                    
-                HttpResponseMessage _Response = await objCliente.PostAsync(url, new JsonContent(NSTC));
+                HttpResponseMessage _Response = await objCliente.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
 
                 _Response.EnsureSuccessStatusCode();
                     
@@ -63,7 +66,12 @@ namespace LibreriaTC.LibTC
         /// </summary>
         /// <param name="Parametros">Parametros para el filtrado de las terminales</param>
         /// <returns>IEnumerable<TCTerminales></returns>
-        public async Task<IEnumerable<TCTerminales>> GetTerminalesCliente(PetTerminalesCliente Parametros)
+        public Task<IEnumerable<TCTerminales>> GetTerminalesCliente(PetTerminalesCliente Parametros)
+        {
+            return GetTerminalesCliente(new TCC_Ruta { Url = Constantes.API_TERMINALES_CLIENTE, Contenido = Parametros });
+        }
+
+        internal async Task<IEnumerable<TCTerminales>> GetTerminalesCliente(TCC_Ruta ruta)
         {
             Collection<TCTerminales> _lt = new Collection<TCTerminales>();
 
@@ -71,7 +79,7 @@ namespace LibreriaTC.LibTC
 
             try
             {
-                HttpResponseMessage _Response = await objCliente.PostAsync(@"http://203.0.113.10:82/TC/api/Terminales/Cliente", new JsonContent(Parametros));
+                HttpResponseMessage _Response = await objCliente.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
                 _Response.EnsureSuccessStatusCode();
                 string _Result = await _Response.Content.ReadAsStringAsync();
 
@@ -94,18 +102,20 @@ namespace LibreriaTC.LibTC
         /// Obtiene la lista de clientes
         /// </summary>
         /// <returns>IEnumerable<TCClientes></returns>
-        public async Task<IEnumerable<TCClientes>> GetClientes()
+        public Task<IEnumerable<TCClientes>> GetClientes()
+        {
+            return GetClientes(new TCC_Ruta { Url = Constantes.API_CLIENTES });
+        }
+
+        internal async Task<IEnumerable<TCClientes>> GetClientes(TCC_Ruta ruta)
         {
             IEnumerable<TCClientes> _ic = new HashSet<TCClientes>();
 
             HttpClient objCliente = new HttpClient();
-            string url = string.Empty;
-
-            url = @"http://203.0.113.10:82/TC/api/Clientes";
 
             try
             {
-                HttpResponseMessage response = await objCliente.GetAsync(url);
+                HttpResponseMessage response = await objCliente.GetAsync(ruta.Url);
 
                 response.EnsureSuccessStatusCode();
 

@@ -1,3 +1,4 @@
+using LibreriaTC.Comunicaciones;
 using LibreriaTC.Models.TCCloud;
 using LibreriaTC.Tools;
 using LibreriaTC.ViewModels;
@@ -20,7 +21,7 @@ namespace LibreriaTC.LibTC
             Collection<TCEmpleados> _empleados = new Collection<TCEmpleados>();
 
             HttpClient client = new HttpClient();
-            string uri = "http://203.0.113.10:84/api/Recursos/v100/Empleados";
+            string uri = Constantes.API_EMPLEADOS;
 
             if (string.IsNullOrEmpty(token))
             {
@@ -81,13 +82,19 @@ namespace LibreriaTC.LibTC
             return respuesta;
         }
 
-        public async Task<TCRespuesta> GetEmpleado(string token, int id)
+        public Task<TCRespuesta> GetEmpleado(string token, int id)
+        {
+            return GetEmpleado(new TCC_Ruta { Url = Constantes.API_EMPLEADOS, Token = token }, id);
+        }
+
+        internal async Task<TCRespuesta> GetEmpleado(TCC_Ruta ruta, int id)
         {
             TCRespuesta respuesta = new TCRespuesta();
             TCEmpleados _empleados = new TCEmpleados();
 
             HttpClient client = new HttpClient();
-            string uri = "http://203.0.113.10:84/api/Recursos/v100/Empleados";
+            string uri = ruta.Url;
+            string token = ruta.Token;
 
             if (string.IsNullOrEmpty(token))
             {
@@ -148,12 +155,18 @@ namespace LibreriaTC.LibTC
             }
         }
 
-        public async Task<TCRespuesta> PostEmpleado(string token, TCEmpleados _empleado)
+        public Task<TCRespuesta> PostEmpleado(string token, TCEmpleados _empleado)
+        {
+            return PostEmpleado(new TCC_Ruta { Url = Constantes.API_EMPLEADOS, Token = token }, _empleado);
+        }
+
+        internal async Task<TCRespuesta> PostEmpleado(TCC_Ruta ruta, TCEmpleados _empleado)
         {
             TCRespuesta respuesta = new TCRespuesta();
 
             HttpClient client = new HttpClient();
-            string uri = "http://203.0.113.10:84/api/Recursos/v100/Empleados";
+            string uri = ruta.Url;
+            string token = ruta.Token;
 
             if (string.IsNullOrEmpty(token))
             {
@@ -212,12 +225,18 @@ namespace LibreriaTC.LibTC
             return respuesta;
         }
 
-        public async Task<TCRespuesta> PutEmpleado(string token, TCEmpleados _empleado)
+        public Task<TCRespuesta> PutEmpleado(string token, TCEmpleados _empleado)
+        {
+            return PutEmpleado(new TCC_Ruta { Url = Constantes.API_EMPLEADOS, Token = token }, _empleado);
+        }
+
+        internal async Task<TCRespuesta> PutEmpleado(TCC_Ruta ruta, TCEmpleados _empleado)
         {
             TCRespuesta respuesta = new TCRespuesta();
 
             HttpClient client = new HttpClient();
-            string uri = "http://203.0.113.10:84/api/Recursos/v100/Empleados";
+            string uri = ruta.Url;
+            string token = ruta.Token;
 
             if (string.IsNullOrEmpty(token))
             {
@@ -239,7 +258,7 @@ namespace LibreriaTC.LibTC
 
             try
             {
-                respuesta = await GetEmpleado(token, _empleado.Id);
+                respuesta = await GetEmpleado(ruta, _empleado.Id);
                 if (respuesta.Respuesta != 200)
                 {
                     return respuesta;

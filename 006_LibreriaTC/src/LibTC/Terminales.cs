@@ -10,6 +10,7 @@ namespace LibreriaTC.LibTC
     using System.Threading.Tasks;
     using Tools;
     using Newtonsoft.Json;
+    using Comunicaciones;
 
     /// <summary>
     /// Metodos para realizar las acciones en la tabla Terminales
@@ -21,6 +22,11 @@ namespace LibreriaTC.LibTC
         /// methods overwrite it, so concurrent calls on one instance share this field.
         /// </summary>
         TCRespuesta _respuesta;
+
+        /// <summary>
+        /// The terminal routes, on the host of Constantes.SERVIDOR_TERMINALES.
+        /// </summary>
+        static readonly string RUTA_TERMINALES = "http://" + Constantes.SERVIDOR_TERMINALES + ":82/TC/api/Terminales";
 
         /// <summary>
         /// Construictor de la libreria
@@ -35,13 +41,18 @@ namespace LibreriaTC.LibTC
         /// </summary>
         /// <param name="Parametros">Parámetros de la terminal</param>
         /// <returns>Terminal encontrada</returns>
-        public async Task<TCTerminales> GetTerminal(PetTerminal Parametros)
+        public Task<TCTerminales> GetTerminal(PetTerminal Parametros)
+        {
+            return GetTerminal(new TCC_Ruta { Url = RUTA_TERMINALES + "/NS", Contenido = Parametros });
+        }
+
+        internal async Task<TCTerminales> GetTerminal(TCC_Ruta ruta)
         {
             TCTerminales obtTerminal = new TCTerminales();
             HttpClient c = new HttpClient();
             try
             {
-                HttpResponseMessage _response = await c.PostAsync("http://203.0.113.18:82/TC/api/Terminales/NS", new JsonContent(Parametros));
+                HttpResponseMessage _response = await c.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
                 _response.EnsureSuccessStatusCode();
                 string tRespuesta = await _response.Content.ReadAsStringAsync();
 
@@ -70,13 +81,18 @@ namespace LibreriaTC.LibTC
         /// </summary>
         /// <param name="Parametros">Parámetros de configuración de la tabla</param>
         /// <returns>Token de la tabla</returns>
-        public async Task<string> GetTerminalToken(PetTerminal Parametros)
+        public Task<string> GetTerminalToken(PetTerminal Parametros)
+        {
+            return GetTerminalToken(new TCC_Ruta { Url = RUTA_TERMINALES + "/NS", Contenido = Parametros });
+        }
+
+        internal async Task<string> GetTerminalToken(TCC_Ruta ruta)
         {
             string tRespuesta = string.Empty;
             HttpClient c = new HttpClient();
             try
             {
-                HttpResponseMessage _response = await c.PostAsync("http://203.0.113.18:82/TC/api/Terminales/NS", new JsonContent(Parametros));
+                HttpResponseMessage _response = await c.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
@@ -106,7 +122,7 @@ namespace LibreriaTC.LibTC
         {
             Collection<TCTerminales> tRespuesta = new Collection<TCTerminales>();
             HttpClient c = new HttpClient();
-            UriBuilder tUri = new UriBuilder("http://203.0.113.18:82/TC/api/Terminales");
+            UriBuilder tUri = new UriBuilder(RUTA_TERMINALES);
             // Replaces any existing query; for Tipo 3 the request is
             // ".../Terminales?tipoTerminal=3".
             tUri.Query = "tipoTerminal=" + Tipo.ToString();
@@ -136,7 +152,7 @@ namespace LibreriaTC.LibTC
         public async Task<TCRespuesta> PutTerminal(int id, TCTerminales terminal)
         {
             HttpClient c = new HttpClient();
-            string tUri = "http://203.0.113.18:82/TC/api/Terminales";
+            string tUri = RUTA_TERMINALES;
             TCRespuesta tRespuesta = new TCRespuesta();
             // Rejects before any request when the route id and the body id differ, reporting 400
             // with Registros 1 in the response object.
@@ -175,6 +191,24 @@ namespace LibreriaTC.LibTC
                 // is neither 200 nor 400.
                 return tRespuesta;
             }
+        }
+
+        /// <summary>
+        /// Attendance records of the terminal (or of every terminal of the client when NS_Terminal
+        /// is empty) between the dates; the same call as Asistencias.GetAsistencias.
+        /// </summary>
+        public Task<ResAsistencias> GetAsistencias(PetAsistencias Parametros)
+        {
+            return new Asistencias().GetAsistencias(Parametros);
+        }
+
+        /// <summary>
+        /// Deletes the terminal's attendance records between the dates; the same call as
+        /// Asistencias.DeleteAsistencias.
+        /// </summary>
+        public Task<TCRespuesta> DeleteAsistencias(PetAsistencias Parametros)
+        {
+            return new Asistencias().DeleteAsistencias(Parametros);
         }
     }
 }

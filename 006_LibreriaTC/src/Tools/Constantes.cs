@@ -37,26 +37,46 @@ namespace LibreriaTC.Tools
         public const int RESPUESTA_OK = 1;
         #endregion
 
+        #region Servidores
+        /// <summary>
+        /// Host of the cloud routes below, where the code had the fixed address 203.0.113.10: the
+        /// appSettings key "LibreriaTC.Servidor" of the program's config file, 127.0.0.1 when the
+        /// key is missing or empty. Read once; the rest of each route is unchanged.
+        /// </summary>
+        public static readonly string SERVIDOR = LeerServidor("LibreriaTC.Servidor");
+        /// <summary>
+        /// Host of the terminal routes of LibTC.Terminales, where the code had the fixed address
+        /// 203.0.113.18: appSettings key "LibreriaTC.ServidorTerminales", 127.0.0.1 by default.
+        /// </summary>
+        public static readonly string SERVIDOR_TERMINALES = LeerServidor("LibreriaTC.ServidorTerminales");
+
+        private static string LeerServidor(string clave)
+        {
+            string valor = System.Configuration.ConfigurationManager.AppSettings[clave];
+            return string.IsNullOrWhiteSpace(valor) ? "127.0.0.1" : valor.Trim();
+        }
+        #endregion
+
         #region Diracciones API modelo Terminal
-        public const string API_TERMINAL_NS = "http://203.0.113.10:82/TC/api/Terminales/NS";
-        public const string API_TERMINALES_CLIENTE = "http://203.0.113.10:82/TC/api/Terminales/Cliente";
-        public const string API_TERMINALES_TIPO = "http://203.0.113.10:82/TC/api/Terminales";
-        public const string API_CLIENTES = "http://203.0.113.10:82/TC/api/Clientes";
+        public static readonly string API_TERMINAL_NS = "http://" + SERVIDOR + ":82/TC/api/Terminales/NS";
+        public static readonly string API_TERMINALES_CLIENTE = "http://" + SERVIDOR + ":82/TC/api/Terminales/Cliente";
+        public static readonly string API_TERMINALES_TIPO = "http://" + SERVIDOR + ":82/TC/api/Terminales";
+        public static readonly string API_CLIENTES = "http://" + SERVIDOR + ":82/TC/api/Clientes";
         /// <summary>
         /// Ends with the query key and "=", so the serial number is appended directly.
         /// </summary>
-        public const string API_CLIENTES_NS = "http://203.0.113.10:82/TC/api/Clientes/NS?NS_TalviVan=";
+        public static readonly string API_CLIENTES_NS = "http://" + SERVIDOR + ":82/TC/api/Clientes/NS?NS_TalviVan=";
         /// <summary>
         /// Port 84 routes carry a v100 segment in the path.
         /// </summary>
-        public const string API_EMPLEADOS = "http://203.0.113.10:84/api/Recursos/v100/Empleados";
+        public static readonly string API_EMPLEADOS = "http://" + SERVIDOR + ":84/api/Recursos/v100/Empleados";
         #endregion
 
         #region Direcciones API modelo Asistencias
-        public const string API_ENTRADAS_CLIENTETERMINAL = "http://203.0.113.10:82/TC/api/Entradas/ClienteTerminal";
-        public const string API_ENTRADAS_ELIMINARASISTENCIAS = "http://203.0.113.10:82/TC/api/Entradas/EliminarAsistencias";
-        public const string API_ASISTENCIAS = "http://203.0.113.10:84/api/Recursos/v100/Asistencias";
-        public const string API_ASISTENCIAS_EVIDENCIAS = "http://203.0.113.10:84/api/Recursos/v100/Asistencias/AsistenciasEvidencias";
+        public static readonly string API_ENTRADAS_CLIENTETERMINAL = "http://" + SERVIDOR + ":82/TC/api/Entradas/ClienteTerminal";
+        public static readonly string API_ENTRADAS_ELIMINARASISTENCIAS = "http://" + SERVIDOR + ":82/TC/api/Entradas/EliminarAsistencias";
+        public static readonly string API_ASISTENCIAS = "http://" + SERVIDOR + ":84/api/Recursos/v100/Asistencias";
+        public static readonly string API_ASISTENCIAS_EVIDENCIAS = "http://" + SERVIDOR + ":84/api/Recursos/v100/Asistencias/AsistenciasEvidencias";
         #endregion
 
         #region Direcciones API modelo Usuarios y AccMovil
@@ -64,17 +84,17 @@ namespace LibreriaTC.Tools
         /// The scheme here starts with "Http"; URI schemes are case-insensitive, so this matches
         /// the other addresses.
         /// </summary>
-        public const string API_USUARIOS = "Http://203.0.113.10:84/api/Seguridad/v100/Usuarios";
-        public const string API_POST_USUARIO_LOGIN = "http://203.0.113.10:84/api/Seguridad/v100/Usuarios/Login";
-        public const string API_POST_USUARIO_REGISTRO = "http://203.0.113.10:84/api/Seguridad/v100/Usuarios/registrousuario";
-        public const string API_POST_USUARIO_ELIMINAR = "http://203.0.113.10:84/api/Seguridad/v100/Usuarios/eliminarusuario";
+        public static readonly string API_USUARIOS = "Http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios";
+        public static readonly string API_POST_USUARIO_LOGIN = "http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios/Login";
+        public static readonly string API_POST_USUARIO_REGISTRO = "http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios/registrousuario";
+        public static readonly string API_POST_USUARIO_ELIMINAR = "http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios/eliminarusuario";
         /// <summary>
         /// Same address as API_USUARIOS; the update is told apart by HTTP method, not by path.
         /// </summary>
-        public const string API_PUT_USUARIOS_EMAIL_PASSWORD = "Http://203.0.113.10:84/api/Seguridad/v100/Usuarios";
-        public const string API_POST_USUARIO_ACTIVAR_INACTIVAR = "http://203.0.113.10:84/api/Seguridad/v100/Usuarios/activarinactivar";
-        public const string API_ACCMOVILES = "http://203.0.113.10:84/api/Recursos/v100/AccMoviles";
-        public const string API_EVIDENCIAS = "http://203.0.113.10:84/api/Recursos/v100/Evidencias";
+        public static readonly string API_PUT_USUARIOS_EMAIL_PASSWORD = "Http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios";
+        public static readonly string API_POST_USUARIO_ACTIVAR_INACTIVAR = "http://" + SERVIDOR + ":84/api/Seguridad/v100/Usuarios/activarinactivar";
+        public static readonly string API_ACCMOVILES = "http://" + SERVIDOR + ":84/api/Recursos/v100/AccMoviles";
+        public static readonly string API_EVIDENCIAS = "http://" + SERVIDOR + ":84/api/Recursos/v100/Evidencias";
 
         #endregion
 
