@@ -1,0 +1,17 @@
+// Stand-in for the outside ZKTecoTempo.ZKBioTempo library, whose employee sync job 008 runs from
+// FrmIntegracionEmpleados.8.vb (New BackgroundJob With {.SyncResult = ...}, RunSyncAsync). The
+// service it syncs with is not here: a plain stand-in, the job ends at once and changes nothing.
+using System.Threading.Tasks;
+
+namespace ZKTecoTempo.ZKBioTempo
+{
+    public class BackgroundJob
+    {
+        public string SyncResult { get; set; }
+
+        public Task RunSyncAsync()
+        {
+            return Task.CompletedTask;
+        }
+    }
+}
