@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Builds the whole solution, then runs every test project (under <part>/tests) under Mono and Xvfb.
+# Builds the whole solution, then runs every test project of the solution (under <part>/tests) under Mono and Xvfb.
 # Prints the closing line "N passed, N failed"; exits non-zero when the build or a test fails.
 set -uo pipefail
 cd "$(dirname "$0")"
@@ -9,7 +9,7 @@ dotnet build TalviVan.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 fa
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null | head -1)
 passed=0; failed=0
 mkdir -p TestResults
-for proj in $(find */tests -name "*.csproj" -o -name "*.vbproj" 2>/dev/null | sort); do
+for proj in $(dotnet sln TalviVan.sln list | grep -E "/tests/.*\.(cs|vb)proj$" | sort); do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
   xml="TestResults/$name.xml"

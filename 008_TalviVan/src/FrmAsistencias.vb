@@ -22,10 +22,7 @@ Partial Public Class FrmAsistencias
     Friend WithEvents _thirdSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _helpButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _fourthSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _label4 As System.Windows.Forms.Label
-    Friend WithEvents _label3 As System.Windows.Forms.Label
     Friend WithEvents _codeLabel As System.Windows.Forms.Label
-    Friend WithEvents _label1 As System.Windows.Forms.Label
     Friend WithEvents _pinTextBox As System.Windows.Forms.TextBox
     Friend WithEvents _nameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents _codeTextBox As System.Windows.Forms.TextBox
@@ -46,66 +43,66 @@ Partial Public Class FrmAsistencias
     Friend WithEvents _attendanceGrid7 As System.Windows.Forms.DataGridView
     Friend WithEvents _lblFecha62 As System.Windows.Forms.Label
     Friend WithEvents _lblDia62 As System.Windows.Forms.Label
-    Friend WithEvents _dgvAsistencias6 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvAsistencias6 As System.Windows.Forms.DataGridView
     Friend WithEvents _lblDia52 As System.Windows.Forms.Label
     Friend WithEvents _lblFecha42 As System.Windows.Forms.Label
     Friend WithEvents _lblDia42 As System.Windows.Forms.Label
-    Friend WithEvents _dgvAsistencias4 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvAsistencias4 As System.Windows.Forms.DataGridView
     Friend WithEvents _lblFecha32 As System.Windows.Forms.Label
     Friend WithEvents _lblDia32 As System.Windows.Forms.Label
-    Friend WithEvents _dgvAsistencias3 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvAsistencias3 As System.Windows.Forms.DataGridView
     Friend WithEvents _lblFecha22 As System.Windows.Forms.Label
     Friend WithEvents _lblDia22 As System.Windows.Forms.Label
-    Friend WithEvents _dgvAsistencias2 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvAsistencias2 As System.Windows.Forms.DataGridView
     Friend WithEvents _lblFecha12 As System.Windows.Forms.Label
     Friend WithEvents _lblDia12 As System.Windows.Forms.Label
     Friend WithEvents _dtpFecha52 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents _cmsAsistencias As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _nuevoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _modificarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _inactivarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsAsistencias As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NuevoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModificarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InactivarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _dgvEmpleados2 As System.Windows.Forms.DataGridView
-    Friend WithEvents _ttEmpleados As System.Windows.Forms.ToolTip
-    Friend WithEvents _tsbFiltroAistencias As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ttEmpleados As System.Windows.Forms.ToolTip
+    Friend WithEvents tsbFiltroAistencias As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents _tsmiFiltroHuella2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroRostro2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroPassword2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroManual2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroAutomatica2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tsbExtraerAsistencias As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _tsmiExtraerTerminales As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tsmiExtraerUSB As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _lblAsistencias1 As System.Windows.Forms.Label
+    Friend WithEvents tsbExtraerAsistencias As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiExtraerTerminales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiExtraerUSB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblAsistencias1 As System.Windows.Forms.Label
     Friend WithEvents _lblAsistencias92 As System.Windows.Forms.Label
     Friend WithEvents _lblAsistencias82 As System.Windows.Forms.Label
     Friend WithEvents _lblAsistencias72 As System.Windows.Forms.Label
-    Friend WithEvents _lblAsistencias6 As System.Windows.Forms.Label
-    Friend WithEvents _lblAsistencias5 As System.Windows.Forms.Label
-    Friend WithEvents _lblAsistencias4 As System.Windows.Forms.Label
-    Friend WithEvents _lblAsistencias3 As System.Windows.Forms.Label
-    Friend WithEvents _lblAsistencias2 As System.Windows.Forms.Label
-    Friend WithEvents _toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblAsistencias6 As System.Windows.Forms.Label
+    Friend WithEvents lblAsistencias5 As System.Windows.Forms.Label
+    Friend WithEvents lblAsistencias4 As System.Windows.Forms.Label
+    Friend WithEvents lblAsistencias3 As System.Windows.Forms.Label
+    Friend WithEvents lblAsistencias2 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _tsmiFiltroActivas2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroInactivas2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _dgvAsistencias12 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dgvAsistencias5 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvAsistencias5 As System.Windows.Forms.DataGridView
     Friend WithEvents _tsbActivar2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents _lblCantidadEmpleados2 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _toolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _lblCantidadAsistenciasMostradas As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _toolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCantidadAsistenciasMostradas As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents _tsslColumna2 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _toolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents _tsslRenglon2 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _button2 As System.Windows.Forms.Button
-    Friend WithEvents _button1 As System.Windows.Forms.Button
-    Friend WithEvents _button3 As System.Windows.Forms.Button
-    Friend WithEvents _button4 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents _tsbSalir2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _asistenciasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _comedorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsistenciasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComedorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroTarjeta2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tsmiFiltroCompuesto2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmiFiltroPalma As System.Windows.Forms.ToolStripMenuItem

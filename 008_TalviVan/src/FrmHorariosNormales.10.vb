@@ -112,7 +112,7 @@ SaltaConProcesos:
 	''' <summary>
 	''' Focus never stays on these fields; it is sent to the entry day combo.
 	''' </summary>
-	Private Sub FocusEntryDayAfterDelay(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt0.GotFocus, txt3.GotFocus, txt6.GotFocus, txt8.GotFocus
+	Private Sub FocusEntryDayAfterDelay(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxZero.GotFocus, TextBoxThree.GotFocus, TextBoxSix.GotFocus, TextBoxEight.GotFocus
 		cmbDiaEntradaTurno.Focus()
 	End Sub
 

@@ -2,7 +2,6 @@ Imports LibreriaTC.Models.TCCloud
 Imports LibreriaTC.Models.LibTC
 Imports LibreriaTC.ViewModels.Asistencias
 Namespace TalviVan
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMovilExtraccionAsistencias
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,6 @@
 Imports LibreriaTC.Models.TCCloud
 Imports LibreriaTC.Models.LibTC
 Namespace TalviVan
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMovilSeleccionTerminales
     Inherits System.Windows.Forms.Form
 

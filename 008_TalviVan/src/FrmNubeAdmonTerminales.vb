@@ -19,7 +19,7 @@ Partial Public Class FrmNubeAdmonTerminales
 
     Private Async Function GetTerminalToken(ns As String) As Task(Of String)
         Dim oTerminales As New LibreriaTC.LibTC.Terminales
-        Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminalToken
+        Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminal
         Dim res As String
 
         oPeticion.NS = ns

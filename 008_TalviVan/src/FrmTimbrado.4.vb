@@ -155,8 +155,8 @@ Partial Public Class FrmTimbrado
 
                 ' The company folder is created on first use, and CreateDirectory also creates any
                 ' missing parent folders.
-                If Not IO.Directory.Exists(ResourceTextLookup.GetDecryptedValue(1519194883, 1945066259, 1095826165) & gl_Ad.NombreEmpresaSeleccionada & ResourceTextLookup.GetDecryptedValue(371822156, 1945066261, 1095826135) & txtRFCEmpresa.Text) Then
-                    IO.Directory.CreateDirectory(ResourceTextLookup.GetDecryptedValue(581552659, 1945066485, 1095826165) & gl_Ad.NombreEmpresaSeleccionada & ResourceTextLookup.GetDecryptedValue(62925061, 1945066487, 1095826135) & txtRFCEmpresa.Text)
+                If Not System.IO.Directory.Exists(ResourceTextLookup.GetDecryptedValue(1519194883, 1945066259, 1095826165) & gl_Ad.NombreEmpresaSeleccionada & ResourceTextLookup.GetDecryptedValue(371822156, 1945066261, 1095826135) & txtRFCEmpresa.Text) Then
+                    System.IO.Directory.CreateDirectory(ResourceTextLookup.GetDecryptedValue(581552659, 1945066485, 1095826165) & gl_Ad.NombreEmpresaSeleccionada & ResourceTextLookup.GetDecryptedValue(62925061, 1945066487, 1095826135) & txtRFCEmpresa.Text)
                 End If
                 ' The test marker is added after stamping, so it appears only in the saved file
                 ' and not in the stamped document returned by the service.

@@ -65,11 +65,9 @@ Partial Public Class FrmTimbrado
 
         Dim pluma As New Pen(Color.Black, 2)
 
-        Dim plumilla As New Pen(Color.Black, 1)
+        Dim plumilla As New XPen(XColors.Black, 1)
 
         pluma.Alignment = PenAlignment.Outset
-
-        plumilla.Alignment = PenAlignment.Outset
 
         '////////////////////////////////////////////////////////////////////////////////////////////////////////
 
@@ -79,13 +77,13 @@ Partial Public Class FrmTimbrado
 
         Dim letraDerechos5 As New XFont("Arial", 9)
 
-        Dim letra1 As New XFont("Arial", 12, XFontStyle.Bold)
+        Dim letra1 As New XFont("Arial", 12, XFontStyleEx.Bold)
 
         Dim letra2 As New XFont("Arial", 9)
 
         Dim letra4 As New XFont("Arial", 9)
 
-        Dim letraLegal As New XFont("Arial", 10, XFontStyle.Bold)
+        Dim letraLegal As New XFont("Arial", 10, XFontStyleEx.Bold)
 
         Dim letra3 As New XFont("Arial", 8)
 
@@ -95,7 +93,7 @@ Partial Public Class FrmTimbrado
 
         Dim letra6 As New XFont("Arial", 6)
 
-        Dim letra7 As New XFont("Arial", 9, XFontStyle.BoldItalic)
+        Dim letra7 As New XFont("Arial", 9, XFontStyleEx.BoldItalic)
 
         Dim X1texto As XTextFormatter
 

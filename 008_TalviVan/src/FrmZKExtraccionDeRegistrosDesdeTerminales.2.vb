@@ -24,15 +24,6 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             RefrescaDataSet_Nube(pTipoTerminal)
         End If
     End Sub
-    Public Function IniciarForma_Nube() As Integer
-        ' The client token is stored before terminals are loaded.
-        _clientSeries = Api_Resources.model_TCSerie_Dto.tokenCliente
-        CargarTerminales_Nube()
-        LlenarElGridDeTerminales()
-        ' This always returns 1.
-        Return 1
-    End Function
-
     Private Sub CenterForm(sender As Object, e As EventArgs)
         ' This places the form 28 px below true centre, because (H + 28 - h + 28) / 2 = (H - h) /
         ' 2 + 28. For a 1040 px working area and a 600 px form, Top is 248 instead of 220. The "/"

@@ -2,30 +2,6 @@ Namespace TalviVan
 Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
     Inherits System.Windows.Forms.Form
 
-    Private _eventosForm As FrmZKEventosGenerados
-    Private _registrosTable As DataTable
-    Private _selectedTerminalId As Integer
-
-
-    Private _fechaInicial As DateTime
-    Private _endDate As DateTime
-
-    Friend WithEvents tsbSalir As System.Windows.Forms.ToolStripButton
-    Friend WithEvents dgvTerminales As System.Windows.Forms.DataGridView
-    Friend WithEvents dgvRegistros As System.Windows.Forms.DataGridView
-    Friend WithEvents tsslNumeroDeTerminales As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tsslNumRegistrosTodasTerminales As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tsslNumRegistrosNoSincronizados As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblRegistrosDeLasTerminales As System.Windows.Forms.Label
-    Friend WithEvents tsbGrabar As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsbEliminar As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsbSeleccionarTodas As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsbVolver As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsbExtraer As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents lblFechaInicial As System.Windows.Forms.Label
-    Friend WithEvents lblFechaFinal As System.Windows.Forms.Label
-
-
 #Region "Funciones"
     Public Function stringNoRepetirRegistros(ByVal pIdEmpleadoRegistrado As Integer, ByVal pFecha As String, ByVal tipoTerminal As Integer) As String
         Dim strFiltro As String = String.Empty

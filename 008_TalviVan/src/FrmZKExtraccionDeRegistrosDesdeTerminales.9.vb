@@ -5,9 +5,10 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
 
 #Region "Carga cofiguracion y opciones del Biometrico"
     Public Async Function IniciarForma_Nube() As Task(Of Integer)
-        ' The token is fetched first because CargarTerminales_Nube sends vgstrTokenCliente.
         Dim TokenCliente = Await obtenerTokenCliente()
-        Dim Cantidad_Emplados = Await CargarTerminales_Nube()
+        ' The client series is stored before the terminals are loaded; CargarTerminales_Nube sends it.
+        _clientSeries = Api_Resources.model_TCSerie_Dto.tokenCliente
+        Dim Cantidad_Emplados = CargarTerminales_Nube()
         LlenarElGridDeTerminales()
 
         ' This always returns 1 whatever was loaded, so the caller reads
@@ -18,32 +19,6 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
 
 #End Region
 
-
-    Private Async Function CargarTerminales_Nube() As Task(Of Integer)
-        Dim objAuto As New LibreriaTC.Models.LibTC.PetTerminalesCliente
-        Dim objCliente As New LibreriaTC.LibTC.Clientes
-        Dim ListTerminales As IEnumerable(Of LibreriaTC.Models.TCCloud.TCTerminales)
-        Dim ListTerminalesCliente As List(Of LibreriaTC.Models.TCCloud.TCTerminales) = New List(Of LibreriaTC.Models.TCCloud.TCTerminales)
-
-        'PETICION TERMINALES CLIENTE
-        objAuto.Token = vgstrTokenCliente
-
-
-        'PETICION DE LA LIBRERIA
-        ListTerminales =
-            Await objCliente.GetTerminalesCliente(objAuto)
-
-        ListTerminalesCliente = ListTerminales.ToList()
-
-        dtTerminales_Cliente.Clear()
-
-        dtTerminales_Cliente = toDatatable(ListTerminalesCliente).Copy
-
-        TDSResultado.Tables.Add(dtTerminales_Cliente.Copy)
-
-        ComparacionTerminales_NubeTalviVan()
-        Return 1
-    End Function
 
     Private Async Function obtenerTokenCliente() As Task(Of Integer)
         ' The marker is preset so that, if the library returns this same value, Agente_Nube is set

@@ -56,13 +56,13 @@ Partial Public Class TCC_FuncionesGenerales
     ''' Login, RegistrarUsuario and AcInUsuario do not use tokenCliente, so they can run before
     ''' GetTokenCliente.
     ''' </summary>
-    Public Async Function Login(_User As ModelLoginUser) As Task(Of AuthUsuario)
+    Public Async Function Login(_User As AppLogin) As Task(Of AuthUsuario)
         Return Await Me.TCC_Conexion.Login(Me._Rutas.GetLogin(_User))
     End Function
-    Public Async Function RegistrarUsuario(_user As ModelLoginUser, _numEmpresa As Integer) As Task(Of Integer)
+    Public Async Function RegistrarUsuario(_user As AppLogin, _numEmpresa As Integer) As Task(Of Integer)
         Return Await TCC_Conexion.RegistrarUsuario(Me._Rutas.TCC_RegistrarUsuario(_numEmpresa), _user)
     End Function
-    Public Async Function AcInUsuario(_user As ModelLoginUser, _numEmpresa As Integer) As Task(Of Integer)
+    Public Async Function AcInUsuario(_user As AppLogin, _numEmpresa As Integer) As Task(Of Integer)
         Return Await TCC_Conexion.AcInUsuario(Me._Rutas.TCC_AcInUsuario(_numEmpresa), _user)
     End Function
 #Region "ModelUsuarios"
@@ -71,7 +71,7 @@ Partial Public Class TCC_FuncionesGenerales
         Return Await Me.TCC_Conexion.GetUsuarios(Me._Rutas.GetUsuarios(tokenCliente), _estatus)
     End Function
 
-    Public Async Function PutUsuario(_modelUsuarios As TCCloud.ModelUsuarios) As Task(Of TCCloud.TCRespuesta)
+    Public Async Function PutUsuario(_modelUsuarios As LibreriaTC.ViewModels.UsuarioViewModel) As Task(Of TCCloud.TCRespuesta)
         Return Await TCC_Conexion.PutUsuarios(Me._Rutas.PutUsuario(tokenCliente), _modelUsuarios)
     End Function
 
@@ -83,7 +83,7 @@ Partial Public Class TCC_FuncionesGenerales
         Return Await Me.TCC_Conexion.GetAccMoviles(Me._Rutas.GetAccMovil(tokenCliente), _estatus)
     End Function
 
-    Public Async Function PutAccMovil(_modelAccMovil As TCCloud.ModelAccMovil) As Task(Of TCCloud.TCRespuesta)
+    Public Async Function PutAccMovil(_modelAccMovil As TCMAccMovil) As Task(Of TCCloud.TCRespuesta)
         Return Await Me.TCC_Conexion.PutAccMovil(Me._Rutas.PutAccMovil(tokenCliente), _modelAccMovil)
     End Function
 
@@ -98,11 +98,11 @@ Partial Public Class TCC_FuncionesGenerales
         Return Await Me.TCC_Conexion.GetEmpleados(Me._Rutas.GetEmpleados(tokenCliente), _paginacion, _limitePagina, _estatus)
     End Function
 
-    Public Async Function PostEmpleado(_modeloEmpleados As TCCloud.ModeloEmpleados) As Task(Of TCCloud.TCRespuesta)
+    Public Async Function PostEmpleado(_modeloEmpleados As TCCloud.TCEmpleados) As Task(Of TCCloud.TCRespuesta)
         Return Await Me.TCC_Conexion.PostEmpleado(Me._Rutas.PostEmpleado(tokenCliente), _modeloEmpleados)
     End Function
 
-    Public Async Function PutEmpleado(_modeloEmpleados As TCCloud.ModeloEmpleados) As Task(Of TCCloud.TCRespuesta)
+    Public Async Function PutEmpleado(_modeloEmpleados As TCCloud.TCEmpleados) As Task(Of TCCloud.TCRespuesta)
         Return Await Me.TCC_Conexion.PutEmpleado(Me._Rutas.PutEmpleado(tokenCliente), _modeloEmpleados)
     End Function
 

@@ -63,10 +63,6 @@ Partial Module modFunciones
 
     End Function
 
-    Private Function TextoLiteralSql(ByVal pValor As Object) As String
-        Return Convert.ToString(pValor).Replace("'", "''")
-    End Function
-
     Public Function ActualizaEmpresaIDExt(ByVal idEmpresaTempo As Integer, ByVal InstanceID As String) As Boolean
 
         Dim Ok As Boolean = False

@@ -1,0 +1,12 @@
+Namespace TalviVan
+Partial Public Class FrmPermisosHoraConsulta
+
+    ' Grid layout of this form for ConfiguraDgv: the form's own name.
+    Private ReadOnly Property my_Name As String
+        Get
+            Return Me.Name
+        End Get
+    End Property
+
+End Class
+End Namespace

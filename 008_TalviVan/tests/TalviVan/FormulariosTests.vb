@@ -1,0 +1,90 @@
+''' <summary>
+''' Rules the forms' own helpers hold and the jobs rest on: the note written for each worked
+''' interval of a manual incidence, the condition that keeps a mobile attendance from being stored
+''' twice, and the date, day, month and size texts the screens and queries use.
+''' </summary>
+Public Class FormulariosTests
+
+    <Xunit.Fact>
+    Public Sub LaObservacionAnotaCadaIntervaloTrabajado()
+        Dim sObservacion As String = ""
+
+        TalviVan.FrmInterfazIncidencias.AgregaObservacion(sObservacion, 470, 480, "08:00", "16:00", "08:10", "16:00")
+        Xunit.Assert.Equal("08:10-16:00 470/480 min (turno 08:00-16:00)", sObservacion)
+
+        ' A second interval follows the first after "; ".
+        TalviVan.FrmInterfazIncidencias.AgregaObservacion(sObservacion, 60, 60, "17:00", "18:00", "17:00", "18:00")
+        Xunit.Assert.Equal("08:10-16:00 470/480 min (turno 08:00-16:00); 17:00-18:00 60/60 min (turno 17:00-18:00)", sObservacion)
+
+        ' An interval without positive minutes adds nothing.
+        TalviVan.FrmInterfazIncidencias.AgregaObservacion(sObservacion, 0, 480, "08:00", "16:00", "16:00", "16:00")
+        TalviVan.FrmInterfazIncidencias.AgregaObservacion(sObservacion, -5, 480, "08:00", "16:00", "16:05", "16:00")
+        Xunit.Assert.Equal("08:10-16:00 470/480 min (turno 08:00-16:00); 17:00-18:00 60/60 min (turno 17:00-18:00)", sObservacion)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub UnaAsistenciaMovilNoSeGuardaDosVecesElMismoDia()
+        Dim sEsperado As String = " WHERE NOT EXISTS (SELECT 1 FROM Tempo_Asistencias WHERE IdEmpleado = 7 AND CONVERT(CHAR(8), Fecha, 112) = '20240305')"
+
+        ' The day comes as yyyyMMdd or yyyy-MM-dd: the same key either way.
+        Xunit.Assert.Equal(sEsperado, TalviVan.FrmMovilExtraccionAsistencias.stringNoRepetirRegistros(7, "20240305"))
+        Xunit.Assert.Equal(sEsperado, TalviVan.FrmMovilExtraccionAsistencias.stringNoRepetirRegistros(7, "2024-03-05"))
+        ' Text that is no day never reaches the SQL.
+        Xunit.Assert.Throws(Of ArgumentException)(Function() TalviVan.FrmMovilExtraccionAsistencias.stringNoRepetirRegistros(7, "05/03/24' OR 1=1"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LasFechasSeEscribenYSeLeenIgualEnCualquierCultura()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Dim dDia As New Date(2024, 3, 5, 14, 30, 0)
+
+            ' Fix_Fecha keeps the day alone and CDate reads it back as that day.
+            Xunit.Assert.Equal("2024-03-05", TalviVan.FrmOpcionesAvanzadas.Fix_Fecha(dDia))
+            Xunit.Assert.Equal(dDia.Date, CDate(TalviVan.FrmOpcionesAvanzadas.Fix_Fecha(dDia)))
+
+            ' An ANSI date comes as text or as a number.
+            Xunit.Assert.Equal(New Date(2024, 3, 5), TalviVan.FrmPrincipal.Convertir_FechaANSI_en_ddMMMMyyyy("20240305"))
+            Xunit.Assert.Equal(New Date(2024, 3, 5), TalviVan.FrmPrincipal.Convertir_FechaANSI_en_ddMMMMyyyy(20240305))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LosDiasYLosMesesSeNombranEnEspanol()
+        Dim lPosiciones As New List(Of Integer)
+        Dim lNombres As New List(Of String)
+        For iDia As Integer = 0 To 6
+            ' 2024-03-04 is a Monday; the rest pattern runs Monday (1) to Sunday (7).
+            lPosiciones.Add(TalviVan.FrmDescansosRotativos_Ciclos.ObtenerDiaDeLaSemanaNumerico_DesdeDateTime(New Date(2024, 3, 4).AddDays(iDia)))
+            lNombres.Add(TalviVan.FrmZKExtraccionDeRegistrosDesdePenDrive.DiaDeNumeroHaciaLetraSinAcento(New Date(2024, 3, 4).AddDays(iDia)))
+        Next
+        Xunit.Assert.Equal({1, 2, 3, 4, 5, 6, 7}, lPosiciones.ToArray)
+        Xunit.Assert.Equal({"Lunes", "Martes", "Miercoles", "Jueves", "Viernes", "Sabado", "Domingo"}, lNombres.ToArray)
+
+        Xunit.Assert.Equal("enero", TalviVan.FrmObservacionDeIncidencia.MesDeNumeroHaciaLetra(New Date(2024, 1, 31)))
+        Xunit.Assert.Equal("marzo", TalviVan.FrmObservacionDeIncidencia.MesDeNumeroHaciaLetra(New Date(2024, 3, 5)))
+        Xunit.Assert.Equal("diciembre", TalviVan.FrmObservacionDeIncidencia.MesDeNumeroHaciaLetra(New Date(2024, 12, 1)))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ElTamanoDeLaDescargaSeMuestraEnLaUnidadQueCabe()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+            Xunit.Assert.Equal("0 B", TalviVan.FrmDescargaVersion.FormatFileSize(0))
+            Xunit.Assert.Equal("1023 B", TalviVan.FrmDescargaVersion.FormatFileSize(1023))
+            Xunit.Assert.Equal("1.00 KB", TalviVan.FrmDescargaVersion.FormatFileSize(1024))
+            Xunit.Assert.Equal("1.50 KB", TalviVan.FrmDescargaVersion.FormatFileSize(1536))
+            Xunit.Assert.Equal("5.00 MB", TalviVan.FrmDescargaVersion.FormatFileSize(5L * 1024 * 1024))
+            Xunit.Assert.Equal("2.00 GB", TalviVan.FrmDescargaVersion.FormatFileSize(2L * 1024 * 1024 * 1024))
+            ' Past GB it stays in GB.
+            Xunit.Assert.Equal("2048.00 GB", TalviVan.FrmDescargaVersion.FormatFileSize(2L * 1024 * 1024 * 1024 * 1024))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,143 @@
+''' <summary>
+''' Rules of the program's modules that the jobs rest on: date and time conversions, day names,
+''' schedule arithmetic, the event projection of a rotating profile, terminal addresses and
+''' mail settings, and the refusal of wrong terminal enabling codes.
+''' </summary>
+Public Class ModulosTests
+
+    <Xunit.Fact>
+    Public Sub LasFechasSeConviertenALasFormasQueUsanLasConsultas()
+        Dim dFecha As New Date(2024, 3, 5, 8, 7, 9)
+
+        Xunit.Assert.Equal("20240305", TalviVan.modFunciones.ConvierteHacia_aaaammdd(dFecha))
+        ' The period labels hold dd/MM/yyyy text; it is read day first in any culture.
+        Xunit.Assert.Equal("20240305", TalviVan.modFunciones.ConvierteHacia_aaaammdd("05/03/2024"))
+        Xunit.Assert.Equal("2024-03-05 08:07:09", TalviVan.modFunciones.ConvierteHacia_aaaa_mm_dd_HHmmss(dFecha))
+        ' Text that is not a date (an empty observation) comes back as it was.
+        Xunit.Assert.Equal("", TalviVan.modFunciones.ConvierteHacia_aaaa_mm_dd_HHmmss(""))
+        Xunit.Assert.Equal("20240305 08:07:09", TalviVan.modZK_Funciones.FechaHaciaANSI(dFecha))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LosDiasSeNombranEnEspanolSinImportarLaCultura()
+        Dim lNombres As New List(Of String)
+        For iDia As Integer = 0 To 6
+            ' 2024-03-04 is a Monday.
+            lNombres.Add(TalviVan.modFunciones.DiaDeNumeroHaciaLetra(New Date(2024, 3, 4).AddDays(iDia)))
+        Next
+        Xunit.Assert.Equal({"Lunes", "Martes", "Miércoles", "Jueves", "Viernes", "Sábado", "Domingo"}, lNombres.ToArray)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LasDuracionesDeTurnoSeEscribenYSeLeenEnHorasYMinutos()
+        ' 08:00 to 17:00 less a 15-minute break and a one-hour meal.
+        Xunit.Assert.Equal("07:45", TalviVan.modFunciones.ConvertirSegundosEnHorasMinutosString(27900))
+        ' A weekly total passes 24 hours; seconds below a minute are dropped.
+        Xunit.Assert.Equal("48:00", TalviVan.modFunciones.ConvertirSegundosEnHorasMinutosString(172859))
+        ' An exit before the entry gives a negative duration.
+        Xunit.Assert.Equal("-01:30", TalviVan.modFunciones.ConvertirSegundosEnHorasMinutosString(-5400))
+
+        Xunit.Assert.Equal(27900, TalviVan.modFunciones.CalculoEnSegundos("07:45"))
+        Xunit.Assert.Equal(172800, TalviVan.modFunciones.CalculoEnSegundos(TalviVan.modFunciones.ConvertirSegundosEnHorasMinutosString(172800)))
+        Xunit.Assert.Equal(0, TalviVan.modFunciones.CalculoEnSegundos(""))
+    End Sub
+
+    ''' <summary>
+    ''' A rotating profile is projected as one Entrada window over the whole shift, named from the
+    ''' event catalogue, in the columns the projection table is built with.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnPerfilRotativoSeProyectaComoUnaSolaVentanaDeEntrada()
+        Dim dtEmpleados As New DataTable
+        dtEmpleados.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idEmpleadoRegistrado, GetType(Integer))
+        dtEmpleados.Columns.Add(TalviVan.modProyeccionEventos.gl_key_IdDeEmpleado, GetType(String))
+        dtEmpleados.Rows.Add(7, "E-007")
+
+        Dim dtTurnos As New DataTable
+        For Each sColumna In {TalviVan.modProyeccionEventos.gl_key_idPeriodoHorario, TalviVan.modProyeccionEventos.gl_key_idHorarioMaestro, TalviVan.modProyeccionEventos.gl_key_idHorarioDetalle}
+            dtTurnos.Columns.Add(sColumna, GetType(Integer))
+        Next
+        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_fechaInicio, GetType(Date))
+        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_fechaComida, GetType(Date))
+        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_fechaTermina, GetType(Date))
+        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_byPerfilRotativo, GetType(Boolean))
+        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_byComidaRotativa, GetType(Boolean))
+        dtTurnos.Rows.Add(3, 11, 21, New Date(2024, 3, 4, 22, 0, 0), New Date(2024, 3, 5, 2, 0, 0), New Date(2024, 3, 5, 6, 0, 0), True, False)
+
+        Dim dtAjustes As New DataTable
+        dtAjustes.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idPeriodoHorario, GetType(Integer))
+        dtAjustes.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idEmpleadoRegistrado, GetType(Integer))
+        dtAjustes.Rows.Add(3, 7)
+        dtAjustes.Rows.Add(4, 8)
+
+        Dim dtCatalogo As New DataTable
+        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Id_Evento, GetType(Integer))
+        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Evento, GetType(String))
+        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Descripcion, GetType(String))
+        dtCatalogo.Rows.Add(1, "Entrada", "Entrada al turno ")
+
+        Dim dtProyeccion As DataTable = TalviVan.modProyeccionEventos.VerificarProyeccion(Nothing, dtEmpleados, dtTurnos, dtAjustes, dtCatalogo)
+
+        Dim drVentana As DataRow = Xunit.Assert.Single(dtProyeccion.Rows.Cast(Of DataRow))
+        Xunit.Assert.Equal(7, drVentana(TalviVan.modProyeccionEventos.gl_key_idEmpleadoRegistrado))
+        Xunit.Assert.Equal(11, drVentana(TalviVan.modProyeccionEventos.gl_key_idHorarioMaestro))
+        Xunit.Assert.Equal(1, drVentana(TalviVan.modProyeccionEventos.gl_key_Id_Evento))
+        Xunit.Assert.Equal("Entrada al turno", drVentana(TalviVan.modProyeccionEventos.gl_key_ConcurrenciaDeEventos))
+        Xunit.Assert.Equal(New Date(2024, 3, 4, 22, 0, 0), drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraInicia))
+        Xunit.Assert.Equal(New Date(2024, 3, 5, 6, 0, 0).AddMilliseconds(999), drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraTermina))
+        Xunit.Assert.Equal("2024-03-05 06:00:00", drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraTermina_str))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LaDireccionDeUnaTerminalPierdeLosCerosALaIzquierda()
+        Xunit.Assert.Equal("192.168.1.10", TalviVan.modZK_Funciones.ObtenerIP(" 192.168.001.010 "))
+        Xunit.Assert.Equal("127.0.0.1", TalviVan.modZK_Funciones.ObtenerIP("localhost"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub UnaCuentaSmtpIncompletaNoSeAcepta()
+        Dim lCuenta As New TalviVan.ClassSMTPClient With {.SMTP_Server = "127.0.0.1", .SMTP_Port = "2525", .Correo = "nomina@empresa.mx", .Contrasena = "x"}
+        Xunit.Assert.True(TalviVan.MailTC_FuncionesGenerales.ValidarConfiguracionCorreo(lCuenta))
+
+        lCuenta.SMTP_Port = "70000"
+        Xunit.Assert.False(TalviVan.MailTC_FuncionesGenerales.ValidarConfiguracionCorreo(lCuenta))
+        lCuenta.SMTP_Port = "25"
+        lCuenta.Correo = "no es un correo"
+        Xunit.Assert.False(TalviVan.MailTC_FuncionesGenerales.ValidarConfiguracionCorreo(lCuenta))
+        lCuenta.Correo = "nomina@empresa.mx"
+        lCuenta.Contrasena = ""
+        Xunit.Assert.False(TalviVan.MailTC_FuncionesGenerales.ValidarConfiguracionCorreo(lCuenta))
+    End Sub
+
+    ''' <summary>
+    ''' No enabling code is accepted here: empty values, a code that cannot be decoded, a code
+    ''' whose checksum fails and one whose checksum holds but that does not belong to the licence
+    ''' serial are all refused.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnCodigoDeHabilitacionEquivocadoSeRechaza()
+        Dim sSerieAnterior As String = TalviVan.modVariables.ini_Ad.LicNS_TalviVan
+        Try
+            TalviVan.modVariables.ini_Ad.LicNS_TalviVan = "TV-1234-5678-9012-3456"
+            Const sSerie As String = "ZK0001234567890"
+
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", "", "BBBB"))
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, ""))
+            ' Too short to hold a code.
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, "BCDEFG"))
+            ' Letters outside B..T cannot be decoded.
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, New String("X"c, 40)))
+            ' Checksum 999 against model "A" (65).
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, New String("B"c, 36) & "999"))
+            ' Checksum 65 holds, but the code does not match the licence serial.
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, New String("B"c, 36) & "65"))
+
+            ' Without a licence serial, no code is accepted.
+            TalviVan.modVariables.ini_Ad.LicNS_TalviVan = String.Empty
+            Xunit.Assert.False(TalviVan.modFunciones.VerificarCodigoHabilitacion(False, False, "A", sSerie, New String("B"c, 36) & "65"))
+        Finally
+            TalviVan.modVariables.ini_Ad.LicNS_TalviVan = sSerieAnterior
+        End Try
+    End Sub
+
+End Class
