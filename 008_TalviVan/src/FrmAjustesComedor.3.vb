@@ -162,7 +162,7 @@ Partial Public Class FrmAjustesComedor
                 ' grid.
                 If dgvEmpleadosRegistrados.RowCount > 0 Then
                     modFunciones.ColorearGRILLA(dgvEmpleadosRegistrados, Color.White, Color.Lavender)
-                    EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, dgvEmpleadosRegistrados.Item(My.Resources.Resource.String000118, 0).Value)
+                    modFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, dgvEmpleadosRegistrados.Item(My.Resources.Resource.String000118, 0).Value)
                 End If
             End If
 

@@ -26,8 +26,8 @@ Namespace TalviVan
 
                 If dgvEventosManualesPorEmpleadoManuales.RowCount > 0 Then
                     ' Takes the date of the first event row only. When the events grid is empty,
-                    ' can keeps whatever value it already had.
-                    can.Value = CDate(dgvEventosManualesPorEmpleadoManuales(ResourceStringDecoder9.DecodeResource(1509995163, 1993746805, 2101474383), 0).Value)
+                    ' _auxiliaryDatePicker keeps whatever value it already had.
+                    _auxiliaryDatePicker.Value = CDate(dgvEventosManualesPorEmpleadoManuales(ResourceStringDecoder9.DecodeResource(1509995163, 1993746805, 2101474383), 0).Value)
                 End If
                 ' Deleted events are written before anything below, one call per row with no
                 ' shared transaction. An early exit later in the method, such as a missing

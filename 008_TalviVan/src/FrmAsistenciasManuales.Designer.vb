@@ -88,7 +88,7 @@ Partial Class FrmAsistenciasManuales
     Private CapturedAt As System.DateTime
     Private _selectedEmployeeCode As String
     Private _selectedEmployeeName As String
-    Private _auxiliaryDatePicker As System.Windows.Forms.DateTimePicker
+    Private _auxiliaryDatePicker As New System.Windows.Forms.DateTimePicker
     Private ActiveFilter As String
 End Class
 End Namespace

@@ -278,6 +278,25 @@ Public Class FrmCambiarPINEmpleados
 
     End Sub
 
+    ''' <summary>
+    ''' Typing in the code, name or PIN box moves to the employee whose value in the same column
+    ''' the box takes its suggestions from (1, 2 and 4) equals the text, ignoring case and outer
+    ''' blanks. Text that matches no employee leaves the selection as it is.
+    ''' </summary>
+    Private Sub txtBuscar_TextChanged(sender As Object, e As EventArgs)
+        Dim caja As TextBox = CType(sender, TextBox)
+        Dim columna As Integer = If(caja Is txtCodigo, 1, If(caja Is txtNombre, 2, 4))
+        Dim buscado As String = caja.Text.Trim.ToUpper
+        If buscado.Length = 0 Then Exit Sub
+        For Each fila As DataGridViewRow In dgvEmpleadosTodos.Rows
+            If CStr(fila.Cells(columna).Value & "").Trim.ToUpper = buscado Then
+                dgvEmpleadosTodos.ClearSelection()
+                SeleccionarFila(fila.Index)
+                Exit For
+            End If
+        Next
+    End Sub
+
     Private Sub FrmCambiarPIN_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         'Cuando no se pone KeyPreview el espaciador no entra

@@ -55,7 +55,7 @@ Public Class FrmDescansosRotativos_Ciclos
         ' maximum is one year after January of that year.
         dtpFechasIniciaTermina.MinDate = Format(dFechaDesde, "yyyy") + "1201" 'pone el mes en 12 de quien sabe que año
 
-        dtpFechasIniciaTermina.MaxDate = DateAdd(DateInterval.Year, 1, Format(dFechaDesde, "yyyy") + "-01")
+        dtpFechasIniciaTermina.MaxDate = DateAdd(DateInterval.Year, 1, CDate(Format(dFechaDesde, "yyyy") + "-01"))
 
         LanzarRangoDeFechas()
     End Sub

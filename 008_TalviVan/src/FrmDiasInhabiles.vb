@@ -99,8 +99,8 @@ Public Class FrmDiasInhabiles
   vbCrLf & "FROM DiasInhabiles   WHERE '2100'=SUBSTRING(DiaInhabil,1,4) and NombreIntervalo" & "='FechasCalendario" & vbCrLf &
   "ORDER BY DiaInhabil ASC" & vbCrLf &
   vbCrLf & "SELECT YEAR(GETDATE())now",
-  nombresDeSistema:=modVariables.ini_Ad.NombreDelSistemaChecador,
-  BaseDatos:=modVariables.ini_Ad.BaseDatosInstanciaTalviVan)
+  pSistema:=modVariables.ini_Ad.NombreDelSistemaChecador,
+  pBaseDatos:=modVariables.ini_Ad.BaseDatosInstanciaTalviVan)
 
         ' The view is sorted by DiaInhabil and starts with no filter. PoblarTabla and the year
         ' filter both depend on it being set here.

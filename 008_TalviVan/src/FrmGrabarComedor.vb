@@ -13,7 +13,7 @@ Public Class FrmGrabarComedor
 
         sql = sql + modLMDs.SELECT_Extraccion("TblComedor", "TblHorarioComedor.*", "TblHorarioComedor", ini_Ad.NombreDelSistemaChecador)
         sql = sql + " WHERE TblHorarioComedor.Estatus='1' "
-        ds = modLMDs.Obtener_dsDeSQL(sql, gc_NombreBaseTempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        ds = modLMDs.Obtener_dsDeSQL(sql, gc_NombreBaseTempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
         'configuracion Grilla
         dgvBuscarHorarios.DataSource = ds.Tables(0)
         modConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvBuscarHorarios, "FrmGrabarComedor")
@@ -102,7 +102,7 @@ Public Class FrmGrabarComedor
         ' This filters by the selected company, not by Estatus as IniciarForma does. Single quotes
         ' are doubled so they stay inside the literal: O'HARA becomes O''HARA.
         Dim Sql As String = "SELECT * FROM TblHorarioComedor  WHERE TblHorarioComedor.FK_IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND (TblHorarioComedor.Descripcion LIKE '%" + Replace(busqueda, "'", "''") + "%') ORDER BY Descripcion ASC"
-        ds = modLMDs.Obtener_dsDeSQL(Sql, gc_NombreBaseTempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        ds = modLMDs.Obtener_dsDeSQL(Sql, gc_NombreBaseTempoMantenimiento, gc_TempoMantenimiento, gc_TempoMantenimiento, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         Return ds
 

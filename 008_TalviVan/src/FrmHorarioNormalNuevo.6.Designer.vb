@@ -27,6 +27,7 @@ Partial Class FrmHorarioNormalNuevo
     Friend WithEvents LblStatusHorarioMaestroPic As Label
     Friend WithEvents StatusStrip1 As StatusStrip
     Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents tabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabPage2 As TabPage
     Friend WithEvents TabPage3 As TabPage
     Friend WithEvents ToolStrip1 As ToolStrip

@@ -160,7 +160,7 @@ Partial Public Class FrmHorariosMaestro
 
     Private Sub OnNewNormalClick(sender As Object, e As EventArgs) Handles NormalNuevoToolStripMenuItem.Click
         Dim xForma As FrmHorarioNormalNuevo
-        xForma = New FrmHorarioNormalNuevo
+        xForma = New FrmHorarioNormalNuevo(-1)
         xForma.ShowDialog()
 
     End Sub

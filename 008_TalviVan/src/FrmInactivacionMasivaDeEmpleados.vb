@@ -94,7 +94,7 @@ Public Class FrmInactivacionMasivaDeEmpleados
                   If drEmpladoCtp.Length > 0 Then
                      ' Column 21 of the cloud row is passed as the user key, column 23 holds the
                      ' card id, and column 3 holds the payroll number.
-                     If objUsuario.GetUsuarios(Api_Resources.jwtoken,, drEmpladoCtp(0)(21), 0) Then
+                     If objUsuario.GetUsuarios(Api_Resources.jwtoken, Nothing, drEmpladoCtp(0)(21), 0) Then
                         'validar si el usuario esta activo en Tempo Nube
                         If (objUsuario.model_Usuario.estatus = "Activo") Then
                            ' Only employees whose cloud account was "Activo" are listed in the
@@ -144,7 +144,7 @@ Public Class FrmInactivacionMasivaDeEmpleados
                   Dim modelo_AccMovil As AccMovilDto = objAccMovil.ObtenerAccMovil_TalviVan(Api_Resources.jwtoken, Api_Resources.model_Cliente_Dto.id, Api_Resources.model_TCSerie_Dto.id)
 
                   If drEmpladoCtp.Length > 0 Then
-                     If objUsuario.GetUsuarios(Api_Resources.jwtoken,, drEmpladoCtp(0)(21), 0) Then
+                     If objUsuario.GetUsuarios(Api_Resources.jwtoken, Nothing, drEmpladoCtp(0)(21), 0) Then
                         'validar si el usuario esta activo en Tempo Nube
                         If (objUsuario.model_Usuario.estatus = "Activo") Then
                            usuariosCancelar.Add(drEmpladoCtp(0)(3).ToString)

@@ -114,21 +114,21 @@ Partial Public Class FrmInterfazIncidencias
             Dim intITM As Integer = ConsultaF3F4F5(Me, mc_strCampoNumeroEmpleado, True, mc_strColumnNumeroEmpleado)
             ' -999 is the value meaning no employee was chosen in the search.
             If intITM <> -999 Then
-                EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
+                modFunciones.EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
             End If
         End If
 
         If e.KeyCode = Keys.F4 AndAlso (Me.btnBusquedaNombreF4.Enabled And Me.btnBusquedaNombreF4.Visible) Then
             Dim intITM As Integer = ConsultaF3F4F5(Me, mc_strCampoNombreEmpleado, True)
             If intITM <> -999 Then
-                EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
+                modFunciones.EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
             End If
         End If
 
         If e.KeyCode = Keys.F5 AndAlso (Me.btnBusquedaPINF5.Enabled And Me.btnBusquedaPINF5.Visible) Then
             Dim intITM As Integer = ConsultaF3F4F5(Me, mc_strCampoNumeroBiometrico, True)
             If intITM <> -999 Then
-                EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
+                modFunciones.EnfocarEmpleadoEnGrid(dgvInterfaz, intITM)
             End If
         End If
 

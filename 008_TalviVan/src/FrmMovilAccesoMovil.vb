@@ -300,7 +300,7 @@ Public Class FrmMovilAccesoMovil
         Dim frmIntegracion As New FrmMovilIntegracionMasiva()
         ' After the dialog the whole screen reloads. RefrescaDataSet uses the selectedAM already
         ' held, and the quota call after it refreshes the count and label.
-        frmIntegracion.IniciarForma(modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente, modVariables.Api_Resources.model_TCSerie_Dto.nstc, modVariables.Api_Resources.jwtoken, m_idcliente, m_idSerie, m_enviarCorreo, terminalesDispoCN)
+        frmIntegracion.IniciarForma(modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente, modVariables.Api_Resources.model_TCSerie_Dto.NumeroSerie, modVariables.Api_Resources.jwtoken, m_idcliente, m_idSerie, m_enviarCorreo, terminalesDispoCN)
         frmIntegracion.ShowDialog()
         frmIntegracion.Close()
         LimpiarDatos()

@@ -6,23 +6,23 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The other requests here send gdw as their token, so this must finish before them; until then
-    ''' they send whatever gdw held before.
+    ''' The other requests here send _pathText as their token, so this must finish before them; until
+    ''' then they send whatever _pathText held before.
     ''' </summary>
     Private Async Function ConsultaTokenNube() As Task
-        gdw = Await gdu.GetTokenCliente(gej)
+        _pathText = Await gdu.GetTokenCliente(_licenseNamespace)
     End Function
 
     ''' <summary>
     ''' Deletes clock-in records of terminal numeroserie between fecha_inicio and fecha_final, using
-    ''' the token in gdw.
+    ''' the token in _pathText.
     ''' </summary>
     Private Async Function DeleteAsistenciasNube(fecha_inicio As Date, fecha_final As Date, numeroserie As String) As Task
         Dim oTerminales As New LibreriaTC.LibTC.Terminales
         Dim restemp As New TCRespuesta
 
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
-        peticion.Token = gdw
+        peticion.Token = _pathText
         peticion.NS_Terminal = numeroserie
         peticion.Fecha_Inicio = fecha_inicio
         peticion.Fecha_Final = fecha_final
@@ -33,22 +33,22 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Private Async Function GetTerminales_Cliente() As Task
         Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminalesCliente
 
-        oPeticion.Token = gdw
-        oPeticion.TipoTerminal = gev
+        oPeticion.Token = _pathText
+        oPeticion.TipoTerminal = _terminalMode
 
-        gen = (Await gdu.GetTerminalesCliente(oPeticion)).ToList
+        _terminals = (Await gdu.GetTerminalesCliente(oPeticion)).ToList.ConvertAll(Function(t) CType(t, CTCTerminales))
     End Function
 
     Private Async Function GetAsistenciasNube() As Task(Of ResAsistencias)
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = gdw
+        peticion.Token = _pathText
         ' An empty serial is sent here, unlike GetAsistenciasTerminal, which sends one terminal's
         ' serial.
         peticion.NS_Terminal = ""
-        peticion.Fecha_Inicio = gey
-        peticion.Fecha_Final = gez
+        peticion.Fecha_Inicio = _fromDate
+        peticion.Fecha_Final = _endDate2
 
         resAsistencias = Await gdv.GetAsistencias(peticion)
         Return resAsistencias
@@ -59,12 +59,12 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = gdw
+        peticion.Token = _pathText
         ' The serial comes from a grid cell of the row that fila gives; a DBNull cell makes CStr
         ' throw InvalidCastException.
         peticion.NS_Terminal = CStr(dgvTerminales("", CInt(CallByName(fila, "", CallType.Get))).Value)
-        peticion.Fecha_Inicio = gey
-        peticion.Fecha_Final = gez
+        peticion.Fecha_Inicio = _fromDate
+        peticion.Fecha_Final = _endDate2
 
         resAsistencias = Await oTerminales.GetAsistencias(peticion)
         Return resAsistencias
@@ -74,10 +74,10 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = gdw
+        peticion.Token = _pathText
         peticion.NS_Terminal = ""
-        peticion.Fecha_Inicio = gey
-        peticion.Fecha_Final = gez
+        peticion.Fecha_Inicio = _fromDate
+        peticion.Fecha_Final = _endDate2
 
         resAsistencias = Await gdv.GetAsistencias(peticion)
         Return resAsistencias
@@ -89,11 +89,11 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim modelo As New AsistenciasEvidenciasViewModel
 
         modelo.Terminal = terminal
-        ' Evidence covers gey to gez, the same range the attendance queries send.
-        DirectCast(modelo, RangoFechasViewModel).FechaInicial = gey
-        DirectCast(modelo, RangoFechasViewModel).FechaFinal = gez
+        ' Evidence covers _fromDate to _endDate2, the same range the attendance queries send.
+        DirectCast(modelo, RangoFechasViewModel).FechaInicial = _fromDate
+        DirectCast(modelo, RangoFechasViewModel).FechaFinal = _endDate2
 
-        ' This call authenticates with jwtToken, not with gdw.
+        ' This call authenticates with jwtToken, not with _pathText.
         respuesta = Await oAsistencias.PostAsistenciasEvidencias(jwtToken, modelo)
         Return respuesta
     End Function

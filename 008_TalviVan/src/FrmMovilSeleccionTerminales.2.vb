@@ -10,24 +10,24 @@ Partial Public Class FrmMovilSeleccionTerminales
         Dim lstConsulta As IEnumerable(Of TCTerminales)
         Dim lst_terminales As New List(Of TCTerminales)
 
-        oPeticion.Token = gkh
-        oPeticion.TipoTerminal = gkg
+        oPeticion.Token = _tokenCliente
+        oPeticion.TipoTerminal = Con1
 
         lstConsulta = Await oCliente.GetTerminalesCliente(oPeticion)
         lst_terminales = lstConsulta.ToList
 
-        gkn.Clear()
-        gkn = toDatatable(lst_terminales).Copy
+        dt.Clear()
+        dt = toDatatable(lst_terminales.ConvertAll(Function(t) CType(t, CTCTerminales))).Copy
 
-        ' A DataTable can belong to only one DataSet, so a copy is added, leaving gkn outside gkk.
-        gkk.Tables.Add(gkn.Copy)
+        ' A DataTable can belong to only one DataSet, so a copy is added, leaving dt outside ds_API.
+        ds_API.Tables.Add(dt.Copy)
 
-        DataGridView_Terminales_Inactivas.DataSource = gkk.Tables(0)
+        DataGridView_Terminales_Inactivas.DataSource = ds_API.Tables(0)
 
         Formato_dgvSeleccionTerminales()
-        ' Tables(0) above is the new table only if gkk was empty; removing it keeps that true, and
+        ' Tables(0) above is the new table only if ds_API was empty; removing it keeps that true, and
         ' the grid still holds its table.
-        gkk.Tables.RemoveAt(0)
+        ds_API.Tables.RemoveAt(0)
 
 
         ComparacionTerminales_NubeGeneral(False)

@@ -164,7 +164,7 @@ Public Class FrmOpcionesAvanzadas
 
     Private Function CargarNumeroTerminal_Serie_ID_Terminal() As String
         Dim frm As New FrmNubeSeleccionTerminales
-        frm.IniciarForma(modVariables.Api_Resources.model_Cliente_Dto.tokenCliente, modVariables.Api_Resources.model_TCSerie_Dto.nstc, 1)
+        frm.IniciarForma(modVariables.Api_Resources.model_Cliente_Dto.tokenCliente, modVariables.Api_Resources.model_TCSerie_Dto.NumeroSerie, 1)
         frm.ShowDialog
         frm.Close
 

@@ -122,7 +122,7 @@ Partial Public Class FrmPermutarHorarios
 
             ' Quotes in the name are doubled for the row filter. IdDia counts from Monday = 1 to
             ' Sunday = 7.
-            Dim dvEmpleado As New DataView(_scheduleDataSet.Tables(1), "Empleado = '" & Replace(System.Convert.ToString(dgvEmpleado1.Item("Empleado", dgvEmpleado1.CurrentRow.Index).Value), "'", "''") & "' AND IdDia = " & DatePart(DateInterval.Weekday, dtpFechaPermuta.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) & filtroTurno, "", DataViewRowState.CurrentRows)
+            Dim dvEmpleado As New DataView(_scheduleDataSet.Tables(1), "Empleado = '" & Strings.Replace(System.Convert.ToString(dgvEmpleado1.Item("Empleado", dgvEmpleado1.CurrentRow.Index).Value), "'", "''") & "' AND IdDia = " & DatePart(DateInterval.Weekday, dtpFechaPermuta.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) & filtroTurno, "", DataViewRowState.CurrentRows)
             If dvEmpleado.Count > 0 Then
                 ' Only the first matching row is used.
                 With dvEmpleado(0)

@@ -217,7 +217,7 @@ Partial Public Class FrmPrincipal
         Catch ex As Exception : LanzarFormaDeExcepciones(ex, ToolTipTextReader2.DecodeToolTipText(976171070, 655938235, 166393012)) : End Try
     End Sub
 
-    Private Sub BackupCompany(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackupCompany(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RespaldarEmpresaTSMI.Click
         Me.RespaldarEmpresa()
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class FrmPrincipal
         EjecutaRespaldarRestaurar(Me, ToolTipTextReader2.DecodeToolTipText(810395263, 655940893, 166392998))
     End Sub
 
-    Private Sub RestoreCompany(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreCompany(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecuperarRespaldoEmpresaTSMI.Click
         Me.RestaurarEmpresa()
     End Sub
 
@@ -251,7 +251,7 @@ Partial Public Class FrmPrincipal
         AbrirEmpresas()
     End Sub
 
-    Private Sub TransferCompany(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TransferCompany(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferirEmpresaTSMI.Click
         TransferirEmpresa()
     End Sub
 
@@ -263,7 +263,7 @@ Partial Public Class FrmPrincipal
         Me.HorariosMaestro()
     End Sub
 
-    Private Sub OpenTimeClockMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenTimeClockMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelojTSMI.Click
         Checador()
     End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class FrmPrincipal
         FormaMT.ShowDialog(Me) : FormaMT.Dispose() : Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenLicenseRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenLicenseRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistrarTSMI.Click
         Registrar(ToolTipTextReader2.DecodeToolTipText(1047911953, 655940921, 166393016))
     End Sub
 
@@ -291,7 +291,7 @@ Partial Public Class FrmPrincipal
         FormaMT.ShowDialog(Me) : FormaMT.Dispose() : Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenUsers(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenUsers(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControlDeUsuariosTSMI.Click
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(ToolTipTextReader2.DecodeToolTipText(2056531128, 655940957, 166393086), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1643012876, 655940941, 166392996))
         Else
@@ -306,7 +306,7 @@ Partial Public Class FrmPrincipal
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub LoginAndConfigureMenus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoginAndConfigureMenus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CambioDeUsuarioTSMI.Click
         ' The menus are reconfigured only when InicioSesion reports success. A failed or cancelled
         ' login leaves them as they were.
         If InicioSesion(ToolTipTextReader2.DecodeToolTipText(1928157501, 655941061, 166393016), ToolTipTextReader2.DecodeToolTipText(1895569411, 655941035, 166392998)) Then
@@ -314,7 +314,7 @@ Partial Public Class FrmPrincipal
         End If
     End Sub
 
-    Private Sub OpenHolidays(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenHolidays(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DíasInhábilesTSMI.Click
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(ToolTipTextReader2.DecodeToolTipText(779834336, 655941081, 166393086), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1013524374, 655941065, 166392996))
         Else
@@ -324,7 +324,7 @@ Partial Public Class FrmPrincipal
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenNotifications(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenNotifications(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotificacionesTSMI.Click
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(ToolTipTextReader2.DecodeToolTipText(348461821, 655940659, 166393086), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1137211939, 655940643, 166392996))
         Else
@@ -334,11 +334,11 @@ Partial Public Class FrmPrincipal
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenRotatingRests(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenRotatingRests(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescansosRotativosTSMI.Click
         Lanzar_DescansosRotativos(Me)
     End Sub
 
-    Private Sub OnRecalculateEvents(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRecalculateEvents(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecalcularEventosTSMI.Click
         OpenRecalculateEvents()
     End Sub
 
@@ -352,29 +352,29 @@ Partial Public Class FrmPrincipal
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenTalviVanWeb(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenTalviVanWeb(ByVal sender As Object, ByVal e As System.EventArgs) Handles PáginaWebTSMI.Click, btnPaginaWebTSMI.Click
         PaginaWeb(ToolTipTextReader2.DecodeToolTipText(787831174, 655940831, 166392986), gl_Ad.Pagina_TalviVan)
     End Sub
 
-    Private Sub LaunchExternalProcess(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LaunchExternalProcess(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonitoreadorTSMI.Click
         Dim Proceso As New Process
         Dim Archivo As String = ToolTipTextReader2.DecodeToolTipText(294133762, 655941389, 166392962)
         Proceso.StartInfo.FileName = Archivo
         Proceso.Start()
     End Sub
 
-    Private Sub ShowWhatsNew(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowWhatsNew(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NovedadesTSMI.Click
         Dim Navegador As New WebBrowser
         Navegador.Url = New Uri(gl_Ad.Pagina_Novedades)
         Navegador.AllowNavigation = True
         Navegador.ScriptErrorsSuppressed = True
     End Sub
 
-    Private Sub OpenTerminalAdmin(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenTerminalAdmin(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminalesAdministracionTSMI.Click
         LanzarABC_Terminales()
     End Sub
 
-    Private Sub OpenTerminalAdminMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenTerminalAdminMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TerminalesAdministracionTSMI.Click
         LanzarABC_Terminales()
     End Sub
 
@@ -413,11 +413,11 @@ Partial Public Class FrmPrincipal
         Forma.ShowDialog() : Forma.Close()
     End Sub
 
-    Private Sub ExtractTerminalRecords(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExtractTerminalRecords(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDesdeTerminalesTSMI.Click
         LanzarExtraccion_Terminales(ToolTipTextReader2.DecodeToolTipText(1308288811, 655941449, 166392994))
     End Sub
 
-    Private Sub ExtractTerminalRecordsMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExtractTerminalRecordsMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesdeTerminalesTSMI.Click
         LanzarExtraccion_Terminales(ToolTipTextReader2.DecodeToolTipText(150436959, 655941479, 166392994))
     End Sub
     ''' <summary>

@@ -104,20 +104,20 @@ Partial Public Class FrmPrincipal
     '*************************************************************************************
     '*************************************************************************************
     '7-OCT-2014 SINCRONIZA EMPLEADOS ZK
-    Private Sub OnSyncEmployeesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncEmployeesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSincronizarEmpleadosTSMI.Click
         SincronizarEmpleados(enuTipoTerminal.zk)
     End Sub
 
-    Private Sub OnSyncEmployeesMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncEmployeesMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SincronizarEmpleadosTSMI.Click
         SincronizarEmpleados(enuTipoTerminal.zk)
     End Sub
 
     '7-OCT-2014 SINCRONIZA FECHA Y HORA ZK
-    Private Sub OnSyncDateTimeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncDateTimeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSincronizarHoraFechaTSMI.Click
         SincronizarHoraFecha(enuTipoTerminal.zk)
     End Sub
 
-    Private Sub OnSyncDateTimeMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncDateTimeMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SincronizarHoraFechaTSMI.Click
         SincronizarHoraFecha(enuTipoTerminal.zk)
     End Sub
 
@@ -154,11 +154,11 @@ Partial Public Class FrmPrincipal
     End Sub
 
     '8-oct-2014 BTN EXTRAER HUELLAS DIGITALES
-    Private Sub OnExtractFingerprintsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnExtractFingerprintsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExtraerHuellasDigitalesTSMI.Click
         ExtraerHuellasDigitalesEmpleados(enuTipoTerminal.ZK)
     End Sub
 
-    Private Sub OnExtractFingerprintsMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnExtractFingerprintsMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtraerHuellasDigitalesTSMI.Click
         ExtraerHuellasDigitalesEmpleados(enuTipoTerminal.ZK)
     End Sub
 
@@ -189,7 +189,7 @@ Partial Public Class FrmPrincipal
     '*************************************************************************************
     '*************************************************************************************
 
-    Private Sub OnSelectCompanyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectCompanyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InformacionDeLaEmpresaTSMI.Click
 
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(My.Resources.MsgNoEmpresaSeleccionada, _
@@ -215,16 +215,16 @@ Partial Public Class FrmPrincipal
         ' upper-cased, so captions match regardless of case or padding. Unmatched text leaves the
         ' status label unchanged.
         Select Case sender.Text.ToString.Trim.ToUpper
-            Case btnPrincipalCatalogos.Text.ToUpper.Trim
+            Case ppalCatálogosTSMI.Text.ToUpper.Trim
                 tsslMensaje.Text = My.Resources.sTalviVan & " - " & ini_Ad.NombreDelSistemaChecador
 
-            Case btnPrincipalEmpresa.Text.ToUpper.Trim
+            Case ppalEmpresaTSMI.Text.ToUpper.Trim
                 tsslMensaje.Text = My.Resources.sTalviVan & " - " & gl_Ad.NombreEmpresaSeleccionada
 
-            Case btnPrincipalSistema.Text.ToUpper.Trim
+            Case ppalSistemaTSMI.Text.ToUpper.Trim
                 tsslMensaje.Text = My.Resources.sTalviVan & " - " & ini_Ad.NombreDelSistemaDeNominas
 
-            Case btnPrincipalProceso.Text.ToUpper.Trim
+            Case ppalProcesosTSMI.Text.ToUpper.Trim
                 tsslMensaje.Text = My.Resources.mnuProcesos
         End Select
 
@@ -263,14 +263,14 @@ Partial Public Class FrmPrincipal
         Application.Exit()
     End Sub
 
-    Private Sub OnDeleteScheduleHistoryClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteScheduleHistoryClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminarHorariosHistTSMI.Click
         Dim Forma As New FrmEliminarHistoricoHorarios()
         Forma.IniciarForma()
         Forma.ShowDialog()
         Forma.Dispose()
     End Sub
 
-    Private Sub OnToggleUpdateClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleUpdateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivarToolStripMenuItem.Click
         ' The menu caption doubles as the stored state. Any caption matching neither resource
         ' falls through to enabling updates.
         If ActivarToolStripMenuItem.Text.ToUpper = My.Resources.strActivar_MnuCheckUpdates.ToUpper Then
@@ -304,11 +304,11 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub OnReportMenuRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnReportMenuRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalcularTSMI.Click
         OpenRecalculateEvents()
     End Sub
 
-    Private Sub OnSwapSchedulesClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSwapSchedulesClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PermutaDeHorariosToolStripMenuItem.Click
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(My.Resources.MsgNoEmpresaSeleccionada, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, My.Resources.CapMensaje)
         Else

@@ -24,13 +24,14 @@ Partial Public Class FrmPrincipal
         Try
             Cursor = Cursors.WaitCursor
 
-            ' sender is late-bound, so it must expose Name and Text. Name is checked as a file
-            ' path, and a sender with no name always opens the viewer. Because Or evaluates both
-            ' sides, FileExists runs in every case.
-            If My.Computer.FileSystem.FileExists(sender.Name) Or sender.Name = "" Then
+            ' sender is late-bound, so it must expose Name and Tag. Tag holds the report's file
+            ' path (the "abrir visor" item holds its enuTipoEjecucion there and opens an empty
+            ' viewer), and a sender with no name always opens the viewer. Because Or evaluates
+            ' both sides, FileExists runs in every case.
+            If My.Computer.FileSystem.FileExists(CStr(sender.Tag)) Or sender.Name = "" Then
                 Dim frm As New FrmViewer(gl_Ad.NombreEmpresaSeleccionada,
                                      gl_Ad.IdEmpresaRegistradaSeleccionada,
-                                     sender.Text,
+                                     CStr(sender.Tag),
                                      gl_Ad.idUsuario)
                 ' The cursor is reset before Show because a modeless form returns immediately.
                 Cursor = Cursors.Default
@@ -49,7 +50,7 @@ Partial Public Class FrmPrincipal
 
 #Region "Menu Catalogos - Organigrama"
 
-    Private Sub OpenAreasForm(sender As Object, e As EventArgs)
+    Private Sub OpenAreasForm(sender As Object, e As EventArgs) Handles AreasTSMI.Click
 
         Try
             ' An id of 0 means no company is selected. Every screen that depends on a company is
@@ -74,7 +75,7 @@ Partial Public Class FrmPrincipal
         End Try
 
     End Sub
-    Private Sub OpenCostCentersForm(sender As Object, e As EventArgs)
+    Private Sub OpenCostCentersForm(sender As Object, e As EventArgs) Handles CentroDeCostosTSMI.Click
 
         Try
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
@@ -98,7 +99,7 @@ Partial Public Class FrmPrincipal
 
 #Region "Menu Configuraciones - Empleados"
 
-    Private Sub OpenImportsForm(sender As Object, e As EventArgs)
+    Private Sub OpenImportsForm(sender As Object, e As EventArgs) Handles ImportacionTSMI.Click
 
         ' The loop body runs exactly once. Exit While is reached whether or not an exception was
         ' caught.
@@ -126,7 +127,7 @@ Partial Public Class FrmPrincipal
         End While
 
     End Sub
-    Private Sub OpenIncidenceExportConfigForm(sender As Object, e As EventArgs)
+    Private Sub OpenIncidenceExportConfigForm(sender As Object, e As EventArgs) Handles ConfigurarEstructuraTSMI.Click
 
         While True
 
@@ -149,7 +150,7 @@ Partial Public Class FrmPrincipal
 #Region "Menu Transacciones"
 
 
-    Private Sub OpenAttendanceForm(sender As Object, e As EventArgs)
+    Private Sub OpenAttendanceForm(sender As Object, e As EventArgs) Handles AsistenciasToolStripMenuItem.Click
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox("Seleccione la empresa en la cual desea trabajar", MsgBoxStyle.Information, "TalviVan")
             Exit Sub
@@ -165,7 +166,7 @@ Partial Public Class FrmPrincipal
         Cursor = Cursors.Default
 
     End Sub
-    Private Sub OpenManualAttendanceForm(sender As Object, e As EventArgs)
+    Private Sub OpenManualAttendanceForm(sender As Object, e As EventArgs) Handles AsistenciasManualesToolStripMenuItem.Click
         While True
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
                 MsgBox("Seleccione la empresa en la cual desea trabajar", MsgBoxStyle.Information, "TalviVan")
@@ -182,7 +183,7 @@ Partial Public Class FrmPrincipal
         End While
         Cursor = Cursors.Default
     End Sub
-    Private Sub OpenHourPermitsQueryForm(sender As Object, e As EventArgs)
+    Private Sub OpenHourPermitsQueryForm(sender As Object, e As EventArgs) Handles ConsultaToolStripMenuItem.Click
         While True
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
                 MsgBox("Seleccione la empresa en la cual desea trabajar", MsgBoxStyle.Information, "TalviVan")
@@ -222,18 +223,18 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub OnPayrollStampingClick(sender As Object, e As EventArgs)
+    Private Sub OnPayrollStampingClick(sender As Object, e As EventArgs) Handles ppalTimbradoTSMI.Click
         While True
             LanzarTimbradoNomina()
             Exit While
         End While
     End Sub
-    Private Sub OnRecordQueryClick(sender As Object, e As EventArgs)
+    Private Sub OnRecordQueryClick(sender As Object, e As EventArgs) Handles RegistrosToolStripMenuItem.Click
         LanzarConsultaRegistros()
     End Sub
     Private Sub OnPlaceholderOneClick(sender As Object, e As EventArgs)
     End Sub
-    Private Sub OpenVacationsOrQueryViewer(sender As Object, e As EventArgs)
+    Private Sub OpenVacationsOrQueryViewer(sender As Object, e As EventArgs) Handles IncapacidadesNominas.Click
         While True
             Try
                 If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then

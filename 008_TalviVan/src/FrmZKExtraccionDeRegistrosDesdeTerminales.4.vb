@@ -48,7 +48,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                         ' An empty hash id is passed on as "-".
                         hskey = IIf(Trim(hskey).Length = 0, "-", hskey)
                         Dim cliente As String = lector.ConsultaConfiguracion(CInt(row.Cells("ColValueNumTerminal").Value))
-                        If (VerificarCodigoHabilitacion(productoAutorizado:=False, conCargando:=False, hskey:=hskey, cliente:=cliente, version:=row.Cells("ColVersion").Value) = False) Then
+                        If (VerificarCodigoHabilitacion(False, False, hskey, cliente, row.Cells("ColVersion").Value) = False) Then
                             _bitacoraText = "Terminal sin licencia de uso activa, no se aceptaron registros."
                             InhabilitarShowWindow()
                             MsgBox("Notificación importante!" & vbCrLf & vbCrLf &

@@ -65,9 +65,9 @@ Public Class FrmZKSincronizaHoraFechaTerminales
             Or ini_Ad.LicTipoLicencia.Equals(EsquemasDeLicenciamiento.Turnos_Ilimitados_Versión_Standar) Then
         Else
             For Each terminal In myDataset.Tables(0).Rows
-                If VerificarCodigoHabilitacion(EsMaestro:=False, SoloVerificar:=True, CODIGO_HABILITACION_RA:=terminal.Item("CódigoHabilitaciónSw"),
-                                               CODIGO_HABILITACION_Tmp_RA:=terminal.Item("CódigoHabilitaciónDePruebas"),
-                                               CODIGO_Activación_Tmp_RA:=terminal.Item("CodigoActivaciónÚnico")) = False Then
+                If VerificarCodigoHabilitacion(False, True, terminal.Item("CódigoHabilitaciónSw"),
+                                               terminal.Item("CódigoHabilitaciónDePruebas"),
+                                               terminal.Item("CodigoActivaciónÚnico")) = False Then
                     ' This changes only the in-memory row, not the database. The grid is filled
                     ' afterwards, so it shows the disabled state.
                     terminal.Item("DébitosPorTransponder") = HuellaDigital.TipoAcceso.Inhabilitado

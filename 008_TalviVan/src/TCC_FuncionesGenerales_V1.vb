@@ -205,9 +205,9 @@ Public Class TCC_FuncionesGenerales_V1
             ' Non-2xx statuses throw above and end as USUARIO_ERROR_SERVIDOR. Any 2xx other than
             ' 200 gives USUARIO_BAD_REQUEST.
             If response.StatusCode = 200 Then
-                RegistrarUsuario_Api = Constantes.USUARIO_OK
+                Return Constantes.USUARIO_OK
             Else
-                RegistrarUsuario_Api = Constantes.USUARIO_BAD_REQUEST
+                Return Constantes.USUARIO_BAD_REQUEST
             End If
         Catch ex As Exception
             Return Constantes.USUARIO_ERROR_SERVIDOR
@@ -239,9 +239,9 @@ Public Class TCC_FuncionesGenerales_V1
 
             ' Only 204 counts as success here; a 200 gives USUARIO_BAD_REQUEST.
             If response.StatusCode = 204 Then
-                AcInUsuario = Constantes.USUARIO_OK
+                Return Constantes.USUARIO_OK
             Else
-                AcInUsuario = Constantes.USUARIO_BAD_REQUEST
+                Return Constantes.USUARIO_BAD_REQUEST
             End If
         Catch ex As Exception
             Return Constantes.USUARIO_ERROR_SERVIDOR
@@ -419,8 +419,6 @@ Public Class TCC_FuncionesGenerales_V1
         Dim client As HttpClient
         Dim EscUrl As String
 
-        PostEmpleados_Api = 0
-
         client = New HttpClient()
 
         Dim url As String = path.urlBase & path.V1_Empleados
@@ -443,7 +441,7 @@ Public Class TCC_FuncionesGenerales_V1
 
         response.EnsureSuccessStatusCode()
         Dim idEmp As C_idEmpleado = JsonConvert.DeserializeObject(Of C_idEmpleado)(response.Content.ReadAsStringAsync.Result.ToString)
-        If idEmp.Id > 0 Then PostEmpleados_Api = idEmp.Id
+        Return If(idEmp.Id > 0, idEmp.Id, 0)
 
     End Function
 
@@ -642,14 +640,14 @@ Public Class TCC_FuncionesGenerales_V1
             ' Only 201 Created counts as success; other 2xx codes return False.
             Select Case response.StatusCode
                 Case HttpStatusCode.Created
-                    PostComandos_TalviVan = True
+                    Return True
                 Case Else
-                    PostComandos_TalviVan = False
+                    Return False
             End Select
 
         Catch ex As Exception
             MsgBox("No fue posible poner info en servidor en este momento.", MsgBoxStyle.Critical, Constantes.TITULO_APLICACION)
-            PostComandos_TalviVan = False
+            Return False
         End Try
 
     End Function

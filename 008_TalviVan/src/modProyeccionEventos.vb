@@ -463,7 +463,7 @@ Module modProyeccionEventos
         ' With FirstDayOfWeek.Monday, DatePart returns 1 for Monday through 7 for Sunday. That
         ' number is stored as NumeroDeDiaSemana and picks the name by position in Choose.
         Dim numeroDiaSemanaInicia As Integer = DatePart(DateInterval.Weekday, convertirAFechaHoraInicia, FirstDayOfWeek.Monday)
-        Dim nombreDiaSemanaInicia As String = Choose(numeroDiaSemanaInicia, Nombre_DiasSemana_Sabado_3_letras, Nombre_DiasSemana_Domingo_3_letras, Nombre_DiasSemana_Lunes_3_letras, Nombre_DiasSemana_Martes_3_letras, Nombre_DiasSemana_Miercoles_3_letras, Nombre_DiasSemana_Jueves_3_letras, Nombre_DiasSemana_Viernes_3_letras)
+        Dim nombreDiaSemanaInicia As String = Choose(numeroDiaSemanaInicia, Nombre_DiasSemana_Lunes_3_letras, Nombre_DiasSemana_Martes_3_letras, Nombre_DiasSemana_Miercoles_3_letras, Nombre_DiasSemana_Jueves_3_letras, Nombre_DiasSemana_Viernes_3_letras, Nombre_DiasSemana_Sabado_3_letras, Nombre_DiasSemana_Domingo_3_letras)
 
         Dim convertirAFechaHoraTermina As DateTime = DateAdd(DateInterval.Second, pNumeroIntervaloTermina, pFechaTermina)
         ' Adding 999 ms makes each end time inclusive to its last millisecond. With the
@@ -472,7 +472,7 @@ Module modProyeccionEventos
         ' 08:14:59.999, and Sal_Comida1 starts at 08:15:00.000.
         convertirAFechaHoraTermina = convertirAFechaHoraTermina.AddMilliseconds(999)
         Dim numeroDiaSemanaTermina As Integer = DatePart(DateInterval.Weekday, convertirAFechaHoraTermina, FirstDayOfWeek.Monday)
-        Dim nombreDiaSemanaTermina As String = Choose(numeroDiaSemanaTermina, Nombre_DiasSemana_Sabado_3_letras, Nombre_DiasSemana_Domingo_3_letras, Nombre_DiasSemana_Lunes_3_letras, Nombre_DiasSemana_Martes_3_letras, Nombre_DiasSemana_Miercoles_3_letras, Nombre_DiasSemana_Jueves_3_letras, Nombre_DiasSemana_Viernes_3_letras)
+        Dim nombreDiaSemanaTermina As String = Choose(numeroDiaSemanaTermina, Nombre_DiasSemana_Lunes_3_letras, Nombre_DiasSemana_Martes_3_letras, Nombre_DiasSemana_Miercoles_3_letras, Nombre_DiasSemana_Jueves_3_letras, Nombre_DiasSemana_Viernes_3_letras, Nombre_DiasSemana_Sabado_3_letras, Nombre_DiasSemana_Domingo_3_letras)
 
         Dim idEvento As Integer = 0
         Dim descripEvento As String = String.Empty
