@@ -88,7 +88,6 @@ Seguir:
         dgvTerminales.Columns(3).Visible = False
         dgvTerminales.Columns(4).Visible = False
         dgvTerminales.Columns(5).Visible = False
-        dgvTerminales.Columns(6).Visible = False
         dgvTerminales.Columns(0).Width = 170
         dgvTerminales.Columns(1).Width = 100
         dgvTerminales.Columns(2).Width = 100
