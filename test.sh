@@ -3,6 +3,8 @@
 # Prints the closing line "N passed, N failed"; exits non-zero when the build or a test fails.
 set -uo pipefail
 cd "$(dirname "$0")"
+# One X server for the whole run (the forms need a display).
+[ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
 export MONO_IOMAP=all
 dotnet build TalviVan.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 
@@ -14,7 +16,7 @@ for proj in $(dotnet sln TalviVan.sln list | grep -E "/tests/.*\.(cs|vb)proj$" |
   dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
   xml="TestResults/$name.xml"
   rm -f "$xml"
-  (cd "$(dirname "$dll")" && xvfb-run -a mono "$runner" "$name.dll" -noshadow -noappdomain -xml "$OLDPWD/$xml")
+  (cd "$(dirname "$dll")" && mono "$runner" "$name.dll" -noshadow -noappdomain -parallel none -xml "$OLDPWD/$xml")
   if [ -f "$xml" ]; then
     p=$(grep -o '<assembly [^>]*' "$xml" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*' | head -1)
     f=$(grep -o '<assembly [^>]*' "$xml" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*' | head -1)
