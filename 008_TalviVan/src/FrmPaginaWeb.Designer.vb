@@ -50,7 +50,7 @@ Partial Class FrmPaginaWeb
         Me.wbPaginaWeb.Name = "wbPaginaWeb"
         Me.wbPaginaWeb.Size = New System.Drawing.Size(1028, 721)
         Me.wbPaginaWeb.TabIndex = 2
-        Me.wbPaginaWeb.Url = New System.Uri("http://www.google.com", System.UriKind.Relative)
+        Me.wbPaginaWeb.Url = New System.Uri("http://www.google.com", System.UriKind.Absolute)
         '
         'tsbAyuda
         '

@@ -89,7 +89,7 @@ Partial Class FrmPublicidad
         Me.WebBrowser_Publicidad.Name = "WebBrowser_Publicidad"
         Me.WebBrowser_Publicidad.Size = New System.Drawing.Size(394, 254)
         Me.WebBrowser_Publicidad.TabIndex = 11
-        Me.WebBrowser_Publicidad.Url = New System.Uri("https://www.tempo.mx/", System.UriKind.Relative)
+        Me.WebBrowser_Publicidad.Url = New System.Uri("https://www.tempo.mx/", System.UriKind.Absolute)
         '
         'FrmPublicidad
         '
