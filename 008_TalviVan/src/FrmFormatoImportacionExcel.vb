@@ -11,13 +11,13 @@ Public Class FrmFormatoImportacionExcel
             ' These strings must match the ones checked in the Load handler exactly; an unmatched
             ' type leaves tipoLayOut unset before GenerateExcelFile runs.
             If importacionTipo = "Importación de permisos" Then
-                .tipoLayOut = "permisos"
+                .tipoLayOut = "Permisos"
             ElseIf importacionTipo = "Importación de cambios de asistencia" Then
-                .tipoLayOut = "ASISTENCIAS"
+                .tipoLayOut = "Asistencias"
             ElseIf importacionTipo = "Importación de empleados" Then
-                .tipoLayOut = "EMPLEADOS"
+                .tipoLayOut = "Empleados"
             ElseIf importacionTipo = "Importación de cambio de turno" Then
-                .tipoLayOut = "CAMBIOTURNO"
+                .tipoLayOut = "Faltas"
             End If
         End With
         GeneraExcel.GenerateExcelFile()

@@ -234,9 +234,9 @@ Public Class FrmProyeccionDeEventos_Preliminar
     ''' </summary>
     Sub DesplegarProyeccionesDelEmpleado(ByVal pFiltro As String)
         '   Filtra las proyecciones del empleado seleccionado
-        bsProyeccionDeEventos.Filter = "cFolioEmpleadoEnClase = " & dgvEmpleadosRegistrados.Item("00_IdEmpleadoRegistrado", dgvEmpleadosRegistrados.CurrentRow.Index).Value & pFiltro & " AND cPerfil = " & tscbPerfilRotativo.SelectedItem.ToString
+        bsProyeccionDeEventos.Filter = "cFolioEmpleadoEnClase = " & dgvEmpleadosRegistrados.Item("00_IdEmpleadoRegistrado", dgvEmpleadosRegistrados.CurrentRow.Index).Value & If(pFiltro.StartsWith("IN"), " AND " & gl_key_NumeroDeDiaSemana & " " & pFiltro, String.Empty) & " AND cPerfil = " & tscbPerfilRotativo.SelectedItem.ToString
 
-        dgvProyeccionDeEventos.DataSource = bsProyeccionDeEventos.DataSource
+        dgvProyeccionDeEventos.DataSource = bsProyeccionDeEventos
 
         ModConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvProyeccionDeEventos, "dgv")
         tsslNumeroDeProyecciones.Text = Format(dgvProyeccionDeEventos.RowCount, "0000")

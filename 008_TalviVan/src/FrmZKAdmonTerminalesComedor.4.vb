@@ -205,7 +205,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
             ' Extraemos toda la información posible desde la terminal
             mInformacionUsuarios = Extraer_InformacionGeneralTerminal(mhrDevObj)
 
-            dgvEmpleados.DataSource = New DataView(Extraer_Empleados(CInt(txtNumeroDispositivo.Text), mhrDevObj), "IdAcceso", "IdAcceso", DataViewRowState.CurrentRows)
+            dgvEmpleados.DataSource = New DataView(Extraer_Empleados(CInt(txtNumeroDispositivo.Text), mhrDevObj), "", "IdAcceso", DataViewRowState.CurrentRows)
             ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvEmpleados)
 
             ' The disconnect reply overwrites mResultadoConexion, and it is not examined

@@ -10,7 +10,7 @@ Public Class FrmZKRegistrarInformacionBiometrica
     Private dgvTerminal As DataGridView
     Private dvRegistrosBiometricos As DataView
     Private objConfigGrid As Object
-    Public _device As zkemkeeper.CZKEM
+    Public _device As New zkemkeeper.CZKEM
     ''' <summary>
     ''' Counts the scans of the current finger, from 1 to 3, and picks which capture box shows the
     ''' result.

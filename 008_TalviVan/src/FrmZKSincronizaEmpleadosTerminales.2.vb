@@ -38,8 +38,8 @@ Partial Public Class FrmZKSincronizaEmpleadosTerminales
 
     ''' <summary>
     ''' Registers every selected employee (PIN and name) in every selected terminal, with the
-    ''' fingerprints (biofinger1 to biofinger10) kept for its PIN in pBioData. Returns the log:
-    ''' one line per terminal and employee.
+    ''' fingerprints (biofinger1 to biofinger9, the tenth in biofinger0) kept for its PIN in
+    ''' pBioData. Returns the log: one line per terminal and employee.
     ''' </summary>
     Private Function TransferirHaciaTerminalesDestino(ByVal pForm As Form, ByVal pTerminales As DataGridViewSelectedRowCollection,
                                                       ByVal pEmpleados As DataGridViewSelectedRowCollection, ByVal pBioData As DataView) As String
@@ -61,7 +61,7 @@ Partial Public Class FrmZKSincronizaEmpleadosTerminales
                     For Each bio As DataRowView In pBioData
                         If CStr(bio("pin_contempo")).Trim <> pin Then Continue For
                         For dedo As Integer = 1 To 10
-                            Dim columna As String = "biofinger" & dedo
+                            Dim columna As String = "biofinger" & (dedo Mod 10)
                             If Not bio.Row.Table.Columns.Contains(columna) OrElse IsDBNull(bio(columna)) Then Continue For
                             Dim plantilla As String = CStr(bio(columna))
                             If plantilla.Length > 0 AndAlso CBool(zk.SetUserTmpExStr(NUMERO_DE_DISPOSITIVO, pin, dedo - 1, 1, plantilla)) Then huellas += 1

@@ -4,7 +4,7 @@ Namespace TalviVan
 ''' service answers.
 ''' </summary>
 Public Class Funciones_Comandos
-    Private funcionesGenerales As TCC_FuncionesGenerales_V1
+    Private funcionesGenerales As New TCC_FuncionesGenerales_V1
     Private comandosTerminal As IList(Of CTCTerminalesCMD)
 
 

@@ -8,8 +8,8 @@ Namespace TalviVan
 Public Class GenerarExcel
 
     Public tipoLayOut As String
-    Dim oApp As Excel.Application
-    Dim oBook As Excel.Workbook
+    Dim oApp As New Excel.Application
+    Dim oBook As Excel.Workbook = oApp.Workbooks.Add
 
     Public Sub GenerateExcelFile()
         Dim CreateSheetOne As Excel.Worksheet = Me.crearHojaInfo()

@@ -19,11 +19,6 @@ Public Module modGlobales
     ''' Kind of terminal the terminal screens work with ("Reporte_Nube" loads the cloud list).
     ''' </summary>
     Public strTipoTerminal As String = String.Empty
-    ''' <summary>
-    ''' The client's cloud terminals as last read, and the set their copies are bound through.
-    ''' </summary>
-    Public dtTerminales_Cliente As New DataTable
-    Public TDSResultado As New DataSet
 #End Region
 
 End Module

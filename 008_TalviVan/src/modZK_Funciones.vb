@@ -88,7 +88,7 @@ Partial Module modZK_Funciones
             Dim sPin As String = ObtenerPinDelEmpleado(pIdEmpleadoRegistrado)
             If sPin.Length = 0 Then Return "El empleado " & pIdEmpleadoRegistrado & " no tiene PIN registrado."
 
-            Dim dsTerminales As DataSet = Obtener_dsDeSQL(SELECT_Extraccion("ZK_TerminalesAdmon", "Extraccion", "", ini_Ad.NombreDelSistemaChecador), "Talvivan", "dsTerminales", "ZK_TerminalesAdmon", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+            Dim dsTerminales As DataSet = Obtener_dsDeSQL("SELECT * FROM ZK_TerminalesAdmon", "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
             If dsTerminales.Tables.Count = 0 Then Return "No hay terminales registradas."
 
             Dim lZK As Object = ZK_BYN

@@ -20,6 +20,15 @@ namespace ZKTerminales
         public int Privilegio;
         public bool Habilitado = true;
         public List<int> Huellas = new List<int>();
+        // The fingerprint templates held, by finger (0-9).
+        public List<Plantilla> Plantillas = new List<Plantilla>();
+    }
+
+    public class Plantilla
+    {
+        public int Dedo;
+        public int Bandera;
+        public string Texto = "";
     }
 
     public class Registro
@@ -49,6 +58,8 @@ namespace ZKTerminales
         public bool CreacionDeRegistros = true;
         // The clock of the terminal minus the clock of this machine.
         public double DesfaseSegundos;
+        // The date format set through SetDeviceInfo 34.
+        public int FormatoFecha;
         public List<string> Opciones = new List<string>();
         public List<string> CodigosDeTrabajo = new List<string>();
         public List<Usuario> Usuarios = new List<Usuario>();

@@ -1,7 +1,9 @@
 // Stand-in for the ZK terminal wrapper libraries ZKBYN, ZKTFT and ZKIFA (no device here). 008 holds
 // one object of each in ZK_BYN / ZK_TFT / ZK_IFA (modZK_Funciones.Terminales.vb) and calls them,
 // mostly late-bound, in FrmZKAdmonTerminales(.3/.4/.5/.6), FrmZKAdmonTerminalesComedor(.3/.4/.5),
-// FrmZKExtraccionDeRegistrosDesdeTerminales(.4/.7) and modZK_Funciones; 007 creates a ZKTFT.csTFT.
+// FrmZKExtraccionDeRegistrosDesdeTerminales(.4/.7), FrmZKSincronizaEmpleadosTerminales.2,
+// FrmZKSincronizaHoraFechaTerminales.2, FrmZKExtraccionHuellasDigitales and modZK_Funciones; 007
+// creates a ZKTFT.csTFT.
 // The three share these members, which are only the ones called. A connecting call picks the
 // clock of Terminales.Lista at that address and number; the calls that give only a device number
 // act on the clock of the last connection when the number is its own. The replies are the texts
@@ -140,6 +142,28 @@ namespace ZKTerminales
                 t.Usuarios.Sum(u => u.Huellas.Count), t.Registros.Count);
         }
 
+        public bool SetDeviceTime2(object numero, object anio, object mes, object dia, object hora, object minuto, object segundo)
+        {
+            var terminal = Conectada(numero);
+            if (terminal == null)
+                return false;
+            terminal.Reloj = new DateTime(Convert.ToInt32(anio), Convert.ToInt32(mes), Convert.ToInt32(dia),
+                Convert.ToInt32(hora), Convert.ToInt32(minuto), Convert.ToInt32(segundo));
+            Terminales.Guardar();
+            return true;
+        }
+
+        // Info 34 is the date format, the only one the program sets.
+        public bool SetDeviceInfo(object numero, object info, object valor)
+        {
+            var terminal = Conectada(numero);
+            if (terminal == null || Convert.ToInt32(info) != 34)
+                return false;
+            terminal.FormatoFecha = Convert.ToInt32(valor);
+            Terminales.Guardar();
+            return true;
+        }
+
         public string ObtenerOpcion(object numero)
         {
             var t = Conectada(numero);
@@ -251,7 +275,8 @@ namespace ZKTerminales
             return true;
         }
 
-        // Backup number 12 removes the user with its fingerprints; 0-9 remove that fingerprint only.
+        // Backup number 12 removes the user with its fingerprints, 11 all its fingerprints; 0-9
+        // remove that fingerprint only.
         public bool SSR_DeleteEnrollData(object numero, object id, object respaldo)
         {
             var usuario = Conectada(numero)?.Usuarios.FirstOrDefault(u => u.Id == Terminales.Texto(id));
@@ -260,8 +285,44 @@ namespace ZKTerminales
             int dedo = Convert.ToInt32(respaldo);
             if (dedo == 12)
                 Conectada(numero).Usuarios.Remove(usuario);
+            else if (dedo == 11)
+            {
+                usuario.Huellas.Clear();
+                usuario.Plantillas.Clear();
+            }
             else if (!usuario.Huellas.Remove(dedo))
                 return false;
+            else
+                usuario.Plantillas.RemoveAll(p => p.Dedo == dedo);
+            Terminales.Guardar();
+            return true;
+        }
+
+        // --- fingerprint templates (late-bound) ---
+
+        public bool GetUserTmpExStr(object numero, object id, object dedo, ref int bandera, ref string plantilla, ref int longitud)
+        {
+            var usuario = Conectada(numero)?.Usuarios.FirstOrDefault(u => u.Id == Terminales.Texto(id));
+            var huella = usuario?.Plantillas.FirstOrDefault(p => p.Dedo == Convert.ToInt32(dedo));
+            if (huella == null)
+                return false;
+            bandera = huella.Bandera;
+            plantilla = huella.Texto;
+            longitud = huella.Texto.Length;
+            return true;
+        }
+
+        // The user must be on the clock already (SSR_SetUserInfo).
+        public bool SetUserTmpExStr(object numero, object id, object dedo, object bandera, object plantilla)
+        {
+            var usuario = Conectada(numero)?.Usuarios.FirstOrDefault(u => u.Id == Terminales.Texto(id));
+            if (usuario == null)
+                return false;
+            int indice = Convert.ToInt32(dedo);
+            usuario.Plantillas.RemoveAll(p => p.Dedo == indice);
+            usuario.Plantillas.Add(new Plantilla { Dedo = indice, Bandera = Convert.ToInt32(bandera), Texto = Terminales.Texto(plantilla) });
+            if (!usuario.Huellas.Contains(indice))
+                usuario.Huellas.Add(indice);
             Terminales.Guardar();
             return true;
         }
