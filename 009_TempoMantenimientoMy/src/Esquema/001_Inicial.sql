@@ -1,7 +1,8 @@
 -- Script 001: the program's database in its first form.
 -- Tables and columns are the ones the programs' own SQL names (008 TalviVan, 007 TempoMonitoreo);
--- the tables behind SQL that the code keeps hidden are not here. One statement per batch; "GO"
--- on a line of its own ends a batch. modAdmon_dbTalviVan runs each script once, in number order,
+-- the tables behind SQL that the code keeps hidden, tables of other databases (payroll, sistemas),
+-- views and stored procedures are not here. Plainest form: common types, every column NULL but
+-- the keys. One statement per batch; "GO" on a line of its own ends a batch. modAdmon_dbTalviVan runs each script once, in number order,
 -- and records it in VersionBaseDeDatos.
 
 CREATE TABLE VersionBaseDeDatos (
@@ -59,7 +60,7 @@ INSERT INTO ConfiguracionesSistema_TempoAPI (Client_ID, Key_Secret, Scopes, Auth
 VALUES ('', '', '', '', '', '', '', '', '', '', '')
 GO
 
--- Companies.
+-- Companies, with the payroll database and flags the company picker (FrmEmpresas) reads.
 CREATE TABLE Empresas (
     IdEmpresa INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
     IdEmpresaContpaq INT NULL,
@@ -84,7 +85,10 @@ CREATE TABLE Empresas (
     ModificadoUsuarioFechaHora VARCHAR(30) NULL,
     IDEmpresaExterno VARCHAR(50) NULL,
     StimulsoftSDF VARBINARY(MAX) NULL,
-    LogotipoImagen VARBINARY(MAX) NULL
+    LogotipoImagen VARBINARY(MAX) NULL,
+    BaseDeDatos VARCHAR(128) NULL,
+    PerteneceAContpaq BIT NULL,
+    PerteneceNorrivo BIT NULL
 )
 GO
 
@@ -104,13 +108,15 @@ CREATE TABLE EmpresasRegistradasXInstancia (
 )
 GO
 
--- Employees.
+-- Employees: the employee id, company, code and long name the screens join on, and the fields
+-- of the employee filter (FrmFiltraEmpleados).
 CREATE TABLE tbEmpleados_Registrados (
     idEmpleadoRegistrado INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
     IdEmpresa INT NULL,
     CodigoEmpleadoRegistrado VARCHAR(30) NULL,
     pin VARCHAR(20) NULL,
-    CorreoMovil VARCHAR(150) NULL
+    CorreoMovil VARCHAR(150) NULL,
+    TEXTFIR_HAMSTERII VARCHAR(MAX) NULL
 )
 GO
 
@@ -122,7 +128,20 @@ CREATE TABLE Empleados (
     NombreGrupoEmpleado VARCHAR(100) NULL,
     Activo CHAR(1) NULL,
     esinactivo BIT NULL,
-    ultimoperiodopago INT NULL
+    ultimoperiodopago INT NULL,
+    IdEmpleado INT NULL,
+    IdEmpresa INT NULL,
+    Codigo VARCHAR(30) NULL,
+    NombreLargo VARCHAR(150) NULL,
+    TipoPeriodo VARCHAR(50) NULL,
+    Area VARCHAR(100) NULL,
+    CentroCosto VARCHAR(100) NULL,
+    Departamento VARCHAR(100) NULL,
+    Puesto VARCHAR(100) NULL,
+    TipoEmpleado VARCHAR(50) NULL,
+    TipoHorario VARCHAR(50) NULL,
+    Horario VARCHAR(100) NULL,
+    Estado VARCHAR(30) NULL
 )
 GO
 
@@ -281,5 +300,345 @@ CREATE TABLE tbInformacion_Incidencias (
     moduloSistema INT NULL,
     Valor_Entero INT NULL,
     FechaFin DATETIME NULL
+)
+GO
+
+-- Incidences generated or captured by hand (modFunciones.InsertarIncidenciaGenerada).
+CREATE TABLE IncidenciasGeneradas (
+    IdIncidenciaGenerada INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpleado INT NULL,
+    IdReferencia INT NULL,
+    Fecha DATETIME NULL,
+    Cantidad DECIMAL(18,4) NULL,
+    Incidencia VARCHAR(100) NULL,
+    Descripcion VARCHAR(200) NULL,
+    Tipo VARCHAR(50) NULL,
+    Observaciones VARCHAR(MAX) NULL,
+    RegistroFijo INT NULL,
+    FechaRegistro DATETIME NULL
+)
+GO
+
+-- Worker notifications (FrmNotificacionesMaestro, FrmNotificacionesDetalle).
+CREATE TABLE NotificacionesMaestro (
+    IdNotificacionesMaestro INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Nombre VARCHAR(500) NULL,
+    Activo INT NULL
+)
+GO
+
+CREATE TABLE NotificacionesDetalle (
+    IdNotificacionesDetalle INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdNotificacionesMaestro INT NOT NULL,
+    IdEmpleado INT NOT NULL
+)
+GO
+
+-- Administered ZK clocks and the fingerprints read from them (FrmZKExtraccionHuellasDigitales,
+-- FrmZKSincronizaEmpleadosTerminales, modZK_Funciones; the grid columns of FrmZKAdmonTerminales).
+CREATE TABLE ZK_TerminalesAdmon (
+    Id INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Terminal VARCHAR(100) NULL,
+    Descripcion VARCHAR(200) NULL,
+    UsoTerminal VARCHAR(50) NULL,
+    Modelo VARCHAR(50) NULL,
+    NumeroSerie VARCHAR(50) NULL,
+    TipoEquipo VARCHAR(50) NULL,
+    TipoConexion VARCHAR(20) NULL,
+    ComKey VARCHAR(20) NULL,
+    IP_Local VARCHAR(50) NULL,
+    IP_Publica VARCHAR(50) NULL,
+    Puerto VARCHAR(10) NULL,
+    Numero_Dispositivo INT NULL,
+    Codigo_de_Habilitacion VARCHAR(100) NULL,
+    Observaciones VARCHAR(500) NULL
+)
+GO
+
+CREATE TABLE BioData (
+    IdBioData INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    pin_contempo VARCHAR(20) NOT NULL,
+    terminal_contempo VARCHAR(100) NOT NULL,
+    biofinger0 VARCHAR(MAX) NULL,
+    biofinger1 VARCHAR(MAX) NULL,
+    biofinger2 VARCHAR(MAX) NULL,
+    biofinger3 VARCHAR(MAX) NULL,
+    biofinger4 VARCHAR(MAX) NULL,
+    biofinger5 VARCHAR(MAX) NULL,
+    biofinger6 VARCHAR(MAX) NULL,
+    biofinger7 VARCHAR(MAX) NULL,
+    biofinger8 VARCHAR(MAX) NULL,
+    biofinger9 VARCHAR(MAX) NULL
+)
+GO
+
+-- Saved event projection (modProyeccionEventos.CrearEstructura_tbProyeccionDeEventos,
+-- FrmProyeccionDeEventos).
+CREATE TABLE tbProyeccionDeEventos (
+    IdProyeccion INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idEmpresaRegistrada INT NULL,
+    idEmpleadoRegistrado INT NULL,
+    idHorarioMaestro INT NULL,
+    idHorarioDetalle INT NULL,
+    NumeroDeDiaSemana INT NULL,
+    NombreDeDia VARCHAR(20) NULL,
+    FechaHoraInicia DATETIME NULL,
+    FechaHoraInicia_str VARCHAR(30) NULL,
+    NumeroDeDiaSemanaTermina INT NULL,
+    NombreDeDiaTermina VARCHAR(20) NULL,
+    FechaHoraTermina DATETIME NULL,
+    FechaHoraTermina_str VARCHAR(30) NULL,
+    Id_Evento INT NULL,
+    Evento VARCHAR(50) NULL,
+    ConcurrenciaDeEventos VARCHAR(200) NULL,
+    FechaHoraInsercion DATETIME NULL,
+    FechaHoraUltimaModificacion DATETIME NULL,
+    idUsuarioInserto VARCHAR(50) NULL,
+    idUsuarioModifico VARCHAR(50) NULL,
+    PerfilRotativo_idHorarioMaestro INT NULL
+)
+GO
+
+-- Canteen: schedules (FrmComedor, FrmAjustesHorarioComedor), their records, the employees'
+-- canteen schedules (frmIntegracionComedor, FrmConsultaIntegracionComedor) and the lunch policy
+-- log (FrmAjustesComedor).
+CREATE TABLE HORARIO_COMEDOR (
+    Id_Horario_Comedor INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ID_EMPRESA INT NULL,
+    Usuario VARCHAR(50) NULL,
+    Descripcion VARCHAR(100) NULL,
+    HoraInicial DATETIME NULL,
+    HoraFinal DATETIME NULL,
+    AplicaComedor VARCHAR(30) NULL,
+    Costo DECIMAL(18,2) NULL,
+    Incidencia_Por_Registro INT NULL
+)
+GO
+
+CREATE TABLE COMEDOR_INCIDENCIAS (
+    IdComedorIncidencia INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdRegistro INT NULL
+)
+GO
+
+CREATE TABLE ModuloDeHorariosMaestros (
+    idHorarioMaestro INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IDEMPRESA INT NULL,
+    Descripcion VARCHAR(100) NULL,
+    HoraInicial DATETIME NULL,
+    HoraFinal DATETIME NULL
+)
+GO
+
+CREATE TABLE tempoRegistrosComedor (
+    idRegistroComedor INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpresaRegistrada INT NULL,
+    CodigoEmpleado VARCHAR(30) NULL,
+    idHorarioMaestro INT NULL,
+    idUsuario VARCHAR(50) NULL,
+    Fecha DATETIME NULL
+)
+GO
+
+CREATE TABLE tempoRegistrosComedorPermisos (
+    idRegistroComedorPermiso INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idRegistroComedor INT NULL,
+    CCG INT NULL,
+    CCC INT NULL,
+    CCP INT NULL
+)
+GO
+
+CREATE TABLE Ajustes_AlmuerzoComedor (
+    IdAjuste INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    NUMEMP VARCHAR(20) NULL,
+    VAR INT NULL,
+    VAL INT NULL
+)
+GO
+
+-- Users: menu privileges (modPrivilegios, FrmUsuarios), the function catalogue
+-- (FrmZKSincronizaEmpleadosTerminales), the incidence screen's user settings
+-- (FrmInterfazIncidencias) and the permit managers (FrmPermisos).
+CREATE TABLE PrivilegiosUsuarios (
+    IdUsuario VARCHAR(50) NOT NULL,
+    Forma VARCHAR(100) NOT NULL,
+    Menu VARCHAR(100) NOT NULL,
+    PRIMARY KEY (IdUsuario, Forma, Menu)
+)
+GO
+
+CREATE TABLE Funciones (
+    idFuncion INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Etiqueta VARCHAR(100) NULL
+)
+GO
+
+CREATE TABLE ConfiguracionUsuario (
+    IdConfiguracionUsuario INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdUsuario VARCHAR(50) NULL,
+    IdEmpleado INT NULL,
+    NumeroEmpleado VARCHAR(20) NULL,
+    Status INT NULL,
+    Valor VARCHAR(100) NULL
+)
+GO
+
+CREATE TABLE UsuariosAgregarIncidencia (
+    IdUsuarioAgregarIncidencia INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdUsuario VARCHAR(50) NULL,
+    Status INT NULL,
+    NumeroEmpleado VARCHAR(20) NULL
+)
+GO
+
+CREATE TABLE Colaboradores (
+    CodigoEmpleado VARCHAR(30) NOT NULL PRIMARY KEY,
+    CodigoEmpresa INT NULL,
+    Nombre VARCHAR(100) NULL,
+    ApPaterno VARCHAR(60) NULL,
+    Status VARCHAR(20) NULL,
+    NombreCompleto VARCHAR(150) NULL
+)
+GO
+
+CREATE TABLE PermisosGerentes (
+    IdPermisoGerente INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdUsuario VARCHAR(50) NULL,
+    CodigoEmpleado VARCHAR(30) NULL,
+    nivel VARCHAR(5) NULL
+)
+GO
+
+CREATE TABLE Permisos_Autorizacion (
+    IdPermisoAutorizacion INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    nivel VARCHAR(5) NULL
+)
+GO
+
+-- General settings (FrmConfiguraSistema saves them with UPDATE, FrmPrincipal reads them), with
+-- the one row the UPDATE changes.
+CREATE TABLE CatSistema (
+    IdCatSistema INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MinsAnterioresHoraTurnoEntrada INT NULL,
+    MinsAnterioresHoraTurnoSalida INT NULL,
+    MinsPosterioresHoraTurnoSalida INT NULL,
+    MinsAnterioresHoraComidaEntrada INT NULL,
+    MinsPosterioresHoraComidaEntrada INT NULL,
+    MinsPosterioresHoraComidaSalida INT NULL,
+    AplicarComidaAbierta INT NULL,
+    AplicarCriterios CHAR(1) NULL,
+    HrExSenDE DECIMAL(10,2) NULL,
+    HrExSenHASTA DECIMAL(10,2) NULL,
+    HrExDobDE DECIMAL(10,2) NULL,
+    HrExDobHASTA DECIMAL(10,2) NULL,
+    HrExTriDE DECIMAL(10,2) NULL,
+    HrExTriHASTA DECIMAL(10,2) NULL,
+    CalcularHE2Desde VARCHAR(4) NULL,
+    MaximoHorasExtrasEnUnDia DECIMAL(10,2) NULL,
+    MaximoHorasExtrasEnUnPeriodo DECIMAL(10,2) NULL,
+    IncidenciaHorasExtrasExcedentes VARCHAR(50) NULL,
+    MinsHE_Multiplos INT NULL,
+    HrExAntesHET CHAR(1) NULL,
+    HrExDespuesHST CHAR(1) NULL,
+    HrExComidaNoReg CHAR(1) NULL,
+    HrExDiasDeDescanso CHAR(1) NULL,
+    HrExDiasInhabiles CHAR(1) NULL,
+    MaxRetardosEnPeriodoParaNoAplicarFalta INT NULL,
+    MinsMaxToleraEntradaTurno_Retardo INT NULL,
+    MinsMaxToleraEntradaTurno_Falta INT NULL,
+    MinsMaxToleraRegresaComida_Retardo INT NULL,
+    RetardoSAT INT NULL,
+    FaltaSiNoHaySalida CHAR(1) NULL,
+    FaltaSiNoChecaUnaVezAlDia CHAR(1) NULL,
+    MinutosDeRetardoDesdeTurno INT NULL,
+    MinutosDeRetardoDesdeComida INT NULL,
+    AplicarTurnoDoble CHAR(1) NULL,
+    MinutosTurnoDoble INT NULL,
+    TDenDDDT CHAR(1) NULL,
+    TDenDINH CHAR(1) NULL
+)
+GO
+
+INSERT INTO CatSistema (MaxRetardosEnPeriodoParaNoAplicarFalta) VALUES (0)
+GO
+
+-- Schedule details (FrmHorariosRotativos, FrmHorariosPorHoras).
+CREATE TABLE HorariosDetalle (
+    IdHorarioDetalle INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdHorarioMaestro INT NULL,
+    NoDia INT NULL,
+    TipoDia VARCHAR(20) NULL,
+    DiaDescanso INT NULL,
+    HoraEntrada VARCHAR(8) NULL,
+    HoraSalida VARCHAR(8) NULL,
+    DescansoEntrada VARCHAR(8) NULL,
+    DescansoSalida VARCHAR(8) NULL,
+    ToleranciaEntrada INT NULL,
+    ToleranciaSalida INT NULL
+)
+GO
+
+CREATE TABLE HorariosPorHoras (
+    IdHorarioPorHoras INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdHorarioMaestro INT NULL,
+    DiaEntrada INT NULL,
+    HorarioEntrada VARCHAR(8) NULL,
+    DiaSalida INT NULL,
+    HorarioSalida VARCHAR(8) NULL,
+    HorasLaboralesDelDia VARCHAR(8) NULL,
+    AplicaTurno VARCHAR(10) NULL,
+    Referencia VARCHAR(50) NULL
+)
+GO
+
+-- Mobile attendance days (FrmMovilExtraccionAsistencias) and stamped payroll receipts (FrmTimbrado).
+CREATE TABLE Tempo_Asistencias (
+    IdAsistencia INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpleado INT NULL,
+    Fecha DATETIME NULL,
+    IdRotacion INT NULL,
+    IdOrden INT NULL
+)
+GO
+
+CREATE TABLE RecibosTimbrados (
+    IdReciboTimbrado INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpresaRegistrada INT NULL,
+    NumeroEmpleado VARCHAR(20) NULL,
+    UUID VARCHAR(50) NULL,
+    XmlTimbrado VARCHAR(MAX) NULL,
+    FechaTimbrado DATETIME NULL,
+    Prueba BIT NULL
+)
+GO
+
+-- Local payroll catalogues: departments (FrmDepartamentos), positions (FrmPuestos), period
+-- types (FrmTiposPeriodos).
+CREATE TABLE cat_Departamento (
+    IdDepartamento INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    cve_cia INT NULL,
+    id_Departamento_N INT NULL,
+    cl_Departamento_V VARCHAR(100) NULL,
+    id_Active_B BIT NULL,
+    Fch_creacion_D DATETIME NULL,
+    Fch_actualizacion_D DATETIME NULL
+)
+GO
+
+CREATE TABLE temppuestos (
+    IdPuesto INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Clave INT NULL,
+    pClave VARCHAR(20) NULL,
+    pNumero INT NULL,
+    pPuesto VARCHAR(100) NULL
+)
+GO
+
+CREATE TABLE MELNENIX_TIPOS_DE_PERIODO (
+    IdTipoDePeriodo INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IDEMPRESAREGISTRADA INT NULL,
+    TIPO_PERIODO VARCHAR(50) NULL,
+    NUMERO_DIAS_PERIODO INT NULL
 )
 GO
