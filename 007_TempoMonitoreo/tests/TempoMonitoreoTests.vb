@@ -29,15 +29,7 @@ Public Class TempoMonitoreoTests
     ''' </summary>
     <Fact>
     Public Sub PasaLogAgregaLaChecadaConElNombreDelUsuario()
-        Dim frm As FrmTempoMonitoreo = FormaSinConstructor()
-        For Each sColumna As String In {"Usuario", "Fecha", "Hora", "Código"}
-            frm.dgvMonitoreo.Columns.Add(sColumna, sColumna)
-        Next
-        Dim dtNombres As New DataTable
-        dtNombres.Columns.Add("Nombre")
-        dtNombres.Columns.Add("Checador")
-        dtNombres.Rows.Add("ANA PEREZ", "15")
-        GetType(FrmTempoMonitoreo).GetField("dvCheckadas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, New DataView(dtNombres, "", "Checador", DataViewRowState.CurrentRows))
+        Dim frm As FrmTempoMonitoreo = FormaConNombres()
         Dim mPasaLog As MethodInfo = GetType(FrmTempoMonitoreo).GetMethod("PasaLog", BindingFlags.NonPublic Or BindingFlags.Instance)
 
         mPasaLog.Invoke(frm, New Object() {"15", 0, 0, 1, 2026, 12, 14, 8, 5, 9, 0})
@@ -81,6 +73,43 @@ Public Class TempoMonitoreoTests
     End Sub
 
     ''' <summary>
+    ''' "Conectar" links the monitor to the selected terminal through the ZK clock stand-in; a punch
+    ''' made on that clock then shows up as a row, and the status bar names the terminal.
+    ''' </summary>
+    <Fact>
+    Public Sub ConectarMuestraLasChecadasDeLaTerminal()
+        Dim reloj As New ZKTerminales.Terminal With {.Numero = 3, .PuertoSerie = 2, .Velocidad = 9600}
+        ZKTerminales.Terminales.Archivo = Nothing
+        ZKTerminales.Terminales.Lista.Add(reloj)
+        Dim dtTerminales As New DataTable
+        For Each sColumna As String In {"Clave", "Descripción", "Chequeo", "Velocidad", "Puerto", "Tipo"}
+            dtTerminales.Columns.Add(sColumna)
+        Next
+        dtTerminales.Rows.Add(1, "ENTRADA", 3, 9600, "COM2", "TFT")
+        Dim frm As FrmTempoMonitoreo = FormaConNombres()
+        GetType(FrmTempoMonitoreo).GetField("dvTerminales", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, dtTerminales.DefaultView)
+        frm.dgvTerminales = New DataGridView With {.AllowUserToAddRows = False, .BindingContext = New BindingContext, .DataSource = dtTerminales.DefaultView}
+        frm.tsbConectar = New ToolStripButton
+        frm.tslEstadoCD = New ToolStripLabel
+        frm.tslTerminal = New ToolStripLabel
+        frm.tssTerminal = New ToolStripSeparator
+        frm.tslTerminalLeyenda = New ToolStripLabel
+        Try
+            frm.tsbConectar.PerformClick()
+            reloj.Checar("15", New DateTime(2026, 12, 14, 8, 5, 9), 1)
+
+            Assert.Equal("Conectado", frm.tslEstadoCD.Text)
+            Assert.Equal("03", frm.tslTerminal.Text)
+            Assert.Equal(1, frm.dgvMonitoreo.Rows.Count)
+            Assert.Equal("ANA PEREZ", frm.dgvMonitoreo.Rows(0).Cells("Usuario").Value)
+            Assert.Equal("08:05:09", frm.dgvMonitoreo.Rows(0).Cells("Código").Value)
+        Finally
+            AttendanceDevice.Disconnect()
+            ZKTerminales.Terminales.Lista.Remove(reloj)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The form's InitializeComponent reads toolbar bitmaps through the hidden resource reader and
     ''' throws, so the form is made without its constructor and gets the controls that PasaLog and
     ''' its grid handlers use.
@@ -90,6 +119,23 @@ Public Class TempoMonitoreoTests
         GC.SuppressFinalize(frm)
         frm.tslRegistrosConteo = New ToolStripLabel
         frm.dgvMonitoreo = New DataGridView With {.AllowUserToAddRows = False}
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' The form as Load leaves it for PasaLog: the monitor's columns and the names by enroll
+    ''' number, where 15 is ANA PEREZ.
+    ''' </summary>
+    Private Shared Function FormaConNombres() As FrmTempoMonitoreo
+        Dim frm As FrmTempoMonitoreo = FormaSinConstructor()
+        For Each sColumna As String In {"Usuario", "Fecha", "Hora", "Código"}
+            frm.dgvMonitoreo.Columns.Add(sColumna, sColumna)
+        Next
+        Dim dtNombres As New DataTable
+        dtNombres.Columns.Add("Nombre")
+        dtNombres.Columns.Add("Checador")
+        dtNombres.Rows.Add("ANA PEREZ", "15")
+        GetType(FrmTempoMonitoreo).GetField("dvCheckadas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, New DataView(dtNombres, "", "Checador", DataViewRowState.CurrentRows))
         Return frm
     End Function
 

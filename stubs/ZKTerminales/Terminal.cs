@@ -44,6 +44,9 @@ namespace ZKTerminales
         public string IP = "";
         public int Puerto = 4370;
         public int Numero = 1;
+        // The serial link (Connect_Com): COM port number and baud rate.
+        public int PuertoSerie = 1;
+        public int Velocidad = 115200;
         public string Modelo = "";
         public string NumeroSerie = "";
         public string Nombre = "";
@@ -64,6 +67,19 @@ namespace ZKTerminales
         public List<string> CodigosDeTrabajo = new List<string>();
         public List<Usuario> Usuarios = new List<Usuario>();
         public List<Registro> Registros = new List<Registro>();
+
+        // Raised for each punch made on the clock (Checar); a connected CZKEM that registered its
+        // events passes it on.
+        public event Action<Terminal, Registro> Checada;
+
+        // A punch made on the clock: kept in its log and announced to the links listening.
+        public void Checar(string idUsuario, DateTime fecha, int verificacion)
+        {
+            var registro = new Registro { Id = Registros.Count == 0 ? 1 : Registros.Max(r => r.Id) + 1, IdUsuario = idUsuario, Fecha = fecha, Verificacion = verificacion };
+            Registros.Add(registro);
+            Terminales.Guardar();
+            Checada?.Invoke(this, registro);
+        }
 
         [XmlIgnore]
         public DateTime Reloj

@@ -125,6 +125,27 @@ Seguir:
 
         dgvMonitoreo.Refresh()
     End Sub
+    Private Sub tsbConectar_Click(sender As System.Object, e As System.EventArgs) Handles tsbConectar.Click
+        ' The selected terminal is reached by its serial link (port "COMn" or n, speed) under its
+        ' Chequeo number; its punches then arrive one by one through PasaLog.
+        Dim iNumero As Integer = CInt(dgvTerminales.CurrentRow.Cells("Chequeo").Value)
+        Dim iPuerto As Integer = CInt(Val(Replace(UCase(dgvTerminales.CurrentRow.Cells("Puerto").Value.ToString), "COM", "")))
+        Dim iVelocidad As Integer = CInt(dgvTerminales.CurrentRow.Cells("Velocidad").Value)
+
+        If AttendanceDevice.Connect_Com(iPuerto, iNumero, iVelocidad) AndAlso AttendanceDevice.RegEvent(iNumero, 65535) Then
+            AddHandler AttendanceDevice.OnAttTransactionEx, AddressOf PasaLog
+            tslEstadoCD.Text = "Conectado"
+            tslTerminal.Text = iNumero.ToString.PadLeft(2, "0")
+            tssTerminal.Visible = True
+            tslTerminalLeyenda.Visible = True
+            tslTerminal.Visible = True
+            ' One link at a time: the button stays off while connected.
+            tsbConectar.Enabled = False
+        Else
+            MsgBox("No se pudo conectar con la terminal " & dgvTerminales.CurrentRow.Cells("Descripción").Value.ToString & ".", _
+                    MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Conectar Terminal")
+        End If
+    End Sub
     Private Sub tsbLimpiarPantalla_Click(sender As System.Object, e As System.EventArgs) Handles tsbLimpiarPantalla.Click
         dgvMonitoreo.Rows.Clear()
     End Sub
