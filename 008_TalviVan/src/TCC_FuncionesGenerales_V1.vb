@@ -12,7 +12,7 @@ Imports System.Text
 Imports TalviVan.modVariables
 Namespace TalviVan
 Public Class TCC_FuncionesGenerales_V1
-    Public path As urlPaths
+    Public path As New urlPaths
 
     ''' <summary>
     ''' Every request method in this class overwrites this field, so it reflects only the latest
@@ -24,7 +24,7 @@ Public Class TCC_FuncionesGenerales_V1
 
     Public model_Usuario As C_UsuarioViewModel
 
-    Public model_LogIn As C_AppLogin
+    Public model_LogIn As New C_AppLogin
     Private intAuxiliar As Integer
     Dim listaComandos As IList(Of CTCTerminalesCMD)
     Public jwtoken As String
@@ -40,7 +40,7 @@ Public Class TCC_FuncionesGenerales_V1
 
                     Dim url As String = path.urlBase + path.V1_Usuarios_LogIn
 
-                    ' model_LogIn must already be assigned; its fields are overwritten, not the
+                    ' model_LogIn is created with this object; its fields are overwritten, not the
                     ' object replaced.
                     model_LogIn.email = logIn.email
                     model_LogIn.password = logIn.password

@@ -1,4 +1,5 @@
 Imports System.Net
+Imports Rutas = LibreriaTC.Tools.Constantes
 
 Namespace TalviVan
 Public Class TCSerieDto
@@ -46,6 +47,36 @@ Public Class urlPaths
     Public Property V2_Asistencias As String
     Public Property V2_UbicaGPS As String
     Public Property V1_Comando As String
+
+    ''' <summary>
+    ''' The hosts from My.Settings (the SetUrl functions below); each route is the path of the
+    ''' address that LibreriaTC (006) names for the same resource of the cloud API, and the two
+    ''' calls that append an id right after their route take the query key 006 names for it.
+    ''' V1_Comando, V2_TCCFacturas, V2_TCSeries, V2_Licencias, V2_TCLEventos, V2_DetAccMovil and
+    ''' V2_UbicaGPS stay empty: no file names their routes.
+    ''' </summary>
+    Public Sub New()
+        urlBase = SetUrl_Bases()
+        url_SadCli = SetUrl_SadCli()
+        url_SadLic = SetUrl_SadLic()
+        url_Comandos = SetUrl_Comandos()
+        V1_Usuarios = Ruta(Rutas.API_USUARIOS)
+        V1_Usuarios_LogIn = Ruta(Rutas.API_POST_USUARIO_LOGIN)
+        V1_Usuarios_RegistroUsuario = Ruta(Rutas.API_POST_USUARIO_REGISTRO)
+        v1_Usuarios_EliminarUsuario = Ruta(Rutas.API_POST_USUARIO_ELIMINAR)
+        v1_Usuarios_AcIn = Ruta(Rutas.API_POST_USUARIO_ACTIVAR_INACTIVAR) & "?" & Rutas.QUERY_AC_IN_USUARIO
+        V1_AccMoviles = Ruta(Rutas.API_ACCMOVILES) & "?" & Rutas.QUERY_ACC_MOVIL & "="
+        V1_Empleados = Ruta(Rutas.API_EMPLEADOS)
+        V1_Evidencias = Ruta(Rutas.API_EVIDENCIAS)
+        V2_Clientes = Ruta(Rutas.API_CLIENTES)
+        V2_Terminales = Ruta(Rutas.API_TERMINALES_TIPO)
+        V2_AccMovil = Ruta(Rutas.API_ACCMOVILES)
+        V2_Asistencias = Ruta(Rutas.API_ASISTENCIAS)
+    End Sub
+
+    Private Shared Function Ruta(ByVal pDireccion As String) As String
+        Return New Uri(pDireccion).AbsolutePath
+    End Function
 
     ''' <summary>
     ''' Devuelve solo el url base de las peticiones
