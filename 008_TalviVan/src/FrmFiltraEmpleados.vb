@@ -4,8 +4,8 @@ Namespace TalviVan
 ''' cost centre, department, position, employee type, schedule type, schedule, status), calls
 ''' IniciarForma and shows the dialog; then it reads the fields back and strFiltro:
 ''' - Aceptar: strFiltro is a RowFilter over the employee columns of the same names, one
-'''   "(Columna = 'valor')" per restricted field joined with AND, or "Todos" when no field
-'''   restricts; the dialog returns OK.
+'''   "(Columna = 'valor')" per restricted field joined with AND, or empty when no field
+'''   restricts (what every caller skips or takes as all employees); the dialog returns OK.
 ''' - Salir, Escape or closing: strFiltro is empty and every field keeps the value it came with.
 ''' A field whose button the caller disabled (tsbEstado, tsbTipoPeriodo) cannot be changed here,
 ''' but its value still counts in the filter. "Todos" (or an empty or "INICIO" value) restricts
@@ -144,7 +144,7 @@ Public Class FrmFiltraEmpleados
     End Sub
 
     ''' <summary>
-    ''' The RowFilter of the current selection: "Todos" when no field restricts.
+    ''' The RowFilter of the current selection: empty when no field restricts.
     ''' </summary>
     Friend Function ConstruirFiltro() As String
         Dim condiciones As New List(Of String)
@@ -152,7 +152,7 @@ Public Class FrmFiltraEmpleados
             Dim valorCampo As String = Valor(Columna(campo))
             If Not EsTodos(valorCampo) Then condiciones.Add("(" & Columna(campo) & " = '" & valorCampo.Replace("'", "''") & "')")
         Next
-        Return If(condiciones.Count = 0, TODOS, String.Join(" AND ", condiciones))
+        Return String.Join(" AND ", condiciones)
     End Function
 
     Private Sub MostrarFiltro()

@@ -21,12 +21,12 @@ Public Class FormulariosInicioTests
     Public Sub ElFiltroDeEmpleadosSeArmaConLosValoresElegidos()
         Dim tabla As DataTable = Empleados()
         Using filtro As New TalviVan.FrmFiltraEmpleados
-            ' Empty, missing and "INICIO" values restrict nothing: with no restriction the filter is "Todos".
+            ' Empty, missing and "INICIO" values restrict nothing: with no restriction the filter is empty.
             filtro.strArea = "INICIO"
             filtro.strEstado = ""
             filtro.IniciarForma(tabla)
             filtro.tsbAceptar.PerformClick()
-            Xunit.Assert.Equal("Todos", filtro.strFiltro)
+            Xunit.Assert.Equal("", filtro.strFiltro)
             Xunit.Assert.Equal("Todos", filtro.strArea)
             Xunit.Assert.Equal(System.Windows.Forms.DialogResult.OK, filtro.DialogResult)
 

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' 008's own cloud calls through the routes urlPaths takes from its settings and from LibreriaTC,
-''' against the cloud stand-in (stubs/Hosts, Hosts.Nube) on the port of 008's S1 setting.
+''' against the cloud stand-in (stubs/Hosts, Hosts.Nube) on the port of 008's S1 setting; and the
+''' employee filter of the employee integration screen, with and without a restriction.
 ''' </summary>
 <Xunit.Collection("BaseDeDatos")>
 Public Class NubeYFiltroTests
@@ -20,6 +21,52 @@ Public Class NubeYFiltroTests
             Xunit.Assert.True(api.ObtenerTerminales("token").Result)
             Xunit.Assert.Equal({"T10", "T20"}, api.l_Terminales.Select(Function(t) t.SerieTerminal).ToArray)
             Xunit.Assert.Empty(respuestas.Textos)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The filter dialog is accepted as it opens, with the restrictions of the screen's labels;
+    ''' an error shown on the way is kept.
+    ''' </summary>
+    Private Shared Function Filtrar(ByVal pForma As TalviVan.FrmIntegracionEmpleados) As List(Of String)
+        Dim errores As New List(Of String)
+        Using reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler reloj.Tick, Sub()
+                                       For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+                                           If Not frm.Modal Then Continue For
+                                           If TypeOf frm Is TalviVan.FrmFiltraEmpleados Then CType(frm, TalviVan.FrmFiltraEmpleados).tsbAceptar.PerformClick()
+                                           If TypeOf frm Is TalviVan.FrmVisorDeErrores Then
+                                               errores.Add(CType(frm, TalviVan.FrmVisorDeErrores).rtbExcepciones.Text)
+                                               frm.Close()
+                                           End If
+                                       Next
+                                   End Sub
+            reloj.Start()
+            pForma.LanzarFiltro("Departamento")
+        End Using
+        Return errores
+    End Function
+
+    <Xunit.Fact>
+    Public Sub ElFiltroDeLaIntegracionDeEmpleadosMuestraTodosOLosDelCampoElegido()
+        For Each oEmpleado As Object() In {New Object() {5101, "VENTAS"}, New Object() {5102, "COMPRAS"}, New Object() {5103, "VENTAS"}}
+            _bd.Ejecutar("INSERT INTO Empleados (IdEmpleado, IdEmpresa, Codigo, Departamento, Estado) VALUES (@Id, 51, @Id, @Depto, 'Activo')", "@Id", oEmpleado(0), "@Depto", oEmpleado(1))
+        Next
+        TalviVan.modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada = 51
+
+        Using frm As New TalviVan.FrmIntegracionEmpleados
+            ' The view the grid shows: the screen's own query is a hidden text, so the test hands in
+            ' the employees.
+            Dim vista As New DataView(_bd.Consultar("SELECT IdEmpleado, Departamento, Estado FROM Empleados WHERE IdEmpresa = 51"))
+            GetType(TalviVan.FrmIntegracionEmpleados).GetField("_filteredView", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, vista)
+
+            ' With nothing restricted every employee stays in view, and no error is shown.
+            Xunit.Assert.Empty(Filtrar(frm))
+            Xunit.Assert.Equal(3, vista.Count)
+
+            frm.LblDepartamentoSeleccionado.Text = "VENTAS"
+            Filtrar(frm)
+            Xunit.Assert.Equal({5101, 5103}, vista.Cast(Of DataRowView).Select(Function(r) CInt(r("IdEmpleado"))).ToArray)
         End Using
     End Sub
 
