@@ -7,7 +7,7 @@ Partial Public Class FrmPermisosHoraConsulta
         RutasTempoAyuda.ruta_tempoayuda(Nothing, "7204")
     End Sub
 
-    Private Sub OnOpenPermisosClick(sender As Object, e As EventArgs)
+    Private Sub OnOpenPermisosClick(sender As Object, e As EventArgs) Handles tsbAgregar.Click
         Dim Frm As New FrmPermisos
         Frm.IniciaForma()
         Frm.ShowDialog()
