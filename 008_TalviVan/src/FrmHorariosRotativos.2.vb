@@ -147,5 +147,47 @@ Partial Public Class FrmHorariosRotativos
     End If
   End Sub
 
+  ''' <summary>
+  ''' The preview bar offers one position per schedule to rotate (2 to 13, so it always reaches the
+  ''' 2 a save moves it to). Lowering the count pulls a bar that stood past the new end back to it.
+  ''' </summary>
+  Private Sub OnSchedulesToRotateChanged(sender As Object, e As EventArgs) Handles nupHorariosRotar.ValueChanged
+    bHorarioSeleccionado.Maximum = CInt(nupHorariosRotar.Value)
+    bHorarioSeleccionado.Value = Math.Min(bHorarioSeleccionado.Value, bHorarioSeleccionado.Maximum)
+  End Sub
+
+  ''' <summary>
+  ''' Shows the schedule picked on the preview bar: its number becomes _currentScheduleIndex and
+  ''' the grid is bound again. Nothing moves before a schedule is loaded or while a save is
+  ''' rotating the days (_canNavigate off).
+  ''' </summary>
+  Private Sub OnSelectedScheduleChanged(sender As Object, e As EventArgs) Handles bHorarioSeleccionado.ValueChanged
+    If Not _canNavigate OrElse _ctrlHorariosData Is Nothing Then Exit Sub
+    _currentScheduleIndex = bHorarioSeleccionado.Value
+    RelacionarTablaConDGV()
+  End Sub
+
+  ''' <summary>
+  ''' The marks beside the count of schedules to rotate and beside the preview bar take the focus
+  ''' to the control they stand by.
+  ''' </summary>
+  Private Sub FocusMarkedControl(sender As Object, e As EventArgs) Handles lblACHorariosARotar.Click, Label5.Click
+    If sender Is lblACHorariosARotar Then nupHorariosRotar.Focus() Else bHorarioSeleccionado.Focus()
+  End Sub
+
+  ''' <summary>
+  ''' As in the other schedule forms, table 5 of the refresh batch holds the registration of the
+  ''' schedule and table 6 its last modification.
+  ''' </summary>
+  Private Sub ShowRecordDate(sender As Object, e As EventArgs) Handles tsslFechaRegistro.Click, tsslFechaModificacion.Click
+    Dim blnRegistro As Boolean = sender Is tsslFechaRegistro
+    Dim dtFecha As DataTable = _scheduleDataSet.Tables(If(blnRegistro, 5, 6))
+    If dtFecha.Rows.Count = 0 Then
+      MsgBox("No existe un registro seleccionado.", MsgBoxStyle.Information, "TalviVan")
+    Else
+      MsgBox(If(blnRegistro, "Registro creado el ", "Registro modificado el ") & dtFecha.Rows(0)(If(blnRegistro, "Fecha", "Modificado")).ToString.ToUpper, MsgBoxStyle.Information, "TalviVan")
+    End If
+  End Sub
+
 End Class
 End Namespace
