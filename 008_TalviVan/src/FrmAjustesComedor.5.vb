@@ -316,6 +316,16 @@ Partial Public Class FrmAjustesComedor
 
     End Sub
 
+    ''' <summary>
+    ''' Opens the canteen incident change (FrmCambioIncidenciasComedor), which lists the canteen
+    ''' schedules of the company as it is shown.
+    ''' </summary>
+    Private Sub OnChangeIncidentsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCambioIncidencias.Click
+        Using frmCambio As New FrmCambioIncidenciasComedor
+            frmCambio.ShowDialog(Me)
+        End Using
+    End Sub
+
     Private Sub OnEmployeeCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         ' Schedules shown follow the employee under the current cell.
         ObtenerHorariosSegunEmpleadoSeleccionado()

@@ -1,4 +1,5 @@
 Namespace TalviVan
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class FrmAjustesComedor
     Inherits System.Windows.Forms.Form
 

@@ -457,6 +457,16 @@ CREATE TABLE Ajustes_AlmuerzoComedor (
 )
 GO
 
+-- The canteen schedules the incident change lists (FrmCambioIncidenciasComedor).
+CREATE TABLE EhorariosComedor (
+    IdMAC INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpresaRegistrada INT NULL,
+    IdUsuario VARCHAR(50) NULL,
+    Nombre VARCHAR(100) NULL,
+    Borrado INT NULL
+)
+GO
+
 -- Users: menu privileges (modPrivilegios, FrmUsuarios), the function catalogue
 -- (FrmZKSincronizaEmpleadosTerminales), the incidence screen's user settings
 -- (FrmInterfazIncidencias) and the permit managers (FrmPermisos).
