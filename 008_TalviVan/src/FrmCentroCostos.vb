@@ -1,7 +1,12 @@
 Namespace TalviVan
 Public Class FrmCentroCostos
     Private ds As DataSet 'Datset que encapsula los resultados de diferentes consultas
-    Private TipoDeOperacion As String = "" 'Indica el tipo de operacion que se esta realizando, nuevo, modificacion
+    Protected TipoDeOperacion As String = "" 'Indica el tipo de operacion que se esta realizando, nuevo, modificacion
+    ' The catalogue kept in this window: its name in the messages and the grid columns of its
+    ' number and name. FrmAreas keeps the areas in the same window with its own.
+    Protected Catalogo As String = "Centro de Costos"
+    Protected ColNumero As String = "NumeroCentroCostos"
+    Protected ColNombre As String = "CentroCostos"
 
     Private Sub lblCatalogos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNumeroCentroCostos.Click, lblCentroCostos.Click
         Dim ctl As Control
@@ -17,13 +22,8 @@ Public Class FrmCentroCostos
     'y si es que esta tiene elementos insertados
     '-------------------------------------------------------------------------------
     Private Sub CargaCatalogo()
-        Dim strCentroCostos As String = String.Empty
-
         'Mostrando los registros del grid
-        strCentroCostos &= modLMDs.SELECT_Extraccion("NumeroCentroCostos, Nombre AS CentroCostos", " WHERE IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & " ", "CATALOGO_CENTRO_COSTOS", ini_Ad.NombreDelSistemaChecador)
-        strCentroCostos &= " ORDER BY Nombre ASC"
-
-        ds = modLMDs.Obtener_dsDeSQL(strCentroCostos, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        ds = ConsultarCatalogo()
         dgvCentroCostos.DataSource = ds.Tables(0)
         dgvCentroCostos.Refresh() 'Refrescando el dgviewer, asiendo que este muestre los nuevos datos insertados
 
@@ -34,12 +34,21 @@ Public Class FrmCentroCostos
         'Volviendo a los controles su apariencia orginal
         Call HabilitarControles_Catalogos(True)
         If dgvCentroCostos.RowCount > 0 Then
-            dgvCentroCostos.CurrentCell = dgvCentroCostos.Rows(0).Cells("CentroCostos")
+            dgvCentroCostos.CurrentCell = dgvCentroCostos.Rows(0).Cells(ColNombre)
         Else 'Limpiar las cajas de texto
             txtCentroCostos.Text = String.Empty
             txtNumeroCentroCostos.Text = String.Empty
         End If
     End Sub
+
+    Protected Overridable Function ConsultarCatalogo() As DataSet
+        Dim strCentroCostos As String = String.Empty
+
+        strCentroCostos &= modLMDs.SELECT_Extraccion("NumeroCentroCostos, Nombre AS CentroCostos", " WHERE IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & " ", "CATALOGO_CENTRO_COSTOS", ini_Ad.NombreDelSistemaChecador)
+        strCentroCostos &= " ORDER BY Nombre ASC"
+
+        Return modLMDs.Obtener_dsDeSQL(strCentroCostos, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+    End Function
 
     Private Sub txtCatalogos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
                      Handles txtNumeroCentroCostos.TextChanged, txtCentroCostos.TextChanged
@@ -55,13 +64,14 @@ Public Class FrmCentroCostos
         Handles dgvCentroCostos.CellEnter
         If dgvCentroCostos.AccessibleDescription = "Ready" And dgvCentroCostos.CurrentRow Is Nothing = False Then
             With dgvCentroCostos.CurrentRow
-                txtNumeroCentroCostos.Text = .Cells("NumeroCentroCostos").Value.ToString.Trim
-                txtCentroCostos.Text = .Cells("CentroCostos").Value.ToString.Trim
+                txtNumeroCentroCostos.Text = .Cells(ColNumero).Value.ToString.Trim
+                txtCentroCostos.Text = .Cells(ColNombre).Value.ToString.Trim
             End With
         End If
     End Sub
 
-    Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        CargaCatalogo()
         dgvCentroCostos.AccessibleDescription = "Ready"
         If dgvCentroCostos.Rows.Count > 0 Then
             dgvCentroCostos.Select()
@@ -107,7 +117,7 @@ Public Class FrmCentroCostos
 
     Private Sub tsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
         HabilitarControles_Catalogos(False) 'Desactivando los botones del toolstrip
-        lblStatus.Text = "Nuevo Centro de Costos"
+        lblStatus.Text = "Nuevo " & Catalogo
 
         TipoDeOperacion = "N"
         txt_ReadOnly_Txt_Catalogos(False) 'Teniendo activados los controles para insertar datos
@@ -117,21 +127,25 @@ Public Class FrmCentroCostos
 
     Private Sub tsbEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click
         TipoDeOperacion = "E"
-        If MsgBox("¿Realmente desea Eliminar el Centro de Costos " & Me.dgvCentroCostos.CurrentRow.Cells("CentroCostos").Value & "?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Reconfirmación") = MsgBoxResult.Yes Then
+        If MsgBox("¿Realmente desea Eliminar el " & Catalogo & " " & Me.dgvCentroCostos.CurrentRow.Cells(ColNombre).Value & "?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Reconfirmación") = MsgBoxResult.Yes Then
             Dim Resultado As Integer
 
-            Resultado = Ejecutar_Afectacion("DELETE FROM CATALOGO_CENTRO_COSTOS WHERE NumeroCentroCostos = " & Me.dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " ",
-                                            ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False)
+            Resultado = Eliminar()
             If Resultado > 0 Then 'Donde Resultado es el numero de registros afectados, debe de ser mayor a 0
                 MsgBox("Registro Eliminado correctamente", MsgBoxStyle.Information, "Confirmación")
                 CargaCatalogo()
             ElseIf Resultado = 0 Then
-                MsgBox("El Centro de Costos no Existe", MsgBoxStyle.Exclamation, "Verificación")
+                MsgBox("El " & Catalogo & " no Existe", MsgBoxStyle.Exclamation, "Verificación")
             ElseIf Resultado = -1 Then 'Sucedio una Excepción
                 MsgBox("No se ha podido Eliminar el Registro.  Posiblemente este siendo utilizado en el sistema, verifique por su seguridad.", MsgBoxStyle.Critical, "Alerta")
             End If
         End If
     End Sub
+
+    Protected Overridable Function Eliminar() As Integer
+        Return Ejecutar_Afectacion("DELETE FROM CATALOGO_CENTRO_COSTOS WHERE NumeroCentroCostos = " & Me.dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " ",
+                                   ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False)
+    End Function
 
     Private Sub tsbModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbModificar.Click
         HabilitarControles_Catalogos(False) 'Desactivando los botones del toolstrip
@@ -168,7 +182,7 @@ Public Class FrmCentroCostos
     '-------------------------------------------------------------------------------
     'Grabando informacion a la tabla catalogo_centro_costos
     '-------------------------------------------------------------------------------
-    Private Function Grabar() As Boolean
+    Protected Overridable Function Grabar() As Boolean
         Dim Resultado As Boolean = False
         Dim miSQL As String = String.Empty
 
@@ -189,17 +203,17 @@ Public Class FrmCentroCostos
         Dim Resultado As Boolean
         Dim Mensaje As String = String.Empty
         'Validando que la descripcion no venga vacia
-        If txtNumeroCentroCostos.Text.Trim.Length = 0 Then Mensaje &= "-Indique el Número de Centro de Costos" & vbNewLine
-        If txtCentroCostos.Text.Trim.Length = 0 Then Mensaje &= "-Indique el Centro de Costos" & vbNewLine
+        If txtNumeroCentroCostos.Text.Trim.Length = 0 Then Mensaje &= "-Indique el Número de " & Catalogo & vbNewLine
+        If txtCentroCostos.Text.Trim.Length = 0 Then Mensaje &= "-Indique el " & Catalogo & vbNewLine
 
         'Validando que el nombre del centro de costos y numero no este ya dado de alta
         'Si el tipo de operacion es Nuevo o Modificacion, entonces validar de una forma, sino de otra
         For Each regDgv As DataGridViewRow In dgvCentroCostos.Rows
-            If regDgv.Cells("NumeroCentroCostos").Value.ToString.Trim = txtNumeroCentroCostos.Text.Trim And IIf(TipoDeOperacion = "M", regDgv.Index <> dgvCentroCostos.CurrentRow.Index, True) Then
-                Mensaje += "-El Número de Centro de Costos ya existe en el catálogo" & vbNewLine
+            If regDgv.Cells(ColNumero).Value.ToString.Trim = txtNumeroCentroCostos.Text.Trim And IIf(TipoDeOperacion = "M", regDgv.Index <> dgvCentroCostos.CurrentRow.Index, True) Then
+                Mensaje += "-El Número de " & Catalogo & " ya existe en el catálogo" & vbNewLine
             End If
-            If regDgv.Cells("CentroCostos").Value.ToString.Trim = txtCentroCostos.Text.Trim And IIf(TipoDeOperacion = "M", regDgv.Index <> dgvCentroCostos.CurrentRow.Index, True) Then
-                Mensaje += "-El Nombre de Centro de Costos ya existe en el catálogo" & vbNewLine
+            If regDgv.Cells(ColNombre).Value.ToString.Trim = txtCentroCostos.Text.Trim And IIf(TipoDeOperacion = "M", regDgv.Index <> dgvCentroCostos.CurrentRow.Index, True) Then
+                Mensaje += "-El Nombre de " & Catalogo & " ya existe en el catálogo" & vbNewLine
             End If
         Next
         If Mensaje.Length = 0 Then

@@ -613,6 +613,24 @@ CREATE TABLE RecibosTimbrados (
 )
 GO
 
+-- The company's catalogues: cost centres (FrmCentroCostos) and areas (FrmAreas; the canteen
+-- integration joins Empleados to Areas on CodigoArea and filters on NombreArea).
+CREATE TABLE CATALOGO_CENTRO_COSTOS (
+    IdCentroCostos INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpresa INT NULL,
+    NumeroCentroCostos INT NULL,
+    Nombre VARCHAR(100) NULL
+)
+GO
+
+CREATE TABLE Areas (
+    IdArea INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    IdEmpresaRegistrada INT NULL,
+    CodigoArea INT NULL,
+    NombreArea VARCHAR(100) NULL
+)
+GO
+
 -- Local payroll catalogues: departments (FrmDepartamentos), positions (FrmPuestos), period
 -- types (FrmTiposPeriodos).
 CREATE TABLE cat_Departamento (
