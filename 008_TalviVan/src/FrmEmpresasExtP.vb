@@ -129,7 +129,7 @@ Public Class FrmEmpresasExtP
         End If
     End Function
 
-    Private Sub ObtenerEmpresaAIntegrar()
+    Friend Sub ObtenerEmpresaAIntegrar()
         EmpresaAIntegrar = New Model_Empresas_TC
 
         ' Convert.ToInt32 throws on empty or non-numeric text, and a null cell gives empty text.
@@ -149,6 +149,8 @@ Public Class FrmEmpresasExtP
         ' EmpresaAIntegrar and SeSelecciono are set only on this path, so a plain close leaves
         ' SeSelecciono False.
         SeSelecciono = True
+        ' The program's payroll API calls go to the company picked here.
+        iniMANTExt.InstanceID = EmpresaAIntegrar.InstanceID
         Me.Close()
 
     End Sub

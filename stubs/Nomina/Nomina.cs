@@ -9,8 +9,8 @@
 // bearer token (else 401 problem details): the sign-in itself is the real MSAL and is not rebuilt,
 // so the seed says which tokens stand for a signed-in user. Routes: GET instances;
 // instances/{id}/{resource} GET; incidences POST (create, or update the value of the same
-// employee, type and date) and DELETE; incidence-types POST (create) and PUT (update);
-// employees/{idEmpleado}/vacations GET.
+// employee, type and date) and DELETE, the date sent as "date" or "datee" and kept as "datee";
+// incidence-types POST (create) and PUT (update); employees/{idEmpleado}/vacations GET.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -119,7 +119,16 @@ namespace Hosts
         {
             return Texto(a, "EmployeeID") == Texto(b, "EmployeeID")
                 && Texto(a, "IncidentTypeID") == Texto(b, "IncidentTypeID")
-                && Texto(a, "datee") == Texto(b, "datee");
+                && FechaDe(a) == FechaDe(b);
+        }
+
+        /// <summary>
+        /// 008 sends an incidence's date as "date" when it creates it (FrmInterfazIncidencias renames
+        /// its datee) and as "datee" when it deletes it; the list reads it back as "datee".
+        /// </summary>
+        static string FechaDe(JObject incidencia)
+        {
+            return Texto(incidencia, "date") ?? Texto(incidencia, "datee");
         }
 
         /// <summary>
@@ -157,7 +166,7 @@ namespace Hosts
                         ["ID"] = Guid.NewGuid().ToString(),
                         ["EmployeeID"] = Texto(item, "EmployeeID"),
                         ["IncidentTypeID"] = Texto(item, "IncidentTypeID"),
-                        ["datee"] = Texto(item, "datee"),
+                        ["datee"] = FechaDe(item),
                         ["Value"] = Texto(item, "Value"),
                         ["OriginType"] = "IncidentChanges"
                     });

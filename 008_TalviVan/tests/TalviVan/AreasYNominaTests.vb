@@ -1,5 +1,9 @@
+Imports Newtonsoft.Json
+Imports System.Threading.Tasks
+
 ''' <summary>
-''' The areas catalogue over the SQL Server stand-in.
+''' The areas catalogue over the SQL Server stand-in, and a payroll API call (the payroll
+''' stand-in, stubs/Nomina, with its seed) to the payroll company picked in FrmEmpresasExtP.
 ''' </summary>
 <Xunit.Collection("BaseDeDatos")>
 Public Class AreasYNominaTests
@@ -36,6 +40,55 @@ Public Class AreasYNominaTests
             Xunit.Assert.Equal({"ALMACEN", "PRODUCCION"}, Areas(frmAreas))
         End Using
         Xunit.Assert.Equal(2, CInt(_bd.Consultar("SELECT CodigoArea FROM Areas WHERE IdEmpresaRegistrada = 13 AND NombreArea = 'ALMACEN'").Rows(0)(0)))
+    End Sub
+
+    Private Shared Function Mensaje(ByVal pRespuesta As String) As String
+        Dim respuesta As TalviVan.Model_Response_V1 = JsonConvert.DeserializeObject(Of TalviVan.Model_Response_V1)(pRespuesta)
+        Return JsonConvert.DeserializeObject(Of List(Of TalviVan.Model_Response_Incidence))(respuesta.detail).Single.Message
+    End Function
+
+    ''' <summary>
+    ''' An incidence is created and then deleted, sent as FrmInterfazIncidencias sends it (its
+    ''' date as "date" on create, as "datee" on delete), in the company picked in FrmEmpresasExtP.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnaIncidenciaSeCreaYSeEliminaEnLaEmpresaDeNominaElegida()
+        Dim escucha As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        escucha.Start()
+        Dim puerto As Integer = CType(escucha.LocalEndpoint, Net.IPEndPoint).Port
+        escucha.Stop()
+        Dim semilla As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AreasYNominaTests).Assembly.Location), "../../../../../../stubs/Nomina/semilla.json")
+
+        Dim api = VariablesDeIniciacion.modVariables.iniMANTExt
+        Using nomina As New Hosts.Nomina(IO.File.ReadAllText(semilla))
+            nomina.Iniciar(puerto)
+            api.tokenAut = "token-local"
+            api.Primary_key = "suscripcion-local"
+            api.Base_address = "http://127.0.0.1:" & puerto & "/"
+            api.InstanceID = Nothing
+
+            Dim empresas As New DataTable
+            For Each columna As String In {"idEmpresa", "InstanceID", "Name", "Aliass", "RFC", "StreetAddress", "Municipality", "ZipCode", "FederalEntity", "Suburb", "idBaseDatosTalviVan"}
+                empresas.Columns.Add(columna)
+            Next
+            empresas.Rows.Add("1", "emp-1", "EMPRESA DEMO SA DE CV", "DEMO", "EDE240101AB1", "AV. CENTRAL 1", "CENTRO", "01000", "CDMX", "CENTRO", "13")
+            Using frmEmpresas As New TalviVan.FrmEmpresasExtP
+                frmEmpresas.dgvEmpresas.DataSource = empresas
+                frmEmpresas.Show()
+                frmEmpresas.ObtenerEmpresaAIntegrar()
+                Xunit.Assert.True(frmEmpresas.SeSelecciono)
+            End Using
+
+            Dim incidencias As New List(Of TalviVan.Model_POST_Incidencia) From {
+                New TalviVan.Model_POST_Incidencia With {.employeeID = "e-2", .incidentTypeID = "it-1", .datee = "2024-05-07 00:00:00.000", .value = "1", .tempId = "-7777"}}
+            ' Off the forms' thread, as the program calls them (Task.Run and Wait).
+            Dim sAlta As String = Task.Run(Function() TalviVan.FunNorrivo_IncidenciasAPI.CrearIncidenciaAsync(JsonConvert.SerializeObject(incidencias).Replace("datee", "date"),
+                                                                                                            api.tokenAut, api.InstanceID, api.Base_address, api.Primary_key, "13")).Result
+            Xunit.Assert.Equal("Incidence-added", Mensaje(sAlta))
+            Dim sBaja As String = Task.Run(Function() TalviVan.FunNorrivo_IncidenciasAPI.EliminarIncidencias(JsonConvert.SerializeObject(incidencias),
+                                                                                                          api.tokenAut, api.InstanceID, api.Base_address, api.Primary_key, "13")).Result
+            Xunit.Assert.Equal("Incidence-deleted", Mensaje(sBaja))
+        End Using
     End Sub
 
 End Class
