@@ -10,8 +10,8 @@ Partial Public Class FrmTimbrado
     Private TotalDeductionsExempt As Double
     Private TotalPerceptionsTaxed As Double
     Private TotalDeductionsTaxed As Double
-    Private PerceptionsTable As DataTable
-    Private DeductionsTable As DataTable
+    Private PerceptionsTable As New DataTable
+    Private DeductionsTable As New DataTable
 
     Private Function BuildPerceptionsElement(ByVal xs As XNamespace) As XElement
         ' Double.ToString without a culture follows the current thread culture for the decimal

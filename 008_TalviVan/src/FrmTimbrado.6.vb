@@ -22,7 +22,7 @@ Partial Public Class FrmTimbrado
     Inherits System.Windows.Forms.Form
 
     Dim dtTipoPercepciones As DataTable
-    Dim _exentoSource As DataTable
+    Dim _exentoSource As New DataTable
     Dim _lastKeyCode As Keys
     Dim _heldKeyCode As Keys
     Dim _isEditing As Boolean

@@ -56,30 +56,29 @@ Partial Public Class FrmTimbrado
     End Property
 
     ''' <summary>
-    ''' Loads the employees that can be stamped for the selected company (stored procedure
-    ''' uspTimbrado_EmpleadosTimbrables): number, name and extra field first, then the data of each
-    ''' employee and of the company's certificate.
+    ''' Loads the employees that can be stamped for the selected company: number, name and period
+    ''' type first, then every column of the employee (the receipt fields and the filter fields).
+    ''' A second call refills the same table, so the list bound to it keeps its columns and filter.
     ''' </summary>
     Public Sub RefrescaDataSetTimbrado()
-        Dim ds As New DataSet
+        If _dataSet Is Nothing Then _dataSet = New DataSet
+        _dataSet.Clear()
         Using con As New SqlClient.SqlConnection(CadenaDeConexion(ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan))
-            Using cmd As New SqlClient.SqlCommand("uspTimbrado_EmpleadosTimbrables", con)
-                cmd.CommandType = CommandType.StoredProcedure
-                cmd.Parameters.AddWithValue("@IdEmpresaRegistrada", gl_Ad.IdEmpresaRegistradaSeleccionada)
+            Using cmd As New SqlClient.SqlCommand("SELECT Codigo, NombreLargo, TipoPeriodo, * FROM Empleados WHERE IdEmpresa = @IdEmpresa ORDER BY NombreLargo", con)
+                cmd.Parameters.AddWithValue("@IdEmpresa", gl_Ad.IdEmpresaRegistradaSeleccionada)
                 Using da As New SqlClient.SqlDataAdapter(cmd)
-                    da.Fill(ds)
+                    da.Fill(_dataSet)
                 End Using
             End Using
         End Using
-        _dataSet = ds
     End Sub
 
     ''' <summary>
     ''' Shows the selected employee in the receipt fields: each text box txtX takes the value of
     ''' the employee's column X, when the list has one. The perception descriptions use the code
-    ''' catalogue.
+    ''' catalogue. Entering a cell of the list shows its employee.
     ''' </summary>
-    Public Sub LlenarDatosDGV()
+    Public Sub LlenarDatosDGV() Handles dgvEmpleadosTimbrables.CellEnter
         If Not _isReady Then Exit Sub
         If dtTipoPercepciones Is Nothing Then dtTipoPercepciones = codeTable
         If dgvEmpleadosTimbrables.CurrentRow Is Nothing Then Exit Sub

@@ -11,6 +11,11 @@ Partial Public Class FrmTimbrado
     Private _isReady As Boolean
     Private _isInitializing As Boolean
 
+    ' The designer's controls exist only once InitializeComponent has run.
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private Sub LblTiposDeHorarioSeleccionado_Click(sender As Object, e As EventArgs) Handles LblTiposDeHorarioSeleccionado.Click
         ' Late-bound read of a property of the clicked label, cast to Color; the filter is
         ' launched only when that colour is not black.
