@@ -1019,10 +1019,7 @@ Partial Public Class FrmTimbrado
 
         ' Clearing comes after saving because every row has already been read into the column
         ' strings. LlenarDatosDGV then refills the grid.
-        PerceptionsTable.Rows.Clear()
-        DeductionsTable.Rows.Clear()
-        dgvPercepciones.Rows.Clear()
-        LlenarDatosDGV()
+        LimpiarRecibo()
 
     End Sub
 
