@@ -7,16 +7,7 @@ Partial Public Class FrmZKAdmonTerminales
         ' cleared only if both Shell calls return without throwing, so a failure to launch retries
         ' on the next start.
         If IntPtr.Size = 8 And My.Settings.InstalaDriverX64 Then
-            Try
-                ' Shell does not wait for msiexec, so the flag below is cleared once both
-                ' installers are started, whatever their outcome. /qn runs them with no UI.
-                Shell("msiexec /i " & ini_Ad.RutaProcesosExe & "\ZKFingerprintSDK_V3.0_black.msi" & " /qn", AppWinStyle.Hide)
-                Shell("msiexec /i " & ini_Ad.RutaProcesosExe & "\ZKFaceSDK_V2.4.msi" & " /qn", AppWinStyle.Hide)
-                My.Settings.InstalaDriverX64 = False
-                My.Settings.Save()
-            Catch ex As Exception
-                LanzarFormaDeExcepciones(ex, "Al instalar Driver ZKteco 64 bit")
-            End Try
+            InstalarDriverZK()
         End If
 
         dgvTerminales.AccessibleDescription = "Administracion"
@@ -36,6 +27,33 @@ Partial Public Class FrmZKAdmonTerminales
         lblOrigenInformacion_3.Text = String.Empty
         lblInformacionDeHabilitacion.Text = "Tomada desde el Sistema"
         txtIP_Publica.ReadOnly = True
+    End Sub
+
+    ''' <summary>
+    ''' Installs the ZK fingerprint and face drivers; True once both installers were started.
+    ''' </summary>
+    Private Function InstalarDriverZK() As Boolean
+        Try
+            ' Shell does not wait for msiexec, so the flag below is cleared once both
+            ' installers are started, whatever their outcome. /qn runs them with no UI.
+            Shell("msiexec /i " & ini_Ad.RutaProcesosExe & "\ZKFingerprintSDK_V3.0_black.msi" & " /qn", AppWinStyle.Hide)
+            Shell("msiexec /i " & ini_Ad.RutaProcesosExe & "\ZKFaceSDK_V2.4.msi" & " /qn", AppWinStyle.Hide)
+            My.Settings.InstalaDriverX64 = False
+            My.Settings.Save()
+            Return True
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "Al instalar Driver ZKteco 64 bit")
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Runs the drivers' installation of the first start again, whatever the settings flag says.
+    ''' </summary>
+    Private Sub OnReinstallDriverClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbReinstalarDriver.Click
+        If InstalarDriverZK() Then
+            MsgBox("Re-instalación exitosa. Cerrar el sistema e ingresar nuevamente para que los cambios se reflejen.", MsgBoxStyle.Information, Me.Text)
+        End If
     End Sub
 
     Private Sub OnFormShown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvTerminales.CellEnter, btnProbarConexion.MouseMove
@@ -64,12 +82,14 @@ Partial Public Class FrmZKAdmonTerminales
 
         Dim sSql As String = String.Empty
 
-        sSql += SELECT_Extraccion("ZK_TerminalesAdmon", "Extraccion", "", ini_Ad.NombreDelSistemaChecador)
-        _terminalData = Obtener_dsDeSQL(sSql, "Talvivan", "dsTerminales", "ZK_TerminalesAdmon", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        ' Each SELECT names its table (the employees ordered by Nombre), and Obtener_dsDeSQL runs it
+        ' as it is: an extraction named there would replace it.
+        sSql += SELECT_Extraccion("ZK_TerminalesAdmon", "", "", ini_Ad.NombreDelSistemaChecador)
+        _terminalData = Obtener_dsDeSQL(sSql, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         sSql = String.Empty
-        sSql += SELECT_Extraccion("Empleados", "Nombre", "", ini_Ad.NombreDelSistemaChecador)
-        _empleadosDataSet = Obtener_dsDeSQL(sSql, "Talvivan", "dsEmpleados", "Empleados", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        sSql += SELECT_Extraccion("Empleados", "", "Nombre", ini_Ad.NombreDelSistemaChecador)
+        _empleadosDataSet = Obtener_dsDeSQL(sSql, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         Me.Cursor = Cursors.Default
     End Sub

@@ -132,6 +132,30 @@ Partial Public Class FrmZKAdmonTerminales
 
     End Sub
 
+    ''' <summary>
+    ''' The users extracted from the terminal go to an Excel book through the export of the canteen
+    ''' terminals' screen, which holds it.
+    ''' </summary>
+    Private Sub OnExcelClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
+        If dgvEmpleados.Rows.Count = 0 Then
+            MsgBox("No hay datos para exportar a Excel", MsgBoxStyle.Information, Me.Text)
+        Else
+            Using frmComedor As New FrmZKAdmonTerminalesComedor
+                frmComedor.GridAExcel(dgvEmpleados)
+            End Using
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checks the typed enabling code against the model and serial the terminal answers with; the
+    ''' flag shows the result, and only a wrong or missing code gives a message.
+    ''' </summary>
+    Private Sub OnVerificarCodigoClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnVerificarCodigo.Click
+        If ProbarConexion("NO") Then
+            pbHabilitacion.Image = If(VerificarCodigoHabilitacion(True, True, txtModelo.Text, txtNumeroSerie.Text, txtCodigoHabilitacion.Text), My.Resources.flag_green_cuadrado, My.Resources.flag_red_cuadrado)
+        End If
+    End Sub
+
     Public Sub Extraer_DesdeTerminal()
 
         ' Late-bound Object, so members such as IniciarTerminal are resolved at run time. A

@@ -79,6 +79,19 @@ Partial Public Class FrmZKAdmonTerminales
         InhabilitarShowWindow()
     End Sub
 
+    Private Sub OnHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAyuda.Click
+        Dim rutaAyuda As New RutasTempoAyuda
+        rutaAyuda.ruta_tempoayuda(ini_Ad.NombreDelSistemaChecador, Me.Name)
+    End Sub
+
+    Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
+        Me.Close()
+    End Sub
+
+    Private Sub OnExitMouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.MouseLeave
+        tsbSalir.Image = My.Resources.Resources.door
+    End Sub
+
 #End Region
 
 
@@ -274,6 +287,21 @@ Fin_Conexion:
 
     End Sub
 
+    ''' <summary>
+    ''' The model goes into the enabling code check and into the saved terminal, so it is kept
+    ''' without the blanks a terminal or a grid cell may pad it with.
+    ''' </summary>
+    Private Sub OnModeloTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtModelo.TextChanged
+        txtModelo.Text = txtModelo.Text.Trim
+    End Sub
+
+    ''' <summary>
+    ''' The status bar names the tab in use, on entering the tabs and on changing tab.
+    ''' </summary>
+    Private Sub OnTabStatus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tcTerminalesAdmon.Enter, tcTerminalesAdmon.SelectedIndexChanged
+        tsslMensaje.Text = "Pestaña " & tcTerminalesAdmon.SelectedTab.Text & "."
+    End Sub
+
 #End Region
 
 #Region "Datos de la Grilla"
@@ -287,6 +315,10 @@ Fin_Conexion:
 
     End Sub
 
+    Private Sub OnTerminalesGotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvTerminales.GotFocus
+        tsslMensaje.Text = "GridView de terminales."
+    End Sub
+
     Private Sub OnTerminalCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTerminales.CellEnter
         Entrada_a_dgvTerminales()
     End Sub
@@ -294,14 +326,15 @@ Fin_Conexion:
     Public Sub Entrada_a_dgvTerminales()
 
         ' AccessibleDescription works as a flag here. An empty value or "NO_DATA" means the grid
-        ' has no real rows, so N01 is not read.
+        ' has no real rows, so Id is not read.
         If dgvTerminales.AccessibleDescription <> Nothing And dgvTerminales.AccessibleDescription <> "NO_DATA" Then
 
-            ' Details reload only when the row's N01 differs from the loaded one, so moving
-            ' between cells of the same row does not reload them.
-            If _currentTerminalId <> dgvTerminales.Item("N01", dgvTerminales.CurrentRow.Index).Value Then
+            ' Details reload only when the row's Id differs from the loaded one (the Id that
+            ' Obtener_DesdeTalviVan keeps), so moving between cells of the same row does not reload
+            ' them.
+            If _currentTerminalId <> dgvTerminales.Item("Id", dgvTerminales.CurrentRow.Index).Value Then
 
-                _currentTerminalId = CInt(dgvTerminales.Item("N01", dgvTerminales.CurrentRow.Index).Value)
+                _currentTerminalId = CInt(dgvTerminales.Item("Id", dgvTerminales.CurrentRow.Index).Value)
 
                 Me.LimpiarDatosInformacion()
 
@@ -418,6 +451,78 @@ Fin_Eliminacion:
 
         Me.Cursor = Cursors.Default
 
+    End Sub
+
+    ''' <summary>
+    ''' Saves the terminal in capture once the device answers the connection test, which reads its
+    ''' model, serial and algorithms, and its enabling code is right; the DESARROLLO and DEMO WEB
+    ''' licences need no code, as when a terminal is shown (Obtener_DesdeTalviVan).
+    ''' </summary>
+    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
+        If ProbarConexion("NO") AndAlso
+           ((ini_Ad.LicTipoLicencia.Equals("DESARROLLO") Or ini_Ad.LicTipoLicencia.Equals("DEMO WEB")) OrElse
+            VerificarCodigoHabilitacion(True, True, txtModelo.Text, txtNumeroSerie.Text, txtCodigoHabilitacion.Text)) Then
+            If GrabarTerminal() Then
+                OnCancelarClick(sender, e)
+            Else
+                txtDescripcion.Focus()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the terminal in capture to ZK_TerminalesAdmon, in the columns Obtener_DesdeTalviVan
+    ''' reads, and lists the table again. A new one (tsbNuevo) is a terminal of this screen, the
+    ''' TipoChecador that LlenarElGridDeTerminales shows; a modified one is written over its row.
+    ''' An error is reported and gives False.
+    ''' </summary>
+    Public Function GrabarTerminal() As Boolean
+        Dim lColumnas As New Dictionary(Of String, Object) From {
+            {"Terminal", lblTerminal.Text}, {"Terminal_Desc", txtDescripcion.Text}, {"Uso_Terminal", cmbUsoTerminal.SelectedIndex},
+            {"Modelo", txtModelo.Text}, {"NumeroSerie", txtNumeroSerie.Text}, {"Observaciones", txtObservaciones.Text.Trim},
+            {"Tipo_Conexion", cmbConexion.SelectedIndex}, {"Llave_COMM", txtLlaveCOMM.Text}, {"IP_Local", txtIP.Text},
+            {"Numero_Dispositivo", CInt(txtNumeroDispositivo.Text)}, {"Puerto", txtPuerto.Text}, {"IP_Publica", txtIP_Publica.Text},
+            {"Codigo_de_Habilitacion", txtCodigoHabilitacion.Text}, {"Algoritmo_Dactilar", txtAlgoritmoDactilar.Text},
+            {"Algoritmo_Facial", txtAlgoritmoFacial.Text}}
+        Dim sSql As String
+
+        If lblOrigenInformacion_1.Text = "NUEVO INGRESO" Then
+            lColumnas.Add("TipoChecador", "ZK_PosicionCP")
+            sSql = "INSERT INTO ZK_TerminalesAdmon (" & String.Join(", ", lColumnas.Keys) & ") VALUES (@" & String.Join(", @", lColumnas.Keys) & ")"
+        Else
+            sSql = "UPDATE ZK_TerminalesAdmon SET " & String.Join(", ", lColumnas.Keys.Select(Function(c) c & " = @" & c)) & " WHERE Id = @Id"
+            lColumnas.Add("Id", _currentTerminalId)
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            Using con As New SqlClient.SqlConnection(CadenaDeConexion(ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)),
+                  cmd As New SqlClient.SqlCommand(sSql, con)
+                For Each lColumna As KeyValuePair(Of String, Object) In lColumnas
+                    cmd.Parameters.AddWithValue("@" & lColumna.Key, lColumna.Value)
+                Next
+                con.Open()
+                GrabarTerminal = cmd.ExecuteNonQuery() > 0
+            End Using
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, sSql)
+        End Try
+        Me.Cursor = Cursors.Default
+
+        If GrabarTerminal Then
+            RefrescaDataSet()
+            LlenarElGridDeTerminales()
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Leaves the capture: back to browsing, with the current terminal shown again.
+    ''' </summary>
+    Private Sub OnCancelarClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCancelar.Click
+        LimpiarDatosTalviVan()
+        HabilitarControles("BASICO")
+        Obtener_DesdeTalviVan()
+        dgvTerminales.Focus()
     End Sub
 
 #End Region

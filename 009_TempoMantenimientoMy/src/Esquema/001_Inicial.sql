@@ -339,18 +339,21 @@ GO
 CREATE TABLE ZK_TerminalesAdmon (
     Id INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Terminal VARCHAR(100) NULL,
-    Descripcion VARCHAR(200) NULL,
-    UsoTerminal VARCHAR(50) NULL,
+    TipoChecador VARCHAR(50) NULL,
+    Terminal_Desc VARCHAR(200) NULL,
+    Uso_Terminal VARCHAR(50) NULL,
     Modelo VARCHAR(50) NULL,
     NumeroSerie VARCHAR(50) NULL,
     TipoEquipo VARCHAR(50) NULL,
-    TipoConexion VARCHAR(20) NULL,
-    ComKey VARCHAR(20) NULL,
+    Tipo_Conexion VARCHAR(20) NULL,
+    Llave_COMM VARCHAR(20) NULL,
     IP_Local VARCHAR(50) NULL,
     IP_Publica VARCHAR(50) NULL,
     Puerto VARCHAR(10) NULL,
     Numero_Dispositivo INT NULL,
     Codigo_de_Habilitacion VARCHAR(100) NULL,
+    Algoritmo_Dactilar VARCHAR(10) NULL,
+    Algoritmo_Facial VARCHAR(10) NULL,
     Observaciones VARCHAR(500) NULL
 )
 GO
