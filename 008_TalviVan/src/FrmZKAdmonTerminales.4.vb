@@ -133,16 +133,14 @@ Partial Public Class FrmZKAdmonTerminales
     End Sub
 
     ''' <summary>
-    ''' The users extracted from the terminal go to an Excel book through the export of the canteen
-    ''' terminals' screen, which holds it.
+    ''' The users extracted from the terminal go to an Excel book through the canteen terminals'
+    ''' export.
     ''' </summary>
     Private Sub OnExcelClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         If dgvEmpleados.Rows.Count = 0 Then
             MsgBox("No hay datos para exportar a Excel", MsgBoxStyle.Information, Me.Text)
         Else
-            Using frmComedor As New FrmZKAdmonTerminalesComedor
-                frmComedor.GridAExcel(dgvEmpleados)
-            End Using
+            FrmZKAdmonTerminalesComedor.GridAExcel(dgvEmpleados)
         End If
     End Sub
 

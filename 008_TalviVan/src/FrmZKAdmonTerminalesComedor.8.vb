@@ -321,7 +321,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
         End If
     End Sub
 
-    Function GridAExcel(ElGrid As DataGridView) As Boolean
+    Shared Function GridAExcel(ElGrid As DataGridView) As Boolean
         Dim Libro As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
         Try
 
