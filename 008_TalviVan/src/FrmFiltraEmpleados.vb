@@ -4,16 +4,19 @@ Namespace TalviVan
 ''' cost centre, department, position, employee type, schedule type, schedule, status), calls
 ''' IniciarForma and shows the dialog; then it reads the fields back and strFiltro:
 ''' - Aceptar: strFiltro is a RowFilter over the employee columns of the same names, one
-'''   "(Columna = 'valor')" per restricted field joined with AND, or empty when no field
-'''   restricts (what every caller skips or takes as all employees); the dialog returns OK.
-''' - Salir, Escape or closing: strFiltro is empty and every field keeps the value it came with.
+'''   "(Columna = 'valor')" per restricted field joined with AND, or "1 = 1" when no field
+'''   restricts (every caller applies it and it keeps every row); the dialog returns OK.
+''' - Salir, Escape or closing: strFiltro is empty (every caller keeps what it had) and every
+'''   field keeps the value it came with.
 ''' A field whose button the caller disabled (tsbEstado, tsbTipoPeriodo) cannot be changed here,
-''' but its value still counts in the filter. "Todos" (or an empty or "INICIO" value) restricts
-''' nothing.
+''' but its value still counts in the filter. An empty value and each "all" value the callers'
+''' labels start at ("Todos", "*", "---", "TODOS (EMPLEADOS)" ...) or "INICIO" restrict nothing.
 ''' </summary>
 Public Class FrmFiltraEmpleados
 
     Friend Const TODOS As String = "Todos"
+    Friend Const SIN_RESTRICCION As String = "1 = 1"
+    Private Shared ReadOnly _valoresTodos As String() = {TODOS, "INICIO", "*", "---", "TODO (EMPLEADOS)", "TODOS (EMPLEADOS)", "TODOS (HORARIOS)"}
 
     Public strFiltro As String = String.Empty
     Public strCampoDelFoco As String = String.Empty
@@ -75,8 +78,7 @@ Public Class FrmFiltraEmpleados
     End Sub
 
     Private Shared Function EsTodos(ByVal pValor As String) As Boolean
-        Return String.IsNullOrWhiteSpace(pValor) OrElse String.Equals(pValor.Trim, TODOS, StringComparison.OrdinalIgnoreCase) OrElse
-               String.Equals(pValor.Trim, "INICIO", StringComparison.OrdinalIgnoreCase)
+        Return String.IsNullOrWhiteSpace(pValor) OrElse _valoresTodos.Contains(pValor.Trim, StringComparer.OrdinalIgnoreCase)
     End Function
 
     ''' <summary>
@@ -180,6 +182,7 @@ Public Class FrmFiltraEmpleados
 
     Private Sub tsbAceptar_Click(sender As Object, e As EventArgs) Handles tsbAceptar.Click
         strFiltro = ConstruirFiltro()
+        If strFiltro.Length = 0 Then strFiltro = SIN_RESTRICCION
         DialogResult = DialogResult.OK
     End Sub
 

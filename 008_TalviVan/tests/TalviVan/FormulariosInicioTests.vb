@@ -21,12 +21,12 @@ Public Class FormulariosInicioTests
     Public Sub ElFiltroDeEmpleadosSeArmaConLosValoresElegidos()
         Dim tabla As DataTable = Empleados()
         Using filtro As New TalviVan.FrmFiltraEmpleados
-            ' Empty, missing and "INICIO" values restrict nothing: with no restriction the filter is empty.
+            ' Empty, missing and "INICIO" values restrict nothing: with no restriction the filter keeps every row.
             filtro.strArea = "INICIO"
             filtro.strEstado = ""
             filtro.IniciarForma(tabla)
             filtro.tsbAceptar.PerformClick()
-            Xunit.Assert.Equal("", filtro.strFiltro)
+            Xunit.Assert.Equal(TalviVan.FrmFiltraEmpleados.SIN_RESTRICCION, filtro.strFiltro)
             Xunit.Assert.Equal("Todos", filtro.strArea)
             Xunit.Assert.Equal(System.Windows.Forms.DialogResult.OK, filtro.DialogResult)
 

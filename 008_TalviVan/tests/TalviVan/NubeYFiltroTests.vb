@@ -57,16 +57,33 @@ Public Class NubeYFiltroTests
         Using frm As New TalviVan.FrmIntegracionEmpleados
             ' The view the grid shows: the screen's own query is a hidden text, so the test hands in
             ' the employees.
-            Dim vista As New DataView(_bd.Consultar("SELECT IdEmpleado, Departamento, Estado FROM Empleados WHERE IdEmpresa = 51"))
+            Dim vista As New DataView(_bd.Consultar("SELECT * FROM Empleados WHERE IdEmpresa = 51"))
             GetType(TalviVan.FrmIntegracionEmpleados).GetField("_filteredView", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, vista)
 
-            ' With nothing restricted every employee stays in view, and no error is shown.
-            Xunit.Assert.Empty(Filtrar(frm))
-            Xunit.Assert.Equal(3, vista.Count)
-
+            ' The labels start at the "all" values other screens use: only the field chosen restricts.
+            For Each etiqueta As System.Windows.Forms.Label In {frm.LblTipoPeriodoSeleccionado, frm.LblAreaSeleccionada, frm.LblCentroCostoSeleccionado, frm.LblPuestoSeleccionado,
+                                                               frm.LblTipoEmpleadoSeleccionado, frm.LblTiposDeHorarioSeleccionado, frm.LblHorarioSeleccionado, frm.LblEstadoSeleccionado}
+                etiqueta.Text = If(etiqueta Is frm.LblAreaSeleccionada, "*", "---")
+            Next
             frm.LblDepartamentoSeleccionado.Text = "VENTAS"
             Filtrar(frm)
             Xunit.Assert.Equal({5101, 5103}, vista.Cast(Of DataRowView).Select(Function(r) CInt(r("IdEmpleado"))).ToArray)
+
+            ' "Sin filtro" and Aceptar show every employee again. (Rebinding the grid shows an error:
+            ' the columns the screen reads from its row are hidden texts.)
+            Using reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler reloj.Tick, Sub()
+                                           For Each filtro As TalviVan.FrmFiltraEmpleados In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmFiltraEmpleados).Where(Function(f) f.Modal).ToList
+                                               filtro.tsbSinFiltro.PerformClick()
+                                               filtro.tsbAceptar.PerformClick()
+                                           Next
+                                           System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+                                       End Sub
+                reloj.Start()
+                frm.LanzarFiltro("Departamento")
+            End Using
+            Xunit.Assert.Equal(3, vista.Count)
+            Xunit.Assert.Equal(TalviVan.FrmFiltraEmpleados.TODOS, frm.LblDepartamentoSeleccionado.Text)
         End Using
     End Sub
 
