@@ -35,7 +35,7 @@ Public Class FrmCambiarPINEmpleados
         Dim strSelect As String = String.Empty
 
         ' Only employees with Activo = 'S' are loaded, ordered by Codigo.
-        strSelect &= SELECT_Extraccion("Empleados", "Empleados", "Activo = 'S'", ini_Ad.NombreDelSistemaChecador)
+        strSelect &= SELECT_Extraccion(tabla_o_vista:="Empleados", campos:="*", filtro:="Activo = 'S'", nombresDeSistema:=ini_Ad.NombreDelSistemaChecador)
         strSelect &= " order by Codigo "
 
         mvarsdDS = Obtener_dsDeSQL(strSelect, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)

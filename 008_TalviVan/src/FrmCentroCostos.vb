@@ -44,7 +44,7 @@ Public Class FrmCentroCostos
     Protected Overridable Function ConsultarCatalogo() As DataSet
         Dim strCentroCostos As String = String.Empty
 
-        strCentroCostos &= modLMDs.SELECT_Extraccion("NumeroCentroCostos, Nombre AS CentroCostos", " WHERE IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & " ", "CATALOGO_CENTRO_COSTOS", ini_Ad.NombreDelSistemaChecador)
+        strCentroCostos &= modLMDs.SELECT_Extraccion(tabla_o_vista:="CATALOGO_CENTRO_COSTOS", campos:="NumeroCentroCostos, Nombre AS CentroCostos", filtro:=" WHERE IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & " ", nombresDeSistema:=ini_Ad.NombreDelSistemaChecador)
         strCentroCostos &= " ORDER BY Nombre ASC"
 
         Return modLMDs.Obtener_dsDeSQL(strCentroCostos, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)

@@ -42,6 +42,41 @@ Public Class AreasYNominaTests
         Xunit.Assert.Equal(2, CInt(_bd.Consultar("SELECT CodigoArea FROM Areas WHERE IdEmpresaRegistrada = 13 AND NombreArea = 'ALMACEN'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>A timer that closes the error viewer, so a failing query ends the test.</summary>
+    Private Shared Function CierraVisor() As System.Windows.Forms.Timer
+        Dim visor As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+        visor.Start()
+        Return visor
+    End Function
+
+    ''' <summary>The cost centre catalogue lists on open the selected company's cost centres.</summary>
+    <Xunit.Fact>
+    Public Sub ElCatalogoDeCentrosDeCostosListaLosDeLaEmpresa()
+        _bd.Ejecutar("INSERT INTO CATALOGO_CENTRO_COSTOS (IdEmpresa, NumeroCentroCostos, Nombre) VALUES (23, 1, 'PLANTA')")
+        _bd.Ejecutar("INSERT INTO CATALOGO_CENTRO_COSTOS (IdEmpresa, NumeroCentroCostos, Nombre) VALUES (24, 2, 'OFICINA')")
+        _bd.Ejecutar("INSERT INTO CATALOGO_CENTRO_COSTOS (IdEmpresa, NumeroCentroCostos, Nombre) VALUES (23, 3, 'ALMACEN')")
+        TalviVan.modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada = 23
+
+        Using visor As System.Windows.Forms.Timer = CierraVisor(), frmCentros As New TalviVan.FrmCentroCostos
+            frmCentros.Show()
+            Xunit.Assert.Equal({"ALMACEN", "PLANTA"}, frmCentros.dgvCentroCostos.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells("CentroCostos").Value)).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>The PIN window lists the active employees, by code.</summary>
+    <Xunit.Fact>
+    Public Sub ElCambioDePINListaLosEmpleadosActivos()
+        For Each oEmpleado As String() In {New String() {"P2", "S"}, New String() {"P3", "N"}, New String() {"P1", "S"}}
+            _bd.Ejecutar("INSERT INTO Empleados (IdEmpresa, Codigo, Activo) VALUES (23, @Codigo, @Activo)", "@Codigo", oEmpleado(0), "@Activo", oEmpleado(1))
+        Next
+
+        Using visor As System.Windows.Forms.Timer = CierraVisor(), frmPIN As New TalviVan.FrmCambiarPINEmpleados
+            frmPIN.Show()
+            Xunit.Assert.Equal({"P1", "P2"}, frmPIN.dgvEmpleadosTodos.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("Codigo").Value)).ToArray)
+        End Using
+    End Sub
+
     Private Shared Function Mensaje(ByVal pRespuesta As String) As String
         Dim respuesta As TalviVan.Model_Response_V1 = JsonConvert.DeserializeObject(Of TalviVan.Model_Response_V1)(pRespuesta)
         Return JsonConvert.DeserializeObject(Of List(Of TalviVan.Model_Response_Incidence))(respuesta.detail).Single.Message
