@@ -74,7 +74,8 @@ Public Class TempoMonitoreoTests
 
     ''' <summary>
     ''' "Conectar" links the monitor to the selected terminal through the ZK clock stand-in; a punch
-    ''' made on that clock then shows up as a row, and the status bar names the terminal.
+    ''' made on that clock then shows up as a row, and the status bar names the terminal. With no
+    ''' terminal selected it does nothing.
     ''' </summary>
     <Fact>
     Public Sub ConectarMuestraLasChecadasDeLaTerminal()
@@ -95,6 +96,11 @@ Public Class TempoMonitoreoTests
         frm.tssTerminal = New ToolStripSeparator
         frm.tslTerminalLeyenda = New ToolStripLabel
         Try
+            dtTerminales.DefaultView.RowFilter = "Clave = 0"
+            frm.tsbConectar.PerformClick()
+            Assert.NotEqual("Conectado", frm.tslEstadoCD.Text)
+            dtTerminales.DefaultView.RowFilter = String.Empty
+
             frm.tsbConectar.PerformClick()
             reloj.Checar("15", New DateTime(2026, 12, 14, 8, 5, 9), 1)
 

@@ -179,7 +179,8 @@ Partial Public Class FrmZKAdmonTerminales
         Dim iTipoMensaje As MsgBoxStyle = MsgBoxStyle.Critical
 
         Dim sRespuesta As String = iZK_Terminal.IniciarTerminal("COM", txtIP.Text, txtPuerto.Text, txtNumeroDispositivo.Text)
-        sRespuesta = Mid(sRespuesta, 1, 16)
+        ' Both answers compared below are 18 characters long; anything after them is ignored.
+        sRespuesta = Mid(sRespuesta, 1, 18)
 
         If sRespuesta = "TERMINAL CONECTADA" Then
 

@@ -127,7 +127,9 @@ Seguir:
     End Sub
     Private Sub tsbConectar_Click(sender As System.Object, e As System.EventArgs) Handles tsbConectar.Click
         ' The selected terminal is reached by its serial link (port "COMn" or n, speed) under its
-        ' Chequeo number; its punches then arrive one by one through PasaLog.
+        ' Chequeo number; its punches then arrive one by one through PasaLog. With no terminal
+        ' selected there is nothing to connect to.
+        If dgvTerminales.CurrentRow Is Nothing Then Exit Sub
         Dim iNumero As Integer = CInt(dgvTerminales.CurrentRow.Cells("Chequeo").Value)
         Dim iPuerto As Integer = CInt(Val(Replace(UCase(dgvTerminales.CurrentRow.Cells("Puerto").Value.ToString), "COM", "")))
         Dim iVelocidad As Integer = CInt(dgvTerminales.CurrentRow.Cells("Velocidad").Value)

@@ -13,12 +13,14 @@ Public Class ZKAdmonTerminalesTests
 
     ''' <summary>
     ''' A new terminal is saved with what its clock answers once the enabling code rule lets it:
-    ''' without a code on a licence that needs one nothing is saved.
+    ''' without a code on a licence that needs one nothing is saved. "Extraer desde terminal" then
+    ''' lists the users of the saved terminal's clock.
     ''' </summary>
     <Xunit.Fact>
     Public Sub UnaTerminalNuevaSeGuardaConLoQueRespondeSuReloj()
         Dim reloj As New ZKTerminales.Terminal With {.IP = "127.0.0.1", .Puerto = 4370, .Numero = 7, .Modelo = "TP50", .NumeroSerie = "6543210", .RespuestaConexion = "BT_SN_T4000"}
         ZKTerminales.Terminales.Archivo = Nothing
+        reloj.Usuarios.Add(New ZKTerminales.Usuario With {.Id = "15", .Nombre = "ANA PEREZ"})
         ZKTerminales.Terminales.Lista.Add(reloj)
         Dim sLicencia As String = TalviVan.modVariables.ini_Ad.LicTipoLicencia
         Dim leer = Function() _bd.Consultar("SELECT * FROM ZK_TerminalesAdmon WHERE Numero_Dispositivo = 7").Rows.Cast(Of DataRow)
@@ -42,6 +44,14 @@ Public Class ZKAdmonTerminalesTests
                 Xunit.Assert.Equal("1", frmTerminales.tsslNumeroDeTerminales.Text)
                 Xunit.Assert.Equal("Caseta norte", frmTerminales.txtDescripcion.Text)
                 Xunit.Assert.False(frmTerminales.tsbGrabar.Enabled)
+
+                ' The extraction's log window is closed as it opens.
+                frmTerminales.tcTerminalesAdmon.SelectedTab = frmTerminales.tpEmpleados
+                Using cierre As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                    AddHandler cierre.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmZKBitacoraEjecucionTerminales).ToList.ForEach(Sub(f) f.Close())
+                    frmTerminales.btnExtraerDesdeTerminal.PerformClick()
+                End Using
+                Xunit.Assert.Equal({"ANA PEREZ"}, frmTerminales.dgvEmpleados.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) r.Cells("Empleado_Nombre").Value).ToArray)
             End Using
 
             Dim fila As DataRow = leer().Single
