@@ -354,6 +354,7 @@ CREATE TABLE ZK_TerminalesAdmon (
     Codigo_de_Habilitacion VARCHAR(100) NULL,
     Algoritmo_Dactilar VARCHAR(10) NULL,
     Algoritmo_Facial VARCHAR(10) NULL,
+    Software VARCHAR(20) NULL,
     Observaciones VARCHAR(500) NULL
 )
 GO

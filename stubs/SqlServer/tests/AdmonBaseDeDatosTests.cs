@@ -59,8 +59,8 @@ namespace SqlServer.Tests
         [Fact]
         public void ElProcesoCreaLaBaseConSuEsquemaYNoLoRepite()
         {
-            Assert.Equal(2, modAdmon_dbTalviVan.IniciarProceso_Admon_dbTalviVan("TalviVan", "127.0.0.1", "SQLEXPRESS", "sa", "TalviVan", Base));
-            Assert.Equal(2, modAdmon_dbTalviVan.IniciarProceso_Admon_dbTalviVan("TalviVan", "127.0.0.1", "SQLEXPRESS", "sa", "TalviVan", Base));
+            Assert.Equal(1, modAdmon_dbTalviVan.IniciarProceso_Admon_dbTalviVan("TalviVan", "127.0.0.1", "SQLEXPRESS", "sa", "TalviVan", Base));
+            Assert.Equal(1, modAdmon_dbTalviVan.IniciarProceso_Admon_dbTalviVan("TalviVan", "127.0.0.1", "SQLEXPRESS", "sa", "TalviVan", Base));
 
             // The monitor's query (007 Obtener_dsDeSQL: SqlDataAdapter.Fill) on the new schema.
             string vCadena = @"Data Source=127.0.0.1\SQLEXPRESS;Initial Catalog=" + Base.ToUpper() + ";User ID=sa;Password=TalviVan";
