@@ -7,6 +7,10 @@ Public Class Funciones_AccMovil
     Private accMovil As AccMovilDto
     Private listaAccMovil As IList(Of AccMovilDto)
 
+    Public Sub New()
+        funcionesGenerales = New TCC_FuncionesGenerales_V2
+    End Sub
+
     Function ObtenerAccMovil_TalviVan(jwtoken As String, idCliente As Integer, idSerie As Integer) As AccMovilDto
 
         Dim lcbResultado As Boolean = False

@@ -83,6 +83,8 @@ namespace Hosts
         public NameValueCollection Consulta;
         public string Cuerpo;
         public NameValueCollection Encabezados;
+        /// <summary>The local port the request came in on.</summary>
+        public int Puerto;
 
         public Peticion(HttpListenerRequest peticion)
         {
@@ -90,6 +92,7 @@ namespace Hosts
             Ruta = Uri.UnescapeDataString(peticion.Url.AbsolutePath).TrimEnd('/');
             Consulta = peticion.QueryString;
             Encabezados = peticion.Headers;
+            Puerto = peticion.LocalEndPoint.Port;
             using (StreamReader lector = new StreamReader(peticion.InputStream, Encoding.UTF8))
                 Cuerpo = lector.ReadToEnd();
         }

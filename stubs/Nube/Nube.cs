@@ -1,13 +1,18 @@
 // Stand-in for the cloud terminals/attendance web API that LibreriaTC (006) calls: port 82
 // (/TC/api/..., clients, terminals, punches) and port 84 (/api/Recursos/v100/... and
 // /api/Seguridad/v100/..., employees, mobile accesses, evidences, users), both on 127.0.0.1; the
-// same routes answer on 008's S1, S2 and S4 ports (5081, 5082, 5084). Clients, terminals,
-// employees, punches, evidences, users and mobile accesses are kept in memory, loaded from a seed
-// JSON (keys clientes, terminales, empleados, asistencias, evidencias, usuarios, accMoviles; the
-// fields of each record are those of LibreriaTC's models). Answers take the shapes the client
-// parses: the TCRespuesta envelope {Respuesta 1|0, Registros, Tipo} on port 82, plain JSON and
-// HTTP status on port 84. A port-84 call needs a bearer token: one issued by Login (it stands for
-// the user's client) or a client's TokenCliente (what 008 sends); anything else is refused (401).
+// same routes answer on 008's S1, S2 and S4 ports (5081, 5082, 5084), with 008's own calls beside
+// them. Clients, their series, terminals, employees, punches, evidences, users and mobile accesses
+// are kept in memory, loaded from a seed JSON (keys clientes, series, terminales, empleados,
+// asistencias, evidencias, usuarios, accMoviles; the fields of each record are those of
+// LibreriaTC's models, and of 008's TCSerieDto and AccMovilDto for series and for SerieId, Total
+// and Asignados). Answers take the shapes the client parses: the TCRespuesta envelope
+// {Respuesta 1|0, Registros, Tipo} on port 82, plain JSON and HTTP status on port 84; on 008's S2
+// port (5082) its clients (ClienteDto with seriesDto) and mobile accesses (AccMovilDto) come in its
+// envelope {IsSuccess, Result}; its punches by terminal and dates (.../v2/asistencias/{terminal}/
+// {from}/{to}) as a plain list, its terminals by clienteId or seriesTokenCliente. A port-84 call
+// needs a bearer token: one issued by Login (it stands for the user's client) or a client's
+// TokenCliente (what 008 sends); anything else is refused (401).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -20,8 +25,10 @@ namespace Hosts
     public class Nube : ServidorHttp
     {
         public static readonly int[] Puertos = { 82, 84, 5081, 5082, 5084 };
+        /// <summary>008's S2 port (its url_SadCli), where clients and mobile accesses take 008's shape.</summary>
+        public const int PuertoSadCli = 5082;
 
-        readonly List<JObject> clientes, terminales, empleados, asistencias, evidencias, usuarios, accMoviles;
+        readonly List<JObject> clientes, series, terminales, empleados, asistencias, evidencias, usuarios, accMoviles;
         /// <summary>Tokens issued by Login and the client each one stands for.</summary>
         readonly Dictionary<string, int> sesiones = new Dictionary<string, int>();
 
@@ -29,6 +36,7 @@ namespace Hosts
         {
             JObject semilla = JObject.Parse(semillaJson);
             clientes = Lista(semilla, "clientes");
+            series = Lista(semilla, "series");
             terminales = Lista(semilla, "terminales");
             empleados = Lista(semilla, "empleados");
             asistencias = Lista(semilla, "asistencias");
@@ -43,6 +51,9 @@ namespace Hosts
 
         protected override Respuesta Atender(Peticion p)
         {
+            if (p.Puerto == PuertoSadCli && (p.Es("GET", TC + "Clientes") || p.Es("GET", RECURSOS + "AccMoviles")))
+                return SadCli(p);
+
             // Port 82: the client token travels in the body, no bearer.
             if (p.Es("GET", TC + "Clientes"))
                 return Respuesta.Json(200, new JArray(clientes));
@@ -53,7 +64,7 @@ namespace Hosts
             if (p.Es("POST", TC + "Terminales/NS"))
                 return TerminalPorSerie((JObject)p.Json());
             if (p.Es("GET", TC + "Terminales"))
-                return TerminalesTipo(p.Consulta["tipoTerminal"]);
+                return TerminalesTipo(p.Consulta["tipoTerminal"], p.Consulta["clienteId"], p.Consulta["seriesTokenCliente"]);
             if (p.Metodo == "PUT" && Bajo(p, TC + "Terminales/"))
                 return ActualizarTerminal(p.Ruta.Substring((TC + "Terminales/").Length), (JObject)p.Json());
             if (p.Es("POST", TC + "Entradas/ClienteTerminal"))
@@ -102,6 +113,10 @@ namespace Hosts
             }
             if (p.Es("POST", RECURSOS + "Asistencias/AsistenciasEvidencias"))
                 return AsistenciasEvidencias(idCliente, (JObject)p.Json());
+            if (p.Metodo == "GET" && Bajo(p, RECURSOS + "Asistencias/v2/asistencias/"))
+                return AsistenciasTerminal(idCliente, p.Ruta.Substring((RECURSOS + "Asistencias/v2/asistencias/").Length).Split('/'));
+            if (p.Metodo == "DELETE" && Bajo(p, RECURSOS + "Asistencias/"))
+                return EliminarAsistencia(idCliente, p.Ruta.Substring((RECURSOS + "Asistencias/").Length));
             return Problema(404, "Not Found");
         }
 
@@ -201,9 +216,11 @@ namespace Hosts
             return Sobre(1, 1, terminal.ToString(Formatting.None));
         }
 
-        Respuesta TerminalesTipo(string tipo)
+        /// <summary>006 asks by type; 008 by client id or by the token of the client's series.</summary>
+        Respuesta TerminalesTipo(string tipo, string idCliente, string tokenCliente)
         {
-            return Respuesta.Json(200, new JArray(terminales.Where(t => string.IsNullOrEmpty(tipo) || Texto(t, "TipoTerminal") == tipo)));
+            return Respuesta.Json(200, new JArray(terminales.Where(t => (string.IsNullOrEmpty(tipo) || Texto(t, "TipoTerminal") == tipo)
+                && (idCliente == null || Texto(t, "ClienteId") == idCliente) && (tokenCliente == null || Texto(t, "TokenCliente") == tokenCliente))));
         }
 
         Respuesta ActualizarTerminal(string id, JObject cuerpo)
@@ -270,6 +287,61 @@ namespace Hosts
                 lista.Add(par);
             }
             return Respuesta.Json(200, lista);
+        }
+
+        /// <summary>008's punches of one terminal of the token's client between two dates (path terminal/from/to).</summary>
+        Respuesta AsistenciasTerminal(int idCliente, string[] partes)
+        {
+            DateTime desde, hasta;
+            if (partes.Length != 3 || !terminales.Any(t => Entero(t, "ClienteId") == idCliente && Texto(t, "Id") == partes[0]))
+                return Problema(404, "Not Found");
+            if (!DateTime.TryParse(partes[1], System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, out desde)
+                || !DateTime.TryParse(partes[2], System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, out hasta))
+                return Problema(400, "Bad Request");
+            return Respuesta.Json(200, new JArray(asistencias.Where(a => Texto(a, "IdTerminal") == partes[0] && EnRango(a, desde, hasta))));
+        }
+
+        Respuesta EliminarAsistencia(int idCliente, string id)
+        {
+            JObject asistencia = asistencias.FirstOrDefault(a => Texto(a, "Id") == id && terminales.Any(t => Entero(t, "ClienteId") == idCliente && Texto(t, "Id") == Texto(a, "IdTerminal")));
+            if (asistencia == null)
+                return Problema(404, "Not Found");
+            asistencias.Remove(asistencia);
+            return Respuesta.Vacia(204);
+        }
+
+        // ---- 008's clients and mobile accesses (its S2 port) ----
+
+        /// <summary>The record's fields under the names 008's DTO reads ("dto=record" where they differ), the empty ones left out (its dates are not nullable).</summary>
+        static JObject Dto(JObject registro, params string[] campos)
+        {
+            JObject dto = new JObject();
+            foreach (string[] nombres in campos.Select(c => c.Split('=')))
+                if (Campo(registro, nombres[nombres.Length - 1]) != null)
+                    dto[nombres[0]] = Campo(registro, nombres[nombres.Length - 1]).DeepClone();
+            return dto;
+        }
+
+        /// <summary>The token's client with its series, or its mobile accesses (clienteId must be that client), in {IsSuccess, Result}.</summary>
+        Respuesta SadCli(Peticion p)
+        {
+            int? cliente = ClienteDelToken(p.Bearer);
+            if (cliente == null)
+                return Problema(401, "Unauthorized");
+            JArray lista = new JArray();
+            if (Bajo(p, TC))
+                foreach (JObject c in clientes.Where(c => Entero(c, "Id") == cliente))
+                {
+                    JObject dto = Dto(c, "id", "tokenCliente", "status");
+                    dto["seriesDto"] = new JArray(series.Where(s => Entero(s, "ClienteId") == cliente).Select(s => Dto(s, "id", "clienteId", "NumeroSerie", "tokenCliente")));
+                    lista.Add(dto);
+                }
+            else if (p.Consulta["clienteId"] != cliente.ToString())
+                return Problema(403, "Forbidden");
+            else
+                foreach (JObject a in accMoviles.Where(a => Entero(a, "IdCliente") == cliente))
+                    lista.Add(Dto(a, "id", "clienteId=IdCliente", "serieId", "total", "asignados", "fechaInicio", "fechaTermino"));
+            return Respuesta.Json(200, new JObject { ["IsSuccess"] = true, ["Result"] = lista });
         }
 
         // ---- Users (port 84, /api/Seguridad) ----

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 008's own cloud calls through the routes urlPaths takes from its settings and from LibreriaTC,
-''' against the cloud stand-in (stubs/Hosts, Hosts.Nube) on the port of 008's S1 setting; and the
+''' against the cloud stand-in (stubs/Hosts, Hosts.Nube) on the ports of 008's S1 and S2 settings; and the
 ''' employee filter of the employee integration screen, with and without a restriction.
 ''' </summary>
 <Xunit.Collection("BaseDeDatos")>
@@ -21,6 +21,59 @@ Public Class NubeYFiltroTests
             Xunit.Assert.True(api.ObtenerTerminales("token").Result)
             Xunit.Assert.Equal({"T10", "T20"}, api.l_Terminales.Select(Function(t) t.SerieTerminal).ToArray)
             Xunit.Assert.Empty(respuestas.Textos)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The stand-in on 008's S1 and S2 ports, and the session token taken by hand from the seed
+    ''' user (the cloud sign-in's own credentials are hidden), as tries do.
+    ''' </summary>
+    Private Shared Function IniciarSesion(ByVal pNube As Hosts.Nube) As String
+        Dim rutas As New TalviVan.urlPaths
+        pNube.Iniciar(New Uri(rutas.urlBase).Port, New Uri(rutas.url_SadCli).Port)
+        TalviVan.Api_Resources.jwtoken = New TalviVan.TCC_FuncionesGenerales_V1().LogInToken(New TalviVan.C_AppLogin With {.email = "admin@uno.mx", .password = "clave"})
+        Return TalviVan.Api_Resources.jwtoken
+    End Function
+
+    <Xunit.Fact>
+    Public Sub ElAccesoMovilEsElDeLaSerieDelClienteQueSeInicio()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}, {""Id"": 2, ""TokenCliente"": ""tok-2""}]," &
+                                    """series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}, {""Id"": 8, ""ClienteId"": 2, ""NumeroSerie"": ""NS-2"", ""TokenCliente"": ""tok-2""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """accMoviles"": [{""Id"": 3, ""IdCliente"": 2, ""SerieId"": 7, ""Total"": 9}, {""Id"": 4, ""IdCliente"": 1, ""SerieId"": 7, ""Total"": 5, ""Asignados"": 2}]}")
+            Dim token As String = IniciarSesion(nube)
+            ' As the cloud sign-in reads the client and its series, and the mobile screens then ask.
+            Dim clientes As New TalviVan.TCC_FuncionesGenerales_V2
+            Xunit.Assert.True(clientes.ObtenerModelos_GeneralClienteTC(token, "NS-1"))
+            Xunit.Assert.Equal("tok-1", clientes.model_TCSerie_Dto.tokenCliente)
+            Dim acceso As TalviVan.AccMovilDto = New TalviVan.Funciones_AccMovil().ObtenerAccMovil_TalviVan(token, clientes.model_Cliente_Dto.id, clientes.model_TCSerie_Dto.id)
+            Xunit.Assert.Equal({4, 5, 2}, {acceso.id, acceso.total, acceso.asignados})
+        End Using
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LasAsistenciasSeTraenYSeBorranPorTerminalYFechas()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """terminales"": [{""Id"": 10, ""ClienteId"": 1}, {""Id"": 11, ""ClienteId"": 1}]," &
+                                    """asistencias"": [{""Id"": 1, ""PIN"": 7, ""FechaRegistro"": ""2024-05-02 08:00:00"", ""IdTerminal"": 10}, {""Id"": 2, ""PIN"": 8, ""FechaRegistro"": ""2024-05-02 18:00:00"", ""IdTerminal"": 10}," &
+                                    "{""Id"": 3, ""PIN"": 7, ""FechaRegistro"": ""2024-05-03 08:00:00"", ""IdTerminal"": 10}, {""Id"": 4, ""PIN"": 9, ""FechaRegistro"": ""2024-05-03 09:00:00"", ""IdTerminal"": 11}]}")
+            Dim token As String = IniciarSesion(nube)
+            Dim asistencias As New TalviVan.Funciones_Asistencias
+            Dim traer = Function(pTerminal As Integer, pDesde As String, pHasta As String)
+                            Dim tarea = Task.Run(Function() asistencias.ObtenerAsistencias_TalviVan(token, pTerminal, pDesde, pHasta))
+                            If Not tarea.Wait(10000) Then
+                                ' 008 shows a failed call in a message box on its pool thread: closed, and the test fails.
+                                For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(f) f.Modal).ToList
+                                    frm.BeginInvoke(Sub() frm.Close())
+                                Next
+                                Xunit.Assert.Fail("008 showed a message")
+                            End If
+                            Return tarea.Result.Select(Function(a) a.id).ToArray
+                        End Function
+            Xunit.Assert.Equal({1, 2}, traer(10, "2024-05-02", "2024-05-02"))
+            Xunit.Assert.Equal({4}, traer(11, "2024-05-02", "2024-05-03"))
+            Xunit.Assert.True(asistencias.EliminarAsistencia(token, 1))
+            Xunit.Assert.Equal({2, 3}, traer(10, "2024-05-01", "2024-05-03"))
         End Using
     End Sub
 
