@@ -6,7 +6,7 @@ Namespace TalviVan
 Public Class FrmExtraccionAsistencias
 
     Private emt As Funciones_Terminales
-    Private funcAsistencias As Funciones_Asistencias
+    Private funcAsistencias As New Funciones_Asistencias
 
     Private intCliente_id As Integer
     Public intCantidadEmpleadosRegistrados As Integer

@@ -7,10 +7,10 @@ Public Class FrmInactivacionMasivaDeEmpleados
    Dim CantidadEmpleadosLicencia As Integer
    Public intCantidadInactivaciones As Integer
    Dim _clienteEmpleados As DataTable
-   Dim objEmpleado As Funciones_Empleados
-   Dim objUsuario As Funciones_Usuarios
-   Dim objDetAccMovil As Funciones_DetAccMovil
-   Dim objAccMovil As Funciones_AccMovil
+   Dim objEmpleado As New Funciones_Empleados
+   Dim objUsuario As New Funciones_Usuarios
+   Dim objDetAccMovil As New Funciones_DetAccMovil
+   Dim objAccMovil As New Funciones_AccMovil
 
    ''' <summary>
    ''' Inicializa la Forma y Llena el DataGrid con los Empleados.

@@ -5,9 +5,9 @@ Namespace TalviVan
 ''' </summary>
 Public Class FrmIntegracionEmpleadosZonaMóvil
     Dim v_numEmpleadosON As Object, v_empresaidON As Object, dtsZonaMovil As DataSet, v_empleadoID As Integer
-    Dim funcEmpleado As Funciones_Empleados
-    Dim funcDetAccMovil As Funciones_DetAccMovil
-    Dim funcAccMovil As Funciones_AccMovil
+    Dim funcEmpleado As New Funciones_Empleados
+    Dim funcDetAccMovil As New Funciones_DetAccMovil
+    Dim funcAccMovil As New Funciones_AccMovil
     Dim v_ideAccMovil As Object
     Dim v_DatosEmpAPPtemp As DataTable
     Dim v_DatosEmpWEBtemp As DataTable

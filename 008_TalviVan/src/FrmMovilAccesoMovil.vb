@@ -7,7 +7,7 @@ Public Class FrmMovilAccesoMovil
     Private f_CTCTerminales As Funciones_Empleados
     Private ftempoAPIContpaq As Funciones_Terminales
     Private f_modeloUsuario As Funciones_Usuarios
-    Private ftcAccMovil As Funciones_AccMovil
+    Private ftcAccMovil As New Funciones_AccMovil
     Private ftcDetAccMovil As Funciones_DetAccMovil
 
     ''' <summary>

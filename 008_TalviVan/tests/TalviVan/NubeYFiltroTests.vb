@@ -77,6 +77,28 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    <Xunit.Fact>
+    Public Sub LaPantallaDeAccesoMovilMuestraLosAccesosDisponiblesYElTotalDeSuSerie()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}], ""accMoviles"": [{""Id"": 4, ""IdCliente"": 1, ""SerieId"": 7, ""Total"": 25, ""Asignados"": 18}]}"),
+              respuestas As New Mensajes, frm As New TalviVan.FrmMovilAccesoMovil
+            ' The session as the cloud sign-in leaves it; a missing access shows a message, answered and kept.
+            Dim sesion As New TalviVan.TCC_FuncionesGenerales_V2
+            Xunit.Assert.True(sesion.ObtenerModelos_GeneralClienteTC(IniciarSesion(nube), "NS-1"))
+            TalviVan.Api_Resources.model_Cliente_Dto = sesion.model_Cliente_Dto
+            TalviVan.Api_Resources.model_TCSerie_Dto = sesion.model_TCSerie_Dto
+            Try
+                frm.Actualizar_AccesosDisponibles_Api()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            ' Available (total minus assigned), a hidden separator, then the total.
+            Xunit.Assert.Matches("^7.*25$", frm.Label_DisponiblesTotales.Text)
+            Xunit.Assert.Empty(respuestas.Textos)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The filter dialog is accepted as it opens, with the restrictions of the screen's labels;
     ''' an error shown on the way is kept.
