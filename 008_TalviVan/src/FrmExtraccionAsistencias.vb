@@ -5,7 +5,7 @@ Imports Tempo_API_Contpaq
 Namespace TalviVan
 Public Class FrmExtraccionAsistencias
 
-    Private emt As Funciones_Terminales
+    Private emt As New Funciones_Terminales
     Private funcAsistencias As New Funciones_Asistencias
 
     Private intCliente_id As Integer

@@ -1,14 +1,14 @@
 Namespace TalviVan
 Public Class FrmMovilAccesoMovil
 #Region "Variables&Declaraciones"
-    Private Funciones As TCC_FuncionesGenerales
+    Private Funciones As New TCC_FuncionesGenerales
     Private Funciones2 As TCC_FuncionesGenerales_V2
     Private Funciones_V1 As TCC_FuncionesGenerales_V1
-    Private f_CTCTerminales As Funciones_Empleados
-    Private ftempoAPIContpaq As Funciones_Terminales
-    Private f_modeloUsuario As Funciones_Usuarios
+    Private f_CTCTerminales As New Funciones_Empleados
+    Private ftempoAPIContpaq As New Funciones_Terminales
+    Private f_modeloUsuario As New Funciones_Usuarios
     Private ftcAccMovil As New Funciones_AccMovil
-    Private ftcDetAccMovil As Funciones_DetAccMovil
+    Private ftcDetAccMovil As New Funciones_DetAccMovil
 
     ''' <summary>
     ''' Kept in the same order as ComboBox_Terminales items, and rebuilt with them.
@@ -16,8 +16,8 @@ Public Class FrmMovilAccesoMovil
     Private terminalesDispoCN As List(Of Funciones_Terminales.ListaTerminales)
     Private lstTerminales As IEnumerable
 
-    Private UDP_NetMail_SMTP_MailSender As NetMail_SMTP_MailSender
-    Private fc_MailTC As MailTC_FuncionesGenerales
+    Private UDP_NetMail_SMTP_MailSender As New NetMail_SMTP_MailSender
+    Private fc_MailTC As New MailTC_FuncionesGenerales
 
     Private vgpredet_uc As String
     Private vgTokenCliente As String
@@ -97,11 +97,11 @@ Public Class FrmMovilAccesoMovil
     Private dt_activosMovil As DataTable
     Private dt_SerieCliente As DataTable
 
-    Private ubicacionGPS As Funciones_UbicaGPS
+    Private ubicacionGPS As New Funciones_UbicaGPS
     Private selectedUBI As Object
 #End Region
 
-    Private Sub FrmMovilAccesoMovil_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMovilAccesoMovil_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ObtenerDatosCliente()
         vgTokenCliente = modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente
         If vgTokenCliente.Length <= 0 Then
@@ -123,7 +123,7 @@ Public Class FrmMovilAccesoMovil
         ToolTip_EnviarCorreo.SetToolTip(CheckBox_EnviarCorreo, ResourceDecoder10.DecryptResource10(337266038, 1883181268, 956717368))
     End Sub
 
-    Private Sub FrmMovilAccesoMovil_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmMovilAccesoMovil_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         ' This runs after the grid is bound, so the row count decides which buttons are enabled.
         ' No row is preselected.
         HabilitarControles(ResourceDecoder10.DecryptResource10(1546679720, 1883181550, 956717452))

@@ -2,6 +2,10 @@ Namespace TalviVan
 Public Class Funciones_Empleados
     Dim funcionesGenerales As TCC_FuncionesGenerales_V1
 
+    Public Sub New()
+        funcionesGenerales = New TCC_FuncionesGenerales_V1
+    End Sub
+
     ''' <summary>
     ''' Both methods overwrite fields on this shared instance before sending it.
     ''' </summary>

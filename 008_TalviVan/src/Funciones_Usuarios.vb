@@ -1,6 +1,11 @@
 Namespace TalviVan
 Public Class Funciones_Usuarios
     Private funcionesGenerales As TCC_FuncionesGenerales_V1
+
+    Public Sub New()
+        funcionesGenerales = New TCC_FuncionesGenerales_V1
+    End Sub
+
     Public model_Usuario As C_UsuarioViewModel
     Private listaUsuarios As IList(Of C_UsuarioViewModel)
     Private tipoUsuario As Integer
