@@ -100,6 +100,88 @@ Public Class NubeYFiltroTests
     End Sub
 
     ''' <summary>
+    ''' The session as the cloud sign-in leaves it (token, client and series), taken down by the caller.
+    ''' </summary>
+    Private Shared Function IniciarSesionDeSerie(ByVal pNube As Hosts.Nube) As String
+        Dim sesion As New TalviVan.TCC_FuncionesGenerales_V2
+        Dim token As String = IniciarSesion(pNube)
+        Xunit.Assert.True(sesion.ObtenerModelos_GeneralClienteTC(token, "NS-1"))
+        TalviVan.Api_Resources.model_Cliente_Dto = sesion.model_Cliente_Dto
+        TalviVan.Api_Resources.model_TCSerie_Dto = sesion.model_TCSerie_Dto
+        Return token
+    End Function
+
+    ''' <summary>
+    ''' A screen's job off the test's thread: 008 shows a failed cloud call in a message box on a pool
+    ''' thread, which is closed, and the test fails.
+    ''' </summary>
+    Private Shared Sub SinMensajes(ByVal pTrabajo As Action)
+        If Not Task.Run(pTrabajo).Wait(10000) Then
+            For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(f) f.Modal).ToList
+                frm.BeginInvoke(Sub() frm.Close())
+            Next
+            Xunit.Assert.Fail("008 showed a message")
+        End If
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LaZonaMovilPorEmpleadoListaLosEmpleadosEnLaNubeDeLaSerieDelCliente()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}, {""Id"": 8, ""ClienteId"": 1, ""NumeroSerie"": ""NS-2""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 8, ""Pin"": 102}, {""Id"": 3, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 103}]}"),
+              respuestas As New Mensajes
+            IniciarSesionDeSerie(nube)
+            Try
+                Using frm As New TalviVan.FrmMovilZonaEmpleado
+                    ' Load lists the employees, then stops at the first one's mobile detail, whose
+                    ' route (V2_DetAccMovil) no file names, and the screen closes.
+                    frm.Show()
+                    Xunit.Assert.Equal({101, 103}, Xunit.Assert.IsType(Of DataTable)(frm.dgvEmpleadosNUBE.DataSource).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("pin"))).ToArray)
+                End Using
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Empty(respuestas.Textos)
+        End Using
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LaExtraccionCancelaLasTerminalesQueNoEstanEnLaNubeYBorraLasAsistenciasDeUnaTerminalEntreFechas()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN""}, {""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN""}]," &
+                                    """asistencias"": [{""Id"": 1, ""FechaRegistro"": ""2024-05-02 08:00:00"", ""IdTerminal"": 10}, {""Id"": 2, ""FechaRegistro"": ""2024-05-03 18:00:00"", ""IdTerminal"": 10}," &
+                                    "{""Id"": 3, ""FechaRegistro"": ""2024-05-06 08:00:00"", ""IdTerminal"": 10}, {""Id"": 4, ""FechaRegistro"": ""2024-05-02 09:00:00"", ""IdTerminal"": 11}]}"),
+              frm As New TalviVan.FrmExtraccionAsistencias
+            ' The screen's own terminals (its query is a hidden text): one enrolled in the cloud, one not.
+            Dim locales As New DataSet
+            locales.Tables.Add().Columns.AddRange({New DataColumn("SerieTerminal"), New DataColumn("Status")})
+            locales.Tables(0).Rows.Add("T10", "AC")
+            locales.Tables(0).Rows.Add("T99", "AC")
+            GetType(TalviVan.FrmExtraccionAsistencias).GetField("dsUsuariosRegistradosEnLaNube", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, locales)
+            Dim token As String = IniciarSesionDeSerie(nube)
+            Dim quedan As New List(Of Integer)
+            Try
+                SinMensajes(Sub()
+                                frm.obtenerInfoCliente()
+                                frm.VerificarTerminalesActivasNube()
+                                frm.EliminarEntradasNube_Api(#5/2/2024 8:00:00 AM#, #5/3/2024#, "T10")
+                                For Each terminal As Integer In {10, 11}
+                                    quedan.AddRange(New TalviVan.Funciones_Asistencias().ObtenerAsistencias_TalviVan(token, terminal, "2024-05-01", "2024-05-09").Select(Function(a) a.id))
+                                Next
+                            End Sub)
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"AC", "CAN"}, locales.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Status"))).ToArray)
+            ' Only that terminal's punches of those days are gone.
+            Xunit.Assert.Equal({3, 4}, quedan.ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The filter dialog is accepted as it opens, with the restrictions of the screen's labels;
     ''' an error shown on the way is kept.
     ''' </summary>
