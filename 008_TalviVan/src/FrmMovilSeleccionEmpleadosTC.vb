@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 
 Namespace TalviVan
 Public Class FrmMovilSeleccionEmpleadosTC
-    Private _Funciones_Empleados As Funciones_Empleados
+    Private _Funciones_Empleados As New Funciones_Empleados
     Private NombreEmpresaNube As String
     Private ID_EmpresaNube As String
     Public pinEmpleado As Integer
@@ -35,7 +35,7 @@ Public Class FrmMovilSeleccionEmpleadosTC
         s_token_dispositivo = jwtToken
     End Sub
 
-    Private Sub FrmMovilSeleccionEmpleadosTC_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMovilSeleccionEmpleadosTC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The cursor reset needs no Finally because RefrescaDataSet catches its own exceptions.
         Me.Cursor = Cursors.WaitCursor
         RefrescaDataSet()

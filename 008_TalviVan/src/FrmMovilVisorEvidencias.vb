@@ -6,7 +6,7 @@ Namespace TalviVan
 Public Class FrmMovilVisorEvidencias
     Dim Funciones_TCC_V1 As TCC_FuncionesGenerales_V1
     Dim Funciones_TCC_V2 As TCC_FuncionesGenerales_V2
-    Dim Funciones_EmpleadosNube As Funciones_Empleados
+    Dim Funciones_EmpleadosNube As New Funciones_Empleados
     Dim Funciones_EvidenciasTCNube As Funciones_Evidencias
     Dim Consulta_sqlString As String
     Dim Tokencliente As String

@@ -9,7 +9,7 @@ Public Class Funciones_Empleados
     ''' <summary>
     ''' Both methods overwrite fields on this shared instance before sending it.
     ''' </summary>
-    Public modeloEmpleados As C_TCEmpleados
+    Public modeloEmpleados As New C_TCEmpleados
     Public Function ObtenerEmpleados(jwtokenSent As String, idCliente As Integer, accMovil As Integer) As DataTable
 
         Dim dt As New DataTable

@@ -442,7 +442,8 @@ namespace Hosts
 
         /// <summary>
         /// The client's employees: one page (paginacion from 1, limitePagina per page) of those
-        /// with the status asked; or filtered by idCliente (the token's own) and mobile access.
+        /// with the status asked; or filtered by idCliente (the token's own) and mobile access
+        /// (accesoMovil, or accMovil as 008 sends it).
         /// </summary>
         Respuesta Empleados(int idCliente, Peticion p)
         {
@@ -450,7 +451,7 @@ namespace Hosts
             if (!string.IsNullOrEmpty(pedido) && pedido != idCliente.ToString())
                 return Problema(403, "Forbidden");
             IEnumerable<JObject> lista = empleados.Where(e => Entero(e, "IdCliente") == idCliente).OrderBy(e => Entero(e, "Id"));
-            if (Numero(p.Consulta["accesoMovil"]) > 0)
+            if (Numero(p.Consulta["accesoMovil"] ?? p.Consulta["accMovil"]) > 0)
                 lista = lista.Where(e => string.Equals(Texto(e, "AccesoMovil"), "true", StringComparison.OrdinalIgnoreCase));
             if (p.Consulta["estatus"] != null)
                 lista = lista.Where(e => Estatus(e) == Estatus(p.Consulta["estatus"]));

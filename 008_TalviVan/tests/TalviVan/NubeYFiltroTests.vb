@@ -128,7 +128,7 @@ Public Class NubeYFiltroTests
     Public Sub LaZonaMovilPorEmpleadoListaLosEmpleadosEnLaNubeDeLaSerieDelCliente()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}, {""Id"": 8, ""ClienteId"": 1, ""NumeroSerie"": ""NS-2""}]," &
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
-                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 8, ""Pin"": 102}, {""Id"": 3, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 103}]}"),
+                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101, ""AccesoMovil"": true}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 8, ""Pin"": 102, ""AccesoMovil"": true}, {""Id"": 3, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 103, ""AccesoMovil"": true}]}"),
               respuestas As New Mensajes
             IniciarSesionDeSerie(nube)
             Try
