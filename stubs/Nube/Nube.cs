@@ -101,9 +101,10 @@ namespace Hosts
                 return Empleados(idCliente, p);
             if (p.Es("POST", RECURSOS + "Empleados"))
                 return AgregarEmpleado(idCliente, (JObject)p.Json());
-            if (Bajo(p, RECURSOS + "Empleados/") && (p.Metodo == "GET" || p.Metodo == "PUT"))
+            if ((Bajo(p, RECURSOS + "Empleados/") && (p.Metodo == "GET" || p.Metodo == "PUT")) || (p.Es("PUT", RECURSOS + "Empleados") && p.Consulta["idEmpleado"] != null))
             {
-                JObject empleado = empleados.FirstOrDefault(e => Entero(e, "IdCliente") == idCliente && Texto(e, "Id") == p.Ruta.Substring((RECURSOS + "Empleados/").Length));
+                string idE = p.Consulta["idEmpleado"] ?? p.Ruta.Substring((RECURSOS + "Empleados/").Length);
+                JObject empleado = empleados.FirstOrDefault(e => Entero(e, "IdCliente") == idCliente && Texto(e, "Id") == idE);
                 if (empleado == null)
                     return Problema(404, "Not Found");
                 if (p.Metodo == "GET")
@@ -469,6 +470,7 @@ namespace Hosts
 
         Respuesta AgregarEmpleado(int idCliente, JObject empleado)
         {
+            if (Campo(empleado, "IdCliente") == null) Poner(empleado, "IdCliente", Campo(empleado, "clienteId"));
             if (Entero(empleado, "IdCliente") != idCliente)
                 return Problema(403, "Forbidden");
             Poner(empleado, "Id", SiguienteId(empleados));

@@ -244,4 +244,30 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    <Xunit.Fact>
+    Public Sub UnEmpleadoRegistradoEnLaNubeQuedaEnLaListaDelClienteYSeModifica()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]}")
+            Dim token As String = IniciarSesionDeSerie(nube)
+            Try
+                ' The model as the mobile screens fill it before registering (FrmMovilIntegracionMasiva.RegistrarEmpleado).
+                Dim empleados As New TalviVan.Funciones_Empleados
+                With empleados.modeloEmpleados
+                    .clienteId = 1 : .serieId = 7 : .pin = 205 : .nsterminal = "T10" : .nombre = "PEREZ LOPEZ JUAN" : .amusuario = "juan@uno.mx"
+                End With
+                Dim id As Integer = empleados.RegistroEmpleado(token)
+                empleados.modeloEmpleados.id = id
+                empleados.modeloEmpleados.nombre = "HERNANDEZ LOPEZ JUAN CARLOS"
+                Xunit.Assert.True(empleados.ModificarEmpleado(token))
+                ' Read back as the screens list the client's employees; the name keeps its first 24 characters.
+                Dim fila As DataRow = empleados.ObtenerEmpleados(token, 1, 0).Rows.Cast(Of DataRow).Single
+                Xunit.Assert.Equal({id, 205}, {CInt(fila("id")), CInt(fila("pin"))})
+                Xunit.Assert.Equal("HERNANDEZ LOPEZ JUAN CAR", fila("nombre"))
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+        End Using
+    End Sub
+
 End Class
