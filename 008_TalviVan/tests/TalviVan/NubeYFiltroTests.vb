@@ -60,15 +60,9 @@ Public Class NubeYFiltroTests
             Dim token As String = IniciarSesion(nube)
             Dim asistencias As New TalviVan.Funciones_Asistencias
             Dim traer = Function(pTerminal As Integer, pDesde As String, pHasta As String)
-                            Dim tarea = Task.Run(Function() asistencias.ObtenerAsistencias_TalviVan(token, pTerminal, pDesde, pHasta))
-                            If Not tarea.Wait(10000) Then
-                                ' 008 shows a failed call in a message box on its pool thread: closed, and the test fails.
-                                For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(f) f.Modal).ToList
-                                    frm.BeginInvoke(Sub() frm.Close())
-                                Next
-                                Xunit.Assert.Fail("008 showed a message")
-                            End If
-                            Return tarea.Result.Select(Function(a) a.id).ToArray
+                            Dim ids As Integer() = Nothing
+                            SinMensajes(Sub() ids = asistencias.ObtenerAsistencias_TalviVan(token, pTerminal, pDesde, pHasta).Select(Function(a) a.id).ToArray)
+                            Return ids
                         End Function
             Xunit.Assert.Equal({1, 2}, traer(10, "2024-05-02", "2024-05-02"))
             Xunit.Assert.Equal({4}, traer(11, "2024-05-02", "2024-05-03"))
@@ -83,10 +77,7 @@ Public Class NubeYFiltroTests
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}], ""accMoviles"": [{""Id"": 4, ""IdCliente"": 1, ""SerieId"": 7, ""Total"": 25, ""Asignados"": 18}]}"),
               respuestas As New Mensajes, frm As New TalviVan.FrmMovilAccesoMovil
             ' The session as the cloud sign-in leaves it; a missing access shows a message, answered and kept.
-            Dim sesion As New TalviVan.TCC_FuncionesGenerales_V2
-            Xunit.Assert.True(sesion.ObtenerModelos_GeneralClienteTC(IniciarSesion(nube), "NS-1"))
-            TalviVan.Api_Resources.model_Cliente_Dto = sesion.model_Cliente_Dto
-            TalviVan.Api_Resources.model_TCSerie_Dto = sesion.model_TCSerie_Dto
+            IniciarSesionDeSerie(nube)
             Try
                 frm.Actualizar_AccesosDisponibles_Api()
             Finally
