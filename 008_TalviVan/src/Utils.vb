@@ -52,8 +52,8 @@ Public Class urlPaths
     ''' The hosts from My.Settings (the SetUrl functions below); each route is the path of the
     ''' address that LibreriaTC (006) names for the same resource of the cloud API, and the two
     ''' calls that append an id right after their route take the query key 006 names for it.
-    ''' V1_Comando, V2_TCCFacturas, V2_TCSeries, V2_Licencias, V2_TCLEventos, V2_DetAccMovil and
-    ''' V2_UbicaGPS stay empty: no file names their routes.
+    ''' No file names the routes of V1_Comando, V2_DetAccMovil and V2_UbicaGPS: they take paths beside
+    ''' V2_AccMovil's. V2_TCCFacturas, V2_TCSeries, V2_Licencias and V2_TCLEventos stay empty.
     ''' </summary>
     Public Sub New()
         urlBase = SetUrl_Bases()
@@ -72,6 +72,9 @@ Public Class urlPaths
         V2_Terminales = Ruta(Rutas.API_TERMINALES_TIPO)
         V2_AccMovil = Ruta(Rutas.API_ACCMOVILES)
         V2_Asistencias = Ruta(Rutas.API_ASISTENCIAS)
+        V2_DetAccMovil = "/api/Recursos/v100/DetAccMoviles"
+        V2_UbicaGPS = "/api/Recursos/v100/UbicaGPS"
+        V1_Comando = "/api/Recursos/v100/Comandos"
     End Sub
 
     Private Shared Function Ruta(ByVal pDireccion As String) As String
