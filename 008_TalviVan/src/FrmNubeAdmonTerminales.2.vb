@@ -9,7 +9,8 @@ Partial Public Class FrmNubeAdmonTerminales
     ''' <summary>
     ''' Takes the terminal type pTipoTerminal (terminals or canteen terminals), asks the cloud for
     ''' the client token of the series read at the cloud sign-in and then for the client's
-    ''' terminals of that type. The library answers empty when the cloud cannot be reached.
+    ''' terminals of that type, which the grid shows. The library answers empty when the cloud
+    ''' cannot be reached.
     ''' </summary>
     Public Sub IniciarForma(ByVal pTipoTerminal As String)
         gth = pTipoTerminal
@@ -18,6 +19,7 @@ Partial Public Class FrmNubeAdmonTerminales
                      Await ConsultaTokenCliente()
                      Await GetTerminales_Cliente()
                  End Function).Wait()
+        dgvTerminales.DataSource = gtg
     End Sub
 
 End Class

@@ -25,6 +25,30 @@ Public Class NubeYFiltroTests
     End Sub
 
     ''' <summary>
+    ''' The cloud terminals screen, as the menus open it, lists the terminals of the session's client,
+    ''' which LibreriaTC asks for on port 82 by the series' client token. The menus' terminal type is
+    ''' hidden (String.Empty here).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaAdministracionDeTerminalesEnLaNubeListaLasDelCliente()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1"", ""NumeroSerieTc"": ""NS-1""}, {""Id"": 2, ""TokenCliente"": ""tok-2"", ""NumeroSerieTc"": ""NS-2""}]," &
+                                    """series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}], ""usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1}, {""Id"": 20, ""SerieTerminal"": ""T20"", ""ClienteId"": 2}, {""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1}]}"),
+              frm As New TalviVan.FrmNubeAdmonTerminales
+            IniciarSesionDeSerie(nube)
+            nube.Iniciar(82)
+            Try
+                frm.IniciarForma(String.Empty)
+                frm.Show()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"T10", "T11"}, frm.dgvTerminales.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) r.Cells("SerieTerminal").Value).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The stand-in on 008's S1 and S2 ports, and the session token taken by hand from the seed
     ''' user (the cloud sign-in's own credentials are hidden), as tries do.
     ''' </summary>
