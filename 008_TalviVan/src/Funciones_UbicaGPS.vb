@@ -9,6 +9,10 @@ Namespace TalviVan
         Dim ubicacionGPS As UbicaGPSDto
         Dim listaUbicacionesGPS As IList(Of UbicaGPSDto)
 
+        Public Sub New()
+            funcionesGenerales = New TCC_FuncionesGenerales_V2
+        End Sub
+
         Public Function RegistrarUbicacionGPS(jwtoken As String, modeloGPS As UbicaGPSDto) As UbicaGPSDto
             Dim resultado As New UbicaGPSDto
 
