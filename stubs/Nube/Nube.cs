@@ -4,12 +4,15 @@
 // same routes answer on 008's S1, S2 and S4 ports (5081, 5082, 5084), with 008's own calls beside
 // them. Clients, their series, terminals, employees, punches, evidences, users and mobile accesses
 // are kept in memory, loaded from a seed JSON (keys clientes, series, terminales, empleados,
-// asistencias, evidencias, usuarios, accMoviles; the fields of each record are those of
+// asistencias, evidencias, usuarios, accMoviles, detAccMoviles, ubicaGPS; the fields of each record are those of
 // LibreriaTC's models, and of 008's TCSerieDto and AccMovilDto for series and for SerieId, Total
-// and Asignados). Answers take the shapes the client parses: the TCRespuesta envelope
+// and Asignados, of its DetAccMovilDto and UbicaGPSDto for mobile-access details and GPS zones).
+// Answers take the shapes the client parses: the TCRespuesta envelope
 // {Respuesta 1|0, Registros, Tipo} on port 82, plain JSON and HTTP status on port 84; on 008's S2
 // port (5082) its clients (ClienteDto with seriesDto) and mobile accesses (AccMovilDto) come in its
-// envelope {IsSuccess, Result}; its punches by terminal and dates (.../v2/asistencias/{terminal}/
+// envelope {IsSuccess, Result}, and so do its mobile-access details (.../DetAccMoviles?accMovilId=
+// [&empleadoId=], .../DetAccMoviles/{employee}) and GPS zones (.../UbicaGPS?idTCSerie=[&idDetAccMovil=],
+// POST, PUT, DELETE ?Id=); its punches by terminal and dates (.../v2/asistencias/{terminal}/
 // {from}/{to}) as a plain list, its terminals by clienteId or seriesTokenCliente. A port-84 call
 // needs a bearer token: one issued by Login (it stands for the user's client) or a client's
 // TokenCliente (what 008 sends); anything else is refused (401).
@@ -28,7 +31,7 @@ namespace Hosts
         /// <summary>008's S2 port (its url_SadCli), where clients and mobile accesses take 008's shape.</summary>
         public const int PuertoSadCli = 5082;
 
-        readonly List<JObject> clientes, series, terminales, empleados, asistencias, evidencias, usuarios, accMoviles;
+        readonly List<JObject> clientes, series, terminales, empleados, asistencias, evidencias, usuarios, accMoviles, detAccMoviles, ubicaGPS;
         /// <summary>Tokens issued by Login and the client each one stands for.</summary>
         readonly Dictionary<string, int> sesiones = new Dictionary<string, int>();
 
@@ -43,6 +46,8 @@ namespace Hosts
             evidencias = Lista(semilla, "evidencias");
             usuarios = Lista(semilla, "usuarios");
             accMoviles = Lista(semilla, "accMoviles");
+            detAccMoviles = Lista(semilla, "detAccMoviles");
+            ubicaGPS = Lista(semilla, "ubicaGPS");
         }
 
         const string TC = "/TC/api/";
@@ -97,6 +102,10 @@ namespace Hosts
                 return Respuesta.Json(200, new JArray(accMoviles.Where(a => Entero(a, "IdCliente") == idCliente && (AccMovilVigente(a) ? "AC" : "IN") == Estatus(p.Consulta["estatus"]))));
             if (p.Es("PUT", RECURSOS + "AccMoviles"))
                 return ActualizarAccMovil(idCliente, p.Consulta["id"], (JObject)p.Json());
+            if (p.Es("GET", RECURSOS + "DetAccMoviles") || (p.Metodo == "GET" && Bajo(p, RECURSOS + "DetAccMoviles/")))
+                return DetallesAccMovil(idCliente, p);
+            if (p.Es(p.Metodo, RECURSOS + "UbicaGPS"))
+                return UbicacionesGPS(idCliente, p);
             if (p.Es("GET", RECURSOS + "Empleados"))
                 return Empleados(idCliente, p);
             if (p.Es("POST", RECURSOS + "Empleados"))
@@ -429,6 +438,74 @@ namespace Hosts
         {
             DateTime? termino = Fecha(acceso, "FechaTermino");
             return termino == null || termino.Value.Date >= DateTime.Today;
+        }
+
+        static Respuesta Exito(int estado, JToken resultado)
+        {
+            return Respuesta.Json(estado, new JObject { ["IsSuccess"] = true, ["Result"] = resultado });
+        }
+
+        /// <summary>
+        /// 008's mobile-access details (DetAccMovilDto) of the client's employees: those of one
+        /// access (and employee, when above 0), or at .../{n} the detail of employee n (what its
+        /// one caller passes there).
+        /// </summary>
+        Respuesta DetallesAccMovil(int idCliente, Peticion p)
+        {
+            const string POR_EMPLEADO = RECURSOS + "DetAccMoviles/";
+            IEnumerable<JObject> lista = detAccMoviles.Where(d => empleados.Any(e => Entero(e, "IdCliente") == idCliente && Entero(e, "Id") == Entero(d, "EmpleadoId")));
+            Func<JObject, JObject> dto = d => Dto(d, "id", "accMovilId", "empleadoId", "estatus", "fechaInicio", "fechaTermino", "fechaAsignacion", "UbiGPS");
+            if (Bajo(p, POR_EMPLEADO))
+            {
+                JObject detalle = lista.FirstOrDefault(d => Texto(d, "EmpleadoId") == p.Ruta.Substring(POR_EMPLEADO.Length));
+                return detalle == null ? Problema(404, "Not Found") : Exito(200, dto(detalle));
+            }
+            int empleado = Numero(p.Consulta["empleadoId"]);
+            return Exito(200, new JArray(lista.Where(d => Texto(d, "AccMovilId") == p.Consulta["accMovilId"] && (empleado == 0 || Entero(d, "EmpleadoId") == empleado)).Select(dto)));
+        }
+
+        bool SerieDelCliente(int idCliente, int idSerie)
+        {
+            return series.Any(s => Entero(s, "ClienteId") == idCliente && Entero(s, "Id") == idSerie);
+        }
+
+        /// <summary>
+        /// 008's GPS zones (UbicaGPSDto) of the client's series: those of a series (and detail,
+        /// when above 0), a new one (given the next Id), a change (the zone of the body's Id) and
+        /// a delete (?Id=).
+        /// </summary>
+        Respuesta UbicacionesGPS(int idCliente, Peticion p)
+        {
+            List<JObject> delCliente = ubicaGPS.Where(z => SerieDelCliente(idCliente, Entero(z, "IdTCSerie"))).ToList();
+            JObject cuerpo = p.Metodo == "POST" || p.Metodo == "PUT" ? (JObject)p.Json() : null;
+            switch (p.Metodo)
+            {
+                case "GET":
+                    int serie = Numero(p.Consulta["idTCSerie"]), detalle = Numero(p.Consulta["idDetAccMovil"]);
+                    if (!SerieDelCliente(idCliente, serie))
+                        return Problema(403, "Forbidden");
+                    return Exito(200, new JArray(delCliente.Where(z => Entero(z, "IdTCSerie") == serie && (detalle == 0 || Entero(z, "IdDetAccMovil") == detalle))));
+                case "POST":
+                    if (!SerieDelCliente(idCliente, Entero(cuerpo, "IdTCSerie")))
+                        return Problema(403, "Forbidden");
+                    Poner(cuerpo, "Id", SiguienteId(ubicaGPS));
+                    ubicaGPS.Add(cuerpo);
+                    return Exito(201, cuerpo);
+                case "PUT":
+                case "DELETE":
+                    string id = cuerpo == null ? p.Consulta["Id"] : Texto(cuerpo, "Id");
+                    JObject zona = delCliente.FirstOrDefault(z => Texto(z, "Id") == id);
+                    if (zona == null)
+                        return Problema(404, "Not Found");
+                    if (cuerpo == null)
+                    {
+                        ubicaGPS.Remove(zona);
+                        return Respuesta.Vacia(204);
+                    }
+                    Mezclar(zona, cuerpo, "Id", "IdTCSerie");
+                    return Exito(200, zona);
+            }
+            return Problema(405, "Method Not Allowed");
         }
 
         Respuesta ActualizarAccMovil(int idCliente, string id, JObject datos)

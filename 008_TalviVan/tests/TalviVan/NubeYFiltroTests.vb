@@ -119,15 +119,57 @@ Public Class NubeYFiltroTests
     Public Sub LaZonaMovilPorEmpleadoListaLosEmpleadosEnLaNubeDeLaSerieDelCliente()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}, {""Id"": 8, ""ClienteId"": 1, ""NumeroSerie"": ""NS-2""}]," &
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
-                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101, ""AccesoMovil"": true}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 8, ""Pin"": 102, ""AccesoMovil"": true}, {""Id"": 3, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 103, ""AccesoMovil"": true}]}"),
+                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101, ""AccesoMovil"": true}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 8, ""Pin"": 102, ""AccesoMovil"": true}, {""Id"": 3, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 103, ""AccesoMovil"": true}]," &
+                                    """detAccMoviles"": [{""Id"": 5, ""AccMovilId"": 4, ""EmpleadoId"": 1, ""UbiGPS"": true}]," &
+                                    """ubicaGPS"": [{""Id"": 1, ""IdDetAccMovil"": 0, ""IdTCSerie"": 7, ""Status"": ""A""}, {""Id"": 2, ""IdDetAccMovil"": 1, ""IdTCSerie"": 7, ""Status"": ""A""}, {""Id"": 3, ""IdDetAccMovil"": 3, ""IdTCSerie"": 7, ""Status"": ""A""}]}"),
+              respuestas As New Mensajes
+            IniciarSesionDeSerie(nube)
+            Dim zonas = Function(pFrm As TalviVan.FrmMovilZonaEmpleado) Xunit.Assert.IsType(Of List(Of TalviVan.UbicaGPSDto))(pFrm.dgvZonaEmpresarial.DataSource).Select(Function(z) z.Id).ToArray
+            Try
+                Using frm As New TalviVan.FrmMovilZonaEmpleado
+                    ' Load lists the employees, then the zones of the first one, whose mobile detail
+                    ' has UbiGPS: the company's and its own (its Id in IdDetAccMovil), not another's.
+                    frm.Show()
+                    Xunit.Assert.Equal({101, 103}, Xunit.Assert.IsType(Of DataTable)(frm.dgvEmpleadosNUBE.DataSource).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("pin"))).ToArray)
+                    Xunit.Assert.Equal({1, 2}, zonas(frm))
+                    ' A zone of that employee, in the zone editor as tsbAgregar opens it (Activo, the employee's Id).
+                    Using zona As New TalviVan.FrmMovilZona
+                        zona.iniciarFormulario(1, CInt(frm.dgvEmpleadosNUBE.CurrentRow.Cells("Id").Value))
+                        zona.tbxNombreUbicacion.Text = "CLIENTE"
+                        zona.tbxLatitud.Text = "19.5"
+                        zona.tbxLongitud.Text = "-99.2"
+                        zona.tsbGuardar.PerformClick()
+                    End Using
+                End Using
+                Using frm As New TalviVan.FrmMovilZonaEmpleado
+                    frm.Show()
+                    Xunit.Assert.Equal({1, 2, 4}, zonas(frm))
+                End Using
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"Ubicacion 1 guardada con éxito"}, respuestas.Textos)
+        End Using
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LaZonaMovilPorEmpresaListaLasZonasActivasDeLaEmpresaYBorraLaSeleccionada()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """ubicaGPS"": [{""Id"": 1, ""IdDetAccMovil"": 0, ""IdTCSerie"": 7, ""Status"": ""A""}, {""Id"": 2, ""IdDetAccMovil"": 0, ""IdTCSerie"": 7, ""Status"": ""I""}," &
+                                    "{""Id"": 3, ""IdDetAccMovil"": 1, ""IdTCSerie"": 7, ""Status"": ""A""}, {""Id"": 4, ""IdDetAccMovil"": 0, ""IdTCSerie"": 7, ""Status"": ""A""}]}"),
               respuestas As New Mensajes
             IniciarSesionDeSerie(nube)
             Try
-                Using frm As New TalviVan.FrmMovilZonaEmpleado
-                    ' Load lists the employees, then stops at the first one's mobile detail, whose
-                    ' route (V2_DetAccMovil) no file names, and the screen closes.
+                Using frm As New TalviVan.FrmMovilZonaEmpresa
+                    Dim zonas = Function() Xunit.Assert.IsType(Of List(Of TalviVan.UbicaGPSDto))(frm.dgvZonaEmpresarial.DataSource).Select(Function(z) z.Id).ToArray
                     frm.Show()
-                    Xunit.Assert.Equal({101, 103}, Xunit.Assert.IsType(Of DataTable)(frm.dgvEmpleadosNUBE.DataSource).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("pin"))).ToArray)
+                    Xunit.Assert.Equal({1, 4}, zonas())
+                    ' The list is read again from the cloud after the delete.
+                    frm.dgvZonaEmpresarial.CurrentCell = frm.dgvZonaEmpresarial.Rows(1).Cells.Cast(Of System.Windows.Forms.DataGridViewCell).First(Function(c) c.Visible)
+                    frm.tsbEliminar.PerformClick()
+                    Xunit.Assert.Equal({1}, zonas())
                 End Using
             Finally
                 TalviVan.Api_Resources.model_Cliente_Dto = Nothing
