@@ -1,7 +1,9 @@
 #!/usr/bin/env bash
 # Starts the loopback stand-ins of the web hosts (stubs/Hosts: cloud API, payroll API, licence
-# server, SMTP sink) in the background and waits until each one answers; "detener" ends them.
-#   stubs/hosts.sh [iniciar|detener]
+# server, SMTP sink) in the background and waits until each one answers; "detener" ends them;
+# "certificado" only makes the sink's certificate (below) and prints its .pfx path, for tests that
+# start the sink themselves.
+#   stubs/hosts.sh [iniciar|detener|certificado]
 # HOSTS_DIR (default /tmp/talvivan-hosts) keeps their pids, logs, the mailbox (buzon/*.eml) and the
 # sink's certificate; NUBE_SEMILLA and NOMINA_SEMILLA choose other seed files.
 # The programs send mail with SSL and check the server's certificate, so on first start the sink's
@@ -52,6 +54,7 @@ if [ ! -f "$CERT" ] && command -v openssl >/dev/null; then
     || openssl pkcs12 -export -inkey "$RUN/correo.key" -in "$RUN/correo.pem" -out "$CERT" -passout pass:
   if command -v cert-sync >/dev/null; then cert-sync --user "$RUN/correo.pem" >/dev/null; fi
 fi
+if [ "${1:-iniciar}" = "certificado" ]; then echo "$CERT"; exit 0; fi
 
 iniciar nube 82 "$NUBE_SEMILLA"
 iniciar nomina 5086 "$NOMINA_SEMILLA"

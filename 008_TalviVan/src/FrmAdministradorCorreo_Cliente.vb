@@ -1,7 +1,7 @@
 Namespace TalviVan
 Public Class FrmAdministradorCorreo_Cliente
 
-    Public smtp_Class As ClassSMTPClient
+    Public smtp_Class As New ClassSMTPClient
     Dim MailTC_FuncionesGenerales As MailTC_FuncionesGenerales
 
     Dim datos_Internos As DataTable

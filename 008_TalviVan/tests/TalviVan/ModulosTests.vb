@@ -110,6 +110,62 @@ Public Class ModulosTests
     End Sub
 
     ''' <summary>
+    ''' The account is saved from the mail screen into sistema.ini, as Actualizar saves it, and its test
+    ''' mail reaches the address typed in FrmTestMail through the SMTP sink (stubs/Correo, with the
+    ''' certificate stubs/hosts.sh makes); with the server left empty the screen asks for one and
+    ''' nothing is sent.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ElCorreoDePruebaSeEnviaPorLaCuentaGuardadaAlDestinatario()
+        Dim sIni As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(VariablesDeIniciacion.nsInicializacion.csInicializacion).Assembly.Location), "sistema.ini")
+        Dim sOriginal As String = IO.File.ReadAllText(sIni)
+        Dim sBuzon As String = IO.Path.Combine(IO.Path.GetTempPath(), "tvcorreo-" & Guid.NewGuid.ToString("N"))
+        Dim pCertificado As New Diagnostics.ProcessStartInfo("bash", """" & IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ModulosTests).Assembly.Location), "../../../../../../stubs/hosts.sh")) & """ certificado") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim sCertificado As String
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(pCertificado)
+            sCertificado = p.StandardOutput.ReadToEnd.Trim
+            p.WaitForExit()
+        End Using
+
+        Try
+            Using correo As New Hosts.Correo(sBuzon, New Security.Cryptography.X509Certificates.X509Certificate2(sCertificado, String.Empty)),
+                  respuestas As New Mensajes, frmCorreo As New TalviVan.FrmAdministradorCorreo_Cliente, reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+                correo.Iniciar(Hosts.Correo.Puerto)
+                ' FrmTestMail is modal: the address is typed and sent, and it closes once the result is shown.
+                AddHandler reloj.Tick, Sub()
+                                           For Each frmPrueba As TalviVan.FrmTestMail In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmTestMail).Where(Function(f) f.Modal).ToList
+                                               If frmPrueba.txtDestinatario.Text <> "ana@empresa.mx" Then
+                                                   frmPrueba.txtDestinatario.Text = "ana@empresa.mx"
+                                                   frmPrueba.tsbEnviar.PerformClick()
+                                               ElseIf respuestas.Textos.Count > 1 Then
+                                                   frmPrueba.Close()
+                                               End If
+                                           Next
+                                       End Sub
+                reloj.Start()
+                ' Load shows the server and port of sistema.ini (127.0.0.1:2525).
+                frmCorreo.Show()
+                frmCorreo.TextBox_Nombre.Text = "Nomina"
+                frmCorreo.TextBox_Correo.Text = "nomina@empresa.mx"
+                frmCorreo.TextBox_Contrasena.Text = "clave"
+                frmCorreo.Button_Actualizar.PerformClick()
+                frmCorreo.Button_CorreoPrueba.PerformClick()
+                Dim sMensaje As String = IO.File.ReadAllText(IO.Directory.GetFiles(sBuzon).Single)
+                Xunit.Assert.StartsWith("X-Sender: nomina@empresa.mx" & vbCrLf & "X-Receiver: ana@empresa.mx" & vbCrLf, sMensaje)
+
+                frmCorreo.TextBox_SMTPServer.Text = ""
+                frmCorreo.Button_Actualizar.PerformClick()
+                frmCorreo.Button_CorreoPrueba.PerformClick()
+                Xunit.Assert.Equal("Debe establecer primero un servidor SMTP válido", respuestas.Textos.Last)
+                Xunit.Assert.Single(IO.Directory.GetFiles(sBuzon))
+            End Using
+        Finally
+            IO.File.WriteAllText(sIni, sOriginal)
+            IO.Directory.Delete(sBuzon, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' No enabling code is accepted here: empty values, a code that cannot be decoded, a code
     ''' whose checksum fails and one whose checksum holds but that does not belong to the licence
     ''' serial are all refused.
