@@ -96,7 +96,7 @@ Public Class FrmDiasInhabiles
   vbCrLf & "WHERE NombreIntervalo LIKE '%Calendario%'" &
   vbCrLf & "SELECT YEAR(GETDATE())Ver" &
   vbCrLf & "SELECT DiaInhabil,Indice,FechaAJG,DiaInhabil" &
-  vbCrLf & "FROM DiasInhabiles   WHERE '2100'=SUBSTRING(DiaInhabil,1,4) and NombreIntervalo" & "='FechasCalendario" & vbCrLf &
+  vbCrLf & "FROM DiasInhabiles   WHERE '2100'=SUBSTRING(DiaInhabil,1,4) and NombreIntervalo" & "='FechasCalendario'" & vbCrLf &
   "ORDER BY DiaInhabil ASC" & vbCrLf &
   vbCrLf & "SELECT YEAR(GETDATE())now",
   pSistema:=modVariables.ini_Ad.NombreDelSistemaChecador,

@@ -64,6 +64,24 @@ Public Class AreasYNominaTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The holidays screen lists the calendar days (NombreIntervalo with "Calendario") as the menu
+    ''' opens it (IniciarForma before it is shown): each day with what it commemorates.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LosDiasInhabilesDelCalendarioSeListan()
+        For Each oDia As String() In {New String() {"20241225", "NAVIDAD"}, New String() {"20240101", "AÑO NUEVO"}}
+            _bd.Ejecutar("INSERT INTO DiasInhabiles (idEmpresa, CodigoDelDiaInhabil, NombreIntervalo, DiaInhabil, FechaAJG, Descripcion) VALUES (25, @Dia, 'FechasCalendario', @Dia, @Nombre, @Dia)",
+                         "@Dia", oDia(0), "@Nombre", oDia(1))
+        Next
+        TalviVan.modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada = 25
+
+        Using visor As System.Windows.Forms.Timer = CierraVisor(), frmDias As New TalviVan.FrmDiasInhabiles
+            frmDias.IniciarForma()
+            Xunit.Assert.Equal({"20240101 AÑO NUEVO", "20241225 NAVIDAD"}, frmDias.dgvDiasInhabiles.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) r.Cells("DiaInhabil").Value & " " & r.Cells("FechaAJG").Value).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The PIN window lists the active employees, by code.</summary>
     <Xunit.Fact>
     Public Sub ElCambioDePINListaLosEmpleadosActivos()

@@ -229,7 +229,8 @@ CREATE TABLE DiasInhabiles (
     DiaInhabil VARCHAR(20) NULL,
     FechaAJG VARCHAR(20) NULL,
     Descripcion VARCHAR(200) NULL,
-    ClaveAuditoria VARCHAR(50) NULL
+    ClaveAuditoria VARCHAR(50) NULL,
+    UUID VARCHAR(50) NULL
 )
 GO
 
