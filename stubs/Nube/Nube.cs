@@ -12,7 +12,8 @@
 // envelope {IsSuccess, Result}; its punches by terminal and dates (.../v2/asistencias/{terminal}/
 // {from}/{to}) as a plain list, its terminals by clienteId or seriesTokenCliente. A port-84 call
 // needs a bearer token: one issued by Login (it stands for the user's client) or a client's
-// TokenCliente (what 008 sends); anything else is refused (401).
+// TokenCliente (what 008 sends); anything else is refused (401). On 008's S4 port (5084) its
+// commands for the terminals are queued as well (Comandos.cs).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -22,7 +23,7 @@ using static Hosts.Registros;
 
 namespace Hosts
 {
-    public class Nube : ServidorHttp
+    public partial class Nube : ServidorHttp
     {
         public static readonly int[] Puertos = { 82, 84, 5081, 5082, 5084 };
         /// <summary>008's S2 port (its url_SadCli), where clients and mobile accesses take 008's shape.</summary>
@@ -51,6 +52,8 @@ namespace Hosts
 
         protected override Respuesta Atender(Peticion p)
         {
+            if (p.Puerto == PuertoComandos && Bajo(p, COMANDOS))
+                return Comandos(p);
             if (p.Puerto == PuertoSadCli && (p.Es("GET", TC + "Clientes") || p.Es("GET", RECURSOS + "AccMoviles")))
                 return SadCli(p);
 
