@@ -181,9 +181,9 @@ Public Class FrmOpcionesAvanzadas
 
         If lstTerminales IsNot Nothing Then
             For Each terminal In lstTerminales
-                If terminal.nsTerminal = numeroSerieTerminal Then
+                If terminal.SerieTerminal = numeroSerieTerminal Then
                     IdTerminalSeleccionado = terminal.id
-                    numeroSerieTerminal = terminal.nsTerminal
+                    numeroSerieTerminal = terminal.SerieTerminal
                     Exit For
                 End If
             Next
