@@ -261,4 +261,33 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    <Xunit.Fact>
+    Public Sub UnComandoParaUnaTerminalDeLaNubeQuedaPendienteEnElVisorDeComandos()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1}]}"),
+              respuestas As New Mensajes
+            Dim token As String = IniciarSesionDeSerie(nube)
+            nube.Iniciar(New Uri(New TalviVan.urlPaths().url_Comandos).Port)
+            Try
+                ' The attendance request of FrmOpcionesAvanzadas for a terminal and two dates, posted as
+                ' it posts it (its terminal dialog chooses none: see the README).
+                Dim enviado As Boolean
+                SinMensajes(Sub() enviado = New TalviVan.Funciones_Comandos().AsistenciasTerminales(token, New TalviVan.CTCPostComando With {
+                                .idCliente = 1, .idTerminal = 10, .nsTerminal = "T10", .comando = "GetAttLog", .subComando = "Asistencias", .tipoTabla = "AttLogFechas",
+                                .cmdContenido = "FechaDesde=01/05/2024,FechaHasta=03/05/2024,"}))
+                Xunit.Assert.True(enviado)
+                Using visor As New TalviVan.FrmVisorComandos
+                    visor.Show()
+                    Dim fila As DataRow = CType(visor.dgvComandos.DataSource, DataTable).Rows.Cast(Of DataRow).Single
+                    Xunit.Assert.Equal({"GetAttLog", "FechaDesde=01/05/2024,FechaHasta=03/05/2024,", "Pendiente"}, {fila("Comando"), fila("Contenido"), fila("Estado")})
+                End Using
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Empty(respuestas.Textos)
+        End Using
+    End Sub
+
 End Class
