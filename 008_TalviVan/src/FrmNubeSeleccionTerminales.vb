@@ -52,10 +52,10 @@ Public Class FrmNubeSeleccionTerminales
     Private Sub SeleccionarTerminal(sender As Object, e As EventArgs) Handles ToolStripButton_Seleccionar.Click
         If DataGridView_Terminales_Inactivas.CurrentRow IsNot Nothing Then
 
-            Me.numero_Terminal = DataGridView_Terminales_Inactivas.Item("Numero Terminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
-            Me.numeroSerie_Terminal = DataGridView_Terminales_Inactivas.Item("NumeroSerie", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            Me.numero_Terminal = DataGridView_Terminales_Inactivas.Item("NumeroTerminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            Me.numeroSerie_Terminal = DataGridView_Terminales_Inactivas.Item("SerieTerminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
             Me.modelo_Terminal = DataGridView_Terminales_Inactivas.Item("Modelo", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
-            Me.ip_Termial = DataGridView_Terminales_Inactivas.Item("Ip-Host", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            Me.ip_Termial = DataGridView_Terminales_Inactivas.Item("Iplocal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
 
         End If
 
@@ -104,13 +104,13 @@ Public Class FrmNubeSeleccionTerminales
 
 
         ' Local terminals are matched to cloud rows by comparing the trimmed local Numero with the
-        ' trimmed "Numero Terminal" as strings. This checks every local row against every grid
+        ' trimmed NumeroTerminal as strings. This checks every local row against every grid
         ' row.
         For Each fila As DataRow In dsAbsternismoDeciso.Tables(NumFilas_dsAbsenimo).Rows()
             str_ID_NubeTerminal = Trim((fila.Item("Numero")))
 
             For Each dgvFila As DataGridViewRow In DataGridView_Terminales_Inactivas.Rows()
-                str_numeroTerminal_Genreal = Trim((dgvFila.Cells("Numero Terminal").Value.ToString))
+                str_numeroTerminal_Genreal = Trim((dgvFila.Cells("NumeroTerminal").Value.ToString))
 
                 If (str_ID_NubeTerminal) = (str_numeroTerminal_Genreal) Then
                     If mostrarTodo = False Then
@@ -206,25 +206,17 @@ Public Class FrmNubeSeleccionTerminales
 
 
     ''' <summary>
-    ''' Every name here must match a CTCTerminales property. The display indexes are set because the
+    ''' Every name here is a CTCTerminales property. The display indexes are set because the
     ''' column order comes from reflection.
     ''' </summary>
     Public Sub Formato_dgvSeleccionTerminales()
-        Me.DataGridView_Terminales_Inactivas.Columns("Descripcion").Visible = False
-        Me.DataGridView_Terminales_Inactivas.Columns("ID").Visible = False
-        Me.DataGridView_Terminales_Inactivas.Columns("Terminal_Hibrido").Visible = False
-        Me.DataGridView_Terminales_Inactivas.Columns("ID_Nube").Visible = False
+        Me.DataGridView_Terminales_Inactivas.Columns("Id").Visible = False
+        Me.DataGridView_Terminales_Inactivas.Columns("TokenCliente").Visible = False
 
-        Me.DataGridView_Terminales_Inactivas.Columns("Empresa Licenciada").Visible = False
-        Me.DataGridView_Terminales_Inactivas.Columns("tokenCliente").Visible = False
-
-        Me.DataGridView_Terminales_Inactivas.Columns("Sistema_NumeroTerminal").Visible = False
-        Me.DataGridView_Terminales_Inactivas.Columns("Sistema_NumeroSerie").Visible = False
-
-        Me.DataGridView_Terminales_Inactivas.Columns("Numero Terminal").DisplayIndex = 0
-        Me.DataGridView_Terminales_Inactivas.Columns("NumeroSerie").DisplayIndex = 1
+        Me.DataGridView_Terminales_Inactivas.Columns("NumeroTerminal").DisplayIndex = 0
+        Me.DataGridView_Terminales_Inactivas.Columns("SerieTerminal").DisplayIndex = 1
         Me.DataGridView_Terminales_Inactivas.Columns("Modelo").DisplayIndex = 2
-        Me.DataGridView_Terminales_Inactivas.Columns("Ip-Host").DisplayIndex = 3
+        Me.DataGridView_Terminales_Inactivas.Columns("Iplocal").DisplayIndex = 3
 
     End Sub
 End Class
