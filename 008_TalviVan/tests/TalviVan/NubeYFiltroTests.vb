@@ -261,24 +261,43 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Attendance asked from a cloud terminal by FrmOpcionesAvanzadas: the terminal chosen in its
+    ''' dialog and a date range queue one GetAttLog command in the stand-in (S4 port), which stays
+    ''' pending, so a second request is refused and FrmVisorComandos lists it as pending. The
+    ''' dialog's local-terminal query shows the error viewer, which is closed.
+    ''' </summary>
     <Xunit.Fact>
-    Public Sub UnComandoParaUnaTerminalDeLaNubeQuedaPendienteEnElVisorDeComandos()
+    Public Sub LasAsistenciasPedidasAUnaTerminalDeLaNubeQuedanPendientesYNoSePidenDosVeces()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
-                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
-                                    """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1}]}"),
-              respuestas As New Mensajes
-            Dim token As String = IniciarSesionDeSerie(nube)
-            nube.Iniciar(New Uri(New TalviVan.urlPaths().url_Comandos).Port)
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}], ""terminales"": [" &
+                                    "{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1, ""NumeroTerminal"": 1, ""Modelo"": ""MB360"", ""Iplocal"": ""10.0.0.10""}," &
+                                    "{""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1, ""NumeroTerminal"": 2, ""Modelo"": ""MB360"", ""Iplocal"": ""10.0.0.11""}]}"),
+              respuestas As New Mensajes, frm As New TalviVan.FrmOpcionesAvanzadas, reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+            IniciarSesionDeSerie(nube)
+            nube.Iniciar(Hosts.Nube.PuertoComandos)
+            ' The dialogs are modal: T11's row is chosen, then 1 to 3 May 2024.
+            AddHandler reloj.Tick, Sub()
+                                       For Each terminales As TalviVan.FrmNubeSeleccionTerminales In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmNubeSeleccionTerminales).Where(Function(f) f.Modal).ToList
+                                           Dim fila As System.Windows.Forms.DataGridViewRow = terminales.DataGridView_Terminales_Inactivas.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).FirstOrDefault(Function(r) "T11".Equals(r.Cells("SerieTerminal").Value))
+                                           If fila Is Nothing Then Continue For
+                                           terminales.DataGridView_Terminales_Inactivas.CurrentCell = fila.Cells.Cast(Of System.Windows.Forms.DataGridViewCell).First(Function(c) c.Visible)
+                                           terminales.ToolStripButton_Seleccionar.PerformClick()
+                                       Next
+                                       For Each rango As TalviVan.FrmRangoDeFechas In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmRangoDeFechas).Where(Function(f) f.Modal).ToList
+                                           rango.IniciarForma(#5/1/2024#, #5/3/2024#)
+                                           rango.tsbAceptar.PerformClick()
+                                       Next
+                                       System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+                                   End Sub
+            reloj.Start()
             Try
-                ' The attendance request of FrmOpcionesAvanzadas for a terminal and two dates, posted as
-                ' it posts it (its terminal dialog chooses none: see the README).
-                Dim enviado As Boolean
-                SinMensajes(Sub() enviado = New TalviVan.Funciones_Comandos().AsistenciasTerminales(token, New TalviVan.CTCPostComando With {
-                                .idCliente = 1, .idTerminal = 10, .nsTerminal = "T10", .comando = "GetAttLog", .subComando = "Asistencias", .tipoTabla = "AttLogFechas",
-                                .cmdContenido = "FechaDesde=01/05/2024,FechaHasta=03/05/2024,"}))
-                Xunit.Assert.True(enviado)
+                frm.Show()
+                frm.btnEnvioAsistencias.PerformClick()
+                frm.btnEnvioAsistencias.PerformClick()
                 Using visor As New TalviVan.FrmVisorComandos
                     visor.Show()
+                    visor.tscbTerminales.SelectedIndex = 1
                     Dim fila As DataRow = CType(visor.dgvComandos.DataSource, DataTable).Rows.Cast(Of DataRow).Single
                     Xunit.Assert.Equal({"GetAttLog", "FechaDesde=01/05/2024,FechaHasta=03/05/2024,", "Pendiente"}, {fila("Comando"), fila("Contenido"), fila("Estado")})
                 End Using
@@ -286,7 +305,7 @@ Public Class NubeYFiltroTests
                 TalviVan.Api_Resources.model_Cliente_Dto = Nothing
                 TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
             End Try
-            Xunit.Assert.Empty(respuestas.Textos)
+            Xunit.Assert.Equal({"Comando de asistencias correctamente programado", "Ya existe un comando ejecutándose, por favor vuelve a intentarlo más tarde."}, respuestas.Textos)
         End Using
     End Sub
 
