@@ -19,13 +19,9 @@ namespace Hosts
 
         readonly System.Collections.Generic.List<JObject> comandos = new System.Collections.Generic.List<JObject>();
 
-        Respuesta Comandos(Peticion p)
+        /// <summary>A command call of the token's client (Atender has checked the bearer token).</summary>
+        Respuesta Comandos(int idCliente, Peticion p)
         {
-            int? cliente = ClienteDelToken(p.Bearer);
-            if (cliente == null)
-                return Problema(401, "Unauthorized");
-            int idCliente = cliente.Value;
-
             if (p.Es("POST", COMANDOS))
             {
                 JObject comando = (JObject)p.Json();

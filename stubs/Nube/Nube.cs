@@ -57,8 +57,6 @@ namespace Hosts
 
         protected override Respuesta Atender(Peticion p)
         {
-            if (p.Puerto == PuertoComandos && Bajo(p, COMANDOS))
-                return Comandos(p);
             if (p.Puerto == PuertoSadCli && (p.Es("GET", TC + "Clientes") || p.Es("GET", RECURSOS + "AccMoviles")))
                 return SadCli(p);
 
@@ -96,6 +94,8 @@ namespace Hosts
             if (cliente == null)
                 return Problema(401, "Unauthorized");
             int idCliente = cliente.Value;
+            if (p.Puerto == PuertoComandos && Bajo(p, COMANDOS))
+                return Comandos(idCliente, p);
 
             if (seguridad && p.Metodo == "GET")
                 return Respuesta.Json(200, new JArray(usuarios.Where(u => Entero(u, "IdCliente") == idCliente && Estatus(u) == Estatus(p.Consulta["estatus"])).Select(SinClave)));
@@ -354,7 +354,7 @@ namespace Hosts
             else
                 foreach (JObject a in accMoviles.Where(a => Entero(a, "IdCliente") == cliente))
                     lista.Add(Dto(a, "id", "clienteId=IdCliente", "serieId", "total", "asignados", "fechaInicio", "fechaTermino"));
-            return Respuesta.Json(200, new JObject { ["IsSuccess"] = true, ["Result"] = lista });
+            return Exito(200, lista);
         }
 
         // ---- Users (port 84, /api/Seguridad) ----
