@@ -94,7 +94,7 @@ Public Class FrmMovilZonaEmpleado
 
             ' Rows with Id 0 skip iniciarFormulario and open with only the bound row.
             If Id > 0 Then
-                frmModificar.iniciarFormulario(Activo, Id)
+                frmModificar.iniciarFormulario(Activo, dgvZonaEmpresarial.CurrentRow.Cells("IdDetAccMovil").Value)
                 ' DataBoundItem is the UbicaGPSDto from the bound list.
                 frmModificar.modelo_UbiGPS = dgvZonaEmpresarial.CurrentRow.DataBoundItem
                 frmModificar.EditarFormulario()
@@ -105,7 +105,7 @@ Public Class FrmMovilZonaEmpleado
                 frmModificar.ShowDialog()
             End If
 
-            CargarZonaEmpresarialEmpleado(Id)
+            CargarZonaEmpresarialEmpleado(dgvEmpleadosNUBE.CurrentRow.Cells("Id").Value)
         End If
 
     End Sub

@@ -165,15 +165,28 @@ Public Class NubeYFiltroTests
                         zona.tsbGuardar.PerformClick()
                     End Using
                 End Using
-                Using frm As New TalviVan.FrmMovilZonaEmpleado
+                Using frm As New TalviVan.FrmMovilZonaEmpleado, reloj As New System.Windows.Forms.Timer With {.Interval = 50}
                     frm.Show()
                     Xunit.Assert.Equal({1, 2, 4}, zonas(frm))
+                    ' That zone renamed through tsbModificar in the modal editor keeps its employee.
+                    AddHandler reloj.Tick, Sub()
+                                               For Each zona As TalviVan.FrmMovilZona In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmMovilZona).Where(Function(f) f.Modal AndAlso f.tbxNombreUbicacion.Text = "CLIENTE").ToList
+                                                   zona.tbxNombreUbicacion.Text = "OFICINA"
+                                                   zona.tsbGuardar.PerformClick()
+                                                   zona.Close()
+                                               Next
+                                           End Sub
+                    reloj.Start()
+                    frm.dgvZonaEmpresarial.CurrentCell = frm.dgvZonaEmpresarial.Rows(2).Cells.Cast(Of System.Windows.Forms.DataGridViewCell).First(Function(c) c.Visible)
+                    frm.tsbModificar.PerformClick()
+                    Xunit.Assert.Equal({1, 2, 4}, zonas(frm))
+                    Xunit.Assert.Equal("OFICINA", CType(frm.dgvZonaEmpresarial.DataSource, List(Of TalviVan.UbicaGPSDto)).Last.Nombre)
                 End Using
             Finally
                 TalviVan.Api_Resources.model_Cliente_Dto = Nothing
                 TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
             End Try
-            Xunit.Assert.Equal({"Ubicacion 1 guardada con éxito"}, respuestas.Textos)
+            Xunit.Assert.Equal({"Ubicacion 1 guardada con éxito", "Ubicacion 1 actualizada con éxito"}, respuestas.Textos)
         End Using
     End Sub
 
