@@ -18,6 +18,10 @@ namespace csHuellaDigital
 
         private void Inicializa()
         {
+            if (m_NBioAPI != null)
+            {
+                m_NBioAPI.CloseDevice(m_OpenedDeviceID);
+            }
             m_NBioAPI = new NITGEN.SDK.NBioBSP.NBioAPI();
             m_OpenedDeviceID = 0;
             m_hNewFIR = null;
@@ -199,6 +203,7 @@ namespace csHuellaDigital
                     }
                 }
             }
+            m_NBioAPI.CloseDevice(255);
             return "EMPLEADO NO ENCONTRADO";
         }
 
@@ -286,6 +291,7 @@ namespace csHuellaDigital
                 }
             }
 
+            m_NBioAPI.CloseDevice(255);
             return "EMPLEADO NO ENCONTRADO";
         }
     }
