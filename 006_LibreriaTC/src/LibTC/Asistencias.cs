@@ -30,6 +30,7 @@ namespace LibreriaTC.LibTC
         /// <returns>ResAsistencias</returns>
         public async Task<ResAsistencias> GetAsistencias(PetAsistencias Parametros)
         {
+            this._ra = new ResAsistencias();
             HttpClient objCliente = new HttpClient();
 
             try
