@@ -69,9 +69,10 @@ namespace LibreriaTC.LibTC
             }
             catch (Exception ex)
             {
-                // Network, non-success status and JSON errors all end here, so callers cannot tell
-                // a failure from a terminal that was not found.
+                // Network, non-success status and JSON errors all end here and are passed on to
+                // the caller, so a failure is not mistaken for a terminal that was not found.
                 string msg = ex.Message;
+                throw;
             }
             return obtTerminal;
         }
@@ -96,8 +97,8 @@ namespace LibreriaTC.LibTC
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
-                // Same found rule as GetTerminal; any other outcome, including an exception,
-                // yields string.Empty rather than null.
+                // Same found rule as GetTerminal; any other answer yields string.Empty rather than
+                // null, and an exception is passed on to the caller.
                 if (_respuesta.Respuesta == 1 && _respuesta.Registros == 1)
                 {
                     // Tipo is returned as-is, so whatever text the service puts there becomes the
@@ -109,6 +110,7 @@ namespace LibreriaTC.LibTC
             catch (Exception ex)
             {
                 string msg = ex.Message;
+                throw;
             }
             return tRespuesta;
         }
@@ -132,15 +134,15 @@ namespace LibreriaTC.LibTC
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 // A JSON body of null would make this null, so callers should not assume a
-                // non-null result; on an exception the empty collection is returned.
+                // non-null result; an exception is passed on to the caller.
                 tRespuesta = JsonConvert.DeserializeObject<Collection<TCTerminales>>(tJson);
                 return tRespuesta;
             }
             catch (Exception ex)
             {
                 string msg = ex.Message;
+                throw;
             }
-            return tRespuesta;
         }
 
         /// <summary>
