@@ -101,6 +101,8 @@ namespace LibreriaTC.Tests
             Assert.Equal(2, terminal.ClienteId);
             Assert.Equal("tok-2", await new Terminales().GetTerminalToken(new PetTerminal { NS = "T20", Modo = 2 }));
             Assert.Equal(string.Empty, await new Terminales().GetTerminalToken(new PetTerminal { NS = "T99", Modo = 2 }));
+            // An error answer is not taken for a terminal that was not found.
+            await Assert.ThrowsAnyAsync<Exception>(() => new TCC_Conexion().GetTerminal(new TCC_RutaTerminal { Url = Constantes.API_TERMINAL_NS + "/desconocida", Nombre = "T20", Modo = 1 }));
         }
 
         [Fact]
@@ -120,10 +122,13 @@ namespace LibreriaTC.Tests
             Assert.Equal(new[] { 1 }, r.ListaAsistencias.Select(a => a.Id));
             Assert.Equal(7, r.ListaAsistencias.Single().PIN);
 
-            ResAsistencias todas = await new Asistencias().GetAsistencias(new PetAsistencias { Token = "tok-1" });
+            // One instance asked twice, as FrmMovilExtraccionAsistencias does: the second answer
+            // holds nothing of the first.
+            Asistencias asistencias = new Asistencias();
+            ResAsistencias todas = await asistencias.GetAsistencias(new PetAsistencias { Token = "tok-1" });
             Assert.Equal(new[] { 1, 2, 3 }, todas.ListaAsistencias.Select(a => a.Id).OrderBy(i => i));
 
-            ResAsistencias ajena = await new Asistencias().GetAsistencias(new PetAsistencias { Token = "tok-1", NS_Terminal = "T20" });
+            ResAsistencias ajena = await asistencias.GetAsistencias(new PetAsistencias { Token = "tok-1", NS_Terminal = "T20" });
             Assert.Null(ajena.ListaAsistencias);
             Assert.Equal(Constantes.RESPUESTA_NOK, ajena.Error.Respuesta);
         }
