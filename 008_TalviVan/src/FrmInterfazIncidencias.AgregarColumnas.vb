@@ -6,7 +6,7 @@ Partial Public Class FrmInterfazIncidencias
 
     Public Sub AgregarColumnas(Optional ByVal pModo As String = "")
         TimeEntryTable.Rows.Clear()
-        If pModo = EncodedTextResourceReader.ReadEncodedText(1563981729, 714886982, 1440139475) And _boolFlag8 Then
+        If pModo = EncodedTextResourceReader.ReadEncodedText(1563981729, 714886982, 1440139475) And _deletePeriodBeforeAdding Then
             ' The index is kept apart from the loop counter because Delete followed by
             ' AcceptChanges removes the row at once and shifts later rows up. With rows A, B and C
             ' where A matches, A goes, the index drops back to 0, and the next pass checks B. The
@@ -128,7 +128,7 @@ Partial Public Class FrmInterfazIncidencias
                 ' loop below uses the same bound on Index. The property is read late-bound through
                 ' CallByName.
                 If CallByName(columna, EncodedTextResourceReader.ReadEncodedText(1268712193, 714886058, 1440139469), CallType.Get) >= _firstColumnIndex Then
-                    If pModo = EncodedTextResourceReader.ReadEncodedText(575420878, 714886022, 1440139475) And Not _boolFlag8 And totalIncidencias > 0 Then
+                    If pModo = EncodedTextResourceReader.ReadEncodedText(575420878, 714886022, 1440139475) And Not _deletePeriodBeforeAdding And totalIncidencias > 0 Then
                         _currentEmployeeId = CStr(filaEmpleado.Cells(EncodedTextResourceReader.ReadEncodedText(38002312, 714886026, 1440139467)).Value)
                         GenerarIncidenciaPorDia(CInt(CallByName(columna, EncodedTextResourceReader.ReadEncodedText(1558526400, 714886032, 1440139469), CallType.Get)), filaEmpleado.Index, CStr(filaEmpleado.Cells(EncodedTextResourceReader.ReadEncodedText(1179685770, 714886134, 1440139485)).Value))
                         tsslIncidenciasGenCal.Text = EncodedTextResourceReader.ReadEncodedText(1184860044, 714885158, 1440139511)

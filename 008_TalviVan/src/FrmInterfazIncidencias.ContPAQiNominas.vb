@@ -142,13 +142,13 @@ Partial Public Class FrmInterfazIncidencias
     Public Sub ActualizarVacaciones_e_Incapacidades()
 
         Try
-            _dataViewFirst = Nothing
+            _vacationsAndDisabilitiesView = Nothing
             If _dataSet.Tables(0).Rows.Count > 0 Then
                 ' The filter is built by concatenating the company id into a DataTable expression.
                 ' Only the first matching row's database is used.
                 For Each DR As DataRow In _dataSet.Tables(0).Select("EmpresaGaldatix = " & gl_Ad.IdEmpresaSeleccionada)
                     ' LblDesde and LblHasta supply the date range as label text.
-                    _dataViewFirst = ActualizarVacaciones_e_Incapacidades_DesdeNominas(CStr(DR("BaseDeDatos")), LblDesde.Text, LblHasta.Text)
+                    _vacationsAndDisabilitiesView = ActualizarVacaciones_e_Incapacidades_DesdeNominas(CStr(DR("BaseDeDatos")), LblDesde.Text, LblHasta.Text)
                     Exit For
                 Next
             End If
@@ -163,10 +163,10 @@ Partial Public Class FrmInterfazIncidencias
     Public Sub ObtenerIncidenciasDeTalviVanHistoricos()
 
         Try
-            _dataViewThird = Nothing
+            _talviVanHistoricIncidencesView = Nothing
             ' _currentView refers to this same view, so resetting one does not reset the other.
-            _dataViewThird = ActualizarIncidencias_DesdeTalviVan_Historicos(gl_Ad.IdEmpresaRegistradaSeleccionada, LblIdPeriodo.Text)
-            _currentView = _dataViewThird
+            _talviVanHistoricIncidencesView = ActualizarIncidencias_DesdeTalviVan_Historicos(gl_Ad.IdEmpresaRegistradaSeleccionada, LblIdPeriodo.Text)
+            _currentView = _talviVanHistoricIncidencesView
         Catch ex As Exception
             MsgBox("No se pueden obtener los incidentes o faltas", vbCritical, "Problema")
         End Try
@@ -175,12 +175,12 @@ Partial Public Class FrmInterfazIncidencias
     Public Sub ObtenerIncidenciasDeNominasActuales()
 
         Try
-            _dataViewFourth = Nothing
+            _payrollIncidencesView = Nothing
             If _dataSet.Tables(0).Rows.Count > 0 Then
 
                 For Each DR As DataRow In _dataSet.Tables(0).Select("EmpresaGaldatix = " & gl_Ad.IdEmpresaSeleccionada)
                     ' The period is passed as the text of LblIdPeriodo.
-                    _dataViewFourth = ActualizarIncidencias_DesdeNominas(CStr(DR("BaseDeDatos")), LblIdPeriodo.Text)
+                    _payrollIncidencesView = ActualizarIncidencias_DesdeNominas(CStr(DR("BaseDeDatos")), LblIdPeriodo.Text)
                     Exit For
                 Next
             End If

@@ -135,7 +135,7 @@ Partial Public Class FrmInterfazIncidencias
 
                     ' This block compares typed entries with event rows by position: entry 0 with
                     ' row 0, entry 1 with row 1, and so on.
-                    If _boolFlag4 = True And _boolFlag5 = False Then
+                    If _cellEditingEnabled = True And _canInsertDeleteIncidences = False Then
                         For lextra = 0 To dgvIncidenciasSegunEventos.Rows.Count - 1
                             ' l_Incidencia and l_gridIncidencias both come from Split, so their
                             ' element 0 always exists.

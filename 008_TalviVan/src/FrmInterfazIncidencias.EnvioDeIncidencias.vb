@@ -10,14 +10,14 @@ Partial Public Class FrmInterfazIncidencias
     ''' built.
     ''' </summary>
     Private Sub InitializeColumns()
-        _dataTableSixth.Columns.Clear()
-        _dataTableSixth.Columns.Add(New DataColumn("IDCheck", GetType(String)))
-        _dataTableSixth.Columns.Add(New DataColumn("IDcia", GetType(String)))
-        _dataTableSixth.Columns.Add(New DataColumn("Fecha", GetType(String)))
-        _dataTableSixth.Columns.Add(New DataColumn("Codigo", GetType(String)))
-        _dataTableSixth.Columns.Add(New DataColumn("Valor", GetType(String)))
-        _dataTableSixth.Columns.Add(New DataColumn("StatusLMD", GetType(String)))
-        _dataTableSixth.Rows.Clear()
+        _incidencesToSendTable.Columns.Clear()
+        _incidencesToSendTable.Columns.Add(New DataColumn("IDCheck", GetType(String)))
+        _incidencesToSendTable.Columns.Add(New DataColumn("IDcia", GetType(String)))
+        _incidencesToSendTable.Columns.Add(New DataColumn("Fecha", GetType(String)))
+        _incidencesToSendTable.Columns.Add(New DataColumn("Codigo", GetType(String)))
+        _incidencesToSendTable.Columns.Add(New DataColumn("Valor", GetType(String)))
+        _incidencesToSendTable.Columns.Add(New DataColumn("StatusLMD", GetType(String)))
+        _incidencesToSendTable.Rows.Clear()
     End Sub
 
     Private Sub SendIncidences()
@@ -42,7 +42,7 @@ Partial Public Class FrmInterfazIncidencias
 
                 ClearMemory()
                 Dim aux_str As String = String.Empty
-                For Each aux_dr In _dataTableSixth.Rows
+                For Each aux_dr In _incidencesToSendTable.Rows
                     aux_str = aux_str & " " & aux_dr("Fecha").ToString & " " & aux_dr("Codigo").ToString & " " & aux_dr("Valor").ToString & " " & aux_dr("StatusLMD").ToString & " "
                 Next
                 LanzarBitacora(Me, aux_str, "Sistema Biotime")
@@ -76,27 +76,27 @@ Partial Public Class FrmInterfazIncidencias
                 biotime_detalle = JsonConvert.DeserializeObject(Of List(Of Model_Response_Incidence))(obj_Respuesta.detail)
 
                 ' Index i pairs the i-th posted incidence, the i-th server entry and the i-th row
-                ' of _dataTableSixth. The JSON list and the table rows are appended in the same
+                ' of _incidencesToSendTable. The JSON list and the table rows are appended in the same
                 ' loop, so the order must be kept.
                 For i = 0 To lista_incidencia.Count - 1
                     If biotime_detalle(i).Message = "Incidence-added" Or biotime_detalle(i).Message = "Incidence-created" Then
                         ' Each accepted IDCheck is appended as "('id')," and the list keeps its
                         ' trailing comma.
-                        aux_LMD = aux_LMD & "('" & _dataTableSixth.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
+                        aux_LMD = aux_LMD & "('" & _incidencesToSendTable.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
                     End If
 
                     If biotime_detalle(i).Message = "Incidence-updated" Then
-                        aux_LMD = aux_LMD & "('" & _dataTableSixth.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
+                        aux_LMD = aux_LMD & "('" & _incidencesToSendTable.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
                     End If
 
                     If biotime_detalle(i).Message = "Incidence-already-exists" Then
-                        aux_LMD = aux_LMD & "('" & _dataTableSixth.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
+                        aux_LMD = aux_LMD & "('" & _incidencesToSendTable.Rows(i).Item("IDCheck").ToString().Trim() & "'),"
                     End If
 
 
                     ' This replaces the initial "Fail" with the server's message for every row,
                     ' accepted or not.
-                    _dataTableSixth.Rows(i).Item("StatusLMD") = biotime_detalle(i).Message
+                    _incidencesToSendTable.Rows(i).Item("StatusLMD") = biotime_detalle(i).Message
                 Next
 
                 If aux_LMD.Length > 0 Then
@@ -167,7 +167,7 @@ Partial Public Class FrmInterfazIncidencias
 
                     ' Every row starts as "Fail" until ApplyServerResponse records the server's
                     ' message.
-                    _dataTableSixth.Rows.Add(aux_IdEmpleado, empleadoHistorico.Rows(0)("IDcia_EH").ToString().Trim(), row("Fecha"), row("Codigo").ToString().Trim(), row("Valor").ToString().Trim(), "Fail")
+                    _incidencesToSendTable.Rows.Add(aux_IdEmpleado, empleadoHistorico.Rows(0)("IDcia_EH").ToString().Trim(), row("Fecha"), row("Codigo").ToString().Trim(), row("Valor").ToString().Trim(), "Fail")
 
                 End If
             Next

@@ -163,9 +163,9 @@ Partial Public Class FrmInterfazIncidencias
             'Variable para navegación de Hipervinculos:
             _focusState = 4
 
-            ' _boolFlag4 allows F2, and _boolFlag5 allows Insert and Delete. Without them only a
+            ' _cellEditingEnabled allows F2, and _canInsertDeleteIncidences allows Insert and Delete. Without them only a
             ' message is shown.
-            If _boolFlag4 Then
+            If _cellEditingEnabled Then
                 _incidenciasList = dgvInterfaz.CurrentCell.Value.ToString
 
                 If _incidenciasList.Length > 0 Then
@@ -193,7 +193,7 @@ Partial Public Class FrmInterfazIncidencias
 
         End If
         If e.KeyCode = Windows.Forms.Keys.Insert Then
-            If _boolFlag5 Then
+            If _canInsertDeleteIncidences Then
                 dgvIncidenciasSegunEventos.Focus()
                 dgvIncidenciasSegunEventos.SelectAll()
                 ActivarInactivarIncidencias("A")
@@ -214,7 +214,7 @@ Partial Public Class FrmInterfazIncidencias
             End If
 
         ElseIf e.KeyCode = Windows.Forms.Keys.Delete Then
-            If _boolFlag5 Then
+            If _canInsertDeleteIncidences Then
                 dgvIncidenciasSegunEventos.Focus()
                 dgvIncidenciasSegunEventos.SelectAll()
                 ActivarInactivarIncidencias("I")
@@ -250,7 +250,7 @@ Partial Public Class FrmInterfazIncidencias
 
     Private Sub OnSummaryKeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvIncidenciasSegunEventos.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Insert Then
-            If _boolFlag5 Then
+            If _canInsertDeleteIncidences Then
                 ActivarInactivarIncidencias("A")
 
                 'CAMBIAR EL COLOR DEL DOMINGO
@@ -263,7 +263,7 @@ Partial Public Class FrmInterfazIncidencias
                 MsgBox("Tu Usuario no tiene Acceso a Esta Forma.", MsgBoxStyle.Information, Titulo)
             End If
         ElseIf e.KeyCode = Windows.Forms.Keys.Delete Then
-            If _boolFlag5 Then
+            If _canInsertDeleteIncidences Then
                 ActivarInactivarIncidencias("I")
                 tsslNumeroDeIncidenciasAplicadas.Text = _incidenceData.Tables(3).Compute("COUNT(CLAVEEVENTO)", "STATUS = 'A'")
             Else

@@ -63,10 +63,10 @@ Namespace TalviVan
                                 ' through a property, so _incidenceData must be taken back from
                                 ' them.
                                 If CInt(vl_DiasRow(0)(EncodedTextResourceReader.ReadEncodedText(1011131068, 714934590, 1440139467))) = 1 Then
-                                    _overtimeLimitFunctions.TopeHorasExtras(TimeEntryTable, CInt(drow.Cells(EncodedTextResourceReader.ReadEncodedText(1567918497, 714934584, 1440139457)).Value), IncidentTable, vl_DiasRow, _incidenceData, dgvInterfaz, _stringValue17, _boolFlag10, _dataSetSecondary, LblDesde.Text, LblHasta.Text, _dataSet, _stringValue4, _applyOvertimeRanges, LblIdPeriodo.Text, LblTipoPeriodo.Text, LblEjercicio.Text, LblNumeroPeriodo.Text, LblPeriodoLargo.Text, _dayOffset)
+                                    _overtimeLimitFunctions.TopeHorasExtras(TimeEntryTable, CInt(drow.Cells(EncodedTextResourceReader.ReadEncodedText(1567918497, 714934584, 1440139457)).Value), IncidentTable, vl_DiasRow, _incidenceData, dgvInterfaz, _stringValue17, _applyInNorrivo, _dataSetSecondary, LblDesde.Text, LblHasta.Text, _dataSet, _stringValue4, _applyOvertimeRanges, LblIdPeriodo.Text, LblTipoPeriodo.Text, LblEjercicio.Text, LblNumeroPeriodo.Text, LblPeriodoLargo.Text, _dayOffset)
                                     _incidenceData = _overtimeLimitFunctions.dsInterfazDeIncidenciasTOPE
                                 Else
-                                    _overtimeProrationFunctions.ProrrateoHorasExtras(TimeEntryTable, CInt(drow.Cells(EncodedTextResourceReader.ReadEncodedText(791101221, 714934530, 1440139457)).Value), IncidentTable, vl_DiasRow, _incidenceData, dgvInterfaz, _stringValue17, _boolFlag10, _dataSetSecondary, LblDesde.Text, LblHasta.Text, _dataSet, _stringValue4, _applyOvertimeRanges, LblIdPeriodo.Text, LblTipoPeriodo.Text, LblEjercicio.Text, LblNumeroPeriodo.Text, LblPeriodoLargo.Text, _dayOffset)
+                                    _overtimeProrationFunctions.ProrrateoHorasExtras(TimeEntryTable, CInt(drow.Cells(EncodedTextResourceReader.ReadEncodedText(791101221, 714934530, 1440139457)).Value), IncidentTable, vl_DiasRow, _incidenceData, dgvInterfaz, _stringValue17, _applyInNorrivo, _dataSetSecondary, LblDesde.Text, LblHasta.Text, _dataSet, _stringValue4, _applyOvertimeRanges, LblIdPeriodo.Text, LblTipoPeriodo.Text, LblEjercicio.Text, LblNumeroPeriodo.Text, LblPeriodoLargo.Text, _dayOffset)
                                     _incidenceData = _overtimeProrationFunctions.dsInterfazDeIncidenciasTOPE
                                 End If
                             Else
@@ -282,32 +282,32 @@ Namespace TalviVan
                             ' ToTable copies the filtered rows. The shared view's filter can
                             ' therefore be changed for the next date without affecting these
                             ' copies.
-                            Me._dataViewThird.RowFilter = "IdEmpleado='" & vl_IdEmpleado & "' AND Fecha='" & Format(vl_FechaClave1, "dd/MM/yyyy") & "'"
-                            vl_DsIncidencias.Tables.Add(Me._dataViewThird.ToTable)
+                            Me._talviVanHistoricIncidencesView.RowFilter = "IdEmpleado='" & vl_IdEmpleado & "' AND Fecha='" & Format(vl_FechaClave1, "dd/MM/yyyy") & "'"
+                            vl_DsIncidencias.Tables.Add(Me._talviVanHistoricIncidencesView.ToTable)
                             ' Only rows whose Estado is null are taken into this second comparison
                             ' set.
-                            Me._dataViewFourth.RowFilter = "IdEmpleado='" & vl_IdEmpleado & "' AND Fecha='" & Format(vl_FechaClave1, "dd/MM/yyyy") & "' AND Estado is null"
-                            vl_DsIncidencias_x.Tables.Add(Me._dataViewFourth.ToTable)
+                            Me._payrollIncidencesView.RowFilter = "IdEmpleado='" & vl_IdEmpleado & "' AND Fecha='" & Format(vl_FechaClave1, "dd/MM/yyyy") & "' AND Estado is null"
+                            vl_DsIncidencias_x.Tables.Add(Me._payrollIncidencesView.ToTable)
 
-                            _intValue14 = vl_DsIncidencias.Tables(0).Rows.Count
-                            _intValue16 = vl_DsIncidencias_x.Tables(0).Rows.Count
+                            _talviVanIncidenceCount = vl_DsIncidencias.Tables(0).Rows.Count
+                            _payrollIncidenceCount = vl_DsIncidencias_x.Tables(0).Rows.Count
                             ' Merging an empty row array adds no table, so the count is taken only
                             ' when a table exists.
                             If vl_DsIncidenciasSustituir.Tables.Count = 0 Then
-                                _intValue15 = 0
+                                _interfaceIncidenceCount = 0
                             ElseIf vl_DsIncidenciasSustituir.Tables(0).Rows.Count >= 0 Then
-                                _intValue15 = vl_DsIncidenciasSustituir.Tables(0).Rows.Count
+                                _interfaceIncidenceCount = vl_DsIncidenciasSustituir.Tables(0).Rows.Count
                             End If
                             ' Comparison happens only when at least one generated non-HExEq row
                             ' exists for this employee and date.
-                            If (_intValue15 <> 0 Or _intValue15 <> 0) And _intValue15 > 0 Then 'Verificar si se insertaron las faltas de las incidencias
-                                ' The codes are: 0 = no rows in _dataViewThird for the date, 1 =
+                            If (_interfaceIncidenceCount <> 0 Or _interfaceIncidenceCount <> 0) And _interfaceIncidenceCount > 0 Then 'Verificar si se insertaron las faltas de las incidencias
+                                ' The codes are: 0 = no rows in _talviVanHistoricIncidencesView for the date, 1 =
                                 ' every generated row matches on Incidencia/Tipo_Fecha and
                                 ' CPMXTI/Tipo, 2 = the counts differ or some row does not match.
-                                If _intValue14 = 0 Then
+                                If _talviVanIncidenceCount = 0 Then
                                     vl_NumRows_DSIncidencias = 0
                                 Else
-                                    If _intValue14 <> _intValue15 Then
+                                    If _talviVanIncidenceCount <> _interfaceIncidenceCount Then
                                         vl_NumRows_DSIncidencias = 2
                                     Else
 
@@ -322,7 +322,7 @@ Namespace TalviVan
                                                 End If
                                             Next drowConsultado
                                         Next drowInci
-                                        If vl_CantidadRegistrosCoincidencia = _intValue14 Then
+                                        If vl_CantidadRegistrosCoincidencia = _talviVanIncidenceCount Then
                                             vl_NumRows_DSIncidencias = 1
                                         Else
                                             vl_NumRows_DSIncidencias = 2
@@ -336,10 +336,10 @@ Namespace TalviVan
                                 End If
                                 ' The same 0/1/2 codes are used for the Estado-null rows, this
                                 ' time matching Cantidad_de_Tope_por_dia against Tipo.
-                                If _intValue16 = 0 Then
+                                If _payrollIncidenceCount = 0 Then
                                     vl_NumRows_DsIncidenciasSustituir = 0
                                 Else
-                                    If _intValue16 <> _intValue15 Then
+                                    If _payrollIncidenceCount <> _interfaceIncidenceCount Then
                                         vl_NumRows_DsIncidenciasSustituir = 2
                                     Else
                                         For Each drowInci As DataRow In vl_DsIncidenciasSustituir.Tables(0).Rows
@@ -353,7 +353,7 @@ Namespace TalviVan
                                                 End If
                                             Next drowConsultado
                                         Next drowInci
-                                        If vl_CantidadRegistrosCoincidencia = _intValue16 Then
+                                        If vl_CantidadRegistrosCoincidencia = _payrollIncidenceCount Then
                                             vl_NumRows_DsIncidenciasSustituir = 1
                                         Else
                                             vl_NumRows_DsIncidenciasSustituir = 2
@@ -367,9 +367,9 @@ Namespace TalviVan
                                 End If
                                 If vl_NumRows_DsIncidenciasSustituir <> 0 Then
                                     If vl_NumRows_DSIncidencias = 0 Then
-                                        _intValue17 = 0
+                                        _dayConfirmed = 0
                                     Else
-                                        If _intValue16 <> _intValue14 Then
+                                        If _payrollIncidenceCount <> _talviVanIncidenceCount Then
                                             vl_Estado_IncidenciasClave1 = 2
                                         ElseIf vl_NumRows_DSIncidencias = 2 And vl_NumRows_DsIncidenciasSustituir = 2 Then
                                             For Each drowInci As DataRow In vl_DsIncidencias_x.Tables(0).Rows
@@ -383,23 +383,23 @@ Namespace TalviVan
                                                     End If
                                                 Next drowConsultado
                                             Next drowInci
-                                            If vl_CantidadRegistrosCoincidencia = _intValue14 Then
+                                            If vl_CantidadRegistrosCoincidencia = _talviVanIncidenceCount Then
                                                 vl_Estado_IncidenciasClave1 = 1
                                             Else
                                                 vl_Estado_IncidenciasClave1 = 2
                                             End If
                                         Else
-                                            _intValue17 = 0
+                                            _dayConfirmed = 0
                                         End If
                                         ' The existing payroll records for the date are deleted
                                         ' only when every row matched and both sets have the same
-                                        ' count. _intValue18 counts those deletions.
-                                        If vl_Estado_IncidenciasClave1 = 1 And _intValue16 = _intValue14 Then 'Sustituir la nueva falta
+                                        ' count. _payrollDaysDeleted counts those deletions.
+                                        If vl_Estado_IncidenciasClave1 = 1 And _payrollIncidenceCount = _talviVanIncidenceCount Then 'Sustituir la nueva falta
                                             EliminarIncidenciasDeNominas(vl_IdEmpleado, CDate(Format(vl_FechaClave1, "dd/MM/yyyy")))
-                                            _intValue18 += 1
-                                            _intValue17 = 1
+                                            _payrollDaysDeleted += 1
+                                            _dayConfirmed = 1
                                         Else
-                                            _intValue17 = 0
+                                            _dayConfirmed = 0
                                         End If
                                         vl_CadenaTipoIncidenciaClave2 = Nothing
                                         vl_CadenaIncidenciaClave2 = Nothing
@@ -408,38 +408,38 @@ Namespace TalviVan
                                         vl_CantidadRegistrosCoincidencia = 0
                                     End If
                                 Else
-                                    _intValue17 = 1
+                                    _dayConfirmed = 1
                                 End If
                                 ' Only HExEq rows for this employee and date are updated. Estado
                                 ' moves only from 0 or 1, to 2/3 or 4/5. A row already past 1
                                 ' never gets a second suffix on CPMXTI.
                                 For Each drwEqAj As DataRow In _incidenceData.Tables(3).Rows
                                     If drwEqAj.Item("IdEmpleado") = vl_IdEmpleado And drwEqAj.Item("Fecha") = Format(vl_FechaClave1, "dd/MM/yyyy") And drwEqAj.Item("Tipo") = "HExEq" Then
-                                        If _intValue17 <> 1 Then
+                                        If _dayConfirmed <> 1 Then
                                             drwEqAj("Incidencia") = "Equiv Ajuste "
-                                            _intValue19 += 1
+                                            _unconfirmedPayrollRows += 1
                                         End If
-                                        ' _intValue20 counts rows moved from Estado 0, and
-                                        ' _intValue21 counts rows moved from Estado 1.
+                                        ' _calculatedMismatches counts rows moved from Estado 0, and
+                                        ' _manualMismatches counts rows moved from Estado 1.
                                         If vl_NumRows_DsIncidenciasSustituir = 2 And vl_Estado_IncidenciasClave1 <> 1 Then
                                             If drwEqAj("Estado") = 0 Then
                                                 drwEqAj("Estado") = 2
                                                 drwEqAj("CPMXTI") += EncodedTextResourceReader.ReadEncodedText(238763012, 714937386, 1440139341)
-                                                _intValue20 += 1
+                                                _calculatedMismatches += 1
                                             ElseIf drwEqAj("Estado") = 1 Then
                                                 drwEqAj("Estado") = 3
                                                 drwEqAj("CPMXTI") += EncodedTextResourceReader.ReadEncodedText(427703687, 714937644, 1440139341)
-                                                _intValue21 += 1
+                                                _manualMismatches += 1
                                             End If
                                         ElseIf vl_NumRows_DsIncidenciasSustituir = 1 Then
                                             If drwEqAj("Estado") = 0 Then
                                                 drwEqAj("Estado") = 4
                                                 drwEqAj("CPMXTI") += EncodedTextResourceReader.ReadEncodedText(680053270, 714936864, 1440139343)
-                                                _intValue20 += 1
+                                                _calculatedMismatches += 1
                                             ElseIf drwEqAj("Estado") = 1 Then
                                                 drwEqAj("Estado") = 5
                                                 drwEqAj("CPMXTI") += EncodedTextResourceReader.ReadEncodedText(1807283980, 714937124, 1440139343)
-                                                _intValue21 += 1
+                                                _manualMismatches += 1
                                             End If
                                         End If
 

@@ -51,33 +51,34 @@ Partial Public Class FrmInterfazIncidencias
                 ' When Select finds no rows, the merge can leave the set without a table, so that
                 ' case is checked below and treated as a count of zero.
                 dsHay_Cct_IdEmpleado.Merge(Me._incidenceData.Tables(3).Select("IdEmpleado = " & Iddeemp & " AND Fecha = #" & Format(f, "yyyy/MM/dd") & "#"))
-                Me._dataViewThird.RowFilter = "IdEmpleado = " & Iddeemp & " AND Fecha = #" & Format(f, "yyyy/MM/dd") & "#"
-                dsHayIncidenciasNomina.Tables.Add(Me._dataViewThird.ToTable)
+                Me._talviVanHistoricIncidencesView.RowFilter = "IdEmpleado = " & Iddeemp & " AND Fecha = #" & Format(f, "yyyy/MM/dd") & "#"
+                dsHayIncidenciasNomina.Tables.Add(Me._talviVanHistoricIncidencesView.ToTable)
 
-                Me._dataViewFourth.RowFilter = "IdEmpleado = " & Iddeemp & " AND Fecha = #" & Format(f, "yyyy/MM/dd") & "#"
-                dsHayIncidenciasTalviVan.Tables.Add(Me._dataViewFourth.ToTable)
+                Me._payrollIncidencesView.RowFilter = "IdEmpleado = " & Iddeemp & " AND Fecha = #" & Format(f, "yyyy/MM/dd") & "#"
+                dsHayIncidenciasTalviVan.Tables.Add(Me._payrollIncidencesView.ToTable)
 
-                ' _intValue14 counts payroll rows, _intValue16 counts TalviVan rows and
-                ' _intValue15 counts interface rows, all for this employee and day.
-                Me._intValue14 = dsHayIncidenciasNomina.Tables(0).Rows.Count
-                Me._intValue16 = dsHayIncidenciasTalviVan.Tables(0).Rows.Count
+                ' _talviVanIncidenceCount counts the TalviVan history rows (kept in dsHayIncidenciasNomina),
+                ' _payrollIncidenceCount the payroll rows (kept in dsHayIncidenciasTalviVan) and
+                ' _interfaceIncidenceCount the interface rows, all for this employee and day.
+                Me._talviVanIncidenceCount = dsHayIncidenciasNomina.Tables(0).Rows.Count
+                Me._payrollIncidenceCount = dsHayIncidenciasTalviVan.Tables(0).Rows.Count
 
                 If dsHay_Cct_IdEmpleado.Tables.Count = 0 Then
-                    Me._intValue15 = 0
+                    Me._interfaceIncidenceCount = 0
                 Else
                     If dsHay_Cct_IdEmpleado.Tables(0).Rows.Count >= 0 Then
-                        Me._intValue15 = dsHay_Cct_IdEmpleado.Tables(0).Rows.Count
+                        Me._interfaceIncidenceCount = dsHay_Cct_IdEmpleado.Tables(0).Rows.Count
                     End If
                 End If
 
-                If (Me._intValue15 <> 0 Or Me._intValue15 <> 0) And Me._intValue15 > 0 Then
+                If (Me._interfaceIncidenceCount <> 0 Or Me._interfaceIncidenceCount <> 0) And Me._interfaceIncidenceCount > 0 Then
                     ' Result codes: 0 means the side has no rows, 1 means the counts agree and
                     ' every row matched, and 2 means the counts differ or the pairs did not add
                     ' up.
-                    If Me._intValue14 = 0 Then
+                    If Me._talviVanIncidenceCount = 0 Then
                         ResultadoIncidenciasEnNomina = 0
                     Else
-                        If Me._intValue14 <> Me._intValue15 Then
+                        If Me._talviVanIncidenceCount <> Me._interfaceIncidenceCount Then
                             ResultadoIncidenciasEnNomina = 2
                         Else
                             ' Rows match on trimmed idSistemaAjeno plus equal Importe. Every
@@ -94,7 +95,7 @@ Partial Public Class FrmInterfazIncidencias
                                     End If
                                 Next
                             Next
-                            If Contador = Me._intValue14 Then
+                            If Contador = Me._talviVanIncidenceCount Then
                                 ResultadoIncidenciasEnNomina = 1 'Lo encontró
                             Else
                                 ResultadoIncidenciasEnNomina = 2 'No lo encontró
@@ -110,10 +111,10 @@ Partial Public Class FrmInterfazIncidencias
                         Contador = 0
                     End If
 
-                    If Me._intValue16 = 0 Then
+                    If Me._payrollIncidenceCount = 0 Then
                         ResultadoIncidenciasEnTcLpc = 0
                     Else
-                        If Me._intValue16 <> Me._intValue15 Then
+                        If Me._payrollIncidenceCount <> Me._interfaceIncidenceCount Then
                             ResultadoIncidenciasEnTcLpc = 2
                         Else
                             For Each r1 As DataRow In dsHay_Cct_IdEmpleado.Tables(0).Rows
@@ -127,7 +128,7 @@ Partial Public Class FrmInterfazIncidencias
                                     End If
                                 Next
                             Next
-                            If Contador = Me._intValue16 Then
+                            If Contador = Me._payrollIncidenceCount Then
                                 ResultadoIncidenciasEnTcLpc = 1 'Lo encontró
                             Else
                                 ResultadoIncidenciasEnTcLpc = 2 'No lo encontró
@@ -141,15 +142,15 @@ Partial Public Class FrmInterfazIncidencias
                         Contador = 0
                     End If
 
-                    ' When TalviVan has no rows for the day, _intValue17 is set to 1 below,
+                    ' When TalviVan has no rows for the day, _dayConfirmed is set to 1 below,
                     ' which keeps the interface rows' idSistemaAjeno intact.
                     If ResultadoIncidenciasEnTcLpc <> 0 Then
                         If ResultadoIncidenciasEnNomina = 0 Then
-                            Me._intValue17 = 0
+                            Me._dayConfirmed = 0
                         Else
                             ' ResultadoContpaqVsTempo starts at 2, so any day not proven equal
                             ' here counts as a mismatch.
-                            If Me._intValue16 <> Me._intValue14 Then
+                            If Me._payrollIncidenceCount <> Me._talviVanIncidenceCount Then
                                 ResultadoContpaqVsTempo = 2
                             Else
                                 If ResultadoIncidenciasEnNomina = 2 And ResultadoIncidenciasEnTcLpc = 2 Then
@@ -164,26 +165,26 @@ Partial Public Class FrmInterfazIncidencias
                                             End If
                                         Next
                                     Next
-                                    If Contador = Me._intValue14 Then
+                                    If Contador = Me._talviVanIncidenceCount Then
                                         ResultadoContpaqVsTempo = 1 'Lo encontró
                                     Else
                                         ResultadoContpaqVsTempo = 2 'No lo encontró
                                     End If
                                 Else
-                                    Me._intValue17 = 0
+                                    Me._dayConfirmed = 0
                                 End If
                             End If
                             ' Payroll incidences for the day are deleted only when TalviVan
-                            ' and payroll fully matched with equal counts. _intValue18 counts the
+                            ' and payroll fully matched with equal counts. _payrollDaysDeleted counts the
                             ' days deleted.
-                            If ResultadoContpaqVsTempo = 1 And Me._intValue16 = Me._intValue14 Then
+                            If ResultadoContpaqVsTempo = 1 And Me._payrollIncidenceCount = Me._talviVanIncidenceCount Then
                                 ' Formatting and converting back drops any time part, so the whole
                                 ' day is targeted.
                                 EliminarIncidenciasDeNominas(Iddeemp, CDate(Format(f, "yyyy/MM/dd")))
-                                Me._intValue18 += 1
-                                Me._intValue17 = 1
+                                Me._payrollDaysDeleted += 1
+                                Me._dayConfirmed = 1
                             Else
-                                Me._intValue17 = 0
+                                Me._dayConfirmed = 0
                             End If
 
                             IdDeInciSelec = Nothing
@@ -193,16 +194,16 @@ Partial Public Class FrmInterfazIncidencias
                             Contador = 0
                         End If
                     Else
-                        Me._intValue17 = 1
+                        Me._dayConfirmed = 1
                     End If
 
-                    ' When the day was not confirmed (_intValue17 <> 1), idSistemaAjeno is blanked
-                    ' on its DatosNomina rows and _intValue19 counts them.
+                    ' When the day was not confirmed (_dayConfirmed <> 1), idSistemaAjeno is blanked
+                    ' on its DatosNomina rows and _unconfirmedPayrollRows counts them.
                     For Each r2 As DataRow In Me._incidenceData.Tables(3).Rows
                         If r2.Item("idEmpleado") = Iddeemp And r2.Item("Fecha") = Format(f, "yyyy/MM/dd") And r2.Item("TipoRegistro") = "DatosNomina" Then
-                            If Me._intValue17 <> 1 Then
+                            If Me._dayConfirmed <> 1 Then
                                 r2.Item("idSistemaAjeno") = ""
-                                Me._intValue19 += 1
+                                Me._unconfirmedPayrollRows += 1
                             End If
                             If (ResultadoIncidenciasEnTcLpc = 2 And ResultadoContpaqVsTempo <> 1) Then
                                 ' Only Tipo 0 and 1 are reclassified: 0 becomes 2 or 4 and 1
@@ -212,11 +213,11 @@ Partial Public Class FrmInterfazIncidencias
                                     Case 0
                                         r2.Item("Tipo") = 2
                                         r2.Item("Errores & Warnings") += "Incidencia capturada en TC=SI, en LPC=2 y en la nómina= NO"
-                                        Me._intValue20 += 1
+                                        Me._calculatedMismatches += 1
                                     Case 1
                                         r2.Item("Tipo") = 3
                                         r2.Item("Errores & Warnings") += "Incidencia capturada en TC=SI, en LPC=1 y en la nómina= NO"
-                                        Me._intValue21 += 1
+                                        Me._manualMismatches += 1
                                 End Select
 
                             ElseIf ResultadoIncidenciasEnTcLpc = 1 Then
@@ -224,11 +225,11 @@ Partial Public Class FrmInterfazIncidencias
                                     Case 0
                                         r2.Item("Tipo") = 4
                                         r2.Item("Errores & Warnings") += "Incidencia capturada en TC=SI, en LPC=1 y en la nómina= NO"
-                                        Me._intValue20 += 1
+                                        Me._calculatedMismatches += 1
                                     Case 1
                                         r2.Item("Tipo") = 5
                                         r2.Item("Errores & Warnings") += "Incidencia capturada en TC=SI, en LPC=1 y en la nómina= NO"
-                                        Me._intValue21 += 1
+                                        Me._manualMismatches += 1
                                 End Select
                             End If
 
@@ -241,7 +242,7 @@ Partial Public Class FrmInterfazIncidencias
             ' The flag is per day. Within the scan, only unvalidated rows that come after a
             ' validated one in table order are marked NO EXISTE, so row order matters.
             Me._boolFlag9 = False
-            If Me._boolFlag8 = False And gl_Ad.PerteneceANorrivo = 0 Then 'Dias que no Existen en la Interfaz
+            If Me._deletePeriodBeforeAdding = False And gl_Ad.PerteneceANorrivo = 0 Then 'Dias que no Existen en la Interfaz
                 For Each r2 As DataRow In Me._incidenceData.Tables(3).Rows
                     If r2.Item("idEmpleado") = Me.dgvInterfaz.Item("IdEmpleado", pFila).Value And r2.Item("TipoRegistro") = "DatosNomina" And r2.Item("Fecha") = Format(f, "yyyy/MM/dd") Then
                         If r2.Item("ValidarYVerIncidencia") = 1 Then
@@ -253,7 +254,7 @@ Partial Public Class FrmInterfazIncidencias
                     Else
                         ' This runs only when TalviVan had no rows for the day. Tipo 3 and 5
                         ' go back to 1 and the row is marked as missing from the interface.
-                        If Me._intValue16 = 0 And r2.Item("Empleado") = Me.dgvInterfaz.Item("IdEmpleado", pFila).Value And r2.Item("TipoRegistro") = "DatosNomina" And r2.Item("Fecha") = Format(f, "yyyy/MM/dd") Then
+                        If Me._payrollIncidenceCount = 0 And r2.Item("Empleado") = Me.dgvInterfaz.Item("IdEmpleado", pFila).Value And r2.Item("TipoRegistro") = "DatosNomina" And r2.Item("Fecha") = Format(f, "yyyy/MM/dd") Then
                             If r2.Item("Tipo") = 3 Or r2.Item("Tipo") = 5 Then 'Solo son estos tipos 3 y 5
                                 r2.Item("Tipo") = 1
                                 r2.Item("idSistemaAjeno") = "NO EXISTE"

@@ -50,7 +50,7 @@ Partial Public Class FrmInterfazIncidencias
                 If strVersion = "NO EDITAR EVENTOS SI CHECA 3 O MAS VECES AL DIA" Then
                     ' Set when any active row carries this exact text after trimming and
                     ' upper-casing. It is never reset to False here.
-                    _boolFlag4 = True
+                    _cellEditingEnabled = True
                 End If
             Next
         End If
@@ -61,7 +61,7 @@ Partial Public Class FrmInterfazIncidencias
         Dim dtsDestino As DataSet = Obtener_dsDeSQL(strSQL, mc_strPInts, mc_strFroEmpleados, mc_strWhereEmpleados, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
         Dim dvvEmpleados As New DataView(dtsDestino.Tables(0), mc_strFiltroStatus, mc_strCampoNumeroEmpleado, DataViewRowState.CurrentRows)
         ' Set when at least one row passes the status filter; never reset to False here.
-        If dvvEmpleados.Count > 0 Then _boolFlag5 = True
+        If dvvEmpleados.Count > 0 Then _canInsertDeleteIncidences = True
 
     End Sub
 
@@ -267,12 +267,12 @@ Partial Public Class FrmInterfazIncidencias
 
                 If gl_Ad.PerteneceAContpaq = True Then
                     ObtenerIncidenciasDeTalviVanHistoricos()
-                    _intValue23 = _dataViewThird.Table.Rows.Count
+                    _intValue23 = _talviVanHistoricIncidencesView.Table.Rows.Count
                     ObtenerIncidenciasDeNominasActuales()
                     ' If there is no current payroll view, _incidentCount keeps the value from the
                     ' previous period.
-                    If _dataViewFourth IsNot Nothing Then
-                        _incidentCount = _dataViewFourth.Table.Rows.Count
+                    If _payrollIncidencesView IsNot Nothing Then
+                        _incidentCount = _payrollIncidencesView.Table.Rows.Count
                     End If
                 End If
 
@@ -303,16 +303,16 @@ Partial Public Class FrmInterfazIncidencias
             HabilitarControles(False)
             _stringValue17 = pModo
             LimpiarBarraDeEstado()
-            _dataTableFifth.Rows.Clear()
+            _checkerEventsTable.Rows.Clear()
             RefrescaDataset()
             IncidentTable.Rows.Clear()
             TimeEntryTable.Rows.Clear()
             SplitRowsTable.Rows.Clear()
-            _dataTableFourth.Rows.Clear()
+            _delaysTable.Rows.Clear()
 
 
             If (pModo = mc_NuevaIncidencia) Or _incidenceData.Tables(3).Rows.Count = 0 Then
-                _dataTableFifth.Rows.Clear()
+                _checkerEventsTable.Rows.Clear()
             End If
             Me.lblDiasDeDesfase.Visible = False
             Me.lblPerfilRotActual.Visible = False
@@ -383,13 +383,13 @@ Partial Public Class FrmInterfazIncidencias
                 If pModo <> mc_NuevaIncidencia Then
                     ' The payroll-incidence warning appears only when rebuilding an existing
                     ' period. The counters are zeroed afterwards, so it is shown once.
-                    If _intValue19 > 0 Then
-                        Mensaje_Advertencia_IncidenciasNominas_Detectadas(_incidentCount, _intValue19, _intValue20, _intValue21)
+                    If _unconfirmedPayrollRows > 0 Then
+                        Mensaje_Advertencia_IncidenciasNominas_Detectadas(_incidentCount, _unconfirmedPayrollRows, _calculatedMismatches, _manualMismatches)
                     End If
 
-                    _intValue19 = 0
-                    _intValue20 = 0
-                    _intValue21 = 0
+                    _unconfirmedPayrollRows = 0
+                    _calculatedMismatches = 0
+                    _manualMismatches = 0
                     _focusState = 1
 
                 Else

@@ -103,14 +103,14 @@ Partial Public Class FrmInterfazIncidencias
             ' step. For example, with a step of 15, 47 becomes 45. The remainder (2) is banked
             ' only when _boolFlag11 is set. VB Mod keeps the dividend's sign, so a negative
             ' MinAsisti banks a negative remainder.
-            If _objectValue3 > 0 Then
+            If _minutesRoundingStep > 0 Then
                 If _boolFlag11 Then
-                    _carryOverMinutes += MinutosIniciales Mod _objectValue3
-                    _carryOverMinutes += MinAsisti Mod _objectValue3
+                    _carryOverMinutes += MinutosIniciales Mod _minutesRoundingStep
+                    _carryOverMinutes += MinAsisti Mod _minutesRoundingStep
                 End If
 
-                MinutosIniciales = Fix(MinutosIniciales / _objectValue3) * _objectValue3
-                MinAsisti = Fix(MinAsisti / _objectValue3) * _objectValue3
+                MinutosIniciales = Fix(MinutosIniciales / _minutesRoundingStep) * _minutesRoundingStep
+                MinAsisti = Fix(MinAsisti / _minutesRoundingStep) * _minutesRoundingStep
             End If
 
             row(EncodedTextResourceReader.ReadEncodedText(241071911, 714953838, 1440139493)) = pAplicaHorasExtras
@@ -131,9 +131,9 @@ Partial Public Class FrmInterfazIncidencias
             ' overtime and the bank is reset to the banked minutes minus one step. For example,
             ' with a step of 30 and 45 banked, 30 is added and 15 stays banked. This runs after
             ' the zeroing above, so banked minutes can still add overtime on a zeroed day.
-            If _carryOverMinutes >= _objectValue3 And _carryOverMinutes > 0 Then
-                Dim auxAjuste = _carryOverMinutes - _objectValue3
-                _carryOverMinutes = Fix(_carryOverMinutes / _objectValue3) * _objectValue3
+            If _carryOverMinutes >= _minutesRoundingStep And _carryOverMinutes > 0 Then
+                Dim auxAjuste = _carryOverMinutes - _minutesRoundingStep
+                _carryOverMinutes = Fix(_carryOverMinutes / _minutesRoundingStep) * _minutesRoundingStep
                 HorasExtras += _carryOverMinutes
                 _carryOverMinutes = auxAjuste
             End If

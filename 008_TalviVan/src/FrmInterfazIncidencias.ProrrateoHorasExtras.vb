@@ -455,9 +455,9 @@ Partial Public Class FrmInterfazIncidencias
                         HR(EncodedTextResourceReader.ReadEncodedText(1880474394, 714994354, 1440139485)) = EncodedTextResourceReader.ReadEncodedText(171289615, 714994466, 1440139447) + HR(EncodedTextResourceReader.ReadEncodedText(1214988302, 714994462, 1440139507)).ToString.Trim &
                             IIf(CInt(HR(EncodedTextResourceReader.ReadEncodedText(1344744564, 714994506, 1440139507))) > 0, HR(EncodedTextResourceReader.ReadEncodedText(647607660, 714994572, 1440139513)).ToString.Trim, EncodedTextResourceReader.ReadEncodedText(553277261, 714994572, 1440139463))
                     End If
-                    ' The incidence type depends on _boolFlag6. The amount is converted back with
+                    ' The incidence type depends on _freeDateFound. The amount is converted back with
                     ' ConvertirMinutosEnHoras, because VHHUti holds minutes in this pass.
-                    InsertarIncidenciaGenerada(HR(EncodedTextResourceReader.ReadEncodedText(771578519, 714994676, 1440139503)), HR(EncodedTextResourceReader.ReadEncodedText(485900866, 714994644, 1440139495)), VFTHx, ConvertirMinutosEnHoras(VHHUti), HR(EncodedTextResourceReader.ReadEncodedText(87978420, 714993686, 1440139513)), EncodedTextResourceReader.ReadEncodedText(382028754, 714993684, 1440139461), IIf(_boolFlag6, EncodedTextResourceReader.ReadEncodedText(732275170, 714993680, 1440139459), EncodedTextResourceReader.ReadEncodedText(24916455, 714993692, 1440139459)), HR(EncodedTextResourceReader.ReadEncodedText(1287119581, 714993778, 1440139485)).ToString.Trim, 0)
+                    InsertarIncidenciaGenerada(HR(EncodedTextResourceReader.ReadEncodedText(771578519, 714994676, 1440139503)), HR(EncodedTextResourceReader.ReadEncodedText(485900866, 714994644, 1440139495)), VFTHx, ConvertirMinutosEnHoras(VHHUti), HR(EncodedTextResourceReader.ReadEncodedText(87978420, 714993686, 1440139513)), EncodedTextResourceReader.ReadEncodedText(382028754, 714993684, 1440139461), IIf(_freeDateFound, EncodedTextResourceReader.ReadEncodedText(732275170, 714993680, 1440139459), EncodedTextResourceReader.ReadEncodedText(24916455, 714993692, 1440139459)), HR(EncodedTextResourceReader.ReadEncodedText(1287119581, 714993778, 1440139485)).ToString.Trim, 0)
                 End If
             End If
         Next

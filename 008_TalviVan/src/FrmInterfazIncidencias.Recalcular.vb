@@ -19,13 +19,13 @@ Partial Public Class FrmInterfazIncidencias
             Else
                 lAplicarIncidenciasEnNorrivo = False
             End If
-            _boolFlag10 = lAplicarIncidenciasEnNorrivo
+            _applyInNorrivo = lAplicarIncidenciasEnNorrivo
         End If
         If (MsgBox("¿Deseas recalcular las incidencias en la base de datos con las especificaciones?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Datos de entrada")) = MsgBoxResult.Yes Then
             If (MsgBox("Proponer valores al historial" & vbNewLine & "(false: Elimina el periodo, antes de agregar el valor)", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Datos de entrada")) = MsgBoxResult.Yes Then
-                _boolFlag8 = False
+                _deletePeriodBeforeAdding = False
             Else
-                _boolFlag8 = True
+                _deletePeriodBeforeAdding = True
             End If
             Me.Cursor = Cursors.WaitCursor
             HabilitarControles(False)
@@ -49,7 +49,7 @@ Partial Public Class FrmInterfazIncidencias
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(100566744, 320193621, 269941214)
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(1776534060, 320193747, 269941156)
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(589620872, 320193369, 269941084) & LblIdPeriodo.Text
-                If Not _boolFlag8 Then
+                If Not _deletePeriodBeforeAdding Then
                     lConsulta += ResourceTextReader4.ReadEmbeddedText(1340389815, 320193487, 269941068)
                     lConsulta += ResourceTextReader4.ReadEmbeddedText(737556784, 320193431, 269941234)
                 End If
@@ -91,7 +91,7 @@ Partial Public Class FrmInterfazIncidencias
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(231175807, 320195551, 269941214)
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(215551412, 320195141, 269941084)
                 lConsulta += ResourceTextReader4.ReadEmbeddedText(1115039940, 320195275, 269941084) & LblIdPeriodo.Text
-                If Not _boolFlag8 Then
+                If Not _deletePeriodBeforeAdding Then
                     lConsulta += ResourceTextReader4.ReadEmbeddedText(241392868, 320194849, 269941068)
                 End If
                 If gl_Ad.PerteneceANorrivo = TipoDeSistema.Norrivo And Not lAplicarIncidenciasEnNorrivo Then
@@ -127,7 +127,7 @@ Partial Public Class FrmInterfazIncidencias
             End Try
             If gl_Ad.PerteneceAContpaq = True Then
                 ObtenerIncidenciasDeNominasActuales()
-                _incidentCount = _dataViewFourth.Table.Rows.Count
+                _incidentCount = _payrollIncidencesView.Table.Rows.Count
             End If
             CrearEstructuraDeInterfaz("TraerInformacion")
             If dgvInterfaz.RowCount > 0 Then
@@ -138,19 +138,19 @@ Partial Public Class FrmInterfazIncidencias
             Me.Cursor = Cursors.Default
             EnfocarEnPrimerLinea()
             If gl_Ad.PerteneceAContpaq = True Then
-                If _intValue19 > 0 Then
+                If _unconfirmedPayrollRows > 0 Then
                     Mensaje_Advertencia_IncidenciasNominas_Detectadas(_incidentCount,
-                                                                      _intValue19,
-                                                                      _intValue20,
-                                                                      _intValue21)
-                    _intValue19 = 0
-                    _intValue20 = 0
-                    _intValue21 = 0
+                                                                      _unconfirmedPayrollRows,
+                                                                      _calculatedMismatches,
+                                                                      _manualMismatches)
+                    _unconfirmedPayrollRows = 0
+                    _calculatedMismatches = 0
+                    _manualMismatches = 0
                 End If
-                If _intValue18 > 0 Then
-                    Mensaje_Advertencia_IncidenciasNomias_Eliminadas(_intValue18)
+                If _payrollDaysDeleted > 0 Then
+                    Mensaje_Advertencia_IncidenciasNomias_Eliminadas(_payrollDaysDeleted)
                 End If
-                _intValue18 = 0
+                _payrollDaysDeleted = 0
             End If
         End If
     End Sub

@@ -174,7 +174,7 @@ Partial Public Class FrmInterfazIncidencias
 			_incidenceData = modLMDs.Obtener_dsDeSQL(SQL, "ExtraccionInicial", "vstEmpleados", "Generales", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
 			_dataViewSecond = New DataView(_incidenceData.Tables(19), "", "", DataViewRowState.CurrentRows)
-			_dataTableFifth = _incidenceData.Tables(20)
+			_checkerEventsTable = _incidenceData.Tables(20)
 
 		Catch ex As Exception
 			LanzarFormaDeExcepciones(ex, SQL)

@@ -21,7 +21,7 @@ Partial Public Class FrmInterfazIncidencias
         Dim vRowFecha As DataRow
         Dim vNuevaFecha As Date = "#12/30/1800#"
         ' Stays True unless every date in the period, wrapping round, was taken.
-        _boolFlag6 = True
+        _freeDateFound = True
         ' A pFecha already past the last column skips the loop and returns an empty string.
         Do Until vFecha > vFecha_Termino
             ' DataTable filter date literals take MM/dd/yyyy between # signs.
@@ -54,10 +54,10 @@ Partial Public Class FrmInterfazIncidencias
                     If vFecha > vFecha_Termino Then vFecha = vFecha_Inicio
                     If vFecha <> pFecha Then Continue Do
 
-                    ' Every date was taken: the remembered date is returned and _boolFlag6 drops
+                    ' Every date was taken: the remembered date is returned and _freeDateFound drops
                     ' to False.
                     vResult = vNuevaFecha
-                    _boolFlag6 = False
+                    _freeDateFound = False
                 Else
                     ' A date whose rows pass neither test comes back as MMddyyyy, unlike the
                     ' MM/dd/yyyy of a date with no rows.
@@ -95,14 +95,14 @@ Partial Public Class FrmInterfazIncidencias
             dgvEventosDelChecador.DataSource = New DataView(_incidenceData.Tables(1), "cveempleado = " & vIdEmpleado & vFechaINI_AMOSTRAR & "", "ordenentrada", DataViewRowState.CurrentRows)
 
         Else
-            ' With no cveempleado, the events come from _dataTableFifth for the exact date.
+            ' With no cveempleado, the events come from _checkerEventsTable for the exact date.
             ' Outside the date columns, only rows with an empty fecha_checada match.
             If dgvInterfaz.CurrentCell.ColumnIndex >= _firstColumnIndex Then
                 vFechaINI_AMOSTRAR = " And fecha_checada= #" & dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name.ToString.Substring(InStr(dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name, Environment.NewLine) + 1) & "#"
             Else : vFechaINI_AMOSTRAR = "And fecha_checada= '' "
             End If
 
-            dgvEventosDelChecador.DataSource = New DataView(_dataTableFifth, "cveempleado = " & dgvInterfaz.CurrentRow.Cells("cveempleado").Value & vFechaINI_AMOSTRAR, "ordenentrada", DataViewRowState.CurrentRows)
+            dgvEventosDelChecador.DataSource = New DataView(_checkerEventsTable, "cveempleado = " & dgvInterfaz.CurrentRow.Cells("cveempleado").Value & vFechaINI_AMOSTRAR, "ordenentrada", DataViewRowState.CurrentRows)
         End If
 
         If dgvEventosDelChecador.RowCount > 0 Then

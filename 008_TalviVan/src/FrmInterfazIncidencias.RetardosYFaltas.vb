@@ -48,7 +48,7 @@ Partial Public Class FrmInterfazIncidencias
 
     Public Sub IntegrarFilaEnTablaRets(pColumna As Integer, pFila As Integer, pIdEmpleadoRegistrado As Integer, pIdEmpleadoNOMINA As Integer, pFecha As String, pCantidad As Double, pIncidencia As String, pTipoIncidencia As String, pAplicado As String, pObservaciones As String, pMaxRetardosEnPeriodoParaNoAplicarFalta As Integer)
         Dim row As DataRow
-        row = _dataTableFourth.NewRow()
+        row = _delaysTable.NewRow()
 
         row("Columna") = pColumna
         row("Fila") = pFila
@@ -64,7 +64,7 @@ Partial Public Class FrmInterfazIncidencias
         ' first row.
         row("MaxRetardosEnPeriodoParaNoAplicarFalta") = pMaxRetardosEnPeriodoParaNoAplicarFalta
 
-        _dataTableFourth.Rows.Add(row)
+        _delaysTable.Rows.Add(row)
     End Sub
 
 
@@ -81,11 +81,11 @@ Partial Public Class FrmInterfazIncidencias
         ' an absence.
         Dim FechaInicioConst As Date = FechaInicio
 
-        If _dataTableFourth.Rows.Count <> 0 Then
-            Dim rh As DataRow = _dataTableFourth.Rows(0)
+        If _delaysTable.Rows.Count <> 0 Then
+            Dim rh As DataRow = _delaysTable.Rows(0)
             Dim cantidadPermitidaRetardosPeriodo As Integer = 0
             Dim empleadoPivote As String = CType(dgvInterfaz.Item(dgvInterfaz.Columns("EmpleadoRegistrado").Index, pFila).Value, String)
-            Dim rf() As DataRow = _dataTableFourth.Select("EmpleadoRegistrado = '" & empleadoPivote.Trim & "'")
+            Dim rf() As DataRow = _delaysTable.Select("EmpleadoRegistrado = '" & empleadoPivote.Trim & "'")
 
             Dim cantidadRetardosPeriodo As Integer = rf.Length
             If cantidadRetardosPeriodo > 0 Then

@@ -76,16 +76,16 @@ Partial Public Class FrmInterfazIncidencias
     Private _incidenceData As DataSet
     Private _dataSetSecondary As DataSet
     Private _dataSet As DataSet
-    Private _dataViewFirst As DataView
+    Private _vacationsAndDisabilitiesView As DataView
     Private _dataViewSecond As DataView
-    Private _dataViewThird As DataView
-    Private _dataViewFourth As DataView
+    Private _talviVanHistoricIncidencesView As DataView
+    Private _payrollIncidencesView As DataView
     Private IncidentTable As DataTable
     Private TimeEntryTable As DataTable
     Private _workingDataSet As DataSet
     Private SplitRowsTable As DataTable
-    Private _dataTableFourth As DataTable
-    Private _dataTableFifth As DataTable
+    Private _delaysTable As DataTable
+    Private _checkerEventsTable As DataTable
     ''' <summary>
     ''' Integer fields start at 0 and Boolean fields at False. A 0 or False read here cannot be told
     ''' apart from a value that was deliberately stored.
@@ -108,14 +108,14 @@ Partial Public Class FrmInterfazIncidencias
     Private _stringValue6 As String
     Private _stringValue7 As String
     Private _intValue4 As Integer
-    Private _boolFlag4 As Boolean
-    Private _boolFlag5 As Boolean
+    Private _cellEditingEnabled As Boolean
+    Private _canInsertDeleteIncidences As Boolean
     Private _intValue5 As Integer
     Private _stringValue8 As String
     Private _intValue6 As Integer
     Private _intValue7 As Integer
     Private _intValue8 As Integer
-    Private _boolFlag6 As Boolean
+    Private _freeDateFound As Boolean
     Private _logMessage As String
     Private _incidenciasList As String
     Private _extraNote As String
@@ -130,29 +130,29 @@ Partial Public Class FrmInterfazIncidencias
     Private _accumulatedWorkedMinutes As Integer
     Private _accumulatedDelayMinutes As Integer
     Private _intValue13 As Integer
-    Private _boolFlag8 As Boolean
+    Private _deletePeriodBeforeAdding As Boolean
     Private _boolFlag9 As Boolean
-    Private _intValue14 As Integer
-    Private _intValue15 As Integer
-    Private _intValue16 As Integer
-    Private _intValue17 As Integer
-    Private _intValue18 As Integer
-    Private _intValue19 As Integer
-    Private _intValue20 As Integer
-    Private _intValue21 As Integer
+    Private _talviVanIncidenceCount As Integer
+    Private _interfaceIncidenceCount As Integer
+    Private _payrollIncidenceCount As Integer
+    Private _dayConfirmed As Integer
+    Private _payrollDaysDeleted As Integer
+    Private _unconfirmedPayrollRows As Integer
+    Private _calculatedMismatches As Integer
+    Private _manualMismatches As Integer
     Private _incidentCount As Integer
     Private _intValue23 As Integer
     Private _focusState As Integer
-    Private _dataTableSixth As DataTable
+    Private _incidencesToSendTable As DataTable
     Private _stringValue17 As String
-    Private _boolFlag10 As Boolean
+    Private _applyInNorrivo As Boolean
     ''' <summary>
     ''' Fields typed Object accept a value of any type with no compile-time check on assignment. A
     ''' wrong type shows up only when the value is converted or used at run time.
     ''' </summary>
     Private _objectValue1 As Object
     Private _objectValue2 As Object
-    Private _objectValue3 As Object
+    Private _minutesRoundingStep As Object
     ''' <summary>
     ''' Like the other reference fields, this helper starts as Nothing, so it has to be assigned
     ''' before any of its members are called.
