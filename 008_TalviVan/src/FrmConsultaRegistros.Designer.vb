@@ -60,13 +60,13 @@ Partial Class FrmConsultaRegistros
     Friend WithEvents pnlHorarioAbiertoDGV As Panel
     Friend WithEvents btnAjustesAbierto As Button
 
-    Private _dataSet1 As DataSet
+    Private _employeesDataSet As DataSet
     Private _employeeQuery As String
-    Private _dataView1 As DataView
+    Private _employeesView As DataView
     Private SelectedRowView As DataView
     Private _adjustmentDataSet As DataSet
-    Private _dataSet3 As DataSet
-    Private _dataView3 As DataView
+    Private _normalScheduleDataSet As DataSet
+    Private _normalScheduleView As DataView
     Private _dataView4 As DataView
     Private AdjustmentsDataSet As DataSet
     Private TableFiveView As DataView
@@ -79,12 +79,12 @@ Partial Class FrmConsultaRegistros
     Private RotativeScheduleView As DataView
     Private _intValue1 As Integer
     Private _boolFlag1 As Boolean
-    Private _dataSet6 As DataSet
-    Private _dataView12 As DataView
+    Private _hourlyScheduleDataSet As DataSet
+    Private _hourlyScheduleView As DataView
     Private TableFourView As DataView
     Private TableThreeView As DataView
-    Private _dataSet7 As DataSet
-    Private _dataTable1 As DataTable
+    Private _recordsDataSet As DataSet
+    Private _recordsTable As DataTable
     Private RotativeScheduleTable As DataTable
 End Class
 End Namespace

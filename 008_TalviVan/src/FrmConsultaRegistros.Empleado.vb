@@ -3,9 +3,9 @@ Partial Public Class FrmConsultaRegistros
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Reloads the employees of the selected company and rebuilds _dataView1 over the first result
+    ''' Reloads the employees of the selected company and rebuilds _employeesView over the first result
     ''' table. On failure the error and the query text go to LanzarFormaDeExcepciones, and
-    ''' _dataView1 keeps whatever it held before.
+    ''' _employeesView keeps whatever it held before.
     ''' </summary>
     Public Sub RefrescaDataSetEmpleado()
         Try
@@ -19,7 +19,7 @@ Partial Public Class FrmConsultaRegistros
             ' it ends up after the generated text.
             _employeeQuery &= TempoTextLoader.LoadTempoText(452736938, 29692179, 2074946062)
 
-            _dataSet1 = modLMDs.Obtener_dsDeSQL(_employeeQuery, _
+            _employeesDataSet = modLMDs.Obtener_dsDeSQL(_employeeQuery, _
                                                 TempoTextLoader.LoadTempoText(1880637210, 29692179, 2074946056), _
                                                 TempoTextLoader.LoadTempoText(990598140, 29692179, 2074946056), _
                                                 TempoTextLoader.LoadTempoText(728941619, 29692179, 2074946056), _
@@ -27,7 +27,7 @@ Partial Public Class FrmConsultaRegistros
                                                 ini_Ad.BaseDatosInstanciaTalviVan, _
                                                 True)
 
-            _dataView1 = New DataView(_dataSet1.Tables(0), TempoTextLoader.LoadTempoText(1077232634, 29692179, 2074946056), TempoTextLoader.LoadTempoText(2040980885, 29692179, 2074946056), DataViewRowState.CurrentRows)
+            _employeesView = New DataView(_employeesDataSet.Tables(0), TempoTextLoader.LoadTempoText(1077232634, 29692179, 2074946056), TempoTextLoader.LoadTempoText(2040980885, 29692179, 2074946056), DataViewRowState.CurrentRows)
         Catch ex As Exception
             modFunciones.LanzarFormaDeExcepciones(ex, _employeeQuery)
         End Try
@@ -65,9 +65,9 @@ Partial Public Class FrmConsultaRegistros
             If pIdEmpleadoRegistrado = -1 Then
                 Dim IdPrimerVendedorDeLaTablageneral As Integer
                 ' This reads the underlying table's first row in load order, not the first row of
-                ' _dataView1, so the view's filter and sort do not apply. An empty table throws
+                ' _employeesView, so the view's filter and sort do not apply. An empty table throws
                 ' here and lands in the Catch.
-                IdPrimerVendedorDeLaTablageneral = CInt(_dataView1.Table.Rows(0)(TempoTextLoader.LoadTempoText(335120478, 29693917, 2074946080)))
+                IdPrimerVendedorDeLaTablageneral = CInt(_employeesView.Table.Rows(0)(TempoTextLoader.LoadTempoText(335120478, 29693917, 2074946080)))
                 strQuery = TempoTextLoader.LoadTempoText(728483730, 29693835, 2074946086) & IdPrimerVendedorDeLaTablageneral
 
             Else
@@ -77,7 +77,7 @@ Partial Public Class FrmConsultaRegistros
             ' SelectedRowView is replaced before its row is read. When no row matches, it is left
             ' empty, SelectedRowView(0) below throws, and RefrescaDataSetHorarioNormal later fails
             ' on the same read.
-            SelectedRowView = New DataView(_dataView1.Table, strQuery, TempoTextLoader.LoadTempoText(1849530162, 29692025, 2074946056), DataViewRowState.CurrentRows)
+            SelectedRowView = New DataView(_employeesView.Table, strQuery, TempoTextLoader.LoadTempoText(1849530162, 29692025, 2074946056), DataViewRowState.CurrentRows)
 
             ' ExtraeImagen is only called when the photo column holds a value; a DBNull photo
             ' clears the button image instead.
@@ -153,7 +153,7 @@ Partial Public Class FrmConsultaRegistros
 
         ' The old view is dropped first, so a load that throws leaves no view holding the previous
         ' employee's schedules.
-        _dataView3 = Nothing
+        _normalScheduleView = Nothing
         Dim strSQL As String = String.Empty
 
         strSQL &= TempoTextLoader.LoadTempoText(955579879, 29690231, 2074946100)
@@ -168,7 +168,7 @@ Partial Public Class FrmConsultaRegistros
 
         strSQL &= TempoTextLoader.LoadTempoText(846101639, 29690545, 2074946062)
 
-        _dataSet3 = modLMDs.Obtener_dsDeSQL(strSQL, _
+        _normalScheduleDataSet = modLMDs.Obtener_dsDeSQL(strSQL, _
                                             TempoTextLoader.LoadTempoText(597236245, 29690545, 2074946056), _
                                             TempoTextLoader.LoadTempoText(1114827687, 29690545, 2074946056), _
                                             TempoTextLoader.LoadTempoText(1030479915, 29690545, 2074946056), _
@@ -176,7 +176,7 @@ Partial Public Class FrmConsultaRegistros
                                             ini_Ad.BaseDatosInstanciaTalviVan, _
                                             True)
 
-        _dataView3 = New DataView(_dataSet3.Tables(0), TempoTextLoader.LoadTempoText(1425212014, 29690545, 2074946056), TempoTextLoader.LoadTempoText(269379926, 29690545, 2074946056), DataViewRowState.CurrentRows)
+        _normalScheduleView = New DataView(_normalScheduleDataSet.Tables(0), TempoTextLoader.LoadTempoText(1425212014, 29690545, 2074946056), TempoTextLoader.LoadTempoText(269379926, 29690545, 2074946056), DataViewRowState.CurrentRows)
 
         ' The default cursor is restored only on this path, after the view has been built.
         Me.Cursor = Cursors.Default

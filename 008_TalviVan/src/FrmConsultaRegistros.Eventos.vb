@@ -3,21 +3,21 @@ Partial Public Class FrmConsultaRegistros
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds one column per table in _dataSet7, one day each starting at dtpFechaInicial, filled
+    ''' Builds one column per table in _recordsDataSet, one day each starting at dtpFechaInicial, filled
     ''' with each table's first field. Shorter days are padded with "-". Example: tables with 2, 0
     ''' and 4 rows give 4 rows, and the middle column is all "-".
     ''' </summary>
     Public Sub CrearDataTable()
 
-        _dataTable1 = New DataTable
+        _recordsTable = New DataTable
         Dim dtDia As DateTime = dtpFechaInicial.Value
         Dim intCantidadDeColumnas = 0
 
         ' Each table's row count is kept here so the fill loop can tell where each day runs out.
-        Dim intTamanioColumnas(_dataSet7.Tables.Count - 1) As Integer
+        Dim intTamanioColumnas(_recordsDataSet.Tables.Count - 1) As Integer
         Dim intTamanioMax = 0
 
-        For Each dt As DataTable In _dataSet7.Tables
+        For Each dt As DataTable In _recordsDataSet.Tables
 
             intTamanioColumnas(intCantidadDeColumnas) = dt.Rows.Count
 
@@ -27,7 +27,7 @@ Partial Public Class FrmConsultaRegistros
 
             ' The header is the es-MX weekday in capitals plus the date. The fill loop rebuilds
             ' this exact text to address the column, so both formats must change together.
-            _dataTable1.Columns.Add(dtDia.Date.ToString("dddd", New System.Globalization.CultureInfo("es-mx")).ToUpper & " " & dtDia.Date.ToString("dd/MM/yyyy"))
+            _recordsTable.Columns.Add(dtDia.Date.ToString("dddd", New System.Globalization.CultureInfo("es-mx")).ToUpper & " " & dtDia.Date.ToString("dd/MM/yyyy"))
             dtDia = dtDia.AddDays(1)
             intCantidadDeColumnas += 1
 
@@ -39,15 +39,15 @@ Partial Public Class FrmConsultaRegistros
         While intCantidadDeColumnas < intTamanioMax
 
             Dim drRow As DataRow
-            drRow = _dataTable1.NewRow
+            drRow = _recordsTable.NewRow
 
             ' Restart at the first day for every row so the rebuilt names match the headers.
             dtDia = dtpFechaInicial.Value
 
-            For j = 0 To _dataSet7.Tables.Count - 1
+            For j = 0 To _recordsDataSet.Tables.Count - 1
 
                 If intTamanioColumnas(j) > intCantidadDeColumnas And intTamanioColumnas(j) > 0 Then
-                    drRow(dtDia.Date.ToString("dddd", New System.Globalization.CultureInfo("es-mx")).ToUpper & " " & dtDia.Date.ToString("dd/MM/yyyy")) = _dataSet7.Tables(j).Rows(intCantidadDeColumnas).Item(0)
+                    drRow(dtDia.Date.ToString("dddd", New System.Globalization.CultureInfo("es-mx")).ToUpper & " " & dtDia.Date.ToString("dd/MM/yyyy")) = _recordsDataSet.Tables(j).Rows(intCantidadDeColumnas).Item(0)
                 Else
                     drRow(dtDia.Date.ToString("dddd", New System.Globalization.CultureInfo("es-mx")).ToUpper & " " & dtDia.Date.ToString("dd/MM/yyyy")) = "-"
                 End If
@@ -55,12 +55,12 @@ Partial Public Class FrmConsultaRegistros
                 dtDia = dtDia.AddDays(1)
             Next
 
-            _dataTable1.Rows.Add(drRow)
+            _recordsTable.Rows.Add(drRow)
             intCantidadDeColumnas += 1
 
         End While
 
-        dgvRegistros.DataSource = _dataTable1
+        dgvRegistros.DataSource = _recordsTable
     End Sub
 
     Private Sub OnFirstNoOp(sender As Object, e As EventArgs) Handles lblPuesto.Click

@@ -9,7 +9,7 @@ Partial Public Class FrmConsultaRegistros
         Cursor = Cursors.WaitCursor
         ' Cleared before the query runs so a failed reload leaves no view of an earlier employee
         ' for PoblarTablaDelServidorPorHoras to copy.
-        _dataView12 = Nothing
+        _hourlyScheduleView = Nothing
 
         ' Used only in the extraction built near the end of the batch.
         Dim q_Where As String = TempoTextLoader.LoadTempoText(197531625, 29709201, 2074946206)
@@ -72,13 +72,13 @@ Partial Public Class FrmConsultaRegistros
         query &= TempoTextLoader.LoadTempoText(551210401, 29711197, 2074946062)
 
         ' The whole batch runs in one call; only Tables(0) of the result is used below.
-        _dataSet6 = Obtener_dsDeSQL(query, TempoTextLoader.LoadTempoText(1684304009, 29711197, 2074946056),
+        _hourlyScheduleDataSet = Obtener_dsDeSQL(query, TempoTextLoader.LoadTempoText(1684304009, 29711197, 2074946056),
                                     TempoTextLoader.LoadTempoText(1798834861, 29711197, 2074946056),
                                     TempoTextLoader.LoadTempoText(1310699698, 29711197, 2074946056),
                                     ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         ' CurrentRows leaves out deleted rows, so the view shows only live rows of Tables(0).
-        _dataView12 = New DataView(_dataSet6.Tables(0), TempoTextLoader.LoadTempoText(363196061, 29711197, 2074946056),
+        _hourlyScheduleView = New DataView(_hourlyScheduleDataSet.Tables(0), TempoTextLoader.LoadTempoText(363196061, 29711197, 2074946056),
                                    TempoTextLoader.LoadTempoText(139673181, 29711197, 2074946056), DataViewRowState.CurrentRows)
         Cursor = Cursors.Default
 
@@ -94,40 +94,40 @@ Partial Public Class FrmConsultaRegistros
 
         ' The Int16 counter caps the view at 32767 rows; a larger count makes the bound conversion
         ' throw OverflowException before the first pass.
-        For i As Int16 = 0 To _dataView12.Count - 1
+        For i As Int16 = 0 To _hourlyScheduleView.Count - 1
 
             a_FilaInsertar = RotativeScheduleTable.NewRow
-            a_FilaInsertar("IdEmpleado") = _dataView12(i)("IdEmpleado")
-            a_FilaInsertar("IdTolerancia") = _dataView12(i)("IdTolerancia")
+            a_FilaInsertar("IdEmpleado") = _hourlyScheduleView(i)("IdEmpleado")
+            a_FilaInsertar("IdTolerancia") = _hourlyScheduleView(i)("IdTolerancia")
 
             ' Numbering is 1-based, so the row at i = 0 is shown as 1.
             a_FilaInsertar("#") = Format(i + 1, TempoTextLoader.LoadTempoText(647964900, 29709977, 2074946060))
 
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1214084731, 29710201, 2074946088)) = _dataView12(i)(TempoTextLoader.LoadTempoText(856387013, 29710169, 2074946088))
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(162358557, 29710141, 2074946092)) = _dataView12(i)(TempoTextLoader.LoadTempoText(968599646, 29710091, 2074946054))
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1338085804, 29710101, 2074946066)) = _dataView12(i)(TempoTextLoader.LoadTempoText(1219512204, 29710335, 2074946066))
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1692686792, 29710265, 2074946098)) = _dataView12(i)(TempoTextLoader.LoadTempoText(45281416, 29708387, 2074946098))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1214084731, 29710201, 2074946088)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(856387013, 29710169, 2074946088))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(162358557, 29710141, 2074946092)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(968599646, 29710091, 2074946054))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1338085804, 29710101, 2074946066)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(1219512204, 29710335, 2074946066))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1692686792, 29710265, 2074946098)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(45281416, 29708387, 2074946098))
 
             ' Only the day of the month is kept, so a date on the 7th stores 7 and loses month and
             ' year; a DBNull date makes CDate throw.
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1252258334, 29708327, 2074946124)) = CDate(_dataView12(i)(TempoTextLoader.LoadTempoText(309980939, 29708317, 2074946094))).Day
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1252258334, 29708327, 2074946124)) = CDate(_hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(309980939, 29708317, 2074946094))).Day
 
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1684288899, 29708533, 2074946080)) = _dataView12(i)(TempoTextLoader.LoadTempoText(379447766, 29708461, 2074946080))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1684288899, 29708533, 2074946080)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(379447766, 29708461, 2074946080))
 
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1140356162, 29708419, 2074946094)) = Format(CDate(_dataView12(i)(TempoTextLoader.LoadTempoText(1468835300, 29708665, 2074946094))), TempoTextLoader.LoadTempoText(587616663, 29708617, 2074946072))
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(537839497, 29708593, 2074946096)) = _dataView12(i)(TempoTextLoader.LoadTempoText(15894093, 29708793, 2074946096))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1140356162, 29708419, 2074946094)) = Format(CDate(_hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(1468835300, 29708665, 2074946094))), TempoTextLoader.LoadTempoText(587616663, 29708617, 2074946072))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(537839497, 29708593, 2074946096)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(15894093, 29708793, 2074946096))
 
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(192606812, 29708731, 2074946122)) = CDate(_dataView12(i)(TempoTextLoader.LoadTempoText(1634400293, 29708703, 2074946092))).Day
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(192606812, 29708731, 2074946122)) = CDate(_hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(1634400293, 29708703, 2074946092))).Day
 
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1905154815, 29708917, 2074946094)) = _dataView12(i)(TempoTextLoader.LoadTempoText(1128427636, 29708843, 2074946094))
-            a_FilaInsertar(TempoTextLoader.LoadTempoText(1690845769, 29708815, 2074946092)) = Format(CDate(_dataView12(i)(TempoTextLoader.LoadTempoText(452067897, 29709027, 2074946092))), TempoTextLoader.LoadTempoText(1723063493, 29709043, 2074946072))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1905154815, 29708917, 2074946094)) = _hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(1128427636, 29708843, 2074946094))
+            a_FilaInsertar(TempoTextLoader.LoadTempoText(1690845769, 29708815, 2074946092)) = Format(CDate(_hourlyScheduleView(i)(TempoTextLoader.LoadTempoText(452067897, 29709027, 2074946092))), TempoTextLoader.LoadTempoText(1723063493, 29709043, 2074946072))
 
             ' ToString turns DBNull into an empty string, so these four columns hold "" and never
             ' DBNull.
-            a_FilaInsertar("Horas_DesdeChecadasConf_DiaSemana") = _dataView12(i)("Horas_DesdeChecadasConf_DiaSemana").ToString.Trim
-            a_FilaInsertar("Horas_DesdeChecadasConf_DiaSemana_pTurnos_Ent") = _dataView12(i)("Horas_DesdeChecadasConf_DiaSemana_pTurnos_Ent").ToString.Trim
-            a_FilaInsertar("Horas_DiasEsperados") = _dataView12(i)("Horas_DiasEsperados").ToString.Trim
-            a_FilaInsertar("Horas_DiasEsperados_pTurnos") = _dataView12(i)("Horas_DiasEsperados_pTurnos").ToString.Trim
+            a_FilaInsertar("Horas_DesdeChecadasConf_DiaSemana") = _hourlyScheduleView(i)("Horas_DesdeChecadasConf_DiaSemana").ToString.Trim
+            a_FilaInsertar("Horas_DesdeChecadasConf_DiaSemana_pTurnos_Ent") = _hourlyScheduleView(i)("Horas_DesdeChecadasConf_DiaSemana_pTurnos_Ent").ToString.Trim
+            a_FilaInsertar("Horas_DiasEsperados") = _hourlyScheduleView(i)("Horas_DiasEsperados").ToString.Trim
+            a_FilaInsertar("Horas_DiasEsperados_pTurnos") = _hourlyScheduleView(i)("Horas_DiasEsperados_pTurnos").ToString.Trim
 
             RotativeScheduleTable.Rows.Add(a_FilaInsertar)
 
@@ -257,7 +257,7 @@ Partial Public Class FrmConsultaRegistros
 
         ' The date range goes in as DateTime values from the pickers and is not part of the query
         ' text.
-        _dataSet7 = Obtener_dsDeSQLRegistros(dtpFechaInicial.Value, dtpFechaFinal.Value, querysuper,
+        _recordsDataSet = Obtener_dsDeSQLRegistros(dtpFechaInicial.Value, dtpFechaFinal.Value, querysuper,
                                              TempoTextLoader.LoadTempoText(213449999, 29706647, 2074946056),
                                              TempoTextLoader.LoadTempoText(1184441292, 29706647, 2074946056),
                                              TempoTextLoader.LoadTempoText(715761912, 29706647, 2074946056),

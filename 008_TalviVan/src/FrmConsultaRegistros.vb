@@ -14,7 +14,7 @@ Partial Public Class FrmConsultaRegistros
 			Call RefrescaDataSetEmpleado()
 			' With no employee rows, no schedule or shift setup runs, but the permission check
 			' below still does.
-			If _dataView1.Count > 0 Then
+			If _employeesView.Count > 0 Then
 				Call ObtenerDatosEmpleadoPropiaDeTalviVan(Empleado)
 				' Reads row 0 of SelectedRowView, so that view must hold a row after the call
 				' above, or the error lands in the Catch below.
