@@ -121,7 +121,7 @@ Partial Public Class FrmAsistencias
             st_QueryBusc = st_QueryBusc & SeleccionaQuery("CargarUsuariosComedor")
         End If
 
-        _dataSetAsistencias = Obtener_dsDeSQL(st_QueryBusc,
+        _dataSetEmpleados = Obtener_dsDeSQL(st_QueryBusc,
                               "Usuario",
                               "Tabla",
                               "Usuario",
@@ -131,19 +131,19 @@ Partial Public Class FrmAsistencias
 
         ' The view has no row filter and sorts by Codigo. CurrentRows leaves out rows deleted from
         ' the table.
-        _dataViewAsistencias = New DataView(_dataSetAsistencias.Tables(0),
+        _dataViewEmpleados = New DataView(_dataSetEmpleados.Tables(0),
                                      "",
                                     "Codigo",
                                      DataViewRowState.CurrentRows)
 
-        dgvEmpleados.DataSource = _dataViewAsistencias
+        dgvEmpleados.DataSource = _dataViewEmpleados
 
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvEmpleados, "AsistenciasManuales")
         ' Columns are taken by position, so the employee query must keep these fields at ordinals
         ' 1, 2 and 3.
-        txtCodigo.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetAsistencias.Tables(0), 1)
-        txtNombre.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetAsistencias.Tables(0), 2)
-        txtPIN.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetAsistencias.Tables(0), 3)
+        txtCodigo.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetEmpleados.Tables(0), 1)
+        txtNombre.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetEmpleados.Tables(0), 2)
+        txtPIN.AutoCompleteCustomSource = ConvierteColumnaEnFuente(_dataSetEmpleados.Tables(0), 3)
 
         ' The guard is needed because Rows(0) throws on an empty grid. Cells(2) is also positional
         ' and depends on the grid's column layout.
@@ -186,7 +186,7 @@ Partial Public Class FrmAsistencias
         lsp_Parametros.Add(New SqlParameter("WhatsApp", tsmiFiltroWhatsApp.Checked.ToString))
 
         ' Each call replaces the previous result, and LoadAttendanceGrids reads this field.
-        _dataSetAuxiliar = EjecutaConsulta(st_QueryBusc, lsp_Parametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
+        _dataSetChecadas = EjecutaConsulta(st_QueryBusc, lsp_Parametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
 
         LoadAttendanceGrids()
     End Sub

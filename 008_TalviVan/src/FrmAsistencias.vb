@@ -114,14 +114,14 @@ Partial Public Class FrmAsistencias
     ''' Both data sets start as Nothing and stay so until assigned. Any code that reads them before
     ''' loading must check for Nothing.
     ''' </summary>
-    Private _dataSetAsistencias As DataSet
-    Private _dataSetAuxiliar As DataSet
+    Private _dataSetEmpleados As DataSet
+    Private _dataSetChecadas As DataSet
 
     ''' <summary>
     ''' The views, unlike the data sets, are created with the form, so the view fields themselves
     ''' are never Nothing. They show no rows until given a table.
     ''' </summary>
-    Private _dataViewAsistencias As New DataView
+    Private _dataViewEmpleados As New DataView
     Private _dataViewAuxiliar As New DataView
 
     ''' <summary>
