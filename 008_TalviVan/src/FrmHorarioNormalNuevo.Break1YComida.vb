@@ -46,29 +46,29 @@ Partial Public Class FrmHorarioNormalNuevo
         ' The flag alone holds the first break's on/off state, so each click inverts it. The
         ' panel, the button colour and all seven day checkboxes then follow the new value. Tab 0
         ' is selected on every click, whether switching on or off.
-        _validationFlagTwo = Not _validationFlagTwo : Me.pnlBreak1.Enabled = _validationFlagTwo : Me.btnBreak1.BackColor = IIf(_validationFlagTwo, Color.LightSteelBlue, Color.White) : tabControl.SelectedIndex = 0
+        _break1Enabled = Not _break1Enabled : Me.pnlBreak1.Enabled = _break1Enabled : Me.btnBreak1.BackColor = IIf(_break1Enabled, Color.LightSteelBlue, Color.White) : tabControl.SelectedIndex = 0
         ' Every day is forced to the same state, overwriting any per-day choice. CheckedChanged is
         ' raised only for boxes whose value actually changes.
-        Me.chkLunesAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkMartesAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkMiercolesAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkJuevesAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkViernesAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkSabadoAplicarBreak1.Checked = _validationFlagTwo
-        Me.chkDomingoAplicarBreak1.Checked = _validationFlagTwo
+        Me.chkLunesAplicarBreak1.Checked = _break1Enabled
+        Me.chkMartesAplicarBreak1.Checked = _break1Enabled
+        Me.chkMiercolesAplicarBreak1.Checked = _break1Enabled
+        Me.chkJuevesAplicarBreak1.Checked = _break1Enabled
+        Me.chkViernesAplicarBreak1.Checked = _break1Enabled
+        Me.chkSabadoAplicarBreak1.Checked = _break1Enabled
+        Me.chkDomingoAplicarBreak1.Checked = _break1Enabled
     End Sub
 
     Private Sub ToggleMealBreak(sender As Object, e As EventArgs)
-        ' Same pattern as ToggleBreak1, but driven by _validationFlagFour for the meal break, and
+        ' Same pattern as ToggleBreak1, but driven by _mealBreakEnabled for the meal break, and
         ' it selects tab 1.
-        _validationFlagFour = Not _validationFlagFour : Me.pnlComida.Enabled = _validationFlagFour : Me.btnComida.BackColor = IIf(_validationFlagFour, Color.LightSteelBlue, Color.White) : tabControl.SelectedIndex = 1
-        Me.chkLunesAplicarComida.Checked = _validationFlagFour
-        Me.chkMartesAplicarComida.Checked = _validationFlagFour
-        Me.chkMiercolesAplicarComida.Checked = _validationFlagFour
-        Me.chkJuevesAplicarComida.Checked = _validationFlagFour
-        Me.chkViernesAplicarComida.Checked = _validationFlagFour
-        Me.chkSabadoAplicarComida.Checked = _validationFlagFour
-        Me.chkDomingoAplicarComida.Checked = _validationFlagFour
+        _mealBreakEnabled = Not _mealBreakEnabled : Me.pnlComida.Enabled = _mealBreakEnabled : Me.btnComida.BackColor = IIf(_mealBreakEnabled, Color.LightSteelBlue, Color.White) : tabControl.SelectedIndex = 1
+        Me.chkLunesAplicarComida.Checked = _mealBreakEnabled
+        Me.chkMartesAplicarComida.Checked = _mealBreakEnabled
+        Me.chkMiercolesAplicarComida.Checked = _mealBreakEnabled
+        Me.chkJuevesAplicarComida.Checked = _mealBreakEnabled
+        Me.chkViernesAplicarComida.Checked = _mealBreakEnabled
+        Me.chkSabadoAplicarComida.Checked = _mealBreakEnabled
+        Me.chkDomingoAplicarComida.Checked = _mealBreakEnabled
     End Sub
 
 End Class

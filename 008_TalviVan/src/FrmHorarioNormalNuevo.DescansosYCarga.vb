@@ -10,18 +10,18 @@ Partial Public Class FrmHorarioNormalNuevo
 
 
     ''' <summary>
-    ''' Break 1 length in seconds for Sunday. The check on _validationFlagOne skips the work until
+    ''' Break 1 length in seconds for Sunday. The check on _formLoaded skips the work until
     ''' HandleFormLoad has set it, so value changes made while the form is still being built do not
     ''' recompute. DateDiff counts seconds from entry to exit: 10:00 to 10:15 gives 900. An exit
     ''' before the entry gives a negative count.
     ''' </summary>
     Private Sub RecalculateSundayBreak1Duration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            ' _entryLimits holds break 1 lengths by day, 0 for Monday to 6 for Sunday, so index 6
+        If _formLoaded Then
+            ' _break1SecondsByDay holds break 1 lengths by day, 0 for Monday to 6 for Sunday, so index 6
             ' is Sunday.
-            _entryLimits(6) = DateDiff(DateInterval.Second, dtpDomingoBreak1Entrada.Value, dtpDomingoBreak1Salida.Value)
-            lblDomingoDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_entryLimits(6))
+            _break1SecondsByDay(6) = DateDiff(DateInterval.Second, dtpDomingoBreak1Entrada.Value, dtpDomingoBreak1Salida.Value)
+            lblDomingoDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_break1SecondsByDay(6))
 
             ' The day's label is refreshed only after the stored length changes, so it reads the
             ' new value.
@@ -34,33 +34,33 @@ Partial Public Class FrmHorarioNormalNuevo
     ''' </summary>
     Private Sub RecalculateSaturdayBreak1Duration(ByVal sender As System.Windows.Forms.DateTimePicker, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryLimits(5) = DateDiff(DateInterval.Second, dtpSabadoBreak1Entrada.Value, dtpSabadoBreak1Salida.Value)
-            lblSabadoDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_entryLimits(5))
+        If _formLoaded Then
+            _break1SecondsByDay(5) = DateDiff(DateInterval.Second, dtpSabadoBreak1Entrada.Value, dtpSabadoBreak1Salida.Value)
+            lblSabadoDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_break1SecondsByDay(5))
             UpdateSabadoDuration()
         End If
     End Sub
 
     Private Sub RecalculateFridayBreak1Duration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryLimits(4) = DateDiff(DateInterval.Second, dtpViernesBreak1Entrada.Value, dtpViernesBreak1Salida.Value)
-            lblViernesDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_entryLimits(4))
+        If _formLoaded Then
+            _break1SecondsByDay(4) = DateDiff(DateInterval.Second, dtpViernesBreak1Entrada.Value, dtpViernesBreak1Salida.Value)
+            lblViernesDuracionBreak1.Text = ConvertirSegundosEnHorasMinutosString(_break1SecondsByDay(4))
 
             UpdateViernesDuration()
         End If
     End Sub
 
     ''' <summary>
-    ''' Meal length in seconds for Monday, kept in _entryOffsets with the same day order as
-    ''' _entryLimits (0 Monday to 6 Sunday). Like the break handlers, it does nothing before
+    ''' Meal length in seconds for Monday, kept in _mealSecondsByDay with the same day order as
+    ''' _break1SecondsByDay (0 Monday to 6 Sunday). Like the break handlers, it does nothing before
     ''' HandleFormLoad.
     ''' </summary>
     Private Sub RecalculateMondayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(0) = DateDiff(DateInterval.Second, dtpLunesComidaEntrada.Value, dtpLunesComidaSalida.Value)
-            lblLunesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(0))
+        If _formLoaded Then
+            _mealSecondsByDay(0) = DateDiff(DateInterval.Second, dtpLunesComidaEntrada.Value, dtpLunesComidaSalida.Value)
+            lblLunesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(0))
 
             UpdateLunesDuration()
         End If
@@ -68,9 +68,9 @@ Partial Public Class FrmHorarioNormalNuevo
 
     Private Sub RecalculateTuesdayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(1) = DateDiff(DateInterval.Second, dtpMartesComidaEntrada.Value, dtpMartesComidaSalida.Value)
-            lblMartesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(1))
+        If _formLoaded Then
+            _mealSecondsByDay(1) = DateDiff(DateInterval.Second, dtpMartesComidaEntrada.Value, dtpMartesComidaSalida.Value)
+            lblMartesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(1))
 
             UpdateMartesDuration()
         End If
@@ -78,9 +78,9 @@ Partial Public Class FrmHorarioNormalNuevo
 
     Private Sub RecalculateWednesdayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(2) = DateDiff(DateInterval.Second, dtpMiercolesComidaEntrada.Value, dtpMiercolesComidaSalida.Value)
-            lblMiercolesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(2))
+        If _formLoaded Then
+            _mealSecondsByDay(2) = DateDiff(DateInterval.Second, dtpMiercolesComidaEntrada.Value, dtpMiercolesComidaSalida.Value)
+            lblMiercolesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(2))
 
             UpdateMiercolesDuration()
         End If
@@ -88,9 +88,9 @@ Partial Public Class FrmHorarioNormalNuevo
 
     Private Sub RecalculateThursdayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(3) = DateDiff(DateInterval.Second, dtpJuevesComidaEntrada.Value, dtpJuevesComidaSalida.Value)
-            lblJuevesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(3))
+        If _formLoaded Then
+            _mealSecondsByDay(3) = DateDiff(DateInterval.Second, dtpJuevesComidaEntrada.Value, dtpJuevesComidaSalida.Value)
+            lblJuevesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(3))
 
             UpdateJuevesDuration()
         End If
@@ -98,18 +98,18 @@ Partial Public Class FrmHorarioNormalNuevo
 
     Private Sub RecalculateFridayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(4) = DateDiff(DateInterval.Second, dtpViernesComidaEntrada.Value, dtpViernesComidaSalida.Value)
-            lblViernesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(4))
+        If _formLoaded Then
+            _mealSecondsByDay(4) = DateDiff(DateInterval.Second, dtpViernesComidaEntrada.Value, dtpViernesComidaSalida.Value)
+            lblViernesDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(4))
             UpdateViernesDuration()
         End If
     End Sub
 
     Private Sub RecalculateSaturdayMealDuration(ByVal sender As System.Windows.Forms.DateTimePicker, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(5) = DateDiff(DateInterval.Second, dtpSabadoComidaEntrada.Value, dtpSabadoComidaSalida.Value)
-            lblSabadoDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(5))
+        If _formLoaded Then
+            _mealSecondsByDay(5) = DateDiff(DateInterval.Second, dtpSabadoComidaEntrada.Value, dtpSabadoComidaSalida.Value)
+            lblSabadoDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(5))
 
             UpdateSabadoDuration()
         End If
@@ -117,9 +117,9 @@ Partial Public Class FrmHorarioNormalNuevo
 
     Private Sub RecalculateSundayMealDuration(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _validationFlagOne Then
-            _entryOffsets(6) = DateDiff(DateInterval.Second, dtpDomingoComidaEntrada.Value, dtpDomingoComidaSalida.Value)
-            lblDomingoDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_entryOffsets(6))
+        If _formLoaded Then
+            _mealSecondsByDay(6) = DateDiff(DateInterval.Second, dtpDomingoComidaEntrada.Value, dtpDomingoComidaSalida.Value)
+            lblDomingoDuracionComida.Text = ConvertirSegundosEnHorasMinutosString(_mealSecondsByDay(6))
             UpdateDomingoDuration()
         End If
     End Sub
@@ -358,7 +358,7 @@ Partial Public Class FrmHorarioNormalNuevo
     ''' The flag is set first, so duration handlers start recomputing only once the form has loaded.
     ''' </summary>
     Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        _validationFlagOne = True
+        _formLoaded = True
 
         ' Only the shift pickers get their own Name copied into AccessibleDescription. Break and
         ' meal pickers keep their designer value.
@@ -382,32 +382,32 @@ Partial Public Class FrmHorarioNormalNuevo
     ''' <summary>
     ''' Counts number-pad digits typed into the break 2 pickers. After the second digit it sends ":"
     ''' to move to the minutes. After the fourth it sends a space and starts over. Typing 0, 8, 3, 0
-    ''' gives 08, then ":", then 30, then a space. _selectedIndex is one field shared by every
+    ''' gives 08, then ":", then 30, then a space. _numPadDigitsTyped is one field shared by every
     ''' picker in the list, so a count begun in one picker carries over to the next.
     ''' </summary>
     Private Sub HandleShortcutKeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dtpDomingoBreak2Entrada.KeyDown, dtpLunesBreak2Entrada.KeyDown, dtpLunesBreak2Salida.KeyDown, dtpMiercolesBreak2Entrada.KeyDown, dtpMiercolesBreak2Salida.KeyDown, dtpMartesBreak2Entrada.KeyDown, dtpMartesBreak2Salida.KeyDown, dtpJuevesBreak2Entrada.KeyDown, dtpJuevesBreak2Salida.KeyDown, dtpViernesBreak2Entrada.KeyDown, dtpViernesBreak2Salida.KeyDown, dtpSabadoBreak2Entrada.KeyDown, dtpSabadoBreak2Salida.KeyDown
         ' Only NumPad0 to NumPad9 are counted. Digits from the main keyboard row fall to the
         ' branch below.
         If (e.KeyCode >= Keys.NumPad0) And (e.KeyCode <= Keys.NumPad9) Then
-            _selectedIndex += 1
-            Select Case _selectedIndex
+            _numPadDigitsTyped += 1
+            Select Case _numPadDigitsTyped
                 Case 2
                     SendKeys.Send(":")
                 Case 4
                     SendKeys.Send(" ")
-                    _selectedIndex = 0
+                    _numPadDigitsTyped = 0
             End Select
 
         Else
             ' Not applies to the first comparison only, so this is true for every key except
             ' Right. Any other key, Left included, starts the count again.
             If Not e.KeyCode = Keys.Right Or e.KeyCode = Keys.Left Then
-                _selectedIndex = 0
+                _numPadDigitsTyped = 0
             End If
             ' Right jumps to the minutes field, so the count is set as if two digits had been
             ' typed. Two more digits then finish the entry.
             If e.KeyCode = Keys.Right Then
-                _selectedIndex = 2
+                _numPadDigitsTyped = 2
             End If
         End If
     End Sub

@@ -5,17 +5,17 @@ Partial Public Class FrmHorarioNormalNuevo
     Inherits Form
 
     Private _components As IContainer
-    Private _validationFlagOne As Boolean = False
-    Private _validationFlagTwo As Boolean = False
-    Private _validationFlagThree As Boolean = False
-    Private _validationFlagFour As Boolean = False
-    Private _selectedIndex As Integer = 0
+    Private _formLoaded As Boolean = False
+    Private _break1Enabled As Boolean = False
+    Private _break2Enabled As Boolean = False
+    Private _mealBreakEnabled As Boolean = False
+    Private _numPadDigitsTyped As Integer = 0
     ''' <summary>
     ''' Upper bound 7 gives eight elements, indexes 0 to 7.
     ''' </summary>
-    Private _entryCounts(7) As Integer
-    Private _entryLimits(7) As Integer
-    Private _entryOffsets(7) As Integer
+    Private _shiftSecondsByDay(7) As Integer
+    Private _break1SecondsByDay(7) As Integer
+    Private _mealSecondsByDay(7) As Integer
     Private _entryWeights(7) As Integer
 
     Public Sub New(ByVal pIdHorarioMaestro As Integer)
