@@ -25,7 +25,7 @@ Partial Public Class FrmHorariosAjustes
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1572287933, 1578513406, 1293714701)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(682270192, 1578513394, 1293714785)
 
-        For intFila As Integer = 0 To fzi.Count - 1
+        For intFila As Integer = 0 To _vistaTurnos.Count - 1
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1840730813, 1578513200, 1293714779)
 
             If chkDDDT.Checked Then
@@ -58,27 +58,27 @@ Partial Public Class FrmHorariosAjustes
                 strToleranciaSalidaBT = ResourceTextDecoder3.FetchEmbeddedText(2126562659, 1578512952, 1293714785)
             End If
 
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(245849502, 1578512936, 1293714805) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(84466753, 1578512974, 1293714755)) &
-                ResourceTextDecoder3.FetchEmbeddedText(186284686, 1578513006, 1293714757) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1987696570, 1578512796, 1293714795)) &
-                ResourceTextDecoder3.FetchEmbeddedText(926123284, 1578512788, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1059471694, 1578512830, 1293714815)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1300184435, 1578512820, 1293714787) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1064461237, 1578512894, 1293714783)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1498118018, 1578512884, 1293714787) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1410262683, 1578512652, 1293714765)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1902019925, 1578512642, 1293714787) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(905179063, 1578512714, 1293714781)) &
-                ResourceTextDecoder3.FetchEmbeddedText(273505083, 1578512704, 1293714787) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1385090901, 1578512742, 1293714755)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1856436482, 1578512542, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(2124841414, 1578512516, 1293714803)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1091108787, 1578512592, 1293714761) & Format(CDate(fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(240037062, 1578512630, 1293714755))), ResourceTextDecoder3.FetchEmbeddedText(509545177, 1578512392, 1293714759)) &
-                ResourceTextDecoder3.FetchEmbeddedText(205095543, 1578512422, 1293714763) & Format(CDate(fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(964837353, 1578512506, 1293714753))), ResourceTextDecoder3.FetchEmbeddedText(1086293358, 1578514332, 1293714759)) &
-                ResourceTextDecoder3.FetchEmbeddedText(189642620, 1578514326, 1293714799) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1550555017, 1578514380, 1293714723)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1610095425, 1578514372, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1869348016, 1578514184, 1293714769)) &
-                ResourceTextDecoder3.FetchEmbeddedText(838143673, 1578514176, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(555425711, 1578514244, 1293714721)) &
-                ResourceTextDecoder3.FetchEmbeddedText(2064581393, 1578514300, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(903736640, 1578514062, 1293714775)) &
-                ResourceTextDecoder3.FetchEmbeddedText(2094247544, 1578514054, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(925760111, 1578514094, 1293714813)) &
-                ResourceTextDecoder3.FetchEmbeddedText(397902496, 1578514170, 1293714761) & Format(CDate(fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1107307522, 1578513938, 1293714765))), ResourceTextDecoder3.FetchEmbeddedText(1982013835, 1578513972, 1293714759)) &
-                ResourceTextDecoder3.FetchEmbeddedText(345192376, 1578513986, 1293714763) & Format(CDate(fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1572967565, 1578513816, 1293714755))), ResourceTextDecoder3.FetchEmbeddedText(799609406, 1578513850, 1293714759)) &
-                ResourceTextDecoder3.FetchEmbeddedText(637676425, 1578513844, 1293714799) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(2096987717, 1578513856, 1293714761)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1219062501, 1578513912, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(919106160, 1578513680, 1293714765)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1154860977, 1578513672, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(672955954, 1578513714, 1293714815)) &
-                ResourceTextDecoder3.FetchEmbeddedText(1898632670, 1578513698, 1293714805) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(580749132, 1578513742, 1293714809)) &
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(245849502, 1578512936, 1293714805) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(84466753, 1578512974, 1293714755)) &
+                ResourceTextDecoder3.FetchEmbeddedText(186284686, 1578513006, 1293714757) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1987696570, 1578512796, 1293714795)) &
+                ResourceTextDecoder3.FetchEmbeddedText(926123284, 1578512788, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1059471694, 1578512830, 1293714815)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1300184435, 1578512820, 1293714787) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1064461237, 1578512894, 1293714783)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1498118018, 1578512884, 1293714787) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1410262683, 1578512652, 1293714765)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1902019925, 1578512642, 1293714787) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(905179063, 1578512714, 1293714781)) &
+                ResourceTextDecoder3.FetchEmbeddedText(273505083, 1578512704, 1293714787) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1385090901, 1578512742, 1293714755)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1856436482, 1578512542, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(2124841414, 1578512516, 1293714803)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1091108787, 1578512592, 1293714761) & Format(CDate(_vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(240037062, 1578512630, 1293714755))), ResourceTextDecoder3.FetchEmbeddedText(509545177, 1578512392, 1293714759)) &
+                ResourceTextDecoder3.FetchEmbeddedText(205095543, 1578512422, 1293714763) & Format(CDate(_vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(964837353, 1578512506, 1293714753))), ResourceTextDecoder3.FetchEmbeddedText(1086293358, 1578514332, 1293714759)) &
+                ResourceTextDecoder3.FetchEmbeddedText(189642620, 1578514326, 1293714799) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1550555017, 1578514380, 1293714723)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1610095425, 1578514372, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1869348016, 1578514184, 1293714769)) &
+                ResourceTextDecoder3.FetchEmbeddedText(838143673, 1578514176, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(555425711, 1578514244, 1293714721)) &
+                ResourceTextDecoder3.FetchEmbeddedText(2064581393, 1578514300, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(903736640, 1578514062, 1293714775)) &
+                ResourceTextDecoder3.FetchEmbeddedText(2094247544, 1578514054, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(925760111, 1578514094, 1293714813)) &
+                ResourceTextDecoder3.FetchEmbeddedText(397902496, 1578514170, 1293714761) & Format(CDate(_vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1107307522, 1578513938, 1293714765))), ResourceTextDecoder3.FetchEmbeddedText(1982013835, 1578513972, 1293714759)) &
+                ResourceTextDecoder3.FetchEmbeddedText(345192376, 1578513986, 1293714763) & Format(CDate(_vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1572967565, 1578513816, 1293714755))), ResourceTextDecoder3.FetchEmbeddedText(799609406, 1578513850, 1293714759)) &
+                ResourceTextDecoder3.FetchEmbeddedText(637676425, 1578513844, 1293714799) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(2096987717, 1578513856, 1293714761)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1219062501, 1578513912, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(919106160, 1578513680, 1293714765)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1154860977, 1578513672, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(672955954, 1578513714, 1293714815)) &
+                ResourceTextDecoder3.FetchEmbeddedText(1898632670, 1578513698, 1293714805) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(580749132, 1578513742, 1293714809)) &
                 ResourceTextDecoder3.FetchEmbeddedText(938853527, 1578513734, 1293714797) & strAplicarDDDT &
                 ResourceTextDecoder3.FetchEmbeddedText(2133352923, 1578513784, 1293714791) &
                 ResourceTextDecoder3.FetchEmbeddedText(1134424261, 1578513776, 1293714797) & strAplicarPD &
@@ -90,7 +90,7 @@ Partial Public Class FrmHorariosAjustes
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(838471863, 1578513550, 1293714785)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1978768472, 1578513608, 1293714783)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(716370632, 1578513612, 1293714785)
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1509093450, 1578513604, 1293714797) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(356108458, 1578513636, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1848430572, 1578513434, 1293714787) & intIdHorarioDetalle
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1509093450, 1578513604, 1293714797) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(356108458, 1578513636, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1848430572, 1578513434, 1293714787) & intIdHorarioDetalle
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(722132677, 1578515356, 1293714919)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(88049958, 1578515344, 1293714785)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1700132084, 1578515400, 1293714733)
@@ -108,8 +108,8 @@ Partial Public Class FrmHorariosAjustes
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(419915181, 1578515658, 1293714773)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2056728943, 1578515654, 1293714793)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1166409976, 1578515486, 1293714765) & intIdHorarioMaestro
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(652839799, 1578515502, 1293714773) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(628582661, 1578515534, 1293714757))
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1678296378, 1578500928, 1293714535) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1319218542, 1578500960, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1813433933, 1578500742, 1293714755)
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(652839799, 1578515502, 1293714773) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(628582661, 1578515534, 1293714757))
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1678296378, 1578500928, 1293714535) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1319218542, 1578500960, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1813433933, 1578500742, 1293714755)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(924944260, 1578500776, 1293714807)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1363810007, 1578500810, 1293714759)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1409099924, 1578500814, 1293714785)
@@ -129,8 +129,8 @@ Partial Public Class FrmHorariosAjustes
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1578952824, 1578502582, 1293714761)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(663444501, 1578502562, 1293714793)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(398420920, 1578502650, 1293714765) & intIdHorarioMaestro
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1972146996, 1578502410, 1293714773) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1546146134, 1578502442, 1293714757))
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(198482331, 1578502188, 1293714535) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(241501406, 1578502220, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1862812380, 1578502242, 1293714755)
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1972146996, 1578502410, 1293714773) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1546146134, 1578502442, 1293714757))
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(198482331, 1578502188, 1293714535) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(241501406, 1578502220, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1862812380, 1578502242, 1293714755)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1324856450, 1578504084, 1293714807)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(810554825, 1578504118, 1293714759)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(484776154, 1578504106, 1293714785)
@@ -150,8 +150,8 @@ Partial Public Class FrmHorariosAjustes
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1573892231, 1578505858, 1293714761)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(771997318, 1578505918, 1293714793)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1038828515, 1578505942, 1293714765) & intIdHorarioMaestro
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(422434270, 1578505958, 1293714773) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1048149385, 1578505734, 1293714757))
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2482775, 1578505528, 1293714535) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1410252820, 1578505560, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(622043062, 1578505598, 1293714755)
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(422434270, 1578505958, 1293714773) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1048149385, 1578505734, 1293714757))
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2482775, 1578505528, 1293714535) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(1410252820, 1578505560, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(622043062, 1578505598, 1293714755)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1456639992, 1578505568, 1293714807)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(59911695, 1578505346, 1293714759)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(376610752, 1578505350, 1293714785)
@@ -171,8 +171,8 @@ Partial Public Class FrmHorariosAjustes
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1926174874, 1578508172, 1293714767)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(748054947, 1578508216, 1293714793)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(177183456, 1578508240, 1293714765) & intIdHorarioMaestro
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1707216374, 1578508256, 1293714773) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(146829257, 1578508032, 1293714757))
-            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(103953243, 1578507778, 1293714535) & fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(768489145, 1578507810, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1702390027, 1578507896, 1293714755)
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1707216374, 1578508256, 1293714773) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(146829257, 1578508032, 1293714757))
+            strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(103953243, 1578507778, 1293714535) & _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(768489145, 1578507810, 1293714757)) & ResourceTextDecoder3.FetchEmbeddedText(1702390027, 1578507896, 1293714755)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(513079968, 1578507882, 1293714807)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(521217339, 1578507660, 1293714759)
             strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(484738207, 1578507648, 1293714785)
@@ -180,7 +180,7 @@ Partial Public Class FrmHorariosAjustes
 
             If p_arTurnos.GetLength(0) - 1 > 0 Then
                 For intTurno As Integer = 1 To p_arTurnos.GetLength(0) - 1
-                    If fzi(intFila)(ResourceTextDecoder3.FetchEmbeddedText(736278230, 1578507684, 1293714757)) = p_arTurnos(intTurno) Then
+                    If _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(736278230, 1578507684, 1293714757)) = p_arTurnos(intTurno) Then
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1986180618, 1578507746, 1293714779)
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2053755424, 1578507614, 1293714729) & txtMinsAnterioresHoraTurnoEntrada.Text &
                             ResourceTextDecoder3.FetchEmbeddedText(98769554, 1578507408, 1293714727) & txtMinsAnterioresHoraTurnoSalida.Text &

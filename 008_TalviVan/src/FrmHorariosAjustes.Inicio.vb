@@ -43,7 +43,7 @@ Partial Public Class FrmHorariosAjustes
     End Sub
 
     ''' <summary>The shifts of the schedule in the order the shift grid shows them.</summary>
-    Private ReadOnly Property fzi As DataView
+    Private ReadOnly Property _vistaTurnos As DataView
         Get
             Return _horariosTable.DefaultView
         End Get
