@@ -112,69 +112,69 @@ SaltaConProcesos:
 	''' <summary>
 	''' Focus never stays on these fields; it is sent to the entry day combo.
 	''' </summary>
-	Private Sub FocusEntryDayAfterDelay(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxZero.GotFocus, TextBoxThree.GotFocus, TextBoxSix.GotFocus, TextBoxEight.GotFocus
+	Private Sub FocusEntryDay(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxZero.GotFocus, TextBoxThree.GotFocus, TextBoxSix.GotFocus, TextBoxEight.GotFocus
 		cmbDiaEntradaTurno.Focus()
 	End Sub
 
-	Private Sub ShowStatusOnEnter(sender As Object, e As EventArgs) Handles txtHorario.GotFocus
+	Private Sub ShowHintForHorario(sender As Object, e As EventArgs) Handles txtHorario.GotFocus
 		tsslMensaje.Text = Constantes_Sistema.MensajeCodigoGrupoNatural
 	End Sub
 
-	Private Sub ShowStatusOnLeave(sender As Object, e As EventArgs) Handles cmbTipoTurno.GotFocus
+	Private Sub ShowHintForTipoTurno(sender As Object, e As EventArgs) Handles cmbTipoTurno.GotFocus
 		tsslMensaje.Text = Constantes_Sistema.MensajeTipoTurno
 	End Sub
 
-	Private Sub ShowStatusOnValidating(sender As Object, e As EventArgs) Handles dtpSalidaTurno.GotFocus
+	Private Sub ShowHintForExitTime(sender As Object, e As EventArgs) Handles dtpSalidaTurno.GotFocus
 		tsslMensaje.Text = Constantes_Sistema.MensajeSalidaTurno
 	End Sub
 
-	Private Sub ShowStatusOnTextChanged(sender As Object, e As EventArgs) Handles cmbAplicaTurno.GotFocus
+	Private Sub ShowHintForAplicaTurno(sender As Object, e As EventArgs) Handles cmbAplicaTurno.GotFocus
 		tsslMensaje.Text = Constantes_Sistema.MensajeAplicaTurno
 	End Sub
 
-	Private Sub ShowStatusOnClick(sender As Object, e As EventArgs) Handles cmbDiaEntradaTurno.GotFocus
+	Private Sub ShowHintForEntryDay(sender As Object, e As EventArgs) Handles cmbDiaEntradaTurno.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeEntradaTurno
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnDoubleClick(sender As Object, e As EventArgs) Handles cmbDiaSalidaTurno.GotFocus
+	Private Sub ShowHintForExitDay(sender As Object, e As EventArgs) Handles cmbDiaSalidaTurno.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeSalidaTurno
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnActivate(sender As Object, e As EventArgs) Handles cmbAplicaComida.GotFocus
+	Private Sub ShowHintForAplicaComida(sender As Object, e As EventArgs) Handles cmbAplicaComida.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeAplicaComida
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnDeactivate(sender As Object, e As EventArgs) Handles cmbDiaEntradaComida.GotFocus
+	Private Sub ShowHintForMealEntryDay(sender As Object, e As EventArgs) Handles cmbDiaEntradaComida.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeEntradaTurno
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnResize(sender As Object, e As EventArgs) Handles cmbDiaSalidaComida.GotFocus
+	Private Sub ShowHintForMealExitDay(sender As Object, e As EventArgs) Handles cmbDiaSalidaComida.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeSalidaTurno
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnPaint(sender As Object, e As EventArgs) Handles dtpEntradaComida.GotFocus
+	Private Sub ShowHintForMealEntryTime(sender As Object, e As EventArgs) Handles dtpEntradaComida.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeEntradaComida
 			Exit While
 		End While
 	End Sub
 
-	Private Sub ShowStatusOnLoad(sender As Object, e As EventArgs) Handles dtpSalidaComida.GotFocus
+	Private Sub ShowHintForMealExitTime(sender As Object, e As EventArgs) Handles dtpSalidaComida.GotFocus
 		While True
 			tsslMensaje.Text = Constantes_Sistema.MensajeSalidaComida
 			Exit While
@@ -203,7 +203,7 @@ SaltaConProcesos:
 		cmbAplicaTurno.Focus()
 	End Sub
 
-	Private Sub FocusApplyShiftOnLoad(sender As Object, e As EventArgs) Handles txtHorasLaboralesDelDia.GotFocus
+	Private Sub FocusApplyShiftFromLaborHours(sender As Object, e As EventArgs) Handles txtHorasLaboralesDelDia.GotFocus
 		While True
 			cmbAplicaTurno.Focus()
 			Exit While

@@ -65,7 +65,7 @@ Partial Public Class FrmHorariosNormales
                         End If
 
                         If strModo = cModoNuevoRegistro Then strModo = cModoCambiarRegistro
-                        _currentPage = intIdHorarioMaestro
+                        _idHorarioMaestroAnterior = intIdHorarioMaestro
                         intIdHorarioMaestro = lngResultado
                         RefrescaDataSet()
                         PoblarTablaDelServidor()
@@ -102,7 +102,7 @@ Partial Public Class FrmHorariosNormales
                             Dim dtHoraDeRegistro, dtHoraSalidaHorario, dtHoraIniciaHorario As Date
 
                             Dim strLunesDeLaSemana As String = String.Empty
-                            For Each dr As DataRow In Obtener_dsDeSQL("select top " & CStr(_currentPage) & " A.IdEmpleado,left(convert(varchar,A.HoraFecha,103),10) HoraFecha,A.Modo,            " _
+                            For Each dr As DataRow In Obtener_dsDeSQL("select top " & CStr(_idHorarioMaestroAnterior) & " A.IdEmpleado,left(convert(varchar,A.HoraFecha,103),10) HoraFecha,A.Modo,            " _
                                                                                & "             Convert(datetime,convert(varchar,C.LunesDeLaSemana,103)  ,103 ) LunesDeLaSemana    " _
                                                                                & "from            Asistencias A     " _
                                                                                & "left join       Horarios B on A.IdHorarioMaestro=B.IdHorarioMaestro        " _
@@ -204,7 +204,7 @@ Partial Public Class FrmHorariosNormales
                                             strHoras = CStr(dtHoraSalidaHorario.Hour) & ":" & CStr(dtHoraSalidaHorario.Minute) & ":" & CStr(dtHoraSalidaHorario.Second)
                                             Dim dtHoraSalidaHorarioComodin As Date = CDate(CStr(dtHoraDeRegistro.Date) & " " & strHoras)
 
-                                            Ejecutar_Afectacion("" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "          ClaveHorario= '" & Format(dtHoraSalidaHorarioComodin, cFormatoDeFechaCorta) & "" & CStr(lngResultado) & "" & CStr(_currentPage) & "     and      IdEmpleado=" & CStr(intIdEmpleado) & "" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "",
+                                            Ejecutar_Afectacion("" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "          ClaveHorario= '" & Format(dtHoraSalidaHorarioComodin, cFormatoDeFechaCorta) & "" & CStr(lngResultado) & "" & CStr(_idHorarioMaestroAnterior) & "     and      IdEmpleado=" & CStr(intIdEmpleado) & "" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "",
                                                                 ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, cNombreDelModuloReloj, True)
 
                                         Else
@@ -225,7 +225,7 @@ Partial Public Class FrmHorariosNormales
                                             strHora = CStr(dtHoraSalidaHorario.Hour) & ":" & CStr(dtHoraSalidaHorario.Minute) & ":" & CStr(dtHoraSalidaHorario.Second)
                                             Dim dtHoraSalidaHorarioComodinAsistencia As Date = CDate(CStr(dtHoraDeRegistro.Date) & " " & strHora)
 
-                                            Ejecutar_Afectacion("" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "          ClaveHorario= '" & Format(dtHoraSalidaHorarioComodinAsistencia, cFormatoDeFechaCorta) & "" & CStr(lngResultado) & "" & CStr(_currentPage) & "     and      IdEmpleado=" & CStr(intIdEmpleado) & "" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "",
+                                            Ejecutar_Afectacion("" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "          ClaveHorario= '" & Format(dtHoraSalidaHorarioComodinAsistencia, cFormatoDeFechaCorta) & "" & CStr(lngResultado) & "" & CStr(_idHorarioMaestroAnterior) & "     and      IdEmpleado=" & CStr(intIdEmpleado) & "" & Format(dtFechaAsistencia, cFormatoDeFechaCorta) & "",
                                                                 ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, cNombreDelModuloReloj, True)
                                         End If
                                     End If

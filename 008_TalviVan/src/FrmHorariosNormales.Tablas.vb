@@ -41,8 +41,8 @@ Partial Public Class FrmHorariosNormales
         lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(640576928, 458385539, 1887239659), ResourceStringDecoder52.Decode(214819331, 458385539, 1887239669), ResourceStringDecoder52.Decode(937360967, 458385659, 1887239661), ini_Ad.NombreDelSistemaChecador)
         lssSQL = lssSQL & ResourceStringDecoder52.Decode(1824431990, 458385661, 1887239667)
         ' This statement depends on the machine's local date at the moment of the call and on
-        ' _currentPage. _currentPage is 0 until something assigns it.
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1739405440, 458385625, 1887239657), ResourceStringDecoder52.Decode(1945475912, 458385525, 1887239593) & Format(Today.Date, ResourceStringDecoder52.Decode(968148925, 458385509, 1887239653)) & ResourceStringDecoder52.Decode(928185159, 458389417, 1887239601) & _currentPage & ResourceStringDecoder52.Decode(561887536, 458389449, 1887239573), ResourceStringDecoder52.Decode(1135787948, 458389449, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        ' _idHorarioMaestroAnterior. _idHorarioMaestroAnterior is 0 until something assigns it.
+        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1739405440, 458385625, 1887239657), ResourceStringDecoder52.Decode(1945475912, 458385525, 1887239593) & Format(Today.Date, ResourceStringDecoder52.Decode(968148925, 458385509, 1887239653)) & ResourceStringDecoder52.Decode(928185159, 458389417, 1887239601) & _idHorarioMaestroAnterior & ResourceStringDecoder52.Decode(561887536, 458389449, 1887239573), ResourceStringDecoder52.Decode(1135787948, 458389449, 1887239669), ini_Ad.NombreDelSistemaChecador)
         lssSQL = lssSQL & ResourceStringDecoder52.Decode(1685903280, 458389299, 1887239667)
 
         CatalogTables = Obtener_dsDeSQL(lssSQL, ResourceStringDecoder52.Decode(615138347, 458389299, 1887239669), ResourceStringDecoder52.Decode(1914204293, 458389299, 1887239669), ResourceStringDecoder52.Decode(269674685, 458389299, 1887239669), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)

@@ -31,7 +31,7 @@ Partial Public Class FrmHorariosNormales
     ''' </summary>
     Public intIdEmpleadoRegistradoDesdeEventos As Integer = -1
     Public intIdHorarioMaestro As Integer = -1
-    Private _currentPage As Integer = -1
+    Private _idHorarioMaestroAnterior As Integer = -1
     Public intIdHorarioDetalle As Integer = -1
     Public intCurrentRow As Integer = -1
     ''' <summary>
