@@ -115,16 +115,16 @@ Partial Public Class FrmHorariosPorHoras
     Private Sub FocusEntryDay(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt6.GotFocus, txt7.GotFocus, txt8.GotFocus, txt9.GotFocus, txt0.GotFocus, txt3.GotFocus
         cmbDiaEntradaTurno.Focus()
     End Sub
-    Private Sub ShowHintForDays(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHorario.GotFocus
+    Private Sub ShowHintForHorario(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHorario.GotFocus
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(645050501, 968515218, 1468737082)
     End Sub
-    Private Sub ShowHintForHours(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTipoTurno.GotFocus
+    Private Sub ShowHintForTipoTurno(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTipoTurno.GotFocus
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(502444601, 968515280, 1468737098)
     End Sub
-    Private Sub ShowHintForGrid(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEntradaTurno.GotFocus
+    Private Sub ShowHintForEntryTime(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEntradaTurno.GotFocus
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(1438887382, 968514928, 1468737096)
     End Sub
-    Private Sub ShowHintForEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDiaSalidaTurno.GotFocus
+    Private Sub ShowHintForExitDay(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDiaSalidaTurno.GotFocus
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(1706001170, 968514976, 1468737110)
     End Sub
     Private Sub ShowHintForExit(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpSalidaTurno.GotFocus
@@ -140,7 +140,7 @@ Partial Public Class FrmHorariosPorHoras
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(1349989334, 968514676, 1468737110)
         cmbAplicaTurno.Focus()
     End Sub
-    Private Sub ShowHintForSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAplicaTurno.GotFocus
+    Private Sub ShowHintForAplicaTurno(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAplicaTurno.GotFocus
         tsslMensaje.Text = ResourceDecoder13.DecryptResource13(423893711, 968514726, 1468737272)
     End Sub
     ''' <summary>
