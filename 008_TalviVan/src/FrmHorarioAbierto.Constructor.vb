@@ -8,7 +8,7 @@ Partial Public Class FrmHorarioAbierto
     ''' </summary>
     Public Sub New(ByVal pModo As String, ByVal pIdHorarioMaestro As Integer)
         InitializeComponent()
-        _lastMode = pModo
+        _mode = pModo
         _currentId = pIdHorarioMaestro
         _allowedKeyChars = "0123456789"
         UpdateFormTitle()

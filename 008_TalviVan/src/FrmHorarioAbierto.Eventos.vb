@@ -257,7 +257,7 @@ Partial Public Class FrmHorarioAbierto
         ' The flag must be set before LoadNextId and before any user change, because the conflict
         ' checks compare against it.
         Me.AccessibleDescription = StringDecoder06.Decode(1406836991, 1506069937, 1350318401)
-        LoadNextId(Me._lastMode)
+        LoadNextId(Me._mode)
     End Sub
 
     Private Sub FilterDigitKeys(ByVal sender As Object, ByVal e As KeyPressEventArgs)
@@ -289,8 +289,8 @@ Partial Public Class FrmHorarioAbierto
     End Sub
 
     Private Sub OpenHelpRoutes(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ponertuta As New RutasTempoAyuda
-        ponertuta.ruta_tempoayuda(StringDecoder06.Decode(1515420415, 1506070171, 1350318413), StringDecoder06.Decode(753781970, 1506070195, 1350318409))
+        Dim rutasAyuda As New RutasTempoAyuda
+        rutasAyuda.ruta_tempoayuda(StringDecoder06.Decode(1515420415, 1506070171, 1350318413), StringDecoder06.Decode(753781970, 1506070195, 1350318409))
     End Sub
 End Class
 End Namespace

@@ -9,7 +9,7 @@ Partial Public Class FrmHorarioAbierto
     ''' Compared against three fixed values in UpdateFormTitle and SetControlsEnabled. Any other
     ''' value leaves the title unchanged and disables every editable control.
     ''' </summary>
-    Dim _lastMode As String
+    Dim _mode As String
     ''' <summary>
     ''' Key used by LoadSchedule and sent on save. After each save it is replaced by the procedure's
     ''' result, including a non-positive result when the save fails.
@@ -105,11 +105,11 @@ Partial Public Class FrmHorarioAbierto
     End Sub
 
     ''' <summary>
-    ''' An unrecognised _lastMode keeps whatever title the form already has.
+    ''' An unrecognised _mode keeps whatever title the form already has.
     ''' </summary>
     Private Sub UpdateFormTitle()
 
-        Select Case Me._lastMode
+        Select Case Me._mode
             Case StringDecoder06.Decode(1369235584, 1506076813, 1350318427)
                 Me.Text = StringDecoder06.Decode(1431890243, 1506076755, 1350318463)
             Case StringDecoder06.Decode(1468982678, 1506076749, 1350318403)
@@ -124,7 +124,7 @@ Partial Public Class FrmHorarioAbierto
         ' Starts disabled, so the read-only case and any unknown mode both lock the form.
         Dim hab As Boolean = False
 
-        Select Case Me._lastMode
+        Select Case Me._mode
             Case StringDecoder06.Decode(1428630925, 1506076927, 1350318427)
                 hab = True
             Case StringDecoder06.Decode(2127929297, 1506076905, 1350318403)
@@ -178,7 +178,7 @@ Partial Public Class FrmHorarioAbierto
     ''' Nothing is sent unless ValidateInput passes. The procedure's first returned cell becomes the
     ''' new _currentId, and only a value greater than 0 is reported as success.
     ''' </summary>
-    Private Sub GetControlValue(sender As Object, e As EventArgs)
+    Private Sub SaveSchedule(sender As Object, e As EventArgs)
 
         If Me.ValidateInput = True Then
 
