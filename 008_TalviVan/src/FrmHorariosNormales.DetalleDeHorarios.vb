@@ -13,7 +13,7 @@ Partial Public Class FrmHorariosNormales
     Private Const cFormatoDeFechaCorta As String = "yyyyMMdd"
 
     ' Grid column holding each shift row's id, the value collected to check the adjustments.
-    Private Const cIdEmpleado As String = "id"
+    Private Const cColumnaIdTurno As String = "id"
 
     ''' <summary>
     ''' Trace helper for Debug.Print: SetArgs lists the arguments it is given, one per line, as

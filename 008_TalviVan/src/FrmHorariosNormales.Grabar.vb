@@ -23,16 +23,16 @@ Partial Public Class FrmHorariosNormales
         Cursor = Cursors.WaitCursor
         ' The array starts with one slot, so index 0 always stays 0 and each grid row adds one
         ' slot after it. Three rows give {0, id1, id2, id3}; an empty grid gives {0}.
-        Dim intIdEmpleados(0) As Integer
+        Dim intIdTurnos(0) As Integer
         For Each r As DataGridViewRow In dgvHorariosNormales.Rows
-            ReDim Preserve intIdEmpleados(intIdEmpleados.GetLength(0))
-            intIdEmpleados(intIdEmpleados.GetLength(0) - 1) = CInt(dgvHorariosNormales.Item(cIdEmpleado, r.Index).Value)
+            ReDim Preserve intIdTurnos(intIdTurnos.GetLength(0))
+            intIdTurnos(intIdTurnos.GetLength(0) - 1) = CInt(dgvHorariosNormales.Item(cColumnaIdTurno, r.Index).Value)
         Next
         Dim blnAplicacionDeHorario As Boolean = True
         ' With no rows in Tables(3) there is nothing to check, and the schedule is applied by
         ' default.
         If CatalogTables.Tables(3).Rows.Count > 0 Then
-            blnAplicacionDeHorario = AjustesValidos(-1, False, intIdEmpleados, CatalogTables.Tables(3),
+            blnAplicacionDeHorario = AjustesValidos(-1, False, intIdTurnos, CatalogTables.Tables(3),
                                                     CatalogTables.Tables(0), CatalogTables.Tables(8), CatalogTables.Tables(9))
 
         End If
