@@ -70,7 +70,7 @@ Partial Public Class FrmHorariosNormales
     Public Function DatosValidos() As Boolean
         Debug.Print(Deb.SetArgs())
 
-        Dim bg As Boolean = False
+        Dim blnDatosValidos As Boolean = False
 
         If dgvHorariosNormales.Rows.Count < 7 Then
             MsgBox("Aún no se han definido todos los días de la semana laborables.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TalviVan")
@@ -115,9 +115,9 @@ Partial Public Class FrmHorariosNormales
             Exit Function
         End If
 
-        bg = True
+        blnDatosValidos = True
 
-        Return bg
+        Return blnDatosValidos
     End Function
 
     ''' <summary>
