@@ -70,7 +70,7 @@ Partial Public Class FrmHorariosMaestro
         Me.dgvHorariosMaestro.Focus()
         ColorearGRILLA(dgvHorariosMaestro, Color.White, Color.Lavender)
     End Sub
-    Private Sub ShowAllTypesClick(sender As Object, e As EventArgs) Handles TipoRotativoTSMI.Click
+    Private Sub FilterByRotatingTypeClick(sender As Object, e As EventArgs) Handles TipoRotativoTSMI.Click
         tsbTipos.Text = "Tipos de Horario ROTATIVO"
         ' Clearing first drops any earlier type or search filter before the single-type filter is
         ' applied.
@@ -111,7 +111,7 @@ Partial Public Class FrmHorariosMaestro
         Me.Cursor = Cursors.Default
 
     End Sub
-    Private Sub ShowAllSchedulesClick(sender As Object, e As EventArgs) Handles tsmiiAbierto.Click
+    Private Sub FilterByOpenTypeClick(sender As Object, e As EventArgs) Handles tsmiiAbierto.Click
         tsbTipos.Text = "Tipos de Horario ABIERTO"
         _horariosView.RowFilter = Nothing
         _horariosView.RowFilter = My.Resources.id.cnsTipoHorario + "='" + "Abierto'"
@@ -126,7 +126,7 @@ Partial Public Class FrmHorariosMaestro
 
     End Sub
 
-    Private Sub ForwardGdsClick(sender As Object, e As EventArgs) Handles tsmiModificar.Click
+    Private Sub ForwardModifyClick(sender As Object, e As EventArgs) Handles tsmiModificar.Click
         HandleModifyClick(sender, e)
     End Sub
 
@@ -134,7 +134,7 @@ Partial Public Class FrmHorariosMaestro
         EditScheduleClick(sender, e)
     End Sub
 
-    Private Sub ForwardGduClick(sender As Object, e As EventArgs) Handles tsmiEliminar.Click
+    Private Sub ForwardDeleteClick(sender As Object, e As EventArgs) Handles tsmiEliminar.Click
         DeleteSelectedSchedule(sender, e)
     End Sub
 
@@ -142,11 +142,11 @@ Partial Public Class FrmHorariosMaestro
         SeleccionaClikDerecho(sender, e, Me.dgvHorariosMaestro)
     End Sub
 
-    Private Sub ForwardGdqClick(sender As Object, e As EventArgs)
+    Private Sub ForwardNormalNewClick(sender As Object, e As EventArgs)
         HandleNormalNewClick(sender, e)
     End Sub
 
-    Private Sub ForwardGdrClick(sender As Object, e As EventArgs)
+    Private Sub ForwardHoursNewClick(sender As Object, e As EventArgs)
         HandleHoursNewClick(sender, e)
     End Sub
 

@@ -286,7 +286,7 @@ Partial Public Class FrmHorariosMaestro
     ''' Filters the shared view to the first schedule type. It also sets the button text that
     ''' Busqueda matches on.
     ''' </summary>
-    Private Sub FilterByFirstType(sender As Object, e As EventArgs) Handles TipoNormalTSMI.Click
+    Private Sub FilterByNormalType(sender As Object, e As EventArgs) Handles TipoNormalTSMI.Click
         tsbTipos.Text = ResourceStringKeeper.GetDecodedText(1861215162, 1921279283, 225288668)
         ' The old filter is cleared before the new one is set, so filters never stack.
         _horariosView.RowFilter = Nothing
@@ -302,9 +302,9 @@ Partial Public Class FrmHorariosMaestro
     End Sub
 
     ''' <summary>
-    ''' Same steps as FilterByFirstType, for the second schedule type. The While runs once.
+    ''' Same steps as FilterByNormalType, for the PorHoras schedule type. The While runs once.
     ''' </summary>
-    Private Sub FilterBySecondType(sender As System.Object, e As System.EventArgs) Handles TipoPorHorasTSMI.Click
+    Private Sub FilterByHoursType(sender As System.Object, e As System.EventArgs) Handles TipoPorHorasTSMI.Click
         While 1 = 1
             tsbTipos.Text = ResourceStringKeeper.GetDecodedText(1209913725, 1921279473, 225288678)
             _horariosView.RowFilter = Nothing
