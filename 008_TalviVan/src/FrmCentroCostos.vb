@@ -60,7 +60,7 @@ Public Class FrmCentroCostos
         Next
     End Sub
 
-    Private Sub dgvCentro_Costos(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
+    Private Sub dgvCentroCostos_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
         Handles dgvCentroCostos.CellEnter
         If dgvCentroCostos.AccessibleDescription = "Ready" And dgvCentroCostos.CurrentRow Is Nothing = False Then
             With dgvCentroCostos.CurrentRow
@@ -70,7 +70,7 @@ Public Class FrmCentroCostos
         End If
     End Sub
 
-    Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmCentroCostos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         CargaCatalogo()
         dgvCentroCostos.AccessibleDescription = "Ready"
         If dgvCentroCostos.Rows.Count > 0 Then

@@ -67,7 +67,7 @@ Public Class FrmDepartamentos
             And Mid(ctrl.Name, 4) = Mid(sender.Name.ToString, 4) Then ctrl.Visible = IIf(sender.Text.ToString.Length = 0, True, False)
         Next
     End Sub
-    Private Sub detecta_productos(sender As Object,
+    Private Sub detecta_el_departamento(sender As Object,
                                      e As DataGridViewCellEventArgs) Handles dgvDepartamentos.CellEnter
         If Me.dgvDepartamentos.AccessibleDescription = "I" _
                 And Me.dgvDepartamentos.CurrentRow IsNot Nothing Then

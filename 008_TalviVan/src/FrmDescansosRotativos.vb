@@ -21,7 +21,7 @@ Public Class FrmDescansosRotativos
         RefrescaDataSet()
         LlenarElGridDeEmpleados()
     End Sub
-    Private Sub FrmFactorHoras_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmDescansosRotativos_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The form is centred vertically and then shifted down 27 pixels: (H - h) / 2 + 27. For
         ' example, a work area of 1040 and a form of 536 give 252 + 27 = 279.
         Me.Top = CInt((Screen.PrimaryScreen.WorkingArea.Height + 27 - Me.Height + 27) / 2)
@@ -29,7 +29,7 @@ Public Class FrmDescansosRotativos
     End Sub
 #End Region
 #Region "Métodos de Llenado, Reversa de llenado, grabar"
-    Private Sub frmFactorHoras_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FrmDescansosRotativos_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
 
         Me.tsbSalir.Visible = False
         ' Setting "VACACIONES" lets RelacionarTablaConDGV pass its guard.
@@ -227,8 +227,8 @@ Public Class FrmDescansosRotativos
                     For Each row As DataRow In rowsDescaso
                         row.Delete()
                     Next
-                    For Each rowLibrata In Me.dicDescansosRotativos_Dia.dtFechas.Rows
-                        ds_cliente.Tables(0).ImportRow(rowLibrata)
+                    For Each filaDescanso In Me.dicDescansosRotativos_Dia.dtFechas.Rows
+                        ds_cliente.Tables(0).ImportRow(filaDescanso)
                     Next
 
 
@@ -279,17 +279,17 @@ Public Class FrmDescansosRotativos
                         For Each row As DataRow In rowsDescaso
                             row.Delete()
                         Next
-                        For Each rowLibrata In Me.dicDescansosRotativos_Ciclo.dtFechas.Rows
-                            ds_cliente.Tables(0).ImportRow(rowLibrata)
+                        For Each filaDescanso In Me.dicDescansosRotativos_Ciclo.dtFechas.Rows
+                            ds_cliente.Tables(0).ImportRow(filaDescanso)
                         Next
 
                     ElseIf sModoImportacion = "Aplanar" Then
-                        For Each rowLibrata In Me.dicDescansosRotativos_Ciclo.dtFechas.Rows
+                        For Each filaDescanso In Me.dicDescansosRotativos_Ciclo.dtFechas.Rows
                             ' CurrentRows leaves out rows already marked Deleted, so a deleted
                             ' date does not block re-adding it.
-                            Dim rowsYaExisteElDia As DataView = New DataView(ds_cliente.Tables(0), "cds_IdEmpleado = " & iIdEmpleado & " and cds_Fecha =#" & rowLibrata("cds_Fecha") & "#", Nothing, DataViewRowState.CurrentRows)
+                            Dim rowsYaExisteElDia As DataView = New DataView(ds_cliente.Tables(0), "cds_IdEmpleado = " & iIdEmpleado & " and cds_Fecha =#" & filaDescanso("cds_Fecha") & "#", Nothing, DataViewRowState.CurrentRows)
                             If rowsYaExisteElDia.Count = 0 Then
-                                ds_cliente.Tables(0).ImportRow(rowLibrata)
+                                ds_cliente.Tables(0).ImportRow(filaDescanso)
                             End If
                         Next
                     End If
@@ -386,17 +386,17 @@ SalirForma:
                                 Next
                             End If
 
-                            For Each rowLibrata In dtDescansosCopiar.Rows
+                            For Each filaDescanso In dtDescansosCopiar.Rows
                                 Dim rowsYaExisteElDia As DataView
                                 If sModoImportacion = "Aplanar" Then
-                                    rowsYaExisteElDia = New DataView(ds_cliente.Tables(0), "cds_IdEmpleado = " & iIdRegGuardado & " and cds_Fecha =#" & rowLibrata("cds_Fecha") & "#", Nothing, DataViewRowState.CurrentRows)
+                                    rowsYaExisteElDia = New DataView(ds_cliente.Tables(0), "cds_IdEmpleado = " & iIdRegGuardado & " and cds_Fecha =#" & filaDescanso("cds_Fecha") & "#", Nothing, DataViewRowState.CurrentRows)
                                     If rowsYaExisteElDia.Count = 0 Then
-                                        rowLibrata("cds_IdEmpleado") = iIdRegGuardado
-                                        ds_cliente.Tables(0).ImportRow(rowLibrata)
+                                        filaDescanso("cds_IdEmpleado") = iIdRegGuardado
+                                        ds_cliente.Tables(0).ImportRow(filaDescanso)
                                     End If
                                 ElseIf sModoImportacion = "Conservar" Then
-                                    rowLibrata("cds_IdEmpleado") = iIdRegGuardado
-                                    ds_cliente.Tables(0).ImportRow(rowLibrata)
+                                    filaDescanso("cds_IdEmpleado") = iIdRegGuardado
+                                    ds_cliente.Tables(0).ImportRow(filaDescanso)
                                 End If
                             Next
                         Next

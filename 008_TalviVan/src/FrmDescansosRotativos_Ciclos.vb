@@ -25,13 +25,13 @@ Public Class FrmDescansosRotativos_Ciclos
 
     End Sub
 
-    Private Sub FrmCatalogoPoliticasHorariasCiclosDescansos_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub FrmDescansosRotativos_Ciclos_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         ' This equals (screen height - form height) / 2 + 27. On a 1040-pixel work area with this
         ' 296-pixel-high form, Top is 399 instead of 372.
         Me.Top = ((My.Computer.Screen.WorkingArea.Height + 27 - Me.Height + 27) / 2)
         Me.Left = (My.Computer.Screen.WorkingArea.Width - Me.Width) / 2
     End Sub
-    Private Sub FrmCatalogoPoliticasHorariasCiclosDescansos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDescansosRotativos_Ciclos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         tsbSalir.Visible = False
         Me.DialogResult = Windows.Forms.DialogResult.None
 
@@ -110,7 +110,7 @@ Public Class FrmDescansosRotativos_Ciclos
 
 #End Region
 
-    Private Sub tsbValidaCiclosHorarios_Click(sender As Object, e As EventArgs) Handles tsbAplicar.Click
+    Private Sub tsbAplicar_Click(sender As Object, e As EventArgs) Handles tsbAplicar.Click
 
         ' Moving the current cell to the read-only column ends the checkbox edit started by
         ' EditOnEnter. Without it, the last tick would not yet be in the cell value read below.
@@ -337,7 +337,7 @@ Public Class FrmDescansosRotativos_Ciclos
 
 #End Region
 
-    Private Sub dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvCiclos.CellContentClick
+    Private Sub dgvCiclos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvCiclos.CellContentClick
 
     End Sub
 End Class

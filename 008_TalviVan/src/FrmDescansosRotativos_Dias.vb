@@ -23,7 +23,7 @@ Public Class FrmDescansosRotativos_Dias
         ' both read it.
         dtFechas = pDT
         idEmpleadoRegistradoSeleccionado = pIdEmpleadoRegistrado
-        CentrarForma(pIdEmpleadoRegistrado)
+        CargarDatosDelEmpleado(pIdEmpleadoRegistrado)
         RelacionarTablaConDGV()
         RefrescarFechasEnMC()
 
@@ -38,7 +38,7 @@ Public Class FrmDescansosRotativos_Dias
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height + (27) - Me.Height + (27)) / 2
         Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
     End Sub
-    Private Sub CentrarForma(ByVal pIdEmpleado As Integer)
+    Private Sub CargarDatosDelEmpleado(ByVal pIdEmpleado As Integer)
 
 
         Dim strSQLQuery As String = String.Empty
@@ -208,7 +208,7 @@ Public Class FrmDescansosRotativos_Dias
 
     End Sub
 
-    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvDiasDescansoDeUnEmpleado.KeyDown
+    Private Sub dgvDiasDescansoDeUnEmpleado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvDiasDescansoDeUnEmpleado.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Marks the key as handled so the grid does no Delete processing of its own.
             e.Handled = True
@@ -232,7 +232,7 @@ Public Class FrmDescansosRotativos_Dias
         End If
     End Sub
 
-    Private Sub lblAlAyuda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAyuda.Click
         Dim LnuevaRutabd As New RutasTempoAyuda
         LnuevaRutabd.ruta_tempoayuda(rt_TempoApoyo_h, Tipo_ayuda_h)
     End Sub

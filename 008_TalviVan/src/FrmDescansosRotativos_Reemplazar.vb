@@ -1,6 +1,6 @@
 Namespace TalviVan
 Public Class FrmDescansosRotativos_Reemplazar
-    Private Sub FrmResetMarcas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDescansosRotativos_Reemplazar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Lands 28 px below centre: (H - h)/2 + 28, e.g. area 1000, form 320 gives 368.
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height + 28 - Me.Height + 28) / 2
         Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
@@ -12,7 +12,7 @@ Public Class FrmDescansosRotativos_Reemplazar
         rbConservar.Focus()
     End Sub
 
-    Private Sub FrmResetMarcas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmDescansosRotativos_Reemplazar_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Only Grabar sets this caption, so Escape, Cancelar and the close box all return Cancel.
         If Me.Text = "Aceptar" Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -21,7 +21,7 @@ Public Class FrmDescansosRotativos_Reemplazar
         End If
     End Sub
 
-    Private Sub FrmResetMarcas_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmDescansosRotativos_Reemplazar_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ' This fires from any control because KeyPreview is on.
         If e.KeyCode = Keys.Escape Then
             e.Handled = True

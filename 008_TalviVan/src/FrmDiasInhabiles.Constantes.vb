@@ -3,10 +3,10 @@ Partial Public Class FrmDiasInhabiles
 
     ' Quote that delimits each text value in the INSERT statements AFECTAR_DiasInhabiles builds
     ' (the values already have their own quotes doubled).
-    Private Const SeCuela As String = "'"
+    Private Const Comilla As String = "'"
 
     ' Help folders that tsbAyuda opens through RutasTempoAyuda.
-    Private NotInheritable Class vb2017
+    Private NotInheritable Class CarpetasDeAyuda
         Public Const Calendarios As String = "Calendarios"
     End Class
 

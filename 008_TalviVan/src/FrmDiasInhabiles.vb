@@ -317,13 +317,13 @@ Public Class FrmDiasInhabiles
                 vbCrLf & "INSERT INTO [DiasInhabiles] " &
                 vbCrLf & " ([CodigoDelDiaInhabil],[NombreIntervalo],[DiaInhabil],[FechaAJG],[Descripcion],[ClaveAuditoria])" &
                 vbCrLf & "VALUES (" &
-                vbCrLf & SeCuela & SeCuela & "," & vbCrLf &
-                vbCrLf & SeCuela & "FechasCalendario" & SeCuela & "," & vbCrLf &
-                SeCuela & dgvDiasInhabiles.Item("üòé", i).Value.ToString.Trim.Replace("'", "''") & SeCuela & "," & vbCrLf &
-                SeCuela & dgvDiasInhabiles.Item("FechaAJG", i).Value.ToString.Trim.Replace("'", "''") & SeCuela & "," & vbCrLf &
-                SeCuela & dgvDiasInhabiles.Item("Descripcion", i).Value.ToString.Replace("'", "''") & SeCuela & "," & vbCrLf &
+                vbCrLf & Comilla & Comilla & "," & vbCrLf &
+                vbCrLf & Comilla & "FechasCalendario" & Comilla & "," & vbCrLf &
+                Comilla & dgvDiasInhabiles.Item("üòé", i).Value.ToString.Trim.Replace("'", "''") & Comilla & "," & vbCrLf &
+                Comilla & dgvDiasInhabiles.Item("FechaAJG", i).Value.ToString.Trim.Replace("'", "''") & Comilla & "," & vbCrLf &
+                Comilla & dgvDiasInhabiles.Item("Descripcion", i).Value.ToString.Replace("'", "''") & Comilla & "," & vbCrLf &
                 dgvDiasInhabiles.Item("ClaveAuditoria", i).Value.ToString & "," & vbCrLf &
-                SeCuela & dgvDiasInhabiles.Item("UUID", i).Value.ToString.Replace("'", "''") & SeCuela & vbCrLf &
+                Comilla & dgvDiasInhabiles.Item("UUID", i).Value.ToString.Replace("'", "''") & Comilla & vbCrLf &
                 ")" & vbCrLf
         Next
 
@@ -503,7 +503,7 @@ salirAca:
         dtpDiaInhabil.Focus()
 
     End Sub
-    Private Sub tsbRenovar_Click(sender As Object, e As EventArgs) Handles tsbCancelar.Click
+    Private Sub tsbCancelar_Click(sender As Object, e As EventArgs) Handles tsbCancelar.Click
 
         ' The default button is No. On Yes, the master table is rebuilt from dvDias, which
         ' discards every unsaved addition, edit and removal.
@@ -519,7 +519,7 @@ salirAca:
 
         Dim rutas_url As New RutasTempoAyuda
 
-        rutas_url.ruta_tempoayuda(vb2017.Calendarios, "Calendarios")
+        rutas_url.ruta_tempoayuda(CarpetasDeAyuda.Calendarios, "Calendarios")
 
     End Sub
     Private Sub tsbSalir_Click(sender As Object, e As EventArgs) Handles tsbSalir.Click

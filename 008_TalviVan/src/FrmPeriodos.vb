@@ -151,7 +151,7 @@ Public Class FrmPeriodos
 
     End Sub
 
-    Private Sub lgs_AsignaEsperanza()
+    Private Sub lgs_NumerarPeriodos()
         For lp As Integer = 0 To ds_TipoPeriodo.Count - 1
             dgvPeriodos.Item("DBIdPeriodo", lp).Value = CStr(lp + 1)
         Next
@@ -355,7 +355,7 @@ Public Class FrmPeriodos
             lgs_CargarGrilla()
 
             'Asigna número 
-            lgs_AsignaEsperanza()
+            lgs_NumerarPeriodos()
 
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, "Calculando Periodos")
@@ -671,7 +671,7 @@ Public Class FrmPeriodos
         If dgvPeriodos.CurrentRow IsNot Nothing Then
             dgvPeriodos.Rows.Remove(dgvPeriodos.CurrentRow)
         End If
-        lgs_AsignaEsperanza()
+        lgs_NumerarPeriodos()
     End Sub
 
     Private Sub lgb_ControlDeCambioDeDatos() Handles dgvPeriodos.RowsAdded, dgvPeriodos.RowsRemoved

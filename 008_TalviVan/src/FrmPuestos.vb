@@ -92,7 +92,7 @@ Public Class FrmPuestos
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPuestos_Load(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dgvPuestos.AccessibleDescription = "txtNumeroPuesto.Focus"
 
         If dgvPuestos.Rows.Count > 0 Then
