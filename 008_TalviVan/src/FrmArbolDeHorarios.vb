@@ -2,8 +2,8 @@ Namespace TalviVan
 Public Class FrmArbolDeHorarios
 
     ' Objeto DS
-    Private Cadena_CoNsUlTaS_OTROS_MANTENIMIENTOS As String = String.Empty
-    Private Datos_OTROS_MANTENIMIENTOS As DataSet
+    Private ConsultaDelArbol As String = String.Empty
+    Private DatosDelArbol As DataSet
 
 #Region "Inicia la forma"
 
@@ -54,19 +54,19 @@ Public Class FrmArbolDeHorarios
     Public Sub RefrescaDataSet()
 
         Try
-            Me.Datos_OTROS_MANTENIMIENTOS = Nothing
+            Me.DatosDelArbol = Nothing
             ' The query text is appended to, not replaced, so a later call also sends every
             ' statement from earlier calls.
-            Me.Cadena_CoNsUlTaS_OTROS_MANTENIMIENTOS &=
+            Me.ConsultaDelArbol &=
                 modLMDs.SELECT_Extraccion(
                     "*",
                     "algoritmos_jornadas_partidas_plantillas",
                     "",
                     modVariables.ini_Ad.NombreDelSistemaChecador)
             'funcion modLMDs.Obtener_dsDeSQL crea un dataset
-            Me.Datos_OTROS_MANTENIMIENTOS =
+            Me.DatosDelArbol =
                 modLMDs.Obtener_dsDeSQL(
-                    Me.Cadena_CoNsUlTaS_OTROS_MANTENIMIENTOS,
+                    Me.ConsultaDelArbol,
                     "BaseDatosLaboral",
                     "",
                     "",
@@ -74,7 +74,7 @@ Public Class FrmArbolDeHorarios
                     modVariables.ini_Ad.BaseDatosInstanciaTalviVan,
                     True)
         Catch ex As Exception
-            LanzarFormaDeExcepciones(ex, Me.Cadena_CoNsUlTaS_OTROS_MANTENIMIENTOS)
+            LanzarFormaDeExcepciones(ex, Me.ConsultaDelArbol)
         End Try
     End Sub
 
@@ -95,13 +95,13 @@ Public Class FrmArbolDeHorarios
             Me.tvArbol.Nodes(0).Nodes.Add("Horarios dinámicos por horas")
             ' Rows(0) is read directly, so an empty table throws here, and the handler skips the
             ' rest of the tree.
-            Me.tvArbol.Nodes(0).Nodes(0).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.Datos_OTROS_MANTENIMIENTOS.Tables(0).Rows(0)("id_plantilla")), 5) + " Horario general: 0 (Obtiene ausencias de anomalías asignadas)     ---------------> 0")
-            For Each NodeFila In Me.Datos_OTROS_MANTENIMIENTOS.Tables(1).Rows
+            Me.tvArbol.Nodes(0).Nodes(0).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.DatosDelArbol.Tables(0).Rows(0)("id_plantilla")), 5) + " Horario general: 0 (Obtiene ausencias de anomalías asignadas)     ---------------> 0")
+            For Each NodeFila In Me.DatosDelArbol.Tables(1).Rows
                 Me.tvArbol.Nodes(0).Nodes(0).Nodes(0).Nodes.Add(CStr(Mid(CStr(NodeFila("nombre")), 1, 1) + " Din. " + Microsoft.VisualBasic.Right(Space(5) & NodeFila("id_jornada"), 5) + ". " + Microsoft.VisualBasic.Left(NodeFila("descripcion") & Space(50), 50) + "" & NodeFila("nombre") & "" & " Horario general: " & Microsoft.VisualBasic.Right(Space(5) & IIf(NodeFila("id_plantilla") = 0, "0 (inactivo)", NodeFila("id_plantilla")), 5))).Tag = NodeFila("id_jornada")
             Next
             Me.tvArbol.Nodes(0).Nodes(0).Nodes(0).BackColor = Color.WhiteSmoke
 
-            Me.tvArbol.Nodes(0).Nodes(0).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.Datos_OTROS_MANTENIMIENTOS.Tables(2).Rows(0)("id_horario")), 5) + " algoritmo HorarioNocturnoDe3Turnos ----> 3")
+            Me.tvArbol.Nodes(0).Nodes(0).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.DatosDelArbol.Tables(2).Rows(0)("id_horario")), 5) + " algoritmo HorarioNocturnoDe3Turnos ----> 3")
             Me.tvArbol.Nodes(0).Nodes(0).ForeColor = System.Drawing.Color.Blue
             Me.tvArbol.Nodes(0).Nodes(0).Nodes(1).ForeColor = System.Drawing.Color.Red
             Me.tvArbol.Nodes(0).Nodes(0).Nodes(1).BackColor = Color.WhiteSmoke
@@ -111,13 +111,13 @@ Public Class FrmArbolDeHorarios
 
 
             Me.tvArbol.Nodes(0).Nodes.Add("Horarios dinámicos partidos")
-            Me.tvArbol.Nodes(0).Nodes(1).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.Datos_OTROS_MANTENIMIENTOS.Tables(4).Rows(0)("id_plantilla")), 5) + " Horario general: 0 (Obtiene ausencias de anomalías asignadas)     ---------------> 0")
-            For Each NodeFila In Me.Datos_OTROS_MANTENIMIENTOS.Tables(5).Rows
+            Me.tvArbol.Nodes(0).Nodes(1).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.DatosDelArbol.Tables(4).Rows(0)("id_plantilla")), 5) + " Horario general: 0 (Obtiene ausencias de anomalías asignadas)     ---------------> 0")
+            For Each NodeFila In Me.DatosDelArbol.Tables(5).Rows
                 Me.tvArbol.Nodes(0).Nodes(1).Nodes(0).Nodes.Add(CStr(Mid(CStr(NodeFila("nombre")), 1, 1) + " Din. " + Microsoft.VisualBasic.Right(Space(5) & NodeFila("id_jornada"), 5) + ". " + Microsoft.VisualBasic.Left(NodeFila("descripcion") & Space(50), 50) + "" & NodeFila("nombre") & "" & " Horario general: " & Microsoft.VisualBasic.Right(Space(5) & IIf(NodeFila("id_plantilla") = 0, "0 (inactivo)", NodeFila("id_plantilla")), 5))).Tag = NodeFila("id_jornada")
             Next
             Me.tvArbol.Nodes(0).Nodes(1).Nodes(0).BackColor = Color.WhiteSmoke
 
-            Me.tvArbol.Nodes(0).Nodes(1).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.Datos_OTROS_MANTENIMIENTOS.Tables(6).Rows(0)("id_horario")), 5) + " algoritmo HorarioNocturnoDe3Turnos ----> 7")
+            Me.tvArbol.Nodes(0).Nodes(1).Nodes.Add("   " + Space(93) + "Horario especial   " + Microsoft.VisualBasic.Right(Space(5) + Format(Me.DatosDelArbol.Tables(6).Rows(0)("id_horario")), 5) + " algoritmo HorarioNocturnoDe3Turnos ----> 7")
             Me.tvArbol.Nodes(0).Nodes(1).ForeColor = System.Drawing.Color.Blue
             Me.tvArbol.Nodes(0).Nodes(1).Nodes(1).ForeColor = System.Drawing.Color.Red
             Me.tvArbol.Nodes(0).Nodes(1).Nodes(1).BackColor = Color.WhiteSmoke
@@ -147,7 +147,7 @@ Public Class FrmArbolDeHorarios
             Dim tabla As DataTable
             Dim dv As DataView
 
-            tabla = Me.Datos_OTROS_MANTENIMIENTOS.Tables(pIndiceTabla)
+            tabla = Me.DatosDelArbol.Tables(pIndiceTabla)
             dv = New DataView(tabla)
 
             ' The filter is built by concatenation, so column 0 must hold the parent id and have a
@@ -203,7 +203,7 @@ Public Class FrmArbolDeHorarios
                 Dim dv As DataView
                 ' If no row in table 8 matches the tag, dv.Item(0) throws, and the handler reports
                 ' it.
-                dv = New DataView(Me.Datos_OTROS_MANTENIMIENTOS.Tables(8),
+                dv = New DataView(Me.DatosDelArbol.Tables(8),
                                   "id_horario=" & Me.tvArbol.SelectedNode.Tag,
                                   "id_horario",
                                   DataViewRowState.CurrentRows)

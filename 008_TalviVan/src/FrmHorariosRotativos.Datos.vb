@@ -36,9 +36,9 @@ Partial Public Class FrmHorariosRotativos
         strConsulta &= EmbeddedStringDecoder.ReadDecodedString(1987401035, 1108111987, 1314721289)
         strConsulta &= SELECT_Extraccion(EmbeddedStringDecoder.ReadDecodedString(1589376001, 1108111957, 1314721297), EmbeddedStringDecoder.ReadDecodedString(1411086337, 1108111957, 1314721295), EmbeddedStringDecoder.ReadDecodedString(721120456, 1108111933, 1314721303), ini_Ad.NombreDelSistemaChecador)
         strConsulta &= EmbeddedStringDecoder.ReadDecodedString(1826474471, 1108111927, 1314721289)
-        ' The filter embeds today's date and _extractionCounter. Refreshing after midnight
+        ' The filter embeds today's date and _previousMasterScheduleId. Refreshing after midnight
         ' therefore reads a different day's sequence with no other change.
-        strConsulta &= SELECT_Extraccion(EmbeddedStringDecoder.ReadDecodedString(1010068475, 1108111899, 1314721299), EmbeddedStringDecoder.ReadDecodedString(1485047768, 1108111807, 1314721363) & Format(Today.Date, EmbeddedStringDecoder.ReadDecodedString(739470600, 1108111791, 1314721311)) & EmbeddedStringDecoder.ReadDecodedString(793347209, 1108111723, 1314721355) & _extractionCounter & EmbeddedStringDecoder.ReadDecodedString(202535498, 1108111627, 1314721391), EmbeddedStringDecoder.ReadDecodedString(1501828856, 1108111627, 1314721295), ini_Ad.NombreDelSistemaChecador)
+        strConsulta &= SELECT_Extraccion(EmbeddedStringDecoder.ReadDecodedString(1010068475, 1108111899, 1314721299), EmbeddedStringDecoder.ReadDecodedString(1485047768, 1108111807, 1314721363) & Format(Today.Date, EmbeddedStringDecoder.ReadDecodedString(739470600, 1108111791, 1314721311)) & EmbeddedStringDecoder.ReadDecodedString(793347209, 1108111723, 1314721355) & _previousMasterScheduleId & EmbeddedStringDecoder.ReadDecodedString(202535498, 1108111627, 1314721391), EmbeddedStringDecoder.ReadDecodedString(1501828856, 1108111627, 1314721295), ini_Ad.NombreDelSistemaChecador)
         strConsulta &= EmbeddedStringDecoder.ReadDecodedString(1610903228, 1108111621, 1314721289)
         ' This is the only database round trip in the refresh. Every table used below comes from
         ' this one call.

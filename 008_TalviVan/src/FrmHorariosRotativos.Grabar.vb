@@ -153,7 +153,7 @@ Partial Public Class FrmHorariosRotativos
                     End If
                     ' The previous master id must be kept before it is overwritten by the id just
                     ' returned.
-                    _extractionCounter = Me.intIdHorarioMaestro
+                    _previousMasterScheduleId = Me.intIdHorarioMaestro
                     Me.intIdHorarioMaestro = intIDHorarioMaestroNuevo
                     Me._canNavigate = True
                     RefrescaDataSet()

@@ -97,7 +97,7 @@ Partial Public Class FrmHorariosRotativos
 
     Private _initialStep As Integer = 1
     Private _canNavigate As Boolean = True
-    Private _extractionCounter As Integer = -1
+    Private _previousMasterScheduleId As Integer = -1
     Public strModo As String = String.Empty
     Private _activeFilterIndex As Integer = 0
 

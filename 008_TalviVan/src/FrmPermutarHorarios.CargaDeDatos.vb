@@ -129,8 +129,8 @@ Partial Public Class FrmPermutarHorarios
                     txtTurnoEmpleado1.Text = Me.VerificaValor(.Item("Nombre"), .Item("Descripcion"), CDate(.Item("Entrada")), CDate(.Item("Salida")), CDate(.Item("SalidaDia1")), CDate(.Item("EntradaDia2")))
                     _entryTime = CDate(.Item("EntradaDia2"))
                     _endDate = CDate(.Item("SalidaDia1"))
-                    _primaryCount = CInt(.Item("LlegoTarde"))
-                    _secondaryCount = CInt(.Item("SalioTemprano"))
+                    _lateCount = CInt(.Item("LlegoTarde"))
+                    _earlyLeaveCount = CInt(.Item("SalioTemprano"))
                 End With
             Else
                 txtTurnoEmpleado1.Text = "ESTE EMPLEADO NO TIENE UN HORARIO ASIGNADO PARA HOY"

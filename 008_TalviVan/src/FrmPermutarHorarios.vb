@@ -15,15 +15,15 @@ Partial Public Class FrmPermutarHorarios
     Dim _sourceView As DataView
     Dim _scheduleView As DataView
     Dim _permutasTable As New DataTable
-    Dim _mealTable As New DataTable
+    Dim _extensionTable As New DataTable
     Dim _bindingSource As New BindingSource
     Dim _permutaCounter As Integer = 0
     Dim _entryTime As Date
     Dim _endDate As Date
     Dim _exitTime As Date
     Dim _breakTime As Date
-    Dim _primaryCount As Integer
-    Dim _secondaryCount As Integer
+    Dim _lateCount As Integer
+    Dim _earlyLeaveCount As Integer
     Dim _primaryId As Integer
     Dim _rotationOffset As Integer
     Dim _pendingText As String = String.Empty
