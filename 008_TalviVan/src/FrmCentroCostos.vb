@@ -11,7 +11,7 @@ Public Class FrmCentroCostos
     Private Sub lblCatalogos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNumeroCentroCostos.Click, lblCentroCostos.Click
         Dim ctl As Control
         For Each ctl In Me.Controls
-            If TypeOf (ctl) Is MaskedTextBox And Mid(ctl.Name, 4) = Mid(CStr(sender.ToString), 4) Then
+            If TypeOf (ctl) Is MaskedTextBox And Mid(ctl.Name, 4) = Mid(sender.ToString, 4) Then
                 ctl.Focus()
             End If
         Next
@@ -54,7 +54,7 @@ Public Class FrmCentroCostos
                      Handles txtNumeroCentroCostos.TextChanged, txtCentroCostos.TextChanged
         Dim ctl As Control
         For Each ctl In Me.Controls
-            If TypeOf (ctl) Is Label And Mid(ctl.Name, 4) = Mid(CStr(sender.ToString), 4) Then
+            If TypeOf (ctl) Is Label And Mid(ctl.Name, 4) = Mid(sender.ToString, 4) Then
                 ctl.Visible = IIf(sender.ToString.Length = 0, True, False)
             End If
         Next
@@ -188,10 +188,10 @@ Public Class FrmCentroCostos
 
         If TipoDeOperacion = "N" Then
             miSQL &= "INSERT INTO CATALOGO_CENTRO_COSTOS(IdEmpresa, NumeroCentroCostos, Nombre) "
-            miSQL &= "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ", " & txtNumeroCentroCostos.Text.ToString.Trim & ", '" & txtCentroCostos.Text.ToString.Trim.Replace("'", "''") & "') "
+            miSQL &= "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ", " & txtNumeroCentroCostos.Text.Trim & ", '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "') "
         ElseIf TipoDeOperacion = "M" Then
             miSQL &= "UPDATE CATALOGO_CENTRO_COSTOS SET NumeroCentroCostos= " & txtNumeroCentroCostos.Text.Trim
-            miSQL += ", Nombre= '" & txtCentroCostos.Text.ToString.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " "
+            miSQL += ", Nombre= '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " "
         End If
         If Ejecutar_Afectacion(miSQL, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False) > 0 Then
             Resultado = True

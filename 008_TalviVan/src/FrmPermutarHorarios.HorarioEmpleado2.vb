@@ -31,7 +31,7 @@ Partial Public Class FrmPermutarHorarios
                     ' Adds one when the swap date falls after the start, so a date 10 days past a
                     ' Monday start gives 1 + 1 = 2; the start date itself gives 0, and the week
                     ' filter below is skipped.
-                    fechadeVigencia += IIf(CDate(dtpFechaPermuta.Value) > CDate(Format(dvExtensionT(0).Item("TMEM_FECHAINICIO"), "dd/MM/yy")), 1, 0)
+                    fechadeVigencia += IIf(dtpFechaPermuta.Value > CDate(Format(dvExtensionT(0).Item("TMEM_FECHAINICIO"), "dd/MM/yy")), 1, 0)
                     If fechadeVigencia > 0 Then
                         ' Wraps the week into the cycle of PEMP_NUMERO weeks, giving 1 to
                         ' PEMP_NUMERO: with 3 weeks, 7 becomes 4 and then 1.

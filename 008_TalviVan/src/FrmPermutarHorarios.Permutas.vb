@@ -99,7 +99,7 @@ Partial Public Class FrmPermutarHorarios
             Fi("AplicaAlDia") = cbHorarios.SelectedValue.ToString
             Fi("Hr_Desfase") = nupPerfilRotativo.Value
             Fi("Hr_dia11_5") = -1
-            Fi("DiasDesfase") = cbHorarios.Text.ToString
+            Fi("DiasDesfase") = cbHorarios.Text
         Else
             If rbConOtroEmpleado.Checked = True Then
                 Fi("TipoDeCambio") = "Permuta"
@@ -135,7 +135,7 @@ Partial Public Class FrmPermutarHorarios
         ' Detaching first makes the grid rebind to the newly filtered source.
         dgvPermutas.DataSource = Nothing
         _bindingSource.DataSource = _permutasTable
-        _bindingSource.Filter = "FechaDeCambio = '" & Mid(Format(dtpFechaPermuta.Value, "dd/MM/yyyy"), 1, 10).ToString & "'"
+        _bindingSource.Filter = "FechaDeCambio = '" & Mid(Format(dtpFechaPermuta.Value, "dd/MM/yyyy"), 1, 10) & "'"
         dgvPermutas.DataSource = _bindingSource
         NumberPermutaRows()
         dgvPermutas.Sort(dgvPermutas.Columns("NumeroDeFilaHorarios"), System.ComponentModel.ListSortDirection.Ascending)
