@@ -56,8 +56,6 @@ Partial Public Class FrmPermutarHorarios
 
     Private Sub OnFormClosedRunAffectation(sender As Object, e As FormClosedEventArgs)
 
-        Dim msg As String = String.Empty
-
         ' The audit entry is written when the form closes, tagged with this module's closing label
         ' and the system and database instance names from ini_Ad.
         Ejecutar_Afectacion("Modulo de Permutas CerrandoForma", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceDecoder11.DecryptResource11(153696886, 1710982735, 1355178384), True)
