@@ -26,8 +26,8 @@ Partial Public Class FrmPermutarHorarios
     Dim _earlyLeaveCount As Integer
     Dim _primaryId As Integer
     Dim _rotationOffset As Integer
-    Dim _pendingText As String = String.Empty
-    Dim _rowOne As Integer
+    Dim _pendingQuery As String = String.Empty
+    Dim _affectedRows As Integer
     Dim _rowTwo As Integer
 
 #End Region
