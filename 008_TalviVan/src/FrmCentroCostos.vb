@@ -11,7 +11,7 @@ Public Class FrmCentroCostos
     Private Sub lblCatalogos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNumeroCentroCostos.Click, lblCentroCostos.Click
         Dim ctl As Control
         For Each ctl In Me.Controls
-            If TypeOf (ctl) Is MaskedTextBox And Mid(ctl.Name, 4) = Mid(CStr(sender.ToString), 4) Then
+            If TypeOf (ctl) Is MaskedTextBox And Mid(ctl.Name, 4) = Mid(sender.ToString, 4) Then
                 ctl.Focus()
             End If
         Next
@@ -54,13 +54,13 @@ Public Class FrmCentroCostos
                      Handles txtNumeroCentroCostos.TextChanged, txtCentroCostos.TextChanged
         Dim ctl As Control
         For Each ctl In Me.Controls
-            If TypeOf (ctl) Is Label And Mid(ctl.Name, 4) = Mid(CStr(sender.ToString), 4) Then
+            If TypeOf (ctl) Is Label And Mid(ctl.Name, 4) = Mid(sender.ToString, 4) Then
                 ctl.Visible = IIf(sender.ToString.Length = 0, True, False)
             End If
         Next
     End Sub
 
-    Private Sub dgvCentro_Costos(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
+    Private Sub dgvCentroCostos_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
         Handles dgvCentroCostos.CellEnter
         If dgvCentroCostos.AccessibleDescription = "Ready" And dgvCentroCostos.CurrentRow Is Nothing = False Then
             With dgvCentroCostos.CurrentRow
@@ -70,7 +70,7 @@ Public Class FrmCentroCostos
         End If
     End Sub
 
-    Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmCentroCostos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         CargaCatalogo()
         dgvCentroCostos.AccessibleDescription = "Ready"
         If dgvCentroCostos.Rows.Count > 0 Then
@@ -188,10 +188,10 @@ Public Class FrmCentroCostos
 
         If TipoDeOperacion = "N" Then
             miSQL &= "INSERT INTO CATALOGO_CENTRO_COSTOS(IdEmpresa, NumeroCentroCostos, Nombre) "
-            miSQL &= "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ", " & txtNumeroCentroCostos.Text.ToString.Trim & ", '" & txtCentroCostos.Text.ToString.Trim.Replace("'", "''") & "') "
+            miSQL &= "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ", " & txtNumeroCentroCostos.Text.Trim & ", '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "') "
         ElseIf TipoDeOperacion = "M" Then
             miSQL &= "UPDATE CATALOGO_CENTRO_COSTOS SET NumeroCentroCostos= " & txtNumeroCentroCostos.Text.Trim
-            miSQL += ", Nombre= '" & txtCentroCostos.Text.ToString.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " "
+            miSQL += ", Nombre= '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " "
         End If
         If Ejecutar_Afectacion(miSQL, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False) > 0 Then
             Resultado = True

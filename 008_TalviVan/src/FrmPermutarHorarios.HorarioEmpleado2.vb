@@ -31,7 +31,7 @@ Partial Public Class FrmPermutarHorarios
                     ' Adds one when the swap date falls after the start, so a date 10 days past a
                     ' Monday start gives 1 + 1 = 2; the start date itself gives 0, and the week
                     ' filter below is skipped.
-                    fechadeVigencia += IIf(CDate(dtpFechaPermuta.Value) > CDate(Format(dvExtensionT(0).Item("TMEM_FECHAINICIO"), "dd/MM/yy")), 1, 0)
+                    fechadeVigencia += IIf(dtpFechaPermuta.Value > CDate(Format(dvExtensionT(0).Item("TMEM_FECHAINICIO"), "dd/MM/yy")), 1, 0)
                     If fechadeVigencia > 0 Then
                         ' Wraps the week into the cycle of PEMP_NUMERO weeks, giving 1 to
                         ' PEMP_NUMERO: with 3 weeks, 7 becomes 4 and then 1.
@@ -204,22 +204,22 @@ Partial Public Class FrmPermutarHorarios
         pk(0) = _permutasTable.Columns("TMOV_ID")
         _permutasTable.PrimaryKey = pk
         ''Tabla que contiene la extension del horario de los empleados
-        _mealTable.Columns.Clear()
-        _mealTable.Columns.Add(New DataColumn("TMEM_ID", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("TMEM_CODIGO", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("EMPL_ID", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("EMPL_ESTACION", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("TMEM_FECHAINICIO", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("TURN_ID", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("FUNC_CODIGO", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("TEMP_ESCANEO", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("TEMP_RADIO", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("TMEM_DESCRIPCION", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("TEMP_ACTIVO", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("TMEM_DIAS", GetType(Integer)))
-        _mealTable.Columns.Add(New DataColumn("EMPL_CODIGO", GetType(String)))
-        _mealTable.Columns.Add(New DataColumn("TEMP_PERFIL", GetType(Integer)))
-        _mealTable.Rows.Clear()
+        _extensionTable.Columns.Clear()
+        _extensionTable.Columns.Add(New DataColumn("TMEM_ID", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("TMEM_CODIGO", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("EMPL_ID", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("EMPL_ESTACION", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("TMEM_FECHAINICIO", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("TURN_ID", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("FUNC_CODIGO", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("TEMP_ESCANEO", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("TEMP_RADIO", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("TMEM_DESCRIPCION", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("TEMP_ACTIVO", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("TMEM_DIAS", GetType(Integer)))
+        _extensionTable.Columns.Add(New DataColumn("EMPL_CODIGO", GetType(String)))
+        _extensionTable.Columns.Add(New DataColumn("TEMP_PERFIL", GetType(Integer)))
+        _extensionTable.Rows.Clear()
     End Sub
 
 End Class
