@@ -441,7 +441,7 @@ Partial Public Class FrmAjustesComedor
     ''' The F3, F4 and F5 lookups differ only in the arguments passed to ConsultaF3F4F5COMEDOR. Each
     ''' one treats -999 as no selection.
     ''' </summary>
-    Private Sub OnLookupEmployeeFirst(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaCodigoF3.Click
+    Private Sub OnLookupByCodeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaCodigoF3.Click
         Dim idEmpleado As Integer = ConsultaF3F4F5COMEDOR(Me, EmbeddedStringDecoder2.FetchResourceText(1221312873, 41457722, 1053194150), True, EmbeddedStringDecoder2.FetchResourceText(331443673, 41457722, 1053194146))
         If idEmpleado <> -999 Then
             EnfocarEmpleadoEnGrid(idEmpleado)
@@ -449,7 +449,7 @@ Partial Public Class FrmAjustesComedor
         tsslNumeroDeRegistros.Text = Format(dgvEmpleadosRegistrados.Rows.Count, EmbeddedStringDecoder2.FetchResourceText(991829828, 41457730, 1053194154))
     End Sub
 
-    Private Sub OnLookupEmployeeSecond(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaNombreF4.Click
+    Private Sub OnLookupByNameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaNombreF4.Click
         Dim idEmpleado As Integer = ConsultaF3F4F5COMEDOR(Me, EmbeddedStringDecoder2.FetchResourceText(1766339291, 41457710, 1053194150), True, EmbeddedStringDecoder2.FetchResourceText(261948276, 41457710, 1053194146))
         If idEmpleado <> -999 Then
             EnfocarEmpleadoEnGrid(idEmpleado)
@@ -457,7 +457,7 @@ Partial Public Class FrmAjustesComedor
         tsslNumeroDeRegistros.Text = Format(dgvEmpleadosRegistrados.Rows.Count, EmbeddedStringDecoder2.FetchResourceText(336260378, 41457718, 1053194154))
     End Sub
 
-    Private Sub OnLookupEmployeeThird(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaPINF5.Click
+    Private Sub OnLookupByPinClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusquedaPINF5.Click
         Dim idEmpleado As Integer = ConsultaF3F4F5COMEDOR(Me, EmbeddedStringDecoder2.FetchResourceText(990634312, 41457698, 1053194150), True, EmbeddedStringDecoder2.FetchResourceText(241609792, 41457698, 1053194146))
         If idEmpleado <> -999 Then
             EnfocarEmpleadoEnGrid(idEmpleado)

@@ -76,33 +76,33 @@ Partial Public Class FrmAjustesComedor
     ''' Each focus handler passes the prefix its label uses in ObtenerFiltroEmpleados, telling the
     ''' dialog which field to focus. The dialog opens only when the sender's ForeColor is not black.
     ''' </summary>
-    Private Sub OnFocusFilterFirst(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterDepartamento(sender As Object, e As EventArgs)
         ' ForeColor is read late-bound from Object, so the sender must expose it or this throws at
         ' run time.
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000100)
     End Sub
 
-    Private Sub OnFocusFilterSecond(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterArea(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000104)
     End Sub
 
-    Private Sub OnFocusFilterThird(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterCentroCosto(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000106)
     End Sub
 
-    Private Sub OnFocusFilterFourth(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterPuesto(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000107)
     End Sub
 
-    Private Sub OnFocusFilterFifth(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterTipoEmpleado(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000108)
     End Sub
 
-    Private Sub OnFocusFilterSixth(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterTiposDeHorario(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000109)
     End Sub
 
-    Private Sub OnFocusFilterSeventh(sender As Object, e As EventArgs)
+    Private Sub OnFocusFilterHorario(sender As Object, e As EventArgs)
         If Not CType(sender.ForeColor, Color) = Color.Black Then LanzarFiltro(My.Resources.Resource.String000110)
     End Sub
 

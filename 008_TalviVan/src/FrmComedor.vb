@@ -5,10 +5,10 @@ Imports TalviVan.modFunciones
 Namespace TalviVan
 Public Class FrmComedor
     Dim DSInit As DataSet
-    Dim DSCheack As DataSet
-    Dim DSHorariooo As DataSet
+    Dim DSHorarioExistente As DataSet
+    Dim DSIncidenciasDelHorario As DataSet
     Private _consultaIncidencain As String = String.Empty
-    Private _cond567 As String = String.Empty
+    Private _modoGrabado As String = String.Empty
     Dim eliminarhorario As Integer = 0
 
     Public Sub RefrescaDataset()
@@ -43,7 +43,7 @@ Public Class FrmComedor
         Dim incidencia As String = String.Empty
         ' DateDiff of a date with itself is always 0, so the loop below runs exactly once per row.
         Dim _diaactual As Int16 = DateDiff(DateInterval.Day, Date.Now.Date, Date.Now.Date)
-        If _cond567 = "INSERT" Then
+        If _modoGrabado = "INSERT" Then
             ' The date literals below are built as MM-dd-yyyy, so the batch fixes SQL Server to
             ' month-first reading whatever the login language.
             _consultaIncidencain += "SET DATEFORMAT mdy; "
@@ -90,8 +90,8 @@ Public Class FrmComedor
                 ' An existing name for the company is skipped, so rows already stored are not
                 ' inserted again on this path.
                 incidencia = "SELECT * FROM HORARIO_COMEDOR WHERE ID_EMPRESA = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Descripcion = '" & TextoSQL(par.Cells(0).Value) & "'"
-                DSCheack = Obtener_dsDeSQL(incidencia, idUsuario, ClaveUsuario, IdEmpresaRegistradaSeleccionada, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-                If DSCheack.Tables(0).Rows.Count > 0 Then
+                DSHorarioExistente = Obtener_dsDeSQL(incidencia, idUsuario, ClaveUsuario, IdEmpresaRegistradaSeleccionada, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                If DSHorarioExistente.Tables(0).Rows.Count > 0 Then
                     incidencia = String.Empty
                 Else
                     For index As Integer = 0 To _diaactual
@@ -117,7 +117,7 @@ Public Class FrmComedor
             MsgBox("Horario guardado satisfactoriamente. ¡Gracias!", MsgBoxStyle.Information, "¡Guardando!")
             _consultaIncidencain = String.Empty
             RefrescaDataset()
-            _cond567 = String.Empty
+            _modoGrabado = String.Empty
             tlsbAjustes.Enabled = True
         Else
             ' A count of zero means nothing was written. This happens, for example, when every
@@ -136,9 +136,9 @@ Public Class FrmComedor
             Else
                 ' A schedule is deleted only when no COMEDOR_INCIDENCIAS row points at its id.
                 _consultaIncidencain = "SELECT COUNT(*) AS _Contax FROM COMEDOR_INCIDENCIAS WHERE IdRegistro = " & par.Cells(4).Value & ""
-                DSHorariooo = Obtener_dsDeSQL(_consultaIncidencain, idUsuario, ClaveUsuario, IdEmpresaRegistradaSeleccionada, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-                If DSHorariooo.Tables(0).Rows.Count > 0 Then
-                    For Each row As DataRow In DSHorariooo.Tables(0).Rows
+                DSIncidenciasDelHorario = Obtener_dsDeSQL(_consultaIncidencain, idUsuario, ClaveUsuario, IdEmpresaRegistradaSeleccionada, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                If DSIncidenciasDelHorario.Tables(0).Rows.Count > 0 Then
+                    For Each row As DataRow In DSIncidenciasDelHorario.Tables(0).Rows
                         ' The COUNT query yields one row, so this keeps its single value.
                         contador = row(0)
                     Next row
@@ -250,9 +250,9 @@ Public Class FrmComedor
                 ' A nonzero incidence marks the edit as "UPDATE", and an empty string is treated
                 ' as a new entry.
                 If eliminarhorario = 0 Then
-                    _cond567 = String.Empty
+                    _modoGrabado = String.Empty
                 Else
-                    _cond567 = "UPDATE"
+                    _modoGrabado = "UPDATE"
                 End If
 
                 dgvHorasComedor.AccessibleDescription = "0"

@@ -373,7 +373,7 @@ Fin_Conexion:
 
     End Sub
 
-    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbModificar.Click
+    Private Sub OnModifyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbModificar.Click
         Me.lblOrigenInformacion_1.Text = "MODIFICACION DE INFORMACION"
         lblInformacionDeHabilitacion.Text = "MODIFICACION"
 

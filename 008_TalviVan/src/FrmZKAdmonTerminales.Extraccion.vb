@@ -122,7 +122,7 @@ Partial Public Class FrmZKAdmonTerminales
     ''' Runs on the btnExtraerDesdeTerminal click. DoEvents lets pending UI messages be processed
     ''' before the blocking device connection.
     ''' </summary>
-    Private Sub OnPollTimerTick(sender As System.Object, e As System.EventArgs) Handles btnExtraerDesdeTerminal.Click
+    Private Sub OnExtractFromTerminalClick(sender As System.Object, e As System.EventArgs) Handles btnExtraerDesdeTerminal.Click
 
         My.Application.DoEvents()
 

@@ -56,11 +56,11 @@ Partial Public Class FrmZKAdmonTerminales
         End If
     End Sub
 
-    Private Sub OnFormShown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvTerminales.CellEnter, btnProbarConexion.MouseMove
+    Private Sub HandleNoOp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvTerminales.CellEnter, btnProbarConexion.MouseMove
 
     End Sub
 
-    Private Sub ConfigureOnLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.MouseMove
+    Private Sub OnExitMouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.MouseMove
         tsbSalir.Visible = False
 
         ColorearGRILLA(dgvTerminales, Color.White, Color.Lavender)

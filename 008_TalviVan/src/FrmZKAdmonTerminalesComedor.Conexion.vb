@@ -208,7 +208,7 @@ SalirProbar:
 
     End Sub
 
-    Private Sub HandleTerminalGridLoad(sender As Object, e As EventArgs) Handles dgvTerminales.Sorted
+    Private Sub HandleTerminalGridSorted(sender As Object, e As EventArgs) Handles dgvTerminales.Sorted
 
         ' Sorting reorders the rows, so the alternating colors are applied again.
         ColorearGRILLA(dgvTerminales, Color.White, Color.Lavender)
@@ -248,7 +248,7 @@ SalirProbar:
         txtDescripcion.Focus()
     End Sub
 
-    Private Sub HandleCancelClick(sender As Object, e As EventArgs) Handles tsbModificar.Click
+    Private Sub HandleModifyClick(sender As Object, e As EventArgs) Handles tsbModificar.Click
         AuthStatusLabel.Text = "Editando información"
         lblInformacionDeHabilitacion.Text = "Editando información"
         HabilitarControles("Editando")

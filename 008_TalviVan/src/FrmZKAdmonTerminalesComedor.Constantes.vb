@@ -5,8 +5,8 @@ Partial Public Class FrmZKAdmonTerminalesComedor
     Private Const TablaTerminales As String = "Terminales"
 
     ' SDK libraries registered with regsvr32 in a 64-bit process, from the program's folder.
-    Private Const dllX64 As String = "zkemkeeper.dll"
-    Private Const dllX64_1 As String = "zkemsdk.dll"
+    Private Const dllZkemkeeper As String = "zkemkeeper.dll"
+    Private Const dllZkemsdk As String = "zkemsdk.dll"
 
     ' Folder of the program, ending in a backslash, where the SDK libraries are installed.
     Private Function rutaMDBs() As String

@@ -19,8 +19,8 @@ Partial Public Class FrmZKAdmonTerminalesComedor
             Try
                 ' Chr(34) quotes the path so spaces in it survive, and /s keeps regsvr32 from
                 ' showing its dialogs.
-                Shell("regsvr32 " & Chr(34) & rutaMDBs() & dllX64 & Chr(34) & " /s", AppWinStyle.Hide)
-                Shell("regsvr32 " & Chr(34) & rutaMDBs() & dllX64_1 & Chr(34) & " /s", AppWinStyle.Hide)
+                Shell("regsvr32 " & Chr(34) & rutaMDBs() & dllZkemkeeper & Chr(34) & " /s", AppWinStyle.Hide)
+                Shell("regsvr32 " & Chr(34) & rutaMDBs() & dllZkemsdk & Chr(34) & " /s", AppWinStyle.Hide)
                 ' Shell does not wait for regsvr32, so the flag is cleared once both processes
                 ' start; if Shell throws, the flag stays True and registration is tried again next
                 ' time.

@@ -202,7 +202,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
     End Sub
 
-    Private Sub HandleProbarConexionClick(sender As Object, e As EventArgs) Handles btnVerificarCodigo.Click
+    Private Sub HandleVerificarCodigoClick(sender As Object, e As EventArgs) Handles btnVerificarCodigo.Click
 
         ' The connection test runs before ValidarDatos, which refuses to pass while
         ' _connectionStatus is empty. The code is verified only after both pass.
@@ -309,7 +309,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
     ''' This trims on every change, so leading and trailing spaces never stay in the model used for
     ''' code verification.
     ''' </summary>
-    Private Sub OnModeloLeave(sender As Object, e As EventArgs) Handles txtModelo.TextChanged
+    Private Sub OnModeloTextChanged(sender As Object, e As EventArgs) Handles txtModelo.TextChanged
         Me.txtModelo.Text = Me.txtModelo.Text.Trim
     End Sub
 

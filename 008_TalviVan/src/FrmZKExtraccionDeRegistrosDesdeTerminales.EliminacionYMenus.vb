@@ -258,7 +258,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
     ''' <summary>
     ''' Returns the window to its start state and clears the date range shown.
     ''' </summary>
-    Private Sub HandleFormLoad(sender As Object, e As EventArgs) Handles tsbVolver.Click
+    Private Sub HandleBackClick(sender As Object, e As EventArgs) Handles tsbVolver.Click
         Call HabilitarBotones("I")
         Me.lblFechaInicial.Text = ""
         Me.lblFechaFinal.Text = ""

@@ -32,7 +32,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub RefreshDeleteButton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
+    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
         If (dgvRegistros.Rows.Count > 0) Then
             ' Deletion on the terminals is enabled only after a successful save; otherwise the
             ' buttons are re-enabled.

@@ -20,7 +20,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             LlenarElGridDeTerminales() 'Grid con las terminales disponibles
 
         Else
-            Me._labelText = pTipoTerminal
+            Me._tipoTerminal = pTipoTerminal
             RefrescaDataSet_Nube(pTipoTerminal)
         End If
     End Sub

@@ -25,7 +25,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
     Dim _excludedKeys As String = String.Empty
     Private _employeeFilter As FrmAsistencias.FiltroEmpleados = Nothing
     Private _cloudDataSet As DataSet = New DataSet()
-    Private _labelText As String
+    Private _tipoTerminal As String
     Private _clientSeries As String = String.Empty
     Private _isBusy As Boolean = False
     Private _cloudTerminalTable As DataTable = New DataTable()

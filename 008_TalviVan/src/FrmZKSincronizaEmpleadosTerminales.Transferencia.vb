@@ -4,8 +4,8 @@ Partial Public Class FrmZKSincronizaEmpleadosTerminales
     ' Pieces of the batch RefrescaDataSet builds around its extractions. The employee condition
     ' depends on the kind of terminal; the statements are separated so each comes back as its own
     ' table (0 terminals, 2 biometric data, 3 employees).
-    Private Const SelectEmpleadoDgv As String = " AND TERMINAL.TipoTerminal = 'BIOMETRICA' "
-    Private Const SelectEmpleadoDgv2 As String = " AND TERMINAL.TipoTerminal <> 'BIOMETRICA' "
+    Private Const CondicionTerminalBiometrica As String = " AND TERMINAL.TipoTerminal = 'BIOMETRICA' "
+    Private Const CondicionTerminalNoBiometrica As String = " AND TERMINAL.TipoTerminal <> 'BIOMETRICA' "
     Private Const SelectEmpleadoDgv_NoRegistrado As String = ";" & vbCrLf
     Private Const SelectBioDataBase_NoRegistrado As String = " AND BioData.pin_contempo IS NOT NULL "
     Private Const SelectBioDataBaseZK As String = " AND BioData.terminal_contempo IS NOT NULL "

@@ -128,9 +128,9 @@ Public Class FrmZKSincronizaEmpleadosTerminales
         ' Only the exact text "BIOMETRICA" selects the first employee query. Any other value,
         ' including empty, uses the second.
         If pTipoTerminal = "BIOMETRICA" Then
-            pCondicionSincronizado += SelectEmpleadoDgv
+            pCondicionSincronizado += CondicionTerminalBiometrica
         Else
-            pCondicionSincronizado += SelectEmpleadoDgv2
+            pCondicionSincronizado += CondicionTerminalNoBiometrica
         End If
 
         Dim pSelect As String = String.Empty
