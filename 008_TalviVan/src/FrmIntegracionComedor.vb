@@ -6,8 +6,8 @@ Public Class FrmIntegracionComedor
     Dim gl_SQL As String = String.Empty
     Dim gl_UltimoIdInsertado As Integer = 0
     Dim gl_Afectados As Integer = 0
-    Dim ds_id_ As DataSet
-    Dim gl_id_ As Integer
+    Dim ds_IdRegistroComedor As DataSet
+    Dim gl_IdRegistroComedor As Integer
     Public Sub RefrescaDataset()
         Dim gl_Consulta As String = String.Empty
         gl_Consulta &= modLMDs.SELECT_Extraccion("EMP.*", "Empleados EMP Inner Join Areas ARE ON EMP.CodigoArea = ARE.CodigoArea Inner Join CentrosCosto CCO ON EMP.CodigoCentroCosto = CCO.CodigoCentroCosto where IDEMPRESA = " & gl_Ad.IdEmpresaRegistradaSeleccionada & gl_Ad.QueryEmpleados, Nothing, ini_Ad.NombreDelSistemaChecador)
@@ -54,9 +54,9 @@ Public Class FrmIntegracionComedor
                         If gl_UltimoIdInsertado > 0 Or gl_UltimoIdInsertado = 0 Then
                             gl_SQL = String.Empty
                             gl_SQL = "TEXTO_NO_RECUPERADO"
-                            ds_id_ = modLMDs.Obtener_dsDeSQL(gl_SQL, "Maestro", "Detalle", "DetalleDia", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-                            For Each fila As DataRow In ds_id_.Tables(0).Rows
-                                gl_id_ = CInt(fila("TEXTO_NO_RECUPERADO"))
+                            ds_IdRegistroComedor = modLMDs.Obtener_dsDeSQL(gl_SQL, "Maestro", "Detalle", "DetalleDia", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                            For Each fila As DataRow In ds_IdRegistroComedor.Tables(0).Rows
+                                gl_IdRegistroComedor = CInt(fila("TEXTO_NO_RECUPERADO"))
                             Next
                             gl_SQL = String.Empty
                             'Sección de los Permisos
@@ -64,7 +64,7 @@ Public Class FrmIntegracionComedor
                                 gl_SQL &= ""
                                 gl_SQL &= "INSERT INTO  tempoRegistrosComedorPermisos ("
                                 gl_SQL &= "idRegistroComedor,CCG,CCC,CCP"
-                                gl_SQL &= ") Values(" & gl_id_ & ","
+                                gl_SQL &= ") Values(" & gl_IdRegistroComedor & ","
                                 gl_SQL &= "1,0,0"
                                 gl_SQL &= ")"
                                 gl_SQL &= ";"
@@ -76,7 +76,7 @@ Public Class FrmIntegracionComedor
                                 gl_SQL &= ""
                                 gl_SQL &= "INSERT INTO  tempoRegistrosComedorPermisos ("
                                 gl_SQL &= "idRegistroComedor,CCG,CCC,CCP"
-                                gl_SQL &= ") Values(" & gl_id_ & ","
+                                gl_SQL &= ") Values(" & gl_IdRegistroComedor & ","
                                 gl_SQL &= "0,1,0"
                                 gl_SQL &= ")"
                                 gl_SQL &= ";"
@@ -88,7 +88,7 @@ Public Class FrmIntegracionComedor
                                 gl_SQL &= ""
                                 gl_SQL &= "INSERT INTO  tempoRegistrosComedorPermisos ("
                                 gl_SQL &= "idRegistroComedor,CCG,CCC,CCP"
-                                gl_SQL &= ") Values(" & gl_id_ & ","
+                                gl_SQL &= ") Values(" & gl_IdRegistroComedor & ","
                                 gl_SQL &= "0,0,1"
                                 gl_SQL &= ")"
                                 gl_SQL &= ";"

@@ -226,8 +226,8 @@ SalirProbar:
         If dgvTerminales.AccessibleDescription <> vbNullString And dgvTerminales.AccessibleDescription <> "Empty" Then
             ' Reloads only when a different Entrada_ID is entered. Moving between cells of the
             ' same row keeps the fields being edited.
-            If _selectedIndex <> dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value Then
-                _selectedIndex = CInt(dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value)
+            If _selectedTerminalId <> dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value Then
+                _selectedTerminalId = CInt(dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value)
                 LimpiarDatosInformacion()
                 tcTerminalesAdmon.SelectedIndex = 0
                 Obtener_DesdeTalviVan()

@@ -9,9 +9,9 @@ Partial Public Class FrmZKAdmonTerminalesComedor
         ' Guards against an empty grid. CurrentRow must also be set for the reads below.
         If dgvTerminales.RowCount > 0 Then
 
-            _selectedIndex = dgvTerminales.Item("colMNQ", dgvTerminales.CurrentRow.Index).Value
+            _selectedTerminalId = dgvTerminales.Item("colMNQ", dgvTerminales.CurrentRow.Index).Value
 
-            ' Clearing runs after _selectedIndex is read and before the fields are filled, so
+            ' Clearing runs after _selectedTerminalId is read and before the fields are filled, so
             ' defaults such as port 4370 and use index 2 are overwritten by the row's values.
             LimpiarDatosTalviVan()
 

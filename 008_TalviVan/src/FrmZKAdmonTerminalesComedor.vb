@@ -15,7 +15,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
     ''' </summary>
     Private _terminalDataSet As DataSet
     Private _employeeDataSet As DataSet
-    Private _selectedIndex As Integer
+    Private _selectedTerminalId As Integer
     Private _connectionStatus As String
 
     ''' <summary>
@@ -29,7 +29,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
         ' Starts at -1, below any valid zero-based row index, so no row counts as selected until
         ' one is chosen.
-        _selectedIndex = -1
+        _selectedTerminalId = -1
         ' Starts empty rather than Nothing, so the status can be read or compared before any
         ' connection attempt.
         _connectionStatus = String.Empty

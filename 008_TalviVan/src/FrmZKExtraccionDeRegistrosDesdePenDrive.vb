@@ -6,7 +6,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
     Public intCantidadEmpleadosRegistrados As Integer
     Dim frmFrmExtraccionZKNoSincronizados As FrmZKExtraccionNoEncontrados
     Dim frmFrmEventosGenerados As FrmZKEventosGenerados
-    Dim ddtTMP As New DataTable
+    Dim dtRegistrosArchivo As New DataTable
     Dim dsNoEncontrados As DataSet
     Dim dvEmpleadosRegistradosEnTerminales As DataView
     Dim dvlogsEventosTerminalesSQL As DataView
@@ -117,8 +117,8 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
         If ofdPenDrive.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'Defino los agentes de paciencia
             Dim AgentePacienciaFor As Integer = 0
-            Dim AgentePacienciaMientras As Integer = 0
-            Dim AgentePacienciaFiltro As Integer = 0
+            Dim lineasLeidas As Integer = 0
+            Dim lecturasDelModelo As Integer = 0
             Try
                 'Verificar que sea el que estoy esperando, que tenga alguna parte de la palabra 
                 If InStr(ofdPenDrive.FileName, strMensaje, CompareMethod.Text) = 0 Then
@@ -138,7 +138,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                 Campos = New Collections.ArrayList()
 
                 'Limpiamos Datatable 
-                ddtTMP.Rows.Clear()
+                dtRegistrosArchivo.Rows.Clear()
                 'Dejamos Limpia la Grid
                 dgvRegistros.DataSource = Nothing
                 tsslNumRegistros.Text = "0"
@@ -149,7 +149,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                 Dim var As String = String.Empty
 
                 Do
-                    AgentePacienciaMientras += 1
+                    lineasLeidas += 1
 
                     lineaEnTurno = srFile.ReadLine()
                     If lineaEnTurno Is Nothing Then Exit Do 'Esto sin esta Se muere la aplicacion
@@ -161,13 +161,13 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                     Dim fecha As String = TarjetasZK(1).Trim()
                     Dim idMarcacionPreparada As String = TarjetasZK(2).Trim
                     Dim idMarcacionOriginal As String = TarjetasZK(4).Trim
-                    If AgentePacienciaFiltro = 0 Then
+                    If lecturasDelModelo = 0 Then
                         gl_modeloTerminal = ObtenerModelo_Terminal(idMarcacionPreparada)
-                        AgentePacienciaFiltro += 1
+                        lecturasDelModelo += 1
                     End If
 
                     If id <> "Codigo" Then
-                        drdatosTarjetaZKTMP = ddtTMP.NewRow
+                        drdatosTarjetaZKTMP = dtRegistrosArchivo.NewRow
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(3862357, 628162876, 12991477)) = id
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(1404359095, 628162828, 12991459)) = EmbeddedTextCache.LookupEmbeddedString(1442359535, 628162828, 12991475)
 
@@ -205,26 +205,26 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(581256071, 628164238, 12991441)) = gl_modeloTerminal
 
 
-                        ddtTMP.Rows.Add(drdatosTarjetaZKTMP)
+                        dtRegistrosArchivo.Rows.Add(drdatosTarjetaZKTMP)
                     End If
                 Loop Until lineaEnTurno Is Nothing
                 srFile.Close()
 
-                If ddtTMP.Rows.Count > 0 Then
-                    For indiceFila As Integer = 0 To ddtTMP.Rows.Count - 1
+                If dtRegistrosArchivo.Rows.Count > 0 Then
+                    For indiceFila As Integer = 0 To dtRegistrosArchivo.Rows.Count - 1
                         AgentePacienciaFor = indiceFila
                         dvEmpleadosRegistradosEnTerminales.RowFilter = Nothing
-                        dvEmpleadosRegistradosEnTerminales.RowFilter = EmbeddedTextCache.LookupEmbeddedString(135338963, 628164336, 12991453) & ddtTMP.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(370376175, 628164346, 12991477))
+                        dvEmpleadosRegistradosEnTerminales.RowFilter = EmbeddedTextCache.LookupEmbeddedString(135338963, 628164336, 12991453) & dtRegistrosArchivo.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(370376175, 628164346, 12991477))
                         'Recorrer dv para buscar la primer maracíon
                         If dvEmpleadosRegistradosEnTerminales.Count > 0 Then
-                            ddtTMP.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(1795245150, 628164298, 12991459)) = dvEmpleadosRegistradosEnTerminales(0).Item(EmbeddedTextCache.LookupEmbeddedString(844524901, 628164314, 12991459))
-                            ddtTMP.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(1655258280, 628164148, 12991461)) = dvEmpleadosRegistradosEnTerminales(0).Item(EmbeddedTextCache.LookupEmbeddedString(257831531, 628164110, 12991461))
+                            dtRegistrosArchivo.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(1795245150, 628164298, 12991459)) = dvEmpleadosRegistradosEnTerminales(0).Item(EmbeddedTextCache.LookupEmbeddedString(844524901, 628164314, 12991459))
+                            dtRegistrosArchivo.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(1655258280, 628164148, 12991461)) = dvEmpleadosRegistradosEnTerminales(0).Item(EmbeddedTextCache.LookupEmbeddedString(257831531, 628164110, 12991461))
                         End If
                     Next
                     dvEmpleadosRegistradosEnTerminales.RowFilter = Nothing
 
                     'Que pasa con los que sí se encontraron en el catálogo de tarjetas 
-                    dgvRegistros.DataSource = New DataView(ddtTMP,
+                    dgvRegistros.DataSource = New DataView(dtRegistrosArchivo,
                                      "",
                                      "idEmpleado",
                                      DataViewRowState.Added)
@@ -235,7 +235,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
             Catch ex As Exception
                 MsgBox(AgentePacienciaFor.ToString())
-                MsgBox(AgentePacienciaMientras.ToString())
+                MsgBox(lineasLeidas.ToString())
                 LanzarFormaDeExcepciones(ex, "Extracción_Marcas")
             End Try
         End If
@@ -248,8 +248,8 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
         My.Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor
 
-        If ddtTMP.Rows.Count <> 0 Then
-            Dim dvAPoderImportar As New DataView(ddtTMP, "", "Idempleado", DataViewRowState.Added)
+        If dtRegistrosArchivo.Rows.Count <> 0 Then
+            Dim dvAPoderImportar As New DataView(dtRegistrosArchivo, "", "Idempleado", DataViewRowState.Added)
             If dvAPoderImportar.Count <> 0 Then
                 tsslNumRegistrosNoSincronizados.Text = Format(dvAPoderImportar.Count, "0")
                 If frmFrmExtraccionZKNoSincronizados Is Nothing OrElse frmFrmExtraccionZKNoSincronizados.IsDisposed Then
@@ -269,18 +269,18 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
     Sub CrearEstructuraTabla()
 
-        ddtTMP.Columns.Clear()
+        dtRegistrosArchivo.Columns.Clear()
 
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1219486576, 628163374, 12991477), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1537676113, 628163390, 12991459), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(700987505, 628163350, 12991467), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(24998696, 628163436, 12991465), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1648226956, 628163452, 12991459), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1520172651, 628163414, 12991461), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(838461382, 628163250, 12991447), GetType(String)))
-        ddtTMP.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1661061048, 628163216, 12991441), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1219486576, 628163374, 12991477), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1537676113, 628163390, 12991459), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(700987505, 628163350, 12991467), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(24998696, 628163436, 12991465), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1648226956, 628163452, 12991459), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1520172651, 628163414, 12991461), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(838461382, 628163250, 12991447), GetType(String)))
+        dtRegistrosArchivo.Columns.Add(New DataColumn(EmbeddedTextCache.LookupEmbeddedString(1661061048, 628163216, 12991441), GetType(String)))
 
-        ddtTMP.Rows.Clear()
+        dtRegistrosArchivo.Rows.Clear()
 
     End Sub
 
@@ -650,7 +650,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
     Sub LimpiarVentana()
 
-        ddtTMP.Rows.Clear()
+        dtRegistrosArchivo.Rows.Clear()
         dgvRegistros.DataSource = Nothing
 
         tsslNumRegistros.Text = "0"
