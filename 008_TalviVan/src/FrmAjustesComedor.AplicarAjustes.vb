@@ -12,7 +12,7 @@ Partial Public Class FrmAjustesComedor
     Private Sub ApplyAdjustments(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim res As Integer
         Dim DatasetListaAsistencia As DataSet
-        Dim None As Integer
+        Dim pensionadosAlmuerzo As Integer
 
         ' On an empty grid no SQL runs, but the row-count label below is still refreshed.
         If dgvEmpleadosRegistrados.Rows.Count > 0 Then
@@ -30,7 +30,7 @@ Partial Public Class FrmAjustesComedor
                 ' This MERGE has only a WHEN MATCHED clause, so it never inserts a row. This
                 ' branch also writes no audit row.
                 If DatasetListaAsistencia.Tables(0).Rows.Count = 0 Then
-                    None = 0
+                    pensionadosAlmuerzo = 0
                     _affectationCommand = String.Empty
                     _affectationCommand += "MERGE INTO Usuarios  AS t "
                     _affectationCommand += "USING "
@@ -48,12 +48,12 @@ Partial Public Class FrmAjustesComedor
                     _affectationCommand = String.Empty
                 Else
                     For Each DrPend As DataRow In DatasetListaAsistencia.Tables(0).Rows
-                        None = DrPend.Item("PensionadosAlmuerzo")
+                        pensionadosAlmuerzo = DrPend.Item("PensionadosAlmuerzo")
                         _affectationCommand += "MERGE INTO Usuarios  AS t "
                         _affectationCommand += "USING "
                         _affectationCommand += "( "
                         _affectationCommand += "VALUES "
-                        _affectationCommand += "(" & None
+                        _affectationCommand += "(" & pensionadosAlmuerzo
                         _affectationCommand += ") ) AS s (NUMEMP) "
                         _affectationCommand += "ON t.NUMEMP = s.NUMEMP "
                         _affectationCommand += "WHEN MATCHED Then "
@@ -108,15 +108,15 @@ Partial Public Class FrmAjustesComedor
             ' With no Usuarios row, nothing runs here, so res keeps the value from the selection
             ' loop. That is 0 if no statement ran at all.
             If DatasetListaAsistencia.Tables(0).Rows.Count = 0 Then
-                None = 0
+                pensionadosAlmuerzo = 0
             Else
                 For Each DrPend As DataRow In DatasetListaAsistencia.Tables(0).Rows
-                    None = DrPend.Item("PensionadosAlmuerzo")
+                    pensionadosAlmuerzo = DrPend.Item("PensionadosAlmuerzo")
                     _affectationCommand += "MERGE INTO Usuarios  AS t "
                     _affectationCommand += "USING "
                     _affectationCommand += "( "
                     _affectationCommand += "VALUES "
-                    _affectationCommand += "(" & None
+                    _affectationCommand += "(" & pensionadosAlmuerzo
                     _affectationCommand += ") ) AS s (NUMEMP) "
                     _affectationCommand += "ON t.NUMEMP = s.NUMEMP "
                     _affectationCommand += "WHEN MATCHED Then "

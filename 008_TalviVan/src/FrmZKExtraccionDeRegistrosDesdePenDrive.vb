@@ -116,7 +116,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
         If ofdPenDrive.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'Defino los agentes de paciencia
-            Dim AgentePacienciaFor As Integer = 0
+            Dim filaRevisada As Integer = 0
             Dim lineasLeidas As Integer = 0
             Dim lecturasDelModelo As Integer = 0
             Try
@@ -212,7 +212,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
                 If dtRegistrosArchivo.Rows.Count > 0 Then
                     For indiceFila As Integer = 0 To dtRegistrosArchivo.Rows.Count - 1
-                        AgentePacienciaFor = indiceFila
+                        filaRevisada = indiceFila
                         dvEmpleadosRegistradosEnTerminales.RowFilter = Nothing
                         dvEmpleadosRegistradosEnTerminales.RowFilter = EmbeddedTextCache.LookupEmbeddedString(135338963, 628164336, 12991453) & dtRegistrosArchivo.Rows(indiceFila).Item(EmbeddedTextCache.LookupEmbeddedString(370376175, 628164346, 12991477))
                         'Recorrer dv para buscar la primer maracíon
@@ -234,7 +234,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
 
             Catch ex As Exception
-                MsgBox(AgentePacienciaFor.ToString())
+                MsgBox(filaRevisada.ToString())
                 MsgBox(lineasLeidas.ToString())
                 LanzarFormaDeExcepciones(ex, "Extracción_Marcas")
             End Try
