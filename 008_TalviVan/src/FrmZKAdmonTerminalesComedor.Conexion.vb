@@ -208,7 +208,7 @@ SalirProbar:
 
     End Sub
 
-    Private Sub HandleTerminalGridLoad(sender As Object, e As EventArgs) Handles dgvTerminales.Sorted
+    Private Sub HandleTerminalGridSorted(sender As Object, e As EventArgs) Handles dgvTerminales.Sorted
 
         ' Sorting reorders the rows, so the alternating colors are applied again.
         ColorearGRILLA(dgvTerminales, Color.White, Color.Lavender)
@@ -226,8 +226,8 @@ SalirProbar:
         If dgvTerminales.AccessibleDescription <> vbNullString And dgvTerminales.AccessibleDescription <> "Empty" Then
             ' Reloads only when a different Entrada_ID is entered. Moving between cells of the
             ' same row keeps the fields being edited.
-            If _selectedIndex <> dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value Then
-                _selectedIndex = CInt(dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value)
+            If _selectedTerminalId <> dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value Then
+                _selectedTerminalId = CInt(dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value)
                 LimpiarDatosInformacion()
                 tcTerminalesAdmon.SelectedIndex = 0
                 Obtener_DesdeTalviVan()
@@ -248,7 +248,7 @@ SalirProbar:
         txtDescripcion.Focus()
     End Sub
 
-    Private Sub HandleCancelClick(sender As Object, e As EventArgs) Handles tsbModificar.Click
+    Private Sub HandleModifyClick(sender As Object, e As EventArgs) Handles tsbModificar.Click
         AuthStatusLabel.Text = "Editando información"
         lblInformacionDeHabilitacion.Text = "Editando información"
         HabilitarControles("Editando")
