@@ -13,7 +13,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Pulls attendance for each selected terminal between _fromDate and _endDate2 into
+    ''' Pulls attendance for each selected terminal between _fromDate and _toDate into
     ''' _recordsTable. It then fills five added columns per record from _dataView, _terminals and
     ''' the first table of _dataSet, shows the result and writes the log.
     ''' </summary>
@@ -48,7 +48,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
                     ' throws. The Catch below reports it, and the remaining selected terminals are
                     ' not queried.
                     idTerminal = CStr(_terminals.FirstOrDefault(AddressOf terminalMatch.IsMatch).Id)
-                    asistencias = _attendanceFunctions.ObtenerAsistencias_TalviVan(modVariables.Api_Resources.jwtoken, CInt(idTerminal), Format(_fromDate, ResourceStringLoaderTen.DecodeString(637190102, 1905405552, 1377805732)), Format(_endDate2, ResourceStringLoaderTen.DecodeString(30960795, 1905405526, 1377805732)))
+                    asistencias = _attendanceFunctions.ObtenerAsistencias_TalviVan(modVariables.Api_Resources.jwtoken, CInt(idTerminal), Format(_fromDate, ResourceStringLoaderTen.DecodeString(637190102, 1905405552, 1377805732)), Format(_toDate, ResourceStringLoaderTen.DecodeString(30960795, 1905405526, 1377805732)))
                     ' A Nothing result only adds a log line naming the terminal and the date
                     ' range. The loop goes on with the next terminal.
                     If asistencias IsNot Nothing Then
@@ -63,7 +63,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
                         _recordsTable.AcceptChanges()
                         asistencias = Nothing
                     Else
-                        _logMessages += ResourceStringLoaderTen.DecodeString(1066162305, 1905404352, 1377805576) & dgvTerminales(ResourceStringLoaderTen.DecodeString(1710839139, 1905404214, 1377805716), CInt(CallByName(fila, ResourceStringLoaderTen.DecodeString(525708315, 1905404192, 1377805704), CallType.Get))).Value & ResourceStringLoaderTen.DecodeString(109121828, 1905404196, 1377805702) & ResourceStringLoaderTen.DecodeString(1187069041, 1905404274, 1377805740) & Format(_fromDate, ResourceStringLoaderTen.DecodeString(469581939, 1905404232, 1377805732)) & ResourceStringLoaderTen.DecodeString(110926188, 1905404234, 1377805696) & Format(_endDate2, ResourceStringLoaderTen.DecodeString(1575353301, 1905404064, 1377805732))
+                        _logMessages += ResourceStringLoaderTen.DecodeString(1066162305, 1905404352, 1377805576) & dgvTerminales(ResourceStringLoaderTen.DecodeString(1710839139, 1905404214, 1377805716), CInt(CallByName(fila, ResourceStringLoaderTen.DecodeString(525708315, 1905404192, 1377805704), CallType.Get))).Value & ResourceStringLoaderTen.DecodeString(109121828, 1905404196, 1377805702) & ResourceStringLoaderTen.DecodeString(1187069041, 1905404274, 1377805740) & Format(_fromDate, ResourceStringLoaderTen.DecodeString(469581939, 1905404232, 1377805732)) & ResourceStringLoaderTen.DecodeString(110926188, 1905404234, 1377805696) & Format(_toDate, ResourceStringLoaderTen.DecodeString(1575353301, 1905404064, 1377805732))
                     End If
                     dtRegistros = Nothing
                 Next

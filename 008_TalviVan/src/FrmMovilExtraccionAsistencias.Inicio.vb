@@ -2,8 +2,8 @@ Namespace TalviVan
 Partial Public Class FrmMovilExtraccionAsistencias
 
     ' The cloud library's clients (token and terminals of the client) and attendance requests.
-    Private ReadOnly gdu As New LibreriaTC.LibTC.Clientes
-    Private ReadOnly gdv As New LibreriaTC.LibTC.Asistencias
+    Private ReadOnly _clientsApi As New LibreriaTC.LibTC.Clientes
+    Private ReadOnly _attendanceApi As New LibreriaTC.LibTC.Asistencias
 
     ''' <summary>
     ''' Loads the employees and terminals, marks the terminals the cloud no longer has and fills the

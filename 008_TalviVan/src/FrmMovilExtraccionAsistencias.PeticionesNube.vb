@@ -6,23 +6,23 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The other requests here send _pathText as their token, so this must finish before them; until
-    ''' then they send whatever _pathText held before.
+    ''' The other requests here send _clientToken as their token, so this must finish before them; until
+    ''' then they send whatever _clientToken held before.
     ''' </summary>
     Private Async Function ConsultaTokenNube() As Task
-        _pathText = Await gdu.GetTokenCliente(_licenseNamespace)
+        _clientToken = Await _clientsApi.GetTokenCliente(_licenseSerial)
     End Function
 
     ''' <summary>
     ''' Deletes clock-in records of terminal numeroserie between fecha_inicio and fecha_final, using
-    ''' the token in _pathText.
+    ''' the token in _clientToken.
     ''' </summary>
     Private Async Function DeleteAsistenciasNube(fecha_inicio As Date, fecha_final As Date, numeroserie As String) As Task
         Dim oTerminales As New LibreriaTC.LibTC.Terminales
         Dim restemp As New TCRespuesta
 
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
-        peticion.Token = _pathText
+        peticion.Token = _clientToken
         peticion.NS_Terminal = numeroserie
         peticion.Fecha_Inicio = fecha_inicio
         peticion.Fecha_Final = fecha_final
@@ -33,24 +33,24 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Private Async Function GetTerminales_Cliente() As Task
         Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminalesCliente
 
-        oPeticion.Token = _pathText
+        oPeticion.Token = _clientToken
         oPeticion.TipoTerminal = _terminalMode
 
-        _terminals = (Await gdu.GetTerminalesCliente(oPeticion)).ToList.ConvertAll(Function(t) CType(t, CTCTerminales))
+        _terminals = (Await _clientsApi.GetTerminalesCliente(oPeticion)).ToList.ConvertAll(Function(t) CType(t, CTCTerminales))
     End Function
 
     Private Async Function GetAsistenciasNube() As Task(Of ResAsistencias)
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = _pathText
+        peticion.Token = _clientToken
         ' An empty serial is sent here, unlike GetAsistenciasTerminal, which sends one terminal's
         ' serial.
         peticion.NS_Terminal = ""
         peticion.Fecha_Inicio = _fromDate
-        peticion.Fecha_Final = _endDate2
+        peticion.Fecha_Final = _toDate
 
-        resAsistencias = Await gdv.GetAsistencias(peticion)
+        resAsistencias = Await _attendanceApi.GetAsistencias(peticion)
         Return resAsistencias
     End Function
 
@@ -59,12 +59,12 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = _pathText
+        peticion.Token = _clientToken
         ' The serial comes from a grid cell of the row that fila gives; a DBNull cell makes CStr
         ' throw InvalidCastException.
         peticion.NS_Terminal = CStr(dgvTerminales("", CInt(CallByName(fila, "", CallType.Get))).Value)
         peticion.Fecha_Inicio = _fromDate
-        peticion.Fecha_Final = _endDate2
+        peticion.Fecha_Final = _toDate
 
         resAsistencias = Await oTerminales.GetAsistencias(peticion)
         Return resAsistencias
@@ -74,12 +74,12 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim resAsistencias As ResAsistencias
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
 
-        peticion.Token = _pathText
+        peticion.Token = _clientToken
         peticion.NS_Terminal = ""
         peticion.Fecha_Inicio = _fromDate
-        peticion.Fecha_Final = _endDate2
+        peticion.Fecha_Final = _toDate
 
-        resAsistencias = Await gdv.GetAsistencias(peticion)
+        resAsistencias = Await _attendanceApi.GetAsistencias(peticion)
         Return resAsistencias
     End Function
 
@@ -89,11 +89,11 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim modelo As New AsistenciasEvidenciasViewModel
 
         modelo.Terminal = terminal
-        ' Evidence covers _fromDate to _endDate2, the same range the attendance queries send.
+        ' Evidence covers _fromDate to _toDate, the same range the attendance queries send.
         DirectCast(modelo, RangoFechasViewModel).FechaInicial = _fromDate
-        DirectCast(modelo, RangoFechasViewModel).FechaFinal = _endDate2
+        DirectCast(modelo, RangoFechasViewModel).FechaFinal = _toDate
 
-        ' This call authenticates with jwtToken, not with _pathText.
+        ' This call authenticates with jwtToken, not with _clientToken.
         respuesta = Await oAsistencias.PostAsistenciasEvidencias(jwtToken, modelo)
         Return respuesta
     End Function

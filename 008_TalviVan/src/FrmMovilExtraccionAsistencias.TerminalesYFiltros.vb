@@ -38,7 +38,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
     Public Sub VerificarTerminalesActivasMovil()
         Try
-            _terminals = _terminalFunctions.ObtenerTerminales_TalviVan_Series_TokenCliente(Api_Resources.jwtoken, _pathText, _terminalMode)
+            _terminals = _terminalFunctions.ObtenerTerminales_TalviVan_Series_TokenCliente(Api_Resources.jwtoken, _clientToken, _terminalMode)
 
             For Each row As DataRow In _dataSet.Tables(0).Rows
                 Dim encontrado As Boolean = False
@@ -107,9 +107,9 @@ Partial Public Class FrmMovilExtraccionAsistencias
         frm.ShowDialog()
         If frm.DialogResult = Windows.Forms.DialogResult.OK Then
             Me._fromDate = frm.dtpDesde.Value
-            Me._endDate2 = frm.dtpHasta.Value
+            Me._toDate = frm.dtpHasta.Value
             Me.lblFechaInicial.Text = Format(Me._fromDate, ResourceStringLoaderTen.DecodeString(66541403, 1905402508, 1377805718))
-            Me.lblFechaFinal.Text = Format(Me._endDate2, ResourceStringLoaderTen.DecodeString(1257530415, 1905402608, 1377805718))
+            Me.lblFechaFinal.Text = Format(Me._toDate, ResourceStringLoaderTen.DecodeString(1257530415, 1905402608, 1377805718))
             ShowEmployeeFilter()
             CheckLicenseAndExtract()
         End If
@@ -122,9 +122,9 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
         If frm.DialogResult = Windows.Forms.DialogResult.OK Then
             Me._fromDate = frm.strDesde
-            Me._endDate2 = frm.strHasta
+            Me._toDate = frm.strHasta
             Me.lblFechaInicial.Text = Format(Me._fromDate, ResourceStringLoaderTen.DecodeString(1257393405, 1905402548, 1377805718))
-            Me.lblFechaFinal.Text = Format(Me._endDate2, ResourceStringLoaderTen.DecodeString(1968413618, 1905402520, 1377805718))
+            Me.lblFechaFinal.Text = Format(Me._toDate, ResourceStringLoaderTen.DecodeString(1968413618, 1905402520, 1377805718))
             _employeeFilter.TipoPeriodo = frm.strTipoPeriodo.ToUpper
             ShowEmployeeFilter(True)
             CheckLicenseAndExtract()

@@ -70,8 +70,8 @@ Partial Public Class FrmMovilExtraccionAsistencias
     ''' This value is copied once when the form is built. Later changes to ini_Ad.LicNS_TalviVan
     ''' don't reach an open form.
     ''' </summary>
-    Dim _licenseNamespace As String = ini_Ad.LicNS_TalviVan
-    Dim _pathText As String = String.Empty
+    Dim _licenseSerial As String = ini_Ad.LicNS_TalviVan
+    Dim _clientToken As String = String.Empty
     Dim _isLoading As Boolean = False
     Dim _pendingTable As New DataTable
     Dim _terminals As New List(Of CTCTerminales)
@@ -94,7 +94,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Dim _startDate As Date = CDate(ResourceStringLoaderTen.DecodeString(101125546, 1905418462, 1377805732))
     Dim _endDate As Date = CDate(ResourceStringLoaderTen.DecodeString(126492445, 1905418292, 1377805732))
     Dim _fromDate As Date = CDate(ResourceStringLoaderTen.DecodeString(557533502, 1905418250, 1377805732))
-    Dim _endDate2 As Date = CDate(ResourceStringLoaderTen.DecodeString(2034294993, 1905418336, 1377805732))
+    Dim _toDate As Date = CDate(ResourceStringLoaderTen.DecodeString(2034294993, 1905418336, 1377805732))
     Dim _filteredView As DataView
 
     ''' <summary>
