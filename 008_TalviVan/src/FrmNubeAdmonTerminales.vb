@@ -8,12 +8,12 @@ Partial Public Class FrmNubeAdmonTerminales
         Dim oCliente As New LibreriaTC.LibTC.Clientes
         Dim oPeticion As New LibreriaTC.Models.LibTC.PetTerminalesCliente
 
-        ' gte must already hold the client token, so ConsultaTokenCliente has to complete before
+        ' _tokenCliente must already hold the client token, so ConsultaTokenCliente has to complete before
         ' this runs.
-        oPeticion.Token = gte
-        oPeticion.TipoTerminal = gth
+        oPeticion.Token = _tokenCliente
+        oPeticion.TipoTerminal = _tipoTerminal
 
-        gtg = (Await oCliente.GetTerminalesCliente(oPeticion)).ToList
+        _terminales = (Await oCliente.GetTerminalesCliente(oPeticion)).ToList
 
     End Function
 
@@ -32,7 +32,7 @@ Partial Public Class FrmNubeAdmonTerminales
 
     Private Async Function ConsultaTokenCliente() As Task
         Dim oCliente As New LibreriaTC.LibTC.Clientes
-        gte = Await oCliente.GetTokenCliente(gtd)
+        _tokenCliente = Await oCliente.GetTokenCliente(_numeroSerie)
     End Function
 End Class
 End Namespace
