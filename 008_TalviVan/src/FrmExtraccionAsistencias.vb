@@ -392,8 +392,7 @@ Public Class FrmExtraccionAsistencias
 
                     If lstAsistencias IsNot Nothing Then
 
-                        Dim asistencias = CType(lstAsistencias, ICollection)
-                        dtTablaAux = toDatatable_Asistencias(asistencias)
+                        dtTablaAux = toDatatable_Asistencias(lstAsistencias)
 
                         dtTodosLosRegistros.Merge(dtTablaAux, True, MissingSchemaAction.Add)
 

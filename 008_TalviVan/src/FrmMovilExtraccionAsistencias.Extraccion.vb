@@ -23,7 +23,6 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim terminalMatch As TerminalMatchContext = Nothing
         Dim idTerminal As String
         Dim asistencias As IList(Of CTCRegistrosTerminales)
-        Dim coleccion As ICollection
         Dim rowContext As ExtractionRowContext = Nothing
         Dim ultimoRegistro As Integer
 
@@ -52,8 +51,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
                     ' A Nothing result only adds a log line naming the terminal and the date
                     ' range. The loop goes on with the next terminal.
                     If asistencias IsNot Nothing Then
-                        coleccion = CType(asistencias, ICollection)
-                        dtRegistros = toDatatable_Asistencias(CType(coleccion, ICollection(Of CTCRegistrosTerminales)))
+                        dtRegistros = toDatatable_Asistencias(asistencias)
                         ' On the first pass the empty table takes its schema from the incoming
                         ' one. Later merges add any column it lacks.
                         _recordsTable.Merge(dtRegistros, True, MissingSchemaAction.Add)

@@ -90,8 +90,8 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
         modelo.Terminal = terminal
         ' Evidence covers _fromDate to _toDate, the same range the attendance queries send.
-        DirectCast(modelo, RangoFechasViewModel).FechaInicial = _fromDate
-        DirectCast(modelo, RangoFechasViewModel).FechaFinal = _toDate
+        modelo.FechaInicial = _fromDate
+        modelo.FechaFinal = _toDate
 
         ' This call authenticates with jwtToken, not with _clientToken.
         respuesta = Await oAsistencias.PostAsistenciasEvidencias(jwtToken, modelo)
