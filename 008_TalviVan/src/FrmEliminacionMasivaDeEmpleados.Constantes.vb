@@ -6,14 +6,14 @@ Partial Public Class FrmEliminacionMasivaDeEmpleados
 
     ' Pieces of the UPDATE batch EliminacionExitosa builds: the schema of the employee tables and
     ' the key condition the employee value is compared with.
-    Private Const gc_Inf As String = "dbo."
-    Private Const CadenaDePresentacionCuentas As String = "where IdEmpleado"
+    Private Const EsquemaTablas As String = "dbo."
+    Private Const CondicionIdEmpleado As String = "where IdEmpleado"
 
     ' Grid columns read per selected row: the employee id (first column, as in the activation and
     ' inactivation forms) and the national id that keys Norrivo_EmpleadosAign.
     Private Const gc_Seleccionado As Integer = 0
-    Private Const gc_rcc As Integer = 0
-    Private Const gc_big_nombre As String = "CedulaDeIdentificacionNacional"
+    Private Const ColumnaIdEmpleado As Integer = 0
+    Private Const ColumnaCedula As String = "CedulaDeIdentificacionNacional"
 
     ' Suffix of the tag passed with each batch.
     Private Const gl_ExceptionDatos As String = "-Datos"

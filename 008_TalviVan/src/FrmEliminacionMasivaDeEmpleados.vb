@@ -56,12 +56,12 @@ Public Class FrmEliminacionMasivaDeEmpleados
                 strCommand += "    Begin Tran"
                 ' Single quotes in the key are doubled so a value containing an apostrophe stays
                 ' inside the SQL string literal.
-                strCommand += "         Update " + gc_Inf + "empleados " + "set  esinactivo=1 " + CadenaDePresentacionCuentas + "='" & Replace(Convert.ToString(dgvEliminarEmpleados.Item(gc_rcc, dgvRow.Index).Value), "'", "''")
+                strCommand += "         Update " + EsquemaTablas + "empleados " + "set  esinactivo=1 " + CondicionIdEmpleado + "='" & Replace(Convert.ToString(dgvEliminarEmpleados.Item(ColumnaIdEmpleado, dgvRow.Index).Value), "'", "''")
                 strCommand += "'"
                 ' The second table is updated only when this flag is exactly 1, inside the same
                 ' transaction as the first update.
                 If gl_Ad.PerteneceANorrivo = 1 Then
-                    strCommand += "         Update " + gc_Inf + "Norrivo_EmpleadosAign " + "set  esinactivo=1 where CedulaDeIdentificacionNacional='" & Replace(Convert.ToString(dgvEliminarEmpleados.Item(gc_big_nombre, dgvRow.Index).Value), "'", "''")
+                    strCommand += "         Update " + EsquemaTablas + "Norrivo_EmpleadosAign " + "set  esinactivo=1 where CedulaDeIdentificacionNacional='" & Replace(Convert.ToString(dgvEliminarEmpleados.Item(ColumnaCedula, dgvRow.Index).Value), "'", "''")
                     strCommand += "'"
                 End If
 

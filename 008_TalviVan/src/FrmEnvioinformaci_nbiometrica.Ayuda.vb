@@ -2,8 +2,8 @@ Namespace TalviVan
 Partial Public Class FrmEnvioinformaciónbiometrica
 
     ' Help folder and file that tsbAyuda opens through RutasTempoAyuda.
-    Private Const TMenuPerfiles As String = "MenuPerfiles"
-    Private Const TTalviVan As String = "EnvioInformacionBiometrica.pdf"
+    Private Const CarpetaAyuda As String = "MenuPerfiles"
+    Private Const ArchivoAyuda As String = "EnvioInformacionBiometrica.pdf"
 
 End Class
 End Namespace

@@ -5,7 +5,7 @@ Public Class FrmEnvioinformaciónbiometrica
     Private mapeoTerminales As New Dictionary(Of String, String)
     Private IdCliente As Object
     Private EmpleadosNube_Ok As Object
-    Private TCentradorProceso
+    Private textoBitacora
     Private CTCTerminalesCMDTC As IList(Of CTCTerminalesCMD)
     Private Funciones_ComandosTC As New Funciones_Comandos
 
@@ -96,7 +96,7 @@ Public Class FrmEnvioinformaciónbiometrica
 
     Private Sub btnProcesar_Click(sender As Object, e As EventArgs) Handles btnProcesar.Click
         ' Llamas a la función de LanzarBitacora
-        modZK_Funciones.LanzarBitacora(Me, TCentradorProceso, "Enviar Información Biométrica")
+        modZK_Funciones.LanzarBitacora(Me, textoBitacora, "Enviar Información Biométrica")
 
         ' Stays disabled until a terminal is chosen again or a command refresh finds all commands
         ' answered.
@@ -233,7 +233,7 @@ Public Class FrmEnvioinformaciónbiometrica
 
     Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
         Dim rutaayuda As New RutasTempoAyuda
-        rutaayuda.ruta_tempoayuda(TMenuPerfiles, TTalviVan)
+        rutaayuda.ruta_tempoayuda(CarpetaAyuda, ArchivoAyuda)
     End Sub
 
     Private Sub rbVisibleLightFace_CheckedChanged(sender As Object, e As EventArgs) Handles rbVisibleLightFace.CheckedChanged

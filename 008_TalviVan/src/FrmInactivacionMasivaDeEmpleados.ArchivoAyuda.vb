@@ -2,7 +2,7 @@ Namespace TalviVan
 Partial Public Class FrmInactivacionMasivaDeEmpleados
 
     ' Help files that tsbAyuda opens through RutasTempoAyuda.
-    Private NotInheritable Class SubTitulo
+    Private NotInheritable Class ArchivoAyuda
         Public Const InactivacionMasivaDeEmpleados As String = "InactivacionMasivaDeEmpleados.pdf"
     End Class
 

@@ -228,7 +228,7 @@ Public Class FrmInactivacionMasivaDeEmpleados
 
    Private Sub TsbAyuda_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbAyuda.Click
       Dim rutaTempoayuda As New RutasTempoAyuda
-      rutaTempoayuda.ruta_tempoayuda(cod.InactivacionMasivaEmpleados, SubTitulo.InactivacionMasivaDeEmpleados)
+      rutaTempoayuda.ruta_tempoayuda(CarpetaAyuda.InactivacionMasivaEmpleados, ArchivoAyuda.InactivacionMasivaDeEmpleados)
    End Sub
 
 

@@ -4,8 +4,8 @@ Public Class FrmMovilAccesoMovil
     Private Funciones As New TCC_FuncionesGenerales
     Private Funciones2 As TCC_FuncionesGenerales_V2
     Private Funciones_V1 As TCC_FuncionesGenerales_V1
-    Private f_CTCTerminales As New Funciones_Empleados
-    Private ftempoAPIContpaq As New Funciones_Terminales
+    Private f_Empleados As New Funciones_Empleados
+    Private f_Terminales As New Funciones_Terminales
     Private f_modeloUsuario As New Funciones_Usuarios
     Private ftcAccMovil As New Funciones_AccMovil
     Private ftcDetAccMovil As New Funciones_DetAccMovil
@@ -176,8 +176,8 @@ Public Class FrmMovilAccesoMovil
     End Sub
 
     Public Sub CargarTerminales_Virtuales()
-        Dim terminales As IList(Of CTCTerminales) = ftempoAPIContpaq.ObtenerTerminales_TalviVan_Series_TokenCliente(modVariables.Api_Resources.jwtoken, modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente, 2)
-        dt_TerminalesVirtuales = ftempoAPIContpaq.toDatatable(terminales)
+        Dim terminales As IList(Of CTCTerminales) = f_Terminales.ObtenerTerminales_TalviVan_Series_TokenCliente(modVariables.Api_Resources.jwtoken, modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente, 2)
+        dt_TerminalesVirtuales = f_Terminales.toDatatable(terminales)
     End Sub
 
     Public Sub CargarDetAccMovil()
@@ -187,9 +187,9 @@ Public Class FrmMovilAccesoMovil
 
     Public Sub CargarEmpleados_Nube(filtro As Integer)
         If filtro = m_filtroRegistrados Then
-            dt_EmpleadosRegistrados = f_CTCTerminales.ObtenerEmpleados(modVariables.Api_Resources.jwtoken, m_idcliente, m_filtroRegistrados)
+            dt_EmpleadosRegistrados = f_Empleados.ObtenerEmpleados(modVariables.Api_Resources.jwtoken, m_idcliente, m_filtroRegistrados)
         ElseIf filtro = m_filtroIntegrados Then
-            dt_EmpleadosIntegrados = f_CTCTerminales.ObtenerEmpleados(modVariables.Api_Resources.jwtoken, m_idcliente, m_filtroIntegrados)
+            dt_EmpleadosIntegrados = f_Empleados.ObtenerEmpleados(modVariables.Api_Resources.jwtoken, m_idcliente, m_filtroIntegrados)
         End If
     End Sub
 
@@ -524,15 +524,15 @@ Public Class FrmMovilAccesoMovil
 
     Public Function RegistrarEmpleado() As Integer
         Me.Cursor = Cursors.WaitCursor
-        f_CTCTerminales.modeloEmpleados.clienteId = m_idcliente
-        f_CTCTerminales.modeloEmpleados.serieId = m_idSerie
-        f_CTCTerminales.modeloEmpleados.pin = m_pin
-        f_CTCTerminales.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
-        f_CTCTerminales.modeloEmpleados.nombre = Trim(m_nombreCorto)
-        f_CTCTerminales.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
-        f_CTCTerminales.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
+        f_Empleados.modeloEmpleados.clienteId = m_idcliente
+        f_Empleados.modeloEmpleados.serieId = m_idSerie
+        f_Empleados.modeloEmpleados.pin = m_pin
+        f_Empleados.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
+        f_Empleados.modeloEmpleados.nombre = Trim(m_nombreCorto)
+        f_Empleados.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
+        f_Empleados.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
         Me.Cursor = Cursors.Default
-        Return f_CTCTerminales.RegistroEmpleado(modVariables.Api_Resources.jwtoken)
+        Return f_Empleados.RegistroEmpleado(modVariables.Api_Resources.jwtoken)
     End Function
 
     Public Function ValidarProcesosUsuarioEmpleado() As Boolean
@@ -668,47 +668,47 @@ Public Class FrmMovilAccesoMovil
     ''' </summary>
     Public Function ActivarInactivar_Modificar_Empleado_AccMovil(Accion As String) As Boolean
         If Accion = ResourceDecoder10.DecryptResource10(164471245, 1883177122, 956717486) Then
-            f_CTCTerminales.modeloEmpleados.id = m_empleado
-            f_CTCTerminales.modeloEmpleados.clienteId = m_idcliente
-            f_CTCTerminales.modeloEmpleados.serieId = m_idSerie
-            f_CTCTerminales.modeloEmpleados.pin = m_pin
-            f_CTCTerminales.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
-            f_CTCTerminales.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(1110810842, 1883177120, 956717474) & TextBox_ApellidoEmpleado.Text)
-            f_CTCTerminales.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
-            f_CTCTerminales.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
-            f_CTCTerminales.modeloEmpleados.accesoMovil = True
-            f_CTCTerminales.modeloEmpleados.idAccMovil = selectedDAM.id
+            f_Empleados.modeloEmpleados.id = m_empleado
+            f_Empleados.modeloEmpleados.clienteId = m_idcliente
+            f_Empleados.modeloEmpleados.serieId = m_idSerie
+            f_Empleados.modeloEmpleados.pin = m_pin
+            f_Empleados.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
+            f_Empleados.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(1110810842, 1883177120, 956717474) & TextBox_ApellidoEmpleado.Text)
+            f_Empleados.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
+            f_Empleados.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
+            f_Empleados.modeloEmpleados.accesoMovil = True
+            f_Empleados.modeloEmpleados.idAccMovil = selectedDAM.id
         ElseIf Accion = ResourceDecoder10.DecryptResource10(1842497355, 1883177150, 956717490) Then
-            f_CTCTerminales.modeloEmpleados.id = DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1563076582, 1883177146, 956717476), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value
-            f_CTCTerminales.modeloEmpleados.clienteId = m_idcliente
-            f_CTCTerminales.modeloEmpleados.serieId = m_idSerie
-            f_CTCTerminales.modeloEmpleados.pin = DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1780084962, 1883177092, 956717478), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value
-            f_CTCTerminales.modeloEmpleados.nsterminal = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1082734328, 1883177104, 956717492), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
-            f_CTCTerminales.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(661064901, 1883177118, 956717474) & TextBox_ApellidoEmpleado.Text)
-            f_CTCTerminales.modeloEmpleados.amusuario = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(720056707, 1883177196, 956717490), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
-            f_CTCTerminales.modeloEmpleados.ampassword = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(305297535, 1883177208, 956717492), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
-            f_CTCTerminales.modeloEmpleados.accesoMovil = False
+            f_Empleados.modeloEmpleados.id = DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1563076582, 1883177146, 956717476), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value
+            f_Empleados.modeloEmpleados.clienteId = m_idcliente
+            f_Empleados.modeloEmpleados.serieId = m_idSerie
+            f_Empleados.modeloEmpleados.pin = DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1780084962, 1883177092, 956717478), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value
+            f_Empleados.modeloEmpleados.nsterminal = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1082734328, 1883177104, 956717492), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
+            f_Empleados.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(661064901, 1883177118, 956717474) & TextBox_ApellidoEmpleado.Text)
+            f_Empleados.modeloEmpleados.amusuario = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(720056707, 1883177196, 956717490), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
+            f_Empleados.modeloEmpleados.ampassword = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(305297535, 1883177208, 956717492), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
+            f_Empleados.modeloEmpleados.accesoMovil = False
             ' Setting m_idDetAccMovil here is what LiberarDetAccMovil later frees.
             m_idDetAccMovil = CInt(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(29613263, 1883177172, 956717492), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
-            f_CTCTerminales.modeloEmpleados.idAccMovil = 0
+            f_Empleados.modeloEmpleados.idAccMovil = 0
         ElseIf Accion = ResourceDecoder10.DecryptResource10(2055682663, 1883176994, 956717490) Then
-            f_CTCTerminales.modeloEmpleados.id = m_empleado
-            f_CTCTerminales.modeloEmpleados.clienteId = m_idcliente
-            f_CTCTerminales.modeloEmpleados.serieId = m_idSerie
-            f_CTCTerminales.modeloEmpleados.pin = m_pin
-            f_CTCTerminales.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
-            f_CTCTerminales.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(1029201097, 1883176992, 956717474) & TextBox_ApellidoEmpleado.Text)
-            f_CTCTerminales.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
-            f_CTCTerminales.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
+            f_Empleados.modeloEmpleados.id = m_empleado
+            f_Empleados.modeloEmpleados.clienteId = m_idcliente
+            f_Empleados.modeloEmpleados.serieId = m_idSerie
+            f_Empleados.modeloEmpleados.pin = m_pin
+            f_Empleados.modeloEmpleados.nsterminal = ObtenerSerieTerminal_Seleccionada()
+            f_Empleados.modeloEmpleados.nombre = Trim(TextBox_NombreEmpleado.Text & ResourceDecoder10.DecryptResource10(1029201097, 1883176992, 956717474) & TextBox_ApellidoEmpleado.Text)
+            f_Empleados.modeloEmpleados.amusuario = Trim(TextBox_Correo.Text)
+            f_Empleados.modeloEmpleados.ampassword = ObtenerContrasenaEncriptada()
             If m_modoModificar Then
-                f_CTCTerminales.modeloEmpleados.accesoMovil = True
-                f_CTCTerminales.modeloEmpleados.idAccMovil = m_idAccMovil
+                f_Empleados.modeloEmpleados.accesoMovil = True
+                f_Empleados.modeloEmpleados.idAccMovil = m_idAccMovil
             Else
-                f_CTCTerminales.modeloEmpleados.accesoMovil = False
-                f_CTCTerminales.modeloEmpleados.idAccMovil = 0
+                f_Empleados.modeloEmpleados.accesoMovil = False
+                f_Empleados.modeloEmpleados.idAccMovil = 0
             End If
         End If
-        Return f_CTCTerminales.ModificarEmpleado(modVariables.Api_Resources.jwtoken)
+        Return f_Empleados.ModificarEmpleado(modVariables.Api_Resources.jwtoken)
     End Function
 
     Public Sub Seleccion_dgvEmpleados()

@@ -8,7 +8,7 @@ Public Class FrmMovilIntegracionMasiva
     Private funcEmp As New Funciones_Empleados
     Private funcUsu As New Funciones_Usuarios
     Private listaTerminales_Movil As List(Of Funciones_Terminales.ListaTerminales)
-    Private controles() As NetMail_SMTP_MailSender
+    Private enviosDeCorreo() As NetMail_SMTP_MailSender
     Private mailFuncion As New MailTC_FuncionesGenerales
 
 #Region "--- Variables A Nivel Clase ---"
@@ -250,7 +250,7 @@ Public Class FrmMovilIntegracionMasiva
         ' There is one slot per selected row, indexed by cont_Registr_Actual. That counter rises
         ' for every row, failed or not, so with 3 rows selected it runs 0 to 2 and stays in
         ' bounds.
-        controles = New NetMail_SMTP_MailSender(dgvIntegrarEmpleados.SelectedRows.Count - 1) {}
+        enviosDeCorreo = New NetMail_SMTP_MailSender(dgvIntegrarEmpleados.SelectedRows.Count - 1) {}
         cont_Registr_Actual = 0
         contEnviados = 0
         strMsg_Regs_No_Procesador = String.Empty
@@ -564,15 +564,15 @@ Public Class FrmMovilIntegracionMasiva
 
     Public Sub EnviarCorreo_Empleado()
         If enviarCorreoAlEmpleado Then
-            controles(cont_Registr_Actual) = New NetMail_SMTP_MailSender
+            enviosDeCorreo(cont_Registr_Actual) = New NetMail_SMTP_MailSender
 
-            controles(cont_Registr_Actual).smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
-            controles(cont_Registr_Actual).Send_CorreoContrasena(pin, correoMovil.Trim, contrasenaGenerada, True)
+            enviosDeCorreo(cont_Registr_Actual).smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
+            enviosDeCorreo(cont_Registr_Actual).Send_CorreoContrasena(pin, correoMovil.Trim, contrasenaGenerada, True)
 
             ' Results are only checked once sending has finished. Enviado and NO_Registrado are
             ' not logged.
-            If controles(cont_Registr_Actual).flag_EnvioTerminado = True Then
-                Select Case controles(cont_Registr_Actual).estado_Envio
+            If enviosDeCorreo(cont_Registr_Actual).flag_EnvioTerminado = True Then
+                Select Case enviosDeCorreo(cont_Registr_Actual).estado_Envio
                     Case CorreoMovilEstatus.Enviado, CorreoMovilEstatus.NO_Registrado
                     Case CorreoMovilEstatus.ErrorEnviar
                         strMsg_Regs_No_Procesador += vbCrLf & vbTab & "Empleado: " & pin & vbTab & nombreCompleto & vbTab & " ERROR AL ENVIAR CORREO ELECTRÓNICO ELECTRÓNICO << "

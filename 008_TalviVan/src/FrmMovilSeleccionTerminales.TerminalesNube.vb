@@ -11,7 +11,7 @@ Partial Public Class FrmMovilSeleccionTerminales
         Dim lst_terminales As New List(Of TCTerminales)
 
         oPeticion.Token = _tokenCliente
-        oPeticion.TipoTerminal = Con1
+        oPeticion.TipoTerminal = tipoTerminal
 
         lstConsulta = Await oCliente.GetTerminalesCliente(oPeticion)
         lst_terminales = lstConsulta.ToList

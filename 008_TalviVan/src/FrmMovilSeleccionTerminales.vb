@@ -12,7 +12,7 @@ Public Class FrmMovilSeleccionTerminales
     Private tkn As String
 
     Private Last_Update As Date
-    Private Con1 As Integer
+    Private tipoTerminal As Integer
 
     Private _tokenCliente As String
     Private _numeroSerieTalviVan_TC As String
@@ -30,7 +30,7 @@ Public Class FrmMovilSeleccionTerminales
     Public Sub IniciarForma(ByVal tokenCliente As String, ByVal numeroSerie_TC As String)
         _tokenCliente = tokenCliente
         _numeroSerieTalviVan_TC = numeroSerie_TC
-        Con1 = 2
+        tipoTerminal = 2
     End Sub
 
     Private Sub ToolStripButton_Seleccionar_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton_Seleccionar.Click

@@ -22,9 +22,9 @@ Public Class FrmNubeSeleccionTerminales
 
     Dim Cadena_No_Extraccion As String = String.Empty
 
-    Dim dsAbsternismoDeciso As New DataSet
+    Dim dsTerminalesLocales As New DataSet
     Dim dsTerminales As New DataSet
-    Private NumFilas_dsAbsenimo As Integer = 0
+    Private indiceTablaTerminales As Integer = 0
     Dim dtTerminales As New DataTable
 
     Dim objFuncionesTerm As New Funciones_Terminales
@@ -82,7 +82,7 @@ Public Class FrmNubeSeleccionTerminales
 
         ' Local terminals are hidden only when IniciarForma received 0 or was never called.
         If ActualizarListaEmpleados = 0 Then
-            ' This relies on CargarTerminales_General having filled dsAbsternismoDeciso first,
+            ' This relies on CargarTerminales_General having filled dsTerminalesLocales first,
             ' which is why Load and refresh call it before this method.
             ComparacionTerminales_NubeGeneral(False)
         End If
@@ -93,7 +93,7 @@ Public Class FrmNubeSeleccionTerminales
         Dim sql As String = String.Empty
         sql = sql + SELECT_Extraccion("Numero, NumeroSerie, Modelo,Tipo_Conexion, Estado_Pantalla, [Ip-Host], Puerto, Descripcion, NumeroModulo, Timbre", "Terminal", "[Ip-Host]", modVariables.ini_Ad.NombreDelSistemaChecador)
 
-        dsAbsternismoDeciso = Obtener_dsDeSQL(sql, "Terminales", "Terminales", "Terminales", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
+        dsTerminalesLocales = Obtener_dsDeSQL(sql, "Terminales", "Terminales", "Terminales", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         Me.Cursor = Cursors.Default
     End Sub
@@ -106,7 +106,7 @@ Public Class FrmNubeSeleccionTerminales
         ' Local terminals are matched to cloud rows by comparing the trimmed local Numero with the
         ' trimmed NumeroTerminal as strings. This checks every local row against every grid
         ' row.
-        For Each fila As DataRow In dsAbsternismoDeciso.Tables(NumFilas_dsAbsenimo).Rows()
+        For Each fila As DataRow In dsTerminalesLocales.Tables(indiceTablaTerminales).Rows()
             str_ID_NubeTerminal = Trim((fila.Item("Numero")))
 
             For Each dgvFila As DataGridViewRow In DataGridView_Terminales_Inactivas.Rows()

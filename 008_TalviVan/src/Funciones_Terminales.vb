@@ -9,7 +9,7 @@ Namespace TalviVan
 Public Class Funciones_Terminales
 
 #Region "--->> VARIABLES"
-    Private gf As New TCC_FuncionesGenerales_V2
+    Private funcionesGenerales As New TCC_FuncionesGenerales_V2
 
     Private statusEnrolar As String = Api_Resources.statusEnrolar
     Private statusActivo As String = Api_Resources.status & Api_Resources.statusActivo
@@ -35,10 +35,10 @@ Public Class Funciones_Terminales
         ' result synchronously, even from the UI thread. An error thrown inside arrives wrapped in
         ' an AggregateException.
         Task.Run(Async Function()
-                     res_API = Await gf.ObtenerTerminales(jwtoken, idCliente, Nothing)
+                     res_API = Await funcionesGenerales.ObtenerTerminales(jwtoken, idCliente, Nothing)
                  End Function).Wait()
         If res_API = True Then
-            l_terminales = gf.l_Terminales
+            l_terminales = funcionesGenerales.l_Terminales
             ' Nothing for an Integer is 0, so this branch runs only for a positive type. A type of
             ' 0 or less returns every enrolled terminal of the client.
             If tipoTerminal > Nothing Then
@@ -62,10 +62,10 @@ Public Class Funciones_Terminales
     Function ObtenerTerminales_TalviVan_Series_TokenCliente(jwtoken As String, tokenCliente As String, Optional tipoTerminal As Integer = Nothing)
         Dim res_API As Boolean = False
         Task.Run(Async Function()
-                     res_API = Await gf.ObtenerTerminales(jwtoken, Nothing, tokenCliente)
+                     res_API = Await funcionesGenerales.ObtenerTerminales(jwtoken, Nothing, tokenCliente)
                  End Function).Wait()
         If res_API = True Then
-            l_terminales = gf.l_Terminales
+            l_terminales = funcionesGenerales.l_Terminales
             If tipoTerminal > Nothing Then
                 Dim myterminales As IList(Of CTCTerminales) = l_terminales.Where(Function(e) e.TipoTerminal = tipoTerminal And e.Status = statusEnrolar).ToList()
                 Return myterminales
@@ -88,11 +88,11 @@ Public Class Funciones_Terminales
         ' field.
         modelo_terminal = Nothing
         Task.Run(Async Function()
-                     res_API = Await gf.ObtenerTerminales(jwtoken, Nothing, tokenCliente)
+                     res_API = Await funcionesGenerales.ObtenerTerminales(jwtoken, Nothing, tokenCliente)
                  End Function).Wait()
 
         If res_API = True Then
-            l_terminales = gf.l_Terminales
+            l_terminales = funcionesGenerales.l_Terminales
             ' Nothing when no terminal has this serial.
             modelo_terminal = l_terminales.FirstOrDefault(Function(e) e.SerieTerminal = serieTerminal)
             Return modelo_terminal
@@ -109,7 +109,7 @@ Public Class Funciones_Terminales
         SetModelo_ActualizarTerminal()
 
         Task.Run(Async Function()
-                     result = Await gf.ModificarTerminal(jwtoken, model_actualizar_terminal)
+                     result = Await funcionesGenerales.ModificarTerminal(jwtoken, model_actualizar_terminal)
                  End Function).Wait()
         Return result
     End Function
