@@ -7,7 +7,7 @@ Imports System.Data.DataView
 Namespace TalviVan
 Public Class FrmActivacionMasivaDeEmpleados
     Dim ActivacionesRealizadasConexito As String
-    Dim Stg_HuellasArray As DataView
+    Dim dvEmpleados As DataView
     Dim dsHuellas As DataSet
     Dim dtConfiguraciones As System.Data.DataTable
     Dim cant_emp_licencia As Integer
@@ -22,8 +22,8 @@ Public Class FrmActivacionMasivaDeEmpleados
     ''' <remarks></remarks>
     Public Sub IniciaForma(ByVal dsHuellas As DataTable, ByVal ObtenerFiltroEmpleados As String, ByVal x As String, ByVal RowState As DataViewRowState, ByVal pCantidadEmpActivosTempo As Integer)
         Try
-            Stg_HuellasArray = New DataView(dsHuellas)
-            dgvActivarEmpleados.DataSource = Stg_HuellasArray
+            dvEmpleados = New DataView(dsHuellas)
+            dgvActivarEmpleados.DataSource = dvEmpleados
 
             dgvActivarEmpleados.RowTemplate.Height = 18
             cant_emp_licencia = CInt(ini_Ad.LicNoUsuarios) - pCantidadEmpActivosTempo

@@ -5,7 +5,7 @@ Imports Tempo_API_Contpaq
 Namespace TalviVan
 Public Class FrmExtraccionAsistencias
 
-    Private emt As New Funciones_Terminales
+    Private funcTerminales As New Funciones_Terminales
     Private funcAsistencias As New Funciones_Asistencias
 
     Private intCliente_id As Integer
@@ -101,12 +101,12 @@ Public Class FrmExtraccionAsistencias
     Public Sub RefrescaDataSet()
         Me.Cursor = Cursors.WaitCursor
 
-        Dim strNolina As String
+        Dim strTablaExtraccion As String
 
         If ModoForma = MenuTextLookup.GetText(365616006, 1943580638, 1739440970) Then
-            strNolina = "Contpaq_Extraccion"
+            strTablaExtraccion = "Contpaq_Extraccion"
         Else
-            strNolina = "Contpaq_Extraccion_Cajas"
+            strTablaExtraccion = "Contpaq_Extraccion_Cajas"
         End If
 
         If gl_Ad.PerteneceAContpaq = True Then
@@ -126,18 +126,18 @@ Public Class FrmExtraccionAsistencias
         End If
 
         'Comenzando creando la estructura de sql
-        Dim chain As String = String.Empty
+        Dim strConsulta As String = String.Empty
 
-        chain += SELECT_Extraccion("*", strNolina, MenuTextLookup.GetText(942943434, 1943580344, 1739440988), ini_Ad.NombreDelSistemaChecador)
+        strConsulta += SELECT_Extraccion("*", strTablaExtraccion, MenuTextLookup.GetText(942943434, 1943580344, 1739440988), ini_Ad.NombreDelSistemaChecador)
 
         'Las terminales por cliente
-        chain += vbCrLf
-        chain += SELECT_Extraccion("*", "TerminalesControlAsistencia", MenuTextLookup.GetText(1676285269, 1943580218, 1739440970), ini_Ad.NombreDelSistemaChecador)
+        strConsulta += vbCrLf
+        strConsulta += SELECT_Extraccion("*", "TerminalesControlAsistencia", MenuTextLookup.GetText(1676285269, 1943580218, 1739440970), ini_Ad.NombreDelSistemaChecador)
 
-        chain += vbCrLf
-        chain += MenuTextLookup.GetText(1384328035, 1943579892, 1739440760)
+        strConsulta += vbCrLf
+        strConsulta += MenuTextLookup.GetText(1384328035, 1943579892, 1739440760)
 
-        dsUsuariosRegistradosEnLaNube = Obtener_dsDeSQL(chain, MenuTextLookup.GetText(1641806569, 1943579892, 1739440964),
+        dsUsuariosRegistradosEnLaNube = Obtener_dsDeSQL(strConsulta, MenuTextLookup.GetText(1641806569, 1943579892, 1739440964),
                                                         MenuTextLookup.GetText(2045805616, 1943579892, 1739440964),
                                                         MenuTextLookup.GetText(405985966, 1943579892, 1739440964),
                                                         ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
@@ -158,7 +158,7 @@ Public Class FrmExtraccionAsistencias
 
     Public Sub VerificarTerminalesActivasNube()
         Try
-            lstTeminalesCliente = emt.ObtenerTerminales_TalviVan_Series_TokenCliente(Api_Resources.jwtoken, ClienteToken_Cliente,
+            lstTeminalesCliente = funcTerminales.ObtenerTerminales_TalviVan_Series_TokenCliente(Api_Resources.jwtoken, ClienteToken_Cliente,
                                                                                          Cliente_ReconocimientoDactilar)
 
             Dim Encontrada As Boolean

@@ -1,7 +1,7 @@
 Namespace TalviVan
 Public Class FrmInactivacionMasivaDeEmpleados
    Dim Senial As String
-   Dim DataSet_Nominas As DataView
+   Dim dvEmpleados As DataView
    Dim DataSet As DataSet
    Dim Dt_ModelosHuella As DataTable
    Dim CantidadEmpleadosLicencia As Integer
@@ -19,8 +19,8 @@ Public Class FrmInactivacionMasivaDeEmpleados
    Public Sub IniciaForma(ByVal dsHuellas As DataTable, ByVal ObtenerFiltroEmpleados As String, ByVal x As String, ByVal RowState As DataViewRowState, pCantidadEmpActivosTempo As Integer)
       Try
          'Se carga el DataGrid con los Empleados
-         DataSet_Nominas = New DataView(dsHuellas)
-         dgvInactivarEmpleados.DataSource = DataSet_Nominas
+         dvEmpleados = New DataView(dsHuellas)
+         dgvInactivarEmpleados.DataSource = dvEmpleados
 
          ''Se modifica el alto de las filas del DataGrid
          dgvInactivarEmpleados.RowTemplate.Height = 18

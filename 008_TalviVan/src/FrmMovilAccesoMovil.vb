@@ -16,7 +16,7 @@ Public Class FrmMovilAccesoMovil
     Private terminalesDispoCN As List(Of Funciones_Terminales.ListaTerminales)
     Private lstTerminales As IEnumerable
 
-    Private UDP_NetMail_SMTP_MailSender As New NetMail_SMTP_MailSender
+    Private envioCorreo As New NetMail_SMTP_MailSender
     Private fc_MailTC As New MailTC_FuncionesGenerales
 
     Private vgpredet_uc As String
@@ -886,8 +886,8 @@ Public Class FrmMovilAccesoMovil
         If m_enviarCorreo Then
             ' The SMTP client is reloaded on each send, so changes made in the mail administrator
             ' take effect.
-            UDP_NetMail_SMTP_MailSender.smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
-            UDP_NetMail_SMTP_MailSender.Send_CorreoContrasena(m_pin, TextBox_Correo.Text.Trim(), TextBox_Contrasena.Text, False)
+            envioCorreo.smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
+            envioCorreo.Send_CorreoContrasena(m_pin, TextBox_Correo.Text.Trim(), TextBox_Contrasena.Text, False)
         End If
     End Sub
 
@@ -1055,8 +1055,8 @@ Public Class FrmMovilAccesoMovil
         ' A failed configuration check unchecks the box. That raises CheckedChanged once more with
         ' False, which ends there.
         If m_enviarCorreo Then
-            UDP_NetMail_SMTP_MailSender.smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
-            If Not fc_MailTC.ValidarConfiguracionCorreo(UDP_NetMail_SMTP_MailSender.smtp_Class) Then
+            envioCorreo.smtp_Class = Mod_LoadSMTPClient.Get_SMTPClient()
+            If Not fc_MailTC.ValidarConfiguracionCorreo(envioCorreo.smtp_Class) Then
                 m_enviarCorreo = False
                 CheckBox_EnviarCorreo.Checked = m_enviarCorreo
             End If
