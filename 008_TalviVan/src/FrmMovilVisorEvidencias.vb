@@ -33,8 +33,8 @@ Public Class FrmMovilVisorEvidencias
     Dim Int_modo As Integer
     Dim Bol_pase_lista As Boolean
     Dim Bol_selec As Boolean
-    Dim dtAEliminar As DateTime
-    Dim dtAEliminar2 As DateTime
+    Dim dtDescargaDesde As DateTime
+    Dim dtDescargaHasta As DateTime
     Private Sub FrmMovilVisorEvidencias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IdCliente = Api_Resources.model_Cliente_Dto.id
         Tokencliente = Api_Resources.model_TCSerie_Dto.tokenCliente
@@ -496,8 +496,8 @@ ini_Ad.NombreDelSistemaChecador)
         frmfecha.ShowDialog()
 
         If frmfecha.DialogResult = DialogResult.OK Then
-            dtAEliminar = frmfecha.dtpDesde.Value
-            dtAEliminar2 = frmfecha.dtpHasta.Value
+            dtDescargaDesde = frmfecha.dtpDesde.Value
+            dtDescargaHasta = frmfecha.dtpHasta.Value
             Return True
         Else
             Return False
@@ -513,8 +513,8 @@ ini_Ad.NombreDelSistemaChecador)
         Dim ds As DataSet
 
         ds = Obtener_dsDeSQL("SELECT * FROM MovilRegistrosEvidencia" +
-                                  " WHERE FechaYHoraGPS >= '" + ConvierteHacia_aaaa_mm_dd_HHmmss(dtAEliminar.ToString) + "' AND " +
-                                            " FechaYHoraGPS <= '" + ConvierteHacia_aaaa_mm_dd_HHmmss(dtAEliminar2.ToString) + "' AND " +
+                                  " WHERE FechaYHoraGPS >= '" + ConvierteHacia_aaaa_mm_dd_HHmmss(dtDescargaDesde.ToString) + "' AND " +
+                                            " FechaYHoraGPS <= '" + ConvierteHacia_aaaa_mm_dd_HHmmss(dtDescargaHasta.ToString) + "' AND " +
                                             " IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada,
                          "MovilRegistrosEvidencia",
                      "Registros", "EmpleadosCredenciales",
