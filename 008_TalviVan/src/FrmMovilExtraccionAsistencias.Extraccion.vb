@@ -202,10 +202,10 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
     Private Sub OnTerminalCellClick(sender As Object, e As DataGridViewCellEventArgs)
         ' The window is cleared only when AccessibleDescription is set, differs from one given
-        ' value, and the clicked terminal's key differs from _counter. Clicking the same terminal
+        ' value, and the clicked terminal's key differs from _lastClickedTerminal. Clicking the same terminal
         ' again keeps its results.
-        If dgvTerminales.AccessibleDescription <> Nothing And dgvTerminales.AccessibleDescription <> ResourceStringLoaderTen.DecodeString(214337052, 1905405922, 1377805716) AndAlso _counter <> dgvTerminales(ResourceStringLoaderTen.DecodeString(55387213, 1905405906, 1377805714), dgvTerminales.CurrentRow.Index).Value Then
-            _counter = CInt(dgvTerminales(ResourceStringLoaderTen.DecodeString(856852145, 1905405890, 1377805714), dgvTerminales.CurrentRow.Index).Value)
+        If dgvTerminales.AccessibleDescription <> Nothing And dgvTerminales.AccessibleDescription <> ResourceStringLoaderTen.DecodeString(214337052, 1905405922, 1377805716) AndAlso _lastClickedTerminal <> dgvTerminales(ResourceStringLoaderTen.DecodeString(55387213, 1905405906, 1377805714), dgvTerminales.CurrentRow.Index).Value Then
+            _lastClickedTerminal = CInt(dgvTerminales(ResourceStringLoaderTen.DecodeString(856852145, 1905405890, 1377805714), dgvTerminales.CurrentRow.Index).Value)
             LimpiarVentana()
         End If
 

@@ -61,7 +61,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Dim _dataView As DataView
     Dim _dataSet As DataSet
     Dim _logMessages As String = String.Empty
-    Dim _counter As Integer = 0
+    Dim _lastClickedTerminal As Integer = 0
     Dim _employeeKeyList As String = String.Empty
     Dim _employeeFilter As FrmAsistencias.FiltroEmpleados = Nothing
     Dim _resultSet As New DataSet
