@@ -13,7 +13,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Pulls attendance for each selected terminal between _fromDate and _endDate2 into
+    ''' Pulls attendance for each selected terminal between _fromDate and _toDate into
     ''' _recordsTable. It then fills five added columns per record from _dataView, _terminals and
     ''' the first table of _dataSet, shows the result and writes the log.
     ''' </summary>
@@ -23,7 +23,6 @@ Partial Public Class FrmMovilExtraccionAsistencias
         Dim terminalMatch As TerminalMatchContext = Nothing
         Dim idTerminal As String
         Dim asistencias As IList(Of CTCRegistrosTerminales)
-        Dim coleccion As ICollection
         Dim rowContext As ExtractionRowContext = Nothing
         Dim ultimoRegistro As Integer
 
@@ -48,12 +47,11 @@ Partial Public Class FrmMovilExtraccionAsistencias
                     ' throws. The Catch below reports it, and the remaining selected terminals are
                     ' not queried.
                     idTerminal = CStr(_terminals.FirstOrDefault(AddressOf terminalMatch.IsMatch).Id)
-                    asistencias = _attendanceFunctions.ObtenerAsistencias_TalviVan(modVariables.Api_Resources.jwtoken, CInt(idTerminal), Format(_fromDate, ResourceStringLoaderTen.DecodeString(637190102, 1905405552, 1377805732)), Format(_endDate2, ResourceStringLoaderTen.DecodeString(30960795, 1905405526, 1377805732)))
+                    asistencias = _attendanceFunctions.ObtenerAsistencias_TalviVan(modVariables.Api_Resources.jwtoken, CInt(idTerminal), Format(_fromDate, ResourceStringLoaderTen.DecodeString(637190102, 1905405552, 1377805732)), Format(_toDate, ResourceStringLoaderTen.DecodeString(30960795, 1905405526, 1377805732)))
                     ' A Nothing result only adds a log line naming the terminal and the date
                     ' range. The loop goes on with the next terminal.
                     If asistencias IsNot Nothing Then
-                        coleccion = CType(asistencias, ICollection)
-                        dtRegistros = toDatatable_Asistencias(CType(coleccion, ICollection(Of CTCRegistrosTerminales)))
+                        dtRegistros = toDatatable_Asistencias(asistencias)
                         ' On the first pass the empty table takes its schema from the incoming
                         ' one. Later merges add any column it lacks.
                         _recordsTable.Merge(dtRegistros, True, MissingSchemaAction.Add)
@@ -63,7 +61,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
                         _recordsTable.AcceptChanges()
                         asistencias = Nothing
                     Else
-                        _logMessages += ResourceStringLoaderTen.DecodeString(1066162305, 1905404352, 1377805576) & dgvTerminales(ResourceStringLoaderTen.DecodeString(1710839139, 1905404214, 1377805716), CInt(CallByName(fila, ResourceStringLoaderTen.DecodeString(525708315, 1905404192, 1377805704), CallType.Get))).Value & ResourceStringLoaderTen.DecodeString(109121828, 1905404196, 1377805702) & ResourceStringLoaderTen.DecodeString(1187069041, 1905404274, 1377805740) & Format(_fromDate, ResourceStringLoaderTen.DecodeString(469581939, 1905404232, 1377805732)) & ResourceStringLoaderTen.DecodeString(110926188, 1905404234, 1377805696) & Format(_endDate2, ResourceStringLoaderTen.DecodeString(1575353301, 1905404064, 1377805732))
+                        _logMessages += ResourceStringLoaderTen.DecodeString(1066162305, 1905404352, 1377805576) & dgvTerminales(ResourceStringLoaderTen.DecodeString(1710839139, 1905404214, 1377805716), CInt(CallByName(fila, ResourceStringLoaderTen.DecodeString(525708315, 1905404192, 1377805704), CallType.Get))).Value & ResourceStringLoaderTen.DecodeString(109121828, 1905404196, 1377805702) & ResourceStringLoaderTen.DecodeString(1187069041, 1905404274, 1377805740) & Format(_fromDate, ResourceStringLoaderTen.DecodeString(469581939, 1905404232, 1377805732)) & ResourceStringLoaderTen.DecodeString(110926188, 1905404234, 1377805696) & Format(_toDate, ResourceStringLoaderTen.DecodeString(1575353301, 1905404064, 1377805732))
                     End If
                     dtRegistros = Nothing
                 Next
@@ -204,10 +202,10 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
     Private Sub OnTerminalCellClick(sender As Object, e As DataGridViewCellEventArgs)
         ' The window is cleared only when AccessibleDescription is set, differs from one given
-        ' value, and the clicked terminal's key differs from _counter. Clicking the same terminal
+        ' value, and the clicked terminal's key differs from _lastClickedTerminal. Clicking the same terminal
         ' again keeps its results.
-        If dgvTerminales.AccessibleDescription <> Nothing And dgvTerminales.AccessibleDescription <> ResourceStringLoaderTen.DecodeString(214337052, 1905405922, 1377805716) AndAlso _counter <> dgvTerminales(ResourceStringLoaderTen.DecodeString(55387213, 1905405906, 1377805714), dgvTerminales.CurrentRow.Index).Value Then
-            _counter = CInt(dgvTerminales(ResourceStringLoaderTen.DecodeString(856852145, 1905405890, 1377805714), dgvTerminales.CurrentRow.Index).Value)
+        If dgvTerminales.AccessibleDescription <> Nothing And dgvTerminales.AccessibleDescription <> ResourceStringLoaderTen.DecodeString(214337052, 1905405922, 1377805716) AndAlso _lastClickedTerminal <> dgvTerminales(ResourceStringLoaderTen.DecodeString(55387213, 1905405906, 1377805714), dgvTerminales.CurrentRow.Index).Value Then
+            _lastClickedTerminal = CInt(dgvTerminales(ResourceStringLoaderTen.DecodeString(856852145, 1905405890, 1377805714), dgvTerminales.CurrentRow.Index).Value)
             LimpiarVentana()
         End If
 
