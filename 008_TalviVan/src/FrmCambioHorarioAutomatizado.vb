@@ -83,10 +83,10 @@ Public Class FrmCambioHorarioAutomatizado
 
                 For Each dRow As DataRow In dsExcel.Tables(0).Rows
 
-                    Dim resutado1, resutado2, ret As Integer
+                    Dim idEmpleado, idTolerancia, ret As Integer
 
-                    resutado1 = 0
-                    resutado2 = 0
+                    idEmpleado = 0
+                    idTolerancia = 0
 
                     ' Counts every row read, including rows that fail a lookup or the assignment.
                     ContRegProcesado = ContRegProcesado + 1
@@ -96,21 +96,21 @@ Public Class FrmCambioHorarioAutomatizado
                     codHorario = Trim(dRow(colHor))
 
                     ' A result of 0 means no active row matched for this company.
-                    resutado1 = Ejecuta_BusquedaToleranciaUsuario(codEmpleado, idEmpresa)
+                    idEmpleado = Ejecuta_BusquedaToleranciaUsuario(codEmpleado, idEmpresa)
 
-                    If resutado1 = 0 Then
+                    If idEmpleado = 0 Then
                         sLogFalsos = sLogFalsos & vbCrLf & "No se encontro la variacion: " & varToHor & ", con codigo de usuario: " & codEmpleado & "."
                         Continue For
                     End If
 
-                    resutado2 = Ejecuta_BusquedaToleranciaHorario(codHorario, idEmpresa)
+                    idTolerancia = Ejecuta_BusquedaToleranciaHorario(codHorario, idEmpresa)
 
-                    If resutado2 = 0 Then
+                    If idTolerancia = 0 Then
                         sLogFalsos = sLogFalsos & vbCrLf & "No se encontro el nombre del horario: " & varToHor & ", con codigo de usuario: " & codEmpleado & "."
                         Continue For
                     End If
 
-                    ret = Ejecutar_Afectacion("EXEC sp_AsignaVariacionEmpleado @IdEmpresaLaboral = " & idEmpresa & ", @IdEmpleado = " & resutado1 & ", @IdTolerancia = " & resutado2, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "RutProcesaArchivoExcel", True)
+                    ret = Ejecutar_Afectacion("EXEC sp_AsignaVariacionEmpleado @IdEmpresaLaboral = " & idEmpresa & ", @IdEmpleado = " & idEmpleado & ", @IdTolerancia = " & idTolerancia, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "RutProcesaArchivoExcel", True)
 
                     If ret = 0 Then
 

@@ -10,7 +10,7 @@ Partial Public Class FrmPrincipal
     ''' Opens the registro patronal catalogue. Which viewer is used, and which system name
     ''' IniciaForma gets, depends on PerteneceANorrivo.
     ''' </summary>
-    Private Sub OpenQueryViewer(sender As Object, e As EventArgs) Handles RegistroPatronalTSMI.Click
+    Private Sub OpenEmployerRegistrationMenu(sender As Object, e As EventArgs) Handles RegistroPatronalTSMI.Click
         Try
             ' An id of 0 means no company is selected, so nothing can be queried.
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
@@ -231,7 +231,7 @@ Partial Public Class FrmPrincipal
     ''' Opens the shifts catalogue with the same viewer choice as the registro patronal item, keyed
     ''' on PerteneceANorrivo = 1.
     ''' </summary>
-    Private Sub OpenQueryViewerWithSettings(sender As Object, e As EventArgs) Handles TurnosTSMI.Click
+    Private Sub OpenShiftsMenu(sender As Object, e As EventArgs) Handles TurnosTSMI.Click
         While True
             Try
                 If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
@@ -368,7 +368,7 @@ Partial Public Class FrmPrincipal
     ''' Opens the pay concepts catalogue with the same viewer choice as the registro patronal and
     ''' shifts items, keyed on PerteneceANorrivo = 1.
     ''' </summary>
-    Private Sub OpenQueryViewerAlternate(sender As Object, e As EventArgs) Handles ConceptosTSMI.Click
+    Private Sub OpenConceptsMenu(sender As Object, e As EventArgs) Handles ConceptosTSMI.Click
         While True
             Try
                 If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then

@@ -189,7 +189,7 @@ Partial Public Class FrmPrincipal
     '*************************************************************************************
     '*************************************************************************************
 
-    Private Sub OnSelectCompanyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InformacionDeLaEmpresaTSMI.Click
+    Private Sub OnCompanyInformationClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InformacionDeLaEmpresaTSMI.Click
 
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
             MsgBox(My.Resources.MsgNoEmpresaSeleccionada, _
@@ -210,7 +210,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
 
-    Private Sub OnUpdateStatusLabelClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ppalCatálogosTSMI.MouseEnter, ppalEmpresaTSMI.MouseEnter, ppalSistemaTSMI.MouseEnter, ppalProcesosTSMI.MouseEnter
+    Private Sub OnMainMenuMouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ppalCatálogosTSMI.MouseEnter, ppalEmpresaTSMI.MouseEnter, ppalSistemaTSMI.MouseEnter, ppalProcesosTSMI.MouseEnter
         ' sender is late-bound, which needs Option Strict Off. Both sides are trimmed and
         ' upper-cased, so captions match regardless of case or padding. Unmatched text leaves the
         ' status label unchanged.
@@ -231,7 +231,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
 
-    Private Sub OnClearStatusClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ppalCatálogosTSMI.MouseLeave
+    Private Sub OnCatalogsMenuMouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ppalCatálogosTSMI.MouseLeave
         ' Only the catalogues menu clears the label on leave. The other menus keep their text
         ' until another menu is entered.
         tsslMensaje.Text = String.Empty
@@ -304,7 +304,7 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub OnReportMenuRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalcularTSMI.Click
+    Private Sub OnRecalculateEventsButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalcularTSMI.Click
         OpenRecalculateEvents()
     End Sub
 

@@ -234,7 +234,7 @@ Partial Public Class FrmPrincipal
     End Sub
     Private Sub OnPlaceholderOneClick(sender As Object, e As EventArgs)
     End Sub
-    Private Sub OpenVacationsOrQueryViewer(sender As Object, e As EventArgs) Handles IncapacidadesNominas.Click
+    Private Sub OpenIncapacitiesMenu(sender As Object, e As EventArgs) Handles IncapacidadesNominas.Click
         While True
             Try
                 If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then

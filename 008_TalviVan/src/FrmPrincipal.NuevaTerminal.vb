@@ -9,26 +9,26 @@ Partial Public Class FrmPrincipal
     Private Async Sub BtnNuevaTerminal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         My.Application.DoEvents()
 
-        Dim frmNuevoDai7 As New FrmZKExtraccionDeRegistrosDesdeTerminales
+        Dim frmExtraccion As New FrmZKExtraccionDeRegistrosDesdeTerminales
 
         ' IniciarForma runs for every terminal type, and the cloud load is added only for
         ' "Reporte_Nube".
-        frmNuevoDai7.IniciarForma(strTipoTerminal)
+        frmExtraccion.IniciarForma(strTipoTerminal)
         If strTipoTerminal = "Reporte_Nube" Then
-            Dim Cantidad_Empleados = Await frmNuevoDai7.IniciarForma_Nube
+            Dim Cantidad_Empleados = Await frmExtraccion.IniciarForma_Nube
         End If
 
         ' Above zero opens the dialog, 0 and -1 give messages, and any other negative does
         ' nothing.
-        If frmNuevoDai7.intCantidadEmpleadosRegistrados > 0 Then
-            frmNuevoDai7.ShowDialog()
+        If frmExtraccion.intCantidadEmpleadosRegistrados > 0 Then
+            frmExtraccion.ShowDialog()
             ' A form closed after ShowDialog is hidden, not disposed, so it is released here.
-            frmNuevoDai7.Dispose()
+            frmExtraccion.Dispose()
         Else
-            If frmNuevoDai7.intCantidadEmpleadosRegistrados = 0 Then
+            If frmExtraccion.intCantidadEmpleadosRegistrados = 0 Then
                 MsgBox("Necesita registrar los 'EMPLEADOS'", MsgBoxStyle.Information, "Terminal Vacia")
             Else
-                If frmNuevoDai7.intCantidadEmpleadosRegistrados = -1 Then
+                If frmExtraccion.intCantidadEmpleadosRegistrados = -1 Then
                     MsgBox("Falta la clave del 'ADMIN'", MsgBoxStyle.Information, "Agregar clave Admin")
                 End If
             End If

@@ -12,7 +12,7 @@ Partial Public Class FrmPrincipal
 
 #Region "Eventos de los controles de la forma"
 
-    Private Sub OpenQueryViewerPersonal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TiposDeAcumuladoTSMI.Click
+    Private Sub OpenAccumulatedTypesMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TiposDeAcumuladoTSMI.Click
         Try
             ' An id of 0 is treated as no company selected. Only the notice is shown and no form
             ' is created.
@@ -93,7 +93,7 @@ Partial Public Class FrmPrincipal
         Catch ex As Exception : LanzarFormaDeExcepciones(ex, ToolTipTextReader2.DecodeToolTipText(316430901, 655939127, 166393012)) : End Try
     End Sub
 
-    Private Sub OpenQueryViewerContpaq(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControlDeVacacionesTSMI.Click
+    Private Sub OpenVacationControlMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControlDeVacacionesTSMI.Click
         Try
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
                 MsgBox(ToolTipTextReader2.DecodeToolTipText(686672687, 655938501, 166393086), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1309803327, 655938485, 166392996))
@@ -356,7 +356,7 @@ Partial Public Class FrmPrincipal
         PaginaWeb(ToolTipTextReader2.DecodeToolTipText(787831174, 655940831, 166392986), gl_Ad.Pagina_TalviVan)
     End Sub
 
-    Private Sub LaunchExternalProcess(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonitoreadorTSMI.Click
+    Private Sub OpenMonitor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonitoreadorTSMI.Click
         Dim Proceso As New Process
         Dim Archivo As String = ToolTipTextReader2.DecodeToolTipText(294133762, 655941389, 166392962)
         Proceso.StartInfo.FileName = Archivo

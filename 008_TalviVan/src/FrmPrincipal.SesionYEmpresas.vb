@@ -350,7 +350,7 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub OpenViewerOrIntegration(sender As Object, e As System.EventArgs) Handles EmpleadosTSMI.Click
+    Private Sub OpenEmployeesMenu(sender As Object, e As System.EventArgs) Handles EmpleadosTSMI.Click
 
         Try
             If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then

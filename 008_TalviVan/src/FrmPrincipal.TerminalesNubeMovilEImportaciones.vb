@@ -169,13 +169,13 @@ Partial Public Class FrmPrincipal
 
 
     End Sub
-    Private Sub OpenSearchUrl(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_EnlaceChecadorWeb.Click
+    Private Sub OpenWebCheckerLink(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_EnlaceChecadorWeb.Click
 
 
         MostrarConBuscador_Url(ToolTipTextReader2.DecodeToolTipText(2024428575, 655936021, 166393076))
 
     End Sub
-    Private Sub ImportExcelWizard(sender As System.Object, e As System.EventArgs) Handles ImportarPermisosToolStripMenuItem.Click
+    Private Sub ImportPermitsFromExcel(sender As System.Object, e As System.EventArgs) Handles ImportarPermisosToolStripMenuItem.Click
 
         Dim FrmImportarExcel = New FrmImportarExcel
         ' The same two forms serve all three import menus, and the import type set here is what
@@ -221,7 +221,7 @@ Partial Public Class FrmPrincipal
         End If
 
     End Sub
-    Private Sub OpenExcelImportFormat(sender As System.Object, e As System.EventArgs) Handles ImportarAsistenciasToolStripMenuItem.Click
+    Private Sub ImportAttendanceFromExcel(sender As System.Object, e As System.EventArgs) Handles ImportarAsistenciasToolStripMenuItem.Click
 
         Dim FrmImportarExcel = New FrmImportarExcel
         FrmImportarExcel.importacionTipo = ToolTipTextReader2.DecodeToolTipText(1044357098, 655946783, 166392994)
@@ -237,7 +237,7 @@ Partial Public Class FrmPrincipal
 
         End If
     End Sub
-    Private Sub OpenExcelImportLoop(sender As System.Object, e As System.EventArgs) Handles ImportarFaltasManualesToolStripMenuItem.Click
+    Private Sub ImportManualAbsencesFromExcel(sender As System.Object, e As System.EventArgs) Handles ImportarFaltasManualesToolStripMenuItem.Click
 
         Dim FrmImportarExcel = New FrmImportarExcel
         FrmImportarExcel.importacionTipo = ToolTipTextReader2.DecodeToolTipText(1375865380, 655946809, 166393016)
@@ -254,7 +254,7 @@ Partial Public Class FrmPrincipal
         End If
 
     End Sub
-    Private Sub OpenManualAttendanceMenu(sender As System.Object, e As System.EventArgs) Handles FaltasManualesToolStripMenuItem.Click
+    Private Sub OpenManualAbsences(sender As System.Object, e As System.EventArgs) Handles FaltasManualesToolStripMenuItem.Click
 
         'Faltas manuales
         If gl_Ad.IdEmpresaRegistradaSeleccionada = 0 Then
@@ -280,7 +280,7 @@ Partial Public Class FrmPrincipal
         LanzarExtraccion_TerminalesNubeComedor()
 
     End Sub
-    Private Sub OpenExternalProcess(sender As System.Object, e As System.EventArgs) Handles PictureBox_WebNuevaVersion.Click
+    Private Sub OpenNewVersionWebPage(sender As System.Object, e As System.EventArgs) Handles PictureBox_WebNuevaVersion.Click
 
         ' Given a single string, Process.Start hands it to the shell, which opens it with the
         ' associated program.

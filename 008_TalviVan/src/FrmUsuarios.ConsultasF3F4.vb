@@ -280,10 +280,10 @@ Fin:
     Public Sub LlenarPestanaEmpresa()
         ' Items are inserted in NombreComercial order and show the IdCentro value. Each call
         ' inserts the items again without removing those already in the list.
-        Dim MiDV7 As New DataView(_dataSet.Tables(3), "", "NombreComercial ASC", DataViewRowState.CurrentRows)
+        Dim dvCentros As New DataView(_dataSet.Tables(3), "", "NombreComercial ASC", DataViewRowState.CurrentRows)
 
         For Li_IR7 As Integer = 0 To _dataSet.Tables(3).Rows.Count - 1
-            chklbEmpresa.Items.Insert(Li_IR7, MiDV7.Item(Li_IR7).Item("IdCentro"))
+            chklbEmpresa.Items.Insert(Li_IR7, dvCentros.Item(Li_IR7).Item("IdCentro"))
         Next
     End Sub
 

@@ -148,7 +148,7 @@ Partial Public Class FrmUsuarios
 
 #Region "Eventos"
 
-    Private Sub FormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.KeyPress
+    Private Sub OnUsuarioKeyPress(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.KeyPress
 
     End Sub
 
@@ -169,30 +169,30 @@ Partial Public Class FrmUsuarios
     ''' CellEnter fires whenever a cell gains focus, so keyboard navigation reloads the user as well
     ''' as mouse clicks.
     ''' </summary>
-    Private Sub OnUsersGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvUsuarios.CellEnter
+    Private Sub OnUsersGridCellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvUsuarios.CellEnter
         DesplegarUsuario()
     End Sub
 
     ''' <summary>
     ''' Each toolbar button resets the form through LimpiarForma with its own mode string.
     ''' </summary>
-    Private Sub OnClearFormClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
+    Private Sub OnNuevoClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
         LimpiarForma(ResourceStringStore.GetDecodedText(1473350964, 426975772, 229521221))
     End Sub
 
-    Private Sub OnClearEmployeeClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbModificar.Click
+    Private Sub OnModificarClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbModificar.Click
         LimpiarForma(ResourceStringStore.GetDecodedText(489297899, 426975786, 229521245))
     End Sub
 
-    Private Sub OnClearSearchClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click
+    Private Sub OnEliminarClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click
         LimpiarForma(ResourceStringStore.GetDecodedText(657441889, 426975800, 229521247))
     End Sub
 
-    Private Sub OnClearCriteriaClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
+    Private Sub OnGrabarClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
         LimpiarForma(ResourceStringStore.GetDecodedText(418195303, 426975816, 229521219))
     End Sub
 
-    Private Sub OnClearAllClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancelar.Click
+    Private Sub OnCancelarClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancelar.Click
         LimpiarForma(ResourceStringStore.GetDecodedText(106109783, 426975828, 229521247))
     End Sub
 
