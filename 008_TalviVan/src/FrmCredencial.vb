@@ -1,7 +1,7 @@
 Namespace TalviVan
 Public Class FrmCredencial
-    Private daa As Font
-    Private dab As String
+    Private fuenteCodigoDeBarras As Font
+    Private codigoDeAcceso As String
     'EL EMPLEADO DEBE SER SELECCIONADO PREVIAMENTE EN LA PRIMERA FORMA (TREEVIEW)
     Public Sub IniciarForma(ByVal pImgEmpleado As System.Drawing.Image, pEmpleado_Codigo As String, pEmpleado_PIN As String, pEmpleado_Nombre As String, pEmpleado_Depto As String, pEmpleado_Puesto As String, pEmpleado_CodigoAcceso As String)
         pbEmpleado.Image = pImgEmpleado
@@ -15,7 +15,7 @@ Public Class FrmCredencial
         lblEmpleado_Puesto.Text = pEmpleado_Puesto
 
         ' The access code is kept only to draw the barcode when printing.
-        dab = pEmpleado_CodigoAcceso
+        codigoDeAcceso = pEmpleado_CodigoAcceso
         lblCodigo.Text = pEmpleado_Codigo
 
         RefrescaDataset()
@@ -35,8 +35,8 @@ Public Class FrmCredencial
         Try
             ' If this font is not installed, GDI+ quietly uses a default font, and the label shows
             ' plain text instead of bars.
-            daa = New Font("Free 3 of 9", 40, FontStyle.Regular)
-            lblCodigoDeBarras.Font = daa
+            fuenteCodigoDeBarras = New Font("Free 3 of 9", 40, FontStyle.Regular)
+            lblCodigoDeBarras.Font = fuenteCodigoDeBarras
             ' Load reads the PIN label, so IniciarForma must run before the form is shown.
             ' Otherwise the barcode is built from the designer text.
             lblCodigoDeBarras.Text = FormatBarCode(lblEmpleado_PIN.Text)
@@ -84,7 +84,7 @@ Public Class FrmCredencial
 
     Public Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' The printed barcode uses a 30 pt font, smaller than the 40 pt preview.
-        daa = New Font("Free 3 of 9", 30, FontStyle.Regular)
+        fuenteCodigoDeBarras = New Font("Free 3 of 9", 30, FontStyle.Regular)
         ' Control locations are reused as printer coordinates in hundredths of an inch, so the 319
         ' px wide group box prints about 3.19 inches wide.
         e.Graphics.DrawString(lblEmpresa_Nombre.Text, New Font(lblEmpresa_Nombre.Font.Name, lblEmpresa_Nombre.Font.Size, lblEmpresa_Nombre.Font.Style), Brushes.Black, lblEmpresa_Nombre.Location.X, lblEmpresa_Nombre.Location.Y)
@@ -99,9 +99,9 @@ Public Class FrmCredencial
         e.Graphics.DrawString(Mid(lblEmpleado_Departamento.Text, 1, 30), New Font(lblEmpleado_Departamento.Font.Name, lblEmpleado_Departamento.Font.Size, lblEmpleado_Departamento.Font.Style), Brushes.Black, lblEmpleado_Departamento.Location.X, lblEmpleado_Departamento.Location.Y)
         e.Graphics.DrawString(lblEtiqueta_Puesto.Text, New Font(lblEtiqueta_Puesto.Font.Name, lblEtiqueta_Puesto.Font.Size, lblEtiqueta_Puesto.Font.Style), Brushes.Black, lblEtiqueta_Puesto.Location.X, lblEtiqueta_Puesto.Location.Y)
         e.Graphics.DrawString(Mid(lblEmpleado_Puesto.Text, 1, 30), New Font(lblEmpleado_Puesto.Font.Name, lblEmpleado_Puesto.Font.Size, lblEmpleado_Puesto.Font.Style), Brushes.Black, lblEmpleado_Puesto.Location.X, lblEmpleado_Puesto.Location.Y)
-        ' The printed barcode encodes the access code kept in dab, while the preview label encodes
+        ' The printed barcode encodes the access code kept in codigoDeAcceso, while the preview label encodes
         ' the PIN text.
-        e.Graphics.DrawString(FormatBarCode(dab), daa, Brushes.Black, lblCodigoDeBarras.Location.X - 4, lblCodigoDeBarras.Location.Y)
+        e.Graphics.DrawString(FormatBarCode(codigoDeAcceso), fuenteCodigoDeBarras, Brushes.Black, lblCodigoDeBarras.Location.X - 4, lblCodigoDeBarras.Location.Y)
         e.Graphics.DrawString(lblEtiqueta_Expedicion.Text, New Font(lblEtiqueta_Expedicion.Font.Name, lblEtiqueta_Expedicion.Font.Size, lblEtiqueta_Expedicion.Font.Style), Brushes.Black, lblEtiqueta_Expedicion.Location.X, lblEtiqueta_Expedicion.Location.Y)
         e.Graphics.DrawString(lblFecha_Expedicion.Text, New Font(lblFecha_Expedicion.Font.Name, lblFecha_Expedicion.Font.Size, lblFecha_Expedicion.Font.Style), Brushes.Black, lblFecha_Expedicion.Location.X, lblFecha_Expedicion.Location.Y)
         e.Graphics.DrawString(lblEtiqueta_Vencimiento.Text, New Font(lblEtiqueta_Vencimiento.Font.Name, lblEtiqueta_Vencimiento.Font.Size, lblEtiqueta_Vencimiento.Font.Style), Brushes.Black, lblEtiqueta_Vencimiento.Location.X, lblEtiqueta_Vencimiento.Location.Y)

@@ -87,33 +87,33 @@ Public Class FrmFiltraPeriodos
         i = 0
         j = 0
         k = 0
-        Dim dr_atperiodo_01 As DataRow
-        Dim dr_atperiodo_02 As Object
-        Dim dr_atperiodo_03 As Object
-        For Each dr_atperiodo_01 In eds.Tables(0).Rows
-            tvwInterfaz.Nodes.Add(dr_atperiodo_01("ejercicio"))
+        Dim drEjercicio As DataRow
+        Dim drTipoPeriodo As Object
+        Dim drPeriodo As Object
+        For Each drEjercicio In eds.Tables(0).Rows
+            tvwInterfaz.Nodes.Add(drEjercicio("ejercicio"))
             tvwInterfaz.Nodes(i).ImageIndex = 0
             ' Values go in unquoted, so ejercicio and tipoperiodo must be numeric for these
             ' filters to parse.
-            For Each dr_atperiodo_02 In eds.Tables(1).Select("ejercicio=" & dr_atperiodo_01("ejercicio"))
-                tvwInterfaz.Nodes(i).Nodes.Add(dr_atperiodo_02("tipoperiodo"))
+            For Each drTipoPeriodo In eds.Tables(1).Select("ejercicio=" & drEjercicio("ejercicio"))
+                tvwInterfaz.Nodes(i).Nodes.Add(drTipoPeriodo("tipoperiodo"))
                 tvwInterfaz.Nodes(i).Nodes(j).ImageIndex = 1
-                For Each dr_atperiodo_03 In eds.Tables(2).Select("ejercicio=" & dr_atperiodo_01("ejercicio") & " and tipoperiodo=" & dr_atperiodo_02("tipoperiodo"))
+                For Each drPeriodo In eds.Tables(2).Select("ejercicio=" & drEjercicio("ejercicio") & " and tipoperiodo=" & drTipoPeriodo("tipoperiodo"))
                     ' Number padded to two digits, e.g. 7 and "Quincena" give "07 QUINCENA " then
                     ' " DEL " and the start date; the first part is cut at 23 characters, so names
                     ' past 19 characters lose the trailing space.
-                    tvwInterfaz.Nodes(i).Nodes(j).Nodes.Add(Mid(Format(dr_atperiodo_03("numeroperiodo"), "0#") & " " & Format(dr_atperiodo_03("txtperiodo")).ToString.ToUpper & " ", 1, 23) & " DEL " & Format(dr_atperiodo_03("desde"), "dd/MM/yyyy").ToString.ToUpper)
+                    tvwInterfaz.Nodes(i).Nodes(j).Nodes.Add(Mid(Format(drPeriodo("numeroperiodo"), "0#") & " " & Format(drPeriodo("txtperiodo")).ToString.ToUpper & " ", 1, 23) & " DEL " & Format(drPeriodo("desde"), "dd/MM/yyyy").ToString.ToUpper)
                     ' Only a period matching both the year's current id and its pay start date is
                     ' current; MediumBlue is the marker tsbVigente searches for.
-                    If dr_atperiodo_03("idperiodo") = dr_atperiodo_01("periodoactualdenomina") Then
+                    If drPeriodo("idperiodo") = drEjercicio("periodoactualdenomina") Then
                         ' Same id but a later or equal-but-different start falls through to
                         ' "Futuro", not "Vigente".
-                        If dr_atperiodo_03("desde") = dr_atperiodo_01("fechainipago") Then
+                        If drPeriodo("desde") = drEjercicio("fechainipago") Then
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).ForeColor = System.Drawing.Color.MediumBlue
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).Tag = "Vigente"
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).ImageIndex = 3
                         Else
-                            If dr_atperiodo_03("desde") < dr_atperiodo_01("fechainipago") Then
+                            If drPeriodo("desde") < drEjercicio("fechainipago") Then
                                 tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).Tag = "Pasado"
                             Else
                                 tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).Tag = "Futuro"
@@ -121,7 +121,7 @@ Public Class FrmFiltraPeriodos
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).ImageIndex = 2
                         End If
                     Else
-                        If dr_atperiodo_03("desde") < dr_atperiodo_01("fechainipago") Then
+                        If drPeriodo("desde") < drEjercicio("fechainipago") Then
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).Tag = "Pasado"
                         Else
                             tvwInterfaz.Nodes(i).Nodes(j).Nodes(k).Tag = "Futuro"
