@@ -6,11 +6,11 @@ Public Class FrmAdministradorCorreo_Cliente
 
     Dim datos_Internos As DataTable
 
-    Dim mailConf_004 As String
-    Dim mailconf_005 As String
-    Dim mailConf_003 As String
-    Dim mailConf_002 As String
-    Dim mailConf_001 As String
+    Dim smtpServidor As String
+    Dim smtpPuerto As String
+    Dim nombreRemitente As String
+    Dim correoRemitente As String
+    Dim contrasenaCorreo As String
 
     Public Sub ValidarCampos()
         If TextBox_SMTPServer.TextLength > 0 AndAlso TextBox_SMTPPort.TextLength > 0 AndAlso TextBox_Nombre.TextLength > 0 AndAlso TextBox_Correo.TextLength > 0 AndAlso TextBox_Contrasena.TextLength > 0 Then
@@ -28,20 +28,20 @@ Public Class FrmAdministradorCorreo_Cliente
             ExtraerVariables_Iniciacion()
         End If
 
-        mailConf_004 = ini_Ad.mailConf_004
-        mailconf_005 = ini_Ad.mailconf_005
-        mailConf_003 = ini_Ad.mailConf_003
-        mailConf_002 = ini_Ad.mailConf_002
-        mailConf_001 = ini_Ad.mailConf_001
+        smtpServidor = ini_Ad.mailConf_004
+        smtpPuerto = ini_Ad.mailconf_005
+        nombreRemitente = ini_Ad.mailConf_003
+        correoRemitente = ini_Ad.mailConf_002
+        contrasenaCorreo = ini_Ad.mailConf_001
 
     End Sub
 
     Public Sub MostrarConfiguracionCorreo()
-        TextBox_SMTPServer.Text = mailConf_004
-        TextBox_SMTPPort.Text = mailconf_005
-        TextBox_Nombre.Text = mailConf_003
-        TextBox_Correo.Text = mailConf_002
-        TextBox_Contrasena.Text = mailConf_001
+        TextBox_SMTPServer.Text = smtpServidor
+        TextBox_SMTPPort.Text = smtpPuerto
+        TextBox_Nombre.Text = nombreRemitente
+        TextBox_Correo.Text = correoRemitente
+        TextBox_Contrasena.Text = contrasenaCorreo
     End Sub
 
     Public Sub RegistroConfiguracionCorreo(ByVal mensajeActualizar As Boolean)
@@ -84,11 +84,11 @@ Public Class FrmAdministradorCorreo_Cliente
     'Servidor SMTP
     Public Sub DefinirSmtp_Cliente()
         'Cargar la información del correo electrónico en la variable que define la estructura su uso
-        smtp_Class.SMTP_Server = mailConf_004
-        smtp_Class.SMTP_Port = mailconf_005
-        smtp_Class.Nombre = mailConf_003
-        smtp_Class.Correo = mailConf_002
-        smtp_Class.Contrasena = mailConf_001
+        smtp_Class.SMTP_Server = smtpServidor
+        smtp_Class.SMTP_Port = smtpPuerto
+        smtp_Class.Nombre = nombreRemitente
+        smtp_Class.Correo = correoRemitente
+        smtp_Class.Contrasena = contrasenaCorreo
     End Sub
 
     Private Sub FrmAdministradorCorreo_Cliente_Load(sender As Object, e As EventArgs) Handles MyBase.Load
