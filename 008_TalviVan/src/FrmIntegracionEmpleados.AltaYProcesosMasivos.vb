@@ -7,7 +7,7 @@ Partial Public Class FrmIntegracionEmpleados
 #End Region
 
 #Region "Eventos de Botones y menu"
-    Private Sub ProcessEmployeeSelection(sender As Object, e As EventArgs) Handles tsbNuevo.Click
+    Private Sub tsbNuevo_Click(sender As Object, e As EventArgs) Handles tsbNuevo.Click
         ' This loop runs once. It lets any check leave early with Exit While, and the Exit While
         ' at the end stops it after one pass, even after an exception has been reported.
         While True

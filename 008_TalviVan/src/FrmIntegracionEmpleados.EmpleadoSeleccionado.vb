@@ -65,9 +65,9 @@ Partial Public Class FrmIntegracionEmpleados
             ' given pattern. ToUpper applies only to the formatted date, not to the prefix.
             tsslFechaAltaEnTempo.Text = ResourceStringLibrary.GetDecodedText(1234974362, 757911758, 1511038865) & VB.Format(dgvFila.Cells.Item(ResourceStringLibrary.GetDecodedText(1643826958, 757911790, 1511038885)).Value, ResourceStringLibrary.GetDecodedText(285041631, 757912346, 1511038865)).ToUpper
             txtStatusEmpleadoMnemonico.Text = dgvFila.Cells.Item(ResourceStringLibrary.GetDecodedText(2059483322, 757912334, 1511038857)).Value
-            ' _firstText has no control of its own. In this method it is used only for the blank
+            ' _huellaDigital has no control of its own. In this method it is used only for the blank
             ' test that decides lblAplicaEnChecador's visibility.
-            _firstText = dgvFila.Cells.Item(ResourceStringLibrary.GetDecodedText(1573621371, 757912360, 1511038887)).Value
+            _huellaDigital = dgvFila.Cells.Item(ResourceStringLibrary.GetDecodedText(1573621371, 757912360, 1511038887)).Value
             txtEmpresaDelEmpleado.Text = dgvFila.Cells.Item(ResourceStringLibrary.GetDecodedText(811584853, 757912386, 1511038879)).Value
             ' This overwrites the value placed in txtSueldoDiario earlier in this block, so this
             ' later assignment is the one the form shows.
@@ -142,11 +142,11 @@ Partial Public Class FrmIntegracionEmpleados
                 tsbActivar.Visible = True
             End If
 
-            ' And binds tighter than Or, so the test reads (password blank And _firstText blank)
+            ' And binds tighter than Or, so the test reads (password blank And _huellaDigital blank)
             ' Or (status text matches). The label is hidden only when that whole test is False,
             ' meaning one of the two values is present and the status differs. Nothing in this
             ' method makes it visible again, so it stays hidden for later selections.
-            If (txtPasswordPersonalizado.Text.Trim.Length = 0 And _firstText.Trim.Length = 0 Or (LblStatusEmpleado.Text.Trim.ToUpper = ResourceStringLibrary.GetDecodedText(1571504537, 757910562, 1511038869))) = False Then
+            If (txtPasswordPersonalizado.Text.Trim.Length = 0 And _huellaDigital.Trim.Length = 0 Or (LblStatusEmpleado.Text.Trim.ToUpper = ResourceStringLibrary.GetDecodedText(1571504537, 757910562, 1511038869))) = False Then
                 lblAplicaEnChecador.Visible = False
 
             End If
@@ -186,7 +186,7 @@ Partial Public Class FrmIntegracionEmpleados
             txtPrivilegio1.Text = String.Empty
             tsslFechaAltaEnTempo.Text = String.Empty
             txtStatusEmpleadoMnemonico.Text = String.Empty
-            _firstText = String.Empty
+            _huellaDigital = String.Empty
             txtEmpresaDelEmpleado.Text = String.Empty
             txtSueldoDiario.Text = String.Empty
             txtInicialesRFC.Text = String.Empty

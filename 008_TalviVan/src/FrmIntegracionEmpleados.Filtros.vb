@@ -7,7 +7,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' Activates the selected employee. It checks the licensed headcount, records an ACTIVAR row,
     ''' offers to send fingerprints, then reloads and refocuses.
     ''' </summary>
-    Private Sub ApplyEmployeeAssignment(sender As Object, e As EventArgs) Handles tsbActivar.Click
+    Private Sub tsbActivar_Click(sender As Object, e As EventArgs) Handles tsbActivar.Click
         Do
         Loop Until True
 
@@ -172,7 +172,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack1(sender As Object, e As EventArgs) Handles LblTipoPeriodoSeleccionado.Click
+    Private Sub LblTipoPeriodoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblTipoPeriodoSeleccionado.Click
         Do
         Loop Until True
 
@@ -190,7 +190,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' This handler also serves btnBusquedaNombreF4, so that button opens the puesto filter only
     ''' while its ForeColor is not black.
     ''' </summary>
-    Private Sub OpenFilterIfNotBlack2(sender As Object, e As EventArgs) Handles LblPuestoSeleccionado.Click, btnBusquedaNombreF4.Click
+    Private Sub LblPuestoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblPuestoSeleccionado.Click, btnBusquedaNombreF4.Click
         Do
         Loop Until True
 
@@ -201,7 +201,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack3(sender As Object, e As EventArgs) Handles LblDepartamentoSeleccionado.Click
+    Private Sub LblDepartamentoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblDepartamentoSeleccionado.Click
         Do
         Loop Until True
 
@@ -212,7 +212,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack4(sender As Object, e As EventArgs) Handles LblTiposDeHorarioSeleccionado.Click
+    Private Sub LblTiposDeHorarioSeleccionado_Click(sender As Object, e As EventArgs) Handles LblTiposDeHorarioSeleccionado.Click
         Do
         Loop Until True
 
@@ -223,7 +223,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack5(sender As Object, e As EventArgs) Handles LblHorarioSeleccionado.Click
+    Private Sub LblHorarioSeleccionado_Click(sender As Object, e As EventArgs) Handles LblHorarioSeleccionado.Click
         Do
         Loop Until True
 
@@ -234,7 +234,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack6(sender As Object, e As EventArgs) Handles LblTipoEmpleadoSeleccionado.Click
+    Private Sub LblTipoEmpleadoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblTipoEmpleadoSeleccionado.Click
         Do
         Loop Until True
 
@@ -245,7 +245,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack7(sender As Object, e As EventArgs) Handles LblEstadoSeleccionado.Click
+    Private Sub LblEstadoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblEstadoSeleccionado.Click
         Do
         Loop Until True
 
@@ -256,7 +256,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack8(sender As Object, e As EventArgs) Handles LblAreaSeleccionada.Click
+    Private Sub LblAreaSeleccionada_Click(sender As Object, e As EventArgs) Handles LblAreaSeleccionada.Click
         Do
         Loop Until True
 
@@ -267,7 +267,7 @@ Partial Public Class FrmIntegracionEmpleados
         Loop Until True
     End Sub
 
-    Private Sub OpenFilterIfNotBlack9(sender As Object, e As EventArgs) Handles LblCentroCostoSeleccionado.Click
+    Private Sub LblCentroCostoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblCentroCostoSeleccionado.Click
         Do
         Loop Until True
 
@@ -432,7 +432,7 @@ Liberar:
         Loop Until True
     End Sub
 
-    Private Sub SearchEmployeeFromKey1()
+    Private Sub SearchEmployeeByTelegra()
         Do
         Loop Until True
 
@@ -441,11 +441,11 @@ Liberar:
         Loop Until True
     End Sub
 
-    Private Sub SearchEmployeeFromKey2()
+    Private Sub SearchEmployeeByPuesto()
         Call SearchAndFocusEmployee("Puesto")
     End Sub
 
-    Private Sub SearchEmployeeFromKey3()
+    Private Sub SearchEmployeeByDepartamento()
         Call SearchAndFocusEmployee("Departamento")
     End Sub
 

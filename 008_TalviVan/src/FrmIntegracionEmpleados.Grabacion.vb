@@ -131,7 +131,7 @@ Namespace TalviVan
                     cmdComando.Parameters.Add(New SqlParameter("@ExisteFoto", bExisteFoto))
                     cmdComando.Parameters.Add(New SqlParameter("@PasswordPersonalizado", txtPasswordPersonalizado.Text))
                     cmdComando.Parameters.Add(New SqlParameter("@Privilegio", cmbPrivilegio1.SelectedIndex))
-                    cmdComando.Parameters.Add(New SqlParameter("@HuellaDigital", _firstText))
+                    cmdComando.Parameters.Add(New SqlParameter("@HuellaDigital", _huellaDigital))
                     ' In this method the fingerprint image is always sent as DBNull. The
                     ' fingerprint itself goes as the template text in @HuellaDigital.
                     Dim pFotoHuella As New SqlParameter("@FotoHuella", SqlDbType.Image)

@@ -26,13 +26,13 @@ Partial Public Class FrmIntegracionEmpleados
             LoadSelectedEmployee()
 
             ' versalarios must run before the visibility block below because it is the only place
-            ' that sets _pendingFlag.
+            ' that sets _muestraSalarios.
             versalarios()
             SetEmployeeFieldsReadOnly(False)
 
             ' Salary labels and boxes are shown only when versalarios found at least one row for
             ' the current user; otherwise they are hidden.
-            If Me._pendingFlag = False Then
+            If Me._muestraSalarios = False Then
                 Me.Label33.Visible = False
                 Me.Label34.Visible = False
                 Me.txtSueldoDiario.Visible = False
@@ -138,10 +138,10 @@ Partial Public Class FrmIntegracionEmpleados
 
         dvaux = New DataView(Obtener_dsDeSQL(sqlaux, ResourceStringLibrary.GetDecodedText(893225264, 757907966, 1511038853), ResourceStringLibrary.GetDecodedText(962539491, 757907966, 1511038853), ResourceStringLibrary.GetDecodedText(526362850, 757907966, 1511038853), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0), "", "sueldodiario", DataViewRowState.CurrentRows)
 
-        ' _pendingFlag is only ever set to True in this code, so once set it stays set for the
+        ' _muestraSalarios is only ever set to True in this code, so once set it stays set for the
         ' life of the form.
         If dvaux.Count > 0 Then
-            _pendingFlag = True
+            _muestraSalarios = True
         End If
 
     End Sub

@@ -309,7 +309,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' <summary>
     ''' Each new data source reloads the detail panel for the current row.
     ''' </summary>
-    Private Sub RefreshGridClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvEmpleadosSegunFiltro.DataSourceChanged
+    Private Sub dgvEmpleadosSegunFiltro_DataSourceChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvEmpleadosSegunFiltro.DataSourceChanged
         LoadSelectedEmployee()
     End Sub
 

@@ -43,14 +43,14 @@ Partial Public Class FrmIntegracionEmpleados
 	Dim _schedules(0) As stHorarios
 	Dim _selectedEmployeeId As Integer = -1
 
-	Dim _firstText As String = String.Empty
+	Dim _huellaDigital As String = String.Empty
 	Private _consultaSql As String = String.Empty
 	Private _consultaEmpleados As String = String.Empty
 
 	Private _consultaEmpleadosAuxiliar As String = String.Empty
 	Private _currentFilter As String = String.Empty
 
-	Private _pendingFlag As Boolean = False
+	Private _muestraSalarios As Boolean = False
 
 	Dim _employeeFunctions As New Funciones_Empleados
 	Dim _userFunctions As New Funciones_Usuarios

@@ -179,7 +179,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' Runs after every sort. Sorting reorders the rows, so the alternating White/Lavender colors
     ''' are reapplied.
     ''' </summary>
-    Private Sub HandleFormLoad(sender As Object, e As EventArgs) Handles dgvEmpleadosSegunFiltro.Sorted
+    Private Sub dgvEmpleadosSegunFiltro_Sorted(sender As Object, e As EventArgs) Handles dgvEmpleadosSegunFiltro.Sorted
         ColorearGRILLA(dgvEmpleadosSegunFiltro, Color.White, Color.Lavender)
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' CellEnter also fires on keyboard navigation, so the selected employee reloads on every cell
     ''' change, not only on clicks.
     ''' </summary>
-    Private Sub HandleGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvEmpleadosSegunFiltro.CellEnter
+    Private Sub dgvEmpleadosSegunFiltro_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvEmpleadosSegunFiltro.CellEnter
         LoadSelectedEmployee()
         ApplyNorrivoMode()
     End Sub
