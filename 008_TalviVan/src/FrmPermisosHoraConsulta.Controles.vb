@@ -76,7 +76,7 @@ Partial Public Class FrmPermisosHoraConsulta
         tsslPermisos.Text = dgvPermisos.RowCount
     End Sub
 
-    Private Sub OnFilterButtonClickRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPermisoSinGoce.Click
+    Private Sub tsmiPermisoSinGoce_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPermisoSinGoce.Click
         LoadPermisos()
         ' Clicking a menu item closes the dropdown; reopening it lets the user change several
         ' filters in a row.
@@ -84,18 +84,18 @@ Partial Public Class FrmPermisosHoraConsulta
     End Sub
 
     'Filtro de permisos con goce de sueldo
-    Private Sub OnFilterMenuOpeningRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPermisoConGoce.Click
+    Private Sub tsmiPermisoConGoce_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPermisoConGoce.Click
         LoadPermisos()
         tsbFiltroPermisos.ShowDropDown()
     End Sub
 
     'Filtro de permisos activos
-    Private Sub OnFilterItemRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiActivas.Click
+    Private Sub tsmiActivas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiActivas.Click
         LoadPermisos()
         tsbFiltroPermisos.ShowDropDown()
     End Sub
 
-    Private Sub OnFilterRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiInactivas.Click
+    Private Sub tsmiInactivas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiInactivas.Click
         LoadPermisos()
         tsbFiltroPermisos.ShowDropDown()
     End Sub

@@ -86,11 +86,11 @@ Partial Class FrmPermisosHoraConsulta
     Friend WithEvents chkbHoras As CheckBox
     Friend WithEvents chkbDia As CheckBox
 
-    Private _cachedText1 As String
-    Private _cachedText2 As String
-    Private _cachedText3 As String
+    Private _consultaEmpleados As String
+    Private _filtroEmpleados As String
+    Private _filtroSoloEmpleado As String
     Private _permisosTable As System.Data.DataTable
-    Private _cachedCount As Integer
+    Private _idEmpleadoSeleccionado As Integer
     Private _allSelected As Boolean
 End Class
 End Namespace

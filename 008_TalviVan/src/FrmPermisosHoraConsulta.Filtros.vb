@@ -21,12 +21,12 @@ Partial Public Class FrmPermisosHoraConsulta
 
         LblSoloAlEmpleado.Text = IIf(cwAreas.NombreEmpleadoRetorno Is Nothing, "TODOS", cwAreas.NombreEmpleadoRetorno)
 
-        _cachedCount = cwAreas.ParametroDeRetorno
+        _idEmpleadoSeleccionado = cwAreas.ParametroDeRetorno
 
-        If _cachedCount > 0 Then
-            _cachedText3 = "AND C002.ID01C002_EMPL = " & _cachedCount
+        If _idEmpleadoSeleccionado > 0 Then
+            _filtroSoloEmpleado = "AND C002.ID01C002_EMPL = " & _idEmpleadoSeleccionado
         Else
-            _cachedText3 = String.Empty
+            _filtroSoloEmpleado = String.Empty
         End If
 
         LoadPermisos()
@@ -37,7 +37,7 @@ Partial Public Class FrmPermisosHoraConsulta
 
 #Region "Eventos para Filtra Empleados"
 
-    Private Sub OnFirstFilterClick(sender As Object, e As EventArgs) Handles tsbFiltroEmpleados.Click
+    Private Sub tsbFiltroEmpleados_Click(sender As Object, e As EventArgs) Handles tsbFiltroEmpleados.Click
 
         OpenFilterForm("")
 
@@ -66,13 +66,13 @@ Partial Public Class FrmPermisosHoraConsulta
 
     End Sub
 
-    Private Sub OnSecondFilterClick(sender As Object, e As EventArgs) Handles LblDepartamentoSeleccionado.Click
+    Private Sub LblDepartamentoSeleccionado_Click(sender As Object, e As EventArgs) Handles LblDepartamentoSeleccionado.Click
 
         OpenFilterForm("Departamento")
 
     End Sub
 
-    Private Sub OnThirdFilterClick(sender As Object, e As EventArgs) Handles LblCentroCostoSeleccionado.Click,
+    Private Sub LblFiltroSeleccionado_Click(sender As Object, e As EventArgs) Handles LblCentroCostoSeleccionado.Click,
                                                                           LblAreaSeleccionada.Click,
                                                                           LblTiposDeHorarioSeleccionado.Click,
                                                                           LblPuestoSeleccionado.Click,
@@ -140,11 +140,11 @@ Partial Public Class FrmPermisosHoraConsulta
                 LblHorarioSeleccionado.Text = .strHorario
 
                 If .strFiltro = "NADA" Then
-                    _cachedText2 = String.Empty
+                    _filtroEmpleados = String.Empty
 
                 ElseIf .strFiltro.Length > 0 Then
 
-                    _cachedText2 = .strFiltro.Replace(ResourceStringLoaderFour.DecodeString(1508489866, 443862875, 867678639), ResourceStringLoaderFour.DecodeString(1613848359, 443862705, 867678635)).
+                    _filtroEmpleados = .strFiltro.Replace(ResourceStringLoaderFour.DecodeString(1508489866, 443862875, 867678639), ResourceStringLoaderFour.DecodeString(1613848359, 443862705, 867678635)).
                         Replace(ResourceStringLoaderFour.DecodeString(1137465455, 443862695, 867678619), ResourceStringLoaderFour.DecodeString(381154547, 443862763, 867678649)).
                         Replace(ResourceStringLoaderFour.DecodeString(1139033364, 443862725, 867678631), ResourceStringLoaderFour.DecodeString(336323721, 443862565, 867678637)).
                         Replace(ResourceStringLoaderFour.DecodeString(78302653, 443862531, 867678611), ResourceStringLoaderFour.DecodeString(495314859, 443862649, 867678603)).
@@ -173,27 +173,27 @@ Partial Public Class FrmPermisosHoraConsulta
 
         Dim strQueryFiltrosAplicados As String = String.Empty
 
-        If _cachedText2.Length = 0 And _cachedText3.Length = 0 Then
+        If _filtroEmpleados.Length = 0 And _filtroSoloEmpleado.Length = 0 Then
             strQueryFiltrosAplicados = "SELECT C002.ID01C002_EMPL, C002.TXT07C002_EMPL FROM " &
                                                       gl_Ad.IdEmpresaRegistradaSeleccionada & "_DC002 C002 WHERE 1=1" &
                                                       gl_Ad.QueryEmpleados & " ORDER BY C002.ID01C002_EMPL"
         End If
 
-        If _cachedText2.Length > 0 And _cachedText3.Length = 0 Then
-            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(1588033983, 443863029, 867678595) & _cachedText2 &
+        If _filtroEmpleados.Length > 0 And _filtroSoloEmpleado.Length = 0 Then
+            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(1588033983, 443863029, 867678595) & _filtroEmpleados &
                                       ResourceStringLoaderFour.DecodeString(1568319950, 443863031, 867678607) &
                                       gl_Ad.QueryEmpleados & ResourceStringLoaderFour.DecodeString(602150530, 443862833, 867678647)
         End If
 
-        If _cachedText2.Length = 0 And _cachedText3.Length > 0 Then
-            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(1092298667, 443862831, 867678595) & _cachedText3 &
+        If _filtroEmpleados.Length = 0 And _filtroSoloEmpleado.Length > 0 Then
+            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(1092298667, 443862831, 867678595) & _filtroSoloEmpleado &
                                       ResourceStringLoaderFour.DecodeString(1925046766, 443862817, 867678607) &
                                       gl_Ad.QueryEmpleados
         End If
 
-        If _cachedText2.Length > 0 And _cachedText3.Length > 0 Then
-            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(2101659118, 443862815, 867678595) & _cachedText2 &
-                                        ResourceStringLoaderFour.DecodeString(1060717498, 443862793, 867678599) & _cachedText3 &
+        If _filtroEmpleados.Length > 0 And _filtroSoloEmpleado.Length > 0 Then
+            strQueryFiltrosAplicados = ResourceStringLoaderFour.DecodeString(2101659118, 443862815, 867678595) & _filtroEmpleados &
+                                        ResourceStringLoaderFour.DecodeString(1060717498, 443862793, 867678599) & _filtroSoloEmpleado &
                                         ResourceStringLoaderFour.DecodeString(1793153959, 443862795, 867678607) &
                                         gl_Ad.QueryEmpleados
         End If
@@ -216,19 +216,19 @@ Partial Public Class FrmPermisosHoraConsulta
 
     Private Function LoadFilteredEmployees() As DataTable
 
-        _cachedText1 = BuildEmployeeQuery()
+        _consultaEmpleados = BuildEmployeeQuery()
 
-        Return EjecutaConsulta(SeleccionaQuery("CTS_0057").Replace("@1", _cachedText1), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan).Tables(0)
+        Return EjecutaConsulta(SeleccionaQuery("CTS_0057").Replace("@1", _consultaEmpleados), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan).Tables(0)
 
     End Function
 
     Private Function LoadAllEmployees() As DataTable
 
-        _cachedText1 = "SELECT C002.ID01C002_EMPL, C002.TXT07C002_EMPL FROM " & gl_Ad.IdEmpresaRegistradaSeleccionada &
+        _consultaEmpleados = "SELECT C002.ID01C002_EMPL, C002.TXT07C002_EMPL FROM " & gl_Ad.IdEmpresaRegistradaSeleccionada &
                                    "_DC002" &
                                        " C002 WHERE 1=1 " & gl_Ad.QueryEmpleados & " ORDER BY C002.ID01C002_EMPL"
 
-        Return EjecutaConsulta(SeleccionaQuery("CTS_0057").Replace("@1", _cachedText1), Nothing,
+        Return EjecutaConsulta(SeleccionaQuery("CTS_0057").Replace("@1", _consultaEmpleados), Nothing,
                                ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan).Tables(0)
 
     End Function
@@ -276,7 +276,7 @@ Partial Public Class FrmPermisosHoraConsulta
 #End Region
 
 
-    Private Sub OnPermitsGridShown(sender As Object, e As EventArgs) Handles dgvPermisos.Sorted
+    Private Sub dgvPermisos_Sorted(sender As Object, e As EventArgs) Handles dgvPermisos.Sorted
 
         If dgvPermisos.Rows.Count > 0 Then
             ColorearGRILLA(dgvPermisos, Color.White, Color.Lavender)

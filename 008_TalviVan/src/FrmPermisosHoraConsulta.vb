@@ -15,7 +15,7 @@ Partial Public Class FrmPermisosHoraConsulta
     End Sub
 
 
-    Private Sub OnFechaInicialChanged(sender As DateTimePicker, e As EventArgs) Handles dtpFechaInicial.Leave
+    Private Sub dtpFechaInicial_Leave(sender As DateTimePicker, e As EventArgs) Handles dtpFechaInicial.Leave
 
         ' When the start passes the end, the end is moved to match and this pass does not reload
         ' the grid.
@@ -31,7 +31,7 @@ Partial Public Class FrmPermisosHoraConsulta
 
     End Sub
 
-    Private Sub OnFechaFinalChanged(sender As Object, e As EventArgs) Handles dtpFechaFinal.Leave
+    Private Sub dtpFechaFinal_Leave(sender As Object, e As EventArgs) Handles dtpFechaFinal.Leave
 
         ' When the end falls before the start, the start is moved to match and this pass does not
         ' reload the grid.
@@ -85,7 +85,7 @@ Partial Public Class FrmPermisosHoraConsulta
         dgvPermisos.DataSource = _permisosTable
         dgvPermisos.Columns("FchYHrCap").DefaultCellStyle.Format = "dd/MM/yyyy hh: mm:ss"
         dgvPermisos.Columns("FchYHrAut").DefaultCellStyle.Format = "dd/MM/yyyy hh: mm:ss"
-        modConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvPermisos, my_Name)
+        modConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvPermisos, NombreConfiguracionDgv)
 
     End Sub
 
