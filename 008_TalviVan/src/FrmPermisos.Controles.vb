@@ -26,7 +26,7 @@ Partial Public Class FrmPermisos
         ColorearGRILLA(dgvEmpleados, Color.White, Color.Lavender)
     End Sub
 
-    Private Sub OnBlankEvent(sender As Object, e As EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
 
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class FrmPermisos
         Me.Close()
     End Sub
 
-    Private Sub OnDelegatedActionClick(sender As Object, e As EventArgs) Handles dtpFecha.ValueChanged
+    Private Sub dtpFecha_ValueChanged(sender As Object, e As EventArgs) Handles dtpFecha.ValueChanged
         ResetCaptureFields()
     End Sub
 End Class

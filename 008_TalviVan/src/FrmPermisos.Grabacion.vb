@@ -65,8 +65,8 @@ Partial Public Class FrmPermisos
 
     Private Sub ResetCaptureFields()
         cmbEvento.SelectedIndex = 0
-        dtpInicia.Value = _defaultDate
-        dtpTermina.Value = _defaultDate
+        dtpInicia.Value = _fechaUltimoCorte
+        dtpTermina.Value = _fechaUltimoCorte
         txtObservaciones.Text = String.Empty
         txtObservacionLarga.Text = String.Empty
         lblOtorgante.Text = String.Empty
@@ -166,11 +166,11 @@ Partial Public Class FrmPermisos
 
 #End Region
 
-    Private Sub OnPermissionsTabEnter(sender As Object, e As EventArgs) Handles tsbModificar.Click
+    Private Sub tsbModificar_Click(sender As Object, e As EventArgs) Handles tsbModificar.Click
         HabilitarMenuPermisos("ModoClick")
     End Sub
 
-    Private Sub OnPermissionsTabLeave(sender As Object, e As EventArgs) Handles tsbCancelar.Click
+    Private Sub tsbCancelar_Click(sender As Object, e As EventArgs) Handles tsbCancelar.Click
         HabilitarMenuPermisos("ModoNormal")
     End Sub
 
@@ -186,7 +186,7 @@ Partial Public Class FrmPermisos
             e.Handled = True
             If dgvEmpleados.Visible = False Then
                 If blnPermisosAnteriores = False Then
-                    If CDate(dgvPermisosPorEmpleado(ResourceStringDecoderFive.Decode(595062082, 101270662, 939171302), dgvPermisosPorEmpleado.CurrentRow.Index).Value) < _defaultDate Then
+                    If CDate(dgvPermisosPorEmpleado(ResourceStringDecoderFive.Decode(595062082, 101270662, 939171302), dgvPermisosPorEmpleado.CurrentRow.Index).Value) < _fechaUltimoCorte Then
                         MsgBox(ResourceStringDecoderFive.Decode(926563960, 101270938, 939171100), MsgBoxStyle.Exclamation, ResourceStringDecoderFive.Decode(2056774390, 101270922, 939171296))
                         Exit Sub
                     End If

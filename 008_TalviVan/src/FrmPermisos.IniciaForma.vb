@@ -2,11 +2,11 @@ Namespace TalviVan
 Partial Public Class FrmPermisos
     Inherits System.Windows.Forms.Form
 
-    Private ds_Job As DataSet
+    Private dsCatalogo As DataSet
 
     ''' <summary>
     ''' Returns the number of employees loaded into the grid, or -1 when the user holds neither
-    ''' permit level or no employee rows come back. In both of those cases the grid and _defaultDate
+    ''' permit level or no employee rows come back. In both of those cases the grid and _fechaUltimoCorte
     ''' are left untouched.
     ''' </summary>
     Public Function IniciaForma() As Integer
@@ -16,19 +16,19 @@ Partial Public Class FrmPermisos
         ' employee filter fragment.
         HabilitarPermisos_Anteriores_y_Posteriores()
         ' This is true when at least one of the two flags is set. With neither set, nothing is
-        ' queried and ds_Job stays as it was.
+        ' queried and dsCatalogo stays as it was.
         If Not (blnPermisosPosteriores = False And blnPermisosAnteriores = False) Then
             LimpiarCaptura()
             CrearEstructura_Permisos()
             RefrescaDataSet()
 
-            If ds_Job.Tables(0).Rows.Count > 0 Then
-                IniciaForma = ds_Job.Tables(0).Rows.Count
+            If dsCatalogo.Tables(0).Rows.Count > 0 Then
+                IniciaForma = dsCatalogo.Tables(0).Rows.Count
                 LlenarGrid_Empleados(ENCABEZADO_CHECADAS_CEDULAS)
                 ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvEmpleados, CONFIGURACION_NUEVA_GRILLA_NUMEMP)
                 ' This relies on the combined query returning at least five result sets, with a
                 ' row in the fifth holding FechaUltimoCorte. Otherwise indexing throws.
-                _defaultDate = CDate(ds_Job.Tables(4).Rows(0)("FechaUltimoCorte"))
+                _fechaUltimoCorte = CDate(dsCatalogo.Tables(4).Rows(0)("FechaUltimoCorte"))
             End If
         End If
 
@@ -54,14 +54,14 @@ Partial Public Class FrmPermisos
         txtObservacionLarga.Text = String.Empty
         lblOtorgante.Text = String.Empty
         ' With exactly one flag set, the matching message is shown. With neither set, the label
-        ' keeps its previous text. Each branch reads ds_Job.Tables(4), so RefrescaDataSet must
+        ' keeps its previous text. Each branch reads dsCatalogo.Tables(4), so RefrescaDataSet must
         ' have run first.
         If blnPermisosPosteriores And blnPermisosAnteriores Then
-            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_POSTERIORES_Y_ANTERIORES_INICIO & Format(ds_Job.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
+            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_POSTERIORES_Y_ANTERIORES_INICIO & Format(dsCatalogo.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
         ElseIf blnPermisosPosteriores And blnPermisosAnteriores = False Then
-            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_POSTERIORES_INICIO & Format(ds_Job.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
+            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_POSTERIORES_INICIO & Format(dsCatalogo.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
         ElseIf blnPermisosPosteriores = False And blnPermisosAnteriores Then
-            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_ANTERIORES_INICIO & Format(ds_Job.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
+            lblPermisosAnterioresPosteriores.Text = MENSAJE_USUARIO_REGISTRAR_PERMISOS_ANTERIORES_INICIO & Format(dsCatalogo.Tables(4).Rows(0)("FechaUltimoCorte"), "d")
         End If
 
         dgvPermisosPorEmpleado.AccessibleDescription = String.Empty
@@ -209,16 +209,16 @@ Partial Public Class FrmPermisos
         StrQueryCatalogoNuevo &= ResourceStringDecoderFive.Decode(405790890, 101279852, 939171248)
 
 
-        ' Cleared before refilling, so if Obtener_dsDeSQL throws, ds_Job is left as Nothing rather
+        ' Cleared before refilling, so if Obtener_dsDeSQL throws, dsCatalogo is left as Nothing rather
         ' than holding the previous data.
-        ds_Job = Nothing
-        ds_Job = Obtener_dsDeSQL(StrQueryCatalogoNuevo, TABLA_Checadas, TABLA_Checadas, TABLA_Checadas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        dsCatalogo = Nothing
+        dsCatalogo = Obtener_dsDeSQL(StrQueryCatalogoNuevo, TABLA_Checadas, TABLA_Checadas, TABLA_Checadas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
         ' Throws if the fifth result set is missing or empty.
-        _defaultDate = CDate(ds_Job.Tables(4).Rows(0)("FechaUltimoCorte"))
+        _fechaUltimoCorte = CDate(dsCatalogo.Tables(4).Rows(0)("FechaUltimoCorte"))
     End Sub
 
     ''' <summary>
-    ''' pFiltro is a DataTable.Select filter expression applied to ds_Job.Tables(0). Only the five
+    ''' pFiltro is a DataTable.Select filter expression applied to dsCatalogo.Tables(0). Only the five
     ''' listed columns are copied into a fresh table, and each call replaces the grid's data source.
     ''' </summary>
     Public Sub LlenarGrid_Empleados(ByVal pFiltro As String)
@@ -238,7 +238,7 @@ Partial Public Class FrmPermisos
 
         dt_Aux.Rows.Clear()
 
-        For Each objRow In ds_Job.Tables(0).Select(pFiltro)
+        For Each objRow In dsCatalogo.Tables(0).Select(pFiltro)
             objnwrow = dt_Aux.NewRow
             objnwrow(CAMPO_EMP_CodigoEmpleado) = objRow(CAMPO_EMP_CodigoEmpleado)
             objnwrow(CAMPO_EMP_Nombre) = objRow(CAMPO_EMP_Nombre)
@@ -295,27 +295,27 @@ Partial Public Class FrmPermisos
         cmbEvento.Focus()
     End Sub
 
-    Private Sub MostrarAvisoEmpleado(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicia.GotFocus
+    Private Sub dtpInicia_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicia.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_FINAL_LOS_PERMISOS_SE_REFLEJAN_EN_PERMISOS
     End Sub
 
-    Private Sub MostrarAvisoPermiso(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpTermina.GotFocus
+    Private Sub dtpTermina_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpTermina.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_ESTE_PERMISO_SE_APLICA_EN_DIAS_DE_DESCANSO
     End Sub
 
-    Private Sub MostrarAvisoEvento(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAplicar.GotFocus
+    Private Sub cmbAplicar_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAplicar.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_CMB_DIAS_DE_DESCANSO
     End Sub
 
-    Private Sub MostrarAvisoFechas(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBusquedaCodigoF3.GotFocus
+    Private Sub btnBusquedaCodigoF3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBusquedaCodigoF3.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_BOTON_BUSQUEDA
     End Sub
 
-    Private Sub MostrarAvisoObservacion(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBusquedaNombreF4.GotFocus
+    Private Sub btnBusquedaNombreF4_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBusquedaNombreF4.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_BOTON_BUSQUEDA
     End Sub
 
-    Private Sub MostrarAvisoAplicar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEvento.GotFocus
+    Private Sub cmbEvento_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEvento.GotFocus
         tsslMensaje.Text = MENSAJE_USUARIO_CMB_TIPO_PERMISO
     End Sub
 

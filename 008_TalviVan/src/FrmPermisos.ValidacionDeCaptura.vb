@@ -14,16 +14,16 @@ Partial Public Class FrmPermisos
         dteTS1 = Format(dtpFecha.Value, "yyyy/MM/dd") & " " & Format(dtpInicia.Value, "HH:mm")
         dteTS2 = Format(dtpFecha.Value, "yyyy/MM/dd") & " " & Format(dtpTermina.Value, "HH:mm")
 
-        ' When blnPermisosAnteriores is True, times earlier than _defaultDate are accepted.
+        ' When blnPermisosAnteriores is True, times earlier than _fechaUltimoCorte are accepted.
         ' Otherwise both ends are checked against it.
         If Not blnPermisosAnteriores Then
-            If dteTS1 < _defaultDate Then
+            If dteTS1 < _fechaUltimoCorte Then
                 MsgBox("No se admiten permisos de días anteriores. Elija una fecha u hora posterior a la actual del servidor.", vbInformation, "Nota")
                 dtpInicia.Focus()
                 Exit Function
             End If
 
-            If dteTS2 < _defaultDate Then
+            If dteTS2 < _fechaUltimoCorte Then
                 MsgBox("No se admiten permisos de días anteriores. Elija una fecha u hora posterior a la actual del servidor.", vbInformation, "Nota")
                 dtpInicia.Focus()
                 Exit Function
@@ -97,8 +97,8 @@ Partial Public Class FrmPermisos
     ''' </summary>
     Public Sub LimpiarCaptura()
         cmbEvento.SelectedIndex = 0
-        dtpInicia.Value = _defaultDate
-        dtpTermina.Value = _defaultDate
+        dtpInicia.Value = _fechaUltimoCorte
+        dtpTermina.Value = _fechaUltimoCorte
         txtObservaciones.Text = String.Empty
         txtObservacionLarga.Text = String.Empty
         lblOtorgante.Text = String.Empty

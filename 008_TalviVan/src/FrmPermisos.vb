@@ -51,7 +51,7 @@ Partial Public Class FrmPermisos
     ''' <summary>
     ''' Holds the Date type's default value until it is assigned.
     ''' </summary>
-    Private _defaultDate As Date
+    Private _fechaUltimoCorte As Date
 
     Private _firstString As String
     Private _filtroEmpleados As String
