@@ -10,8 +10,8 @@ Partial Public Class FrmAsistenciasManuales
 
     ' Columns of the employee grid (LlenarGrid_Empleados): the employee number the events are
     ' filtered by, and the name, which reads TODOS_LOS_EMPLEADOS on the all-employees row.
-    Private Const v_NE_DGVE As String = "Numero"
-    Private Const v_NF_DGVE As String = "Nombre(s)"
+    Private Const ColumnaNumeroEmpleado As String = "Numero"
+    Private Const ColumnaNombreEmpleado As String = "Nombre(s)"
 
     ''' <summary>
     ''' Toolbar and capture line for each step: btnAltasManuales opens the capture of the employee

@@ -49,11 +49,11 @@ Partial Public Class FrmAsistenciasManuales
             If dgvEmpleados.CurrentRow IsNot Nothing Then
                 ' The "all employees" row reads Tables(6) and never appends strValor_Activo, so
                 ' the active/inactive menu has no effect there.
-                If dgvEmpleados.Item(v_NF_DGVE, dgvEmpleados.CurrentRow.Index).Value.ToString.Trim = Catalogos.TODOS_LOS_EMPLEADOS Then
+                If dgvEmpleados.Item(ColumnaNombreEmpleado, dgvEmpleados.CurrentRow.Index).Value.ToString.Trim = Catalogos.TODOS_LOS_EMPLEADOS Then
                     'Estan seleccionados Todos los empleados
-                    If _dataSet.Tables(6).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'").Length > 0 Then
+                    If _dataSet.Tables(6).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'").Length > 0 Then
                         'Si hay al menos un permiso en la tabla del permisos
-                        For Each dr In _dataSet.Tables(6).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'")
+                        For Each dr In _dataSet.Tables(6).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'")
                             Conta += 1
                             dn = EmployeeEventRows.NewRow
 
@@ -80,9 +80,9 @@ Partial Public Class FrmAsistenciasManuales
                     End If
                 Else
                     'Sólo esta seleccionado un empleado
-                    If _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'" & strValor_Activo).Length > 0 Then
+                    If _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'" & strValor_Activo).Length > 0 Then
                         'Si hay al menos un permiso en la tabla del permisos
-                        For Each dr In _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'" & strValor_Activo)
+                        For Each dr In _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "'" & strValor_Activo)
                             Conta += 1
                             dn = EmployeeEventRows.NewRow
 
@@ -120,8 +120,8 @@ Partial Public Class FrmAsistenciasManuales
 
                 ' An event-type filter always reads Tables(1), even when the "all employees" row
                 ' is selected.
-                If _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "' and " & "EventoAsistencia = '" & cmbFiltroEvento.SelectedItem & "'" & strValor_Activo).Length > 0 Then
-                    For Each dr In _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(v_NE_DGVE, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "' and " & "EventoAsistencia = '" & cmbFiltroEvento.SelectedItem & "'" & strValor_Activo)
+                If _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "' and " & "EventoAsistencia = '" & cmbFiltroEvento.SelectedItem & "'" & strValor_Activo).Length > 0 Then
+                    For Each dr In _dataSet.Tables(1).Select("NumEmpleado ='" & dgvEmpleados.Item(ColumnaNumeroEmpleado, dgvEmpleados.CurrentRow.Index).Value & "' and " & "Evento >= '" & Format(dtpFechaInicial.Value, fc_FFSQL) & "' and " & "Evento <= '" & Format(dtpFechaFinal.Value, fc_FFSQL) & "' and " & "EventoAsistencia = '" & cmbFiltroEvento.SelectedItem & "'" & strValor_Activo)
                         Conta += 1
                         dn = EmployeeEventRows.NewRow
 

@@ -7,7 +7,7 @@ Partial Public Class FrmGafete
 
     ' Family of the Code 39 barcode font used for the PIN (the text is wrapped in asterisks, the
     ' Code 39 start/stop character). Without that font installed GDI+ substitutes its default.
-    Private Const gc_Fuente_38_Code39HC1P6bd1t_NMsD As String = "Code 39"
+    Private Const gc_FuenteCode39 As String = "Code 39"
 
 End Class
 End Namespace

@@ -62,7 +62,7 @@ Public Class FrmGafete
 
         Try
 
-            gf_Fuente = New Font(gc_Fuente_38_Code39HC1P6bd1t_NMsD, 65, FontStyle.Regular)
+            gf_Fuente = New Font(gc_FuenteCode39, 65, FontStyle.Regular)
             lblCodigoDeBarras.Font = Me.gf_Fuente
 
             ' The screen barcode encodes the PIN, while the printed one encodes
@@ -117,7 +117,7 @@ Public Class FrmGafete
 
         ' Only the field is replaced, so lblCodigoDeBarras keeps the 65-point font from Load, and
         ' the printed barcode uses 30 points.
-        gf_Fuente = New Font(gc_Fuente_38_Code39HC1P6bd1t_NMsD, 30, FontStyle.Regular)
+        gf_Fuente = New Font(gc_FuenteCode39, 30, FontStyle.Regular)
 
         e.Graphics.DrawString(Me.lblEmpresa_Nombre.Text, New Font(Me.lblEmpresa_Nombre.Font.Name, Me.lblEmpresa_Nombre.Font.Size, Me.lblEmpresa_Nombre.Font.Style), System.Drawing.Brushes.Black, Me.lblEmpresa_Nombre.Location.X, Me.lblEmpresa_Nombre.Location.Y)
 

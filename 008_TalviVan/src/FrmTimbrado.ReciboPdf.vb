@@ -1008,10 +1008,10 @@ Partial Public Class FrmTimbrado
         X22texto.DrawString(deductionAmountColumn, letra5, XBrushes.Black, RectAñoB6, XStringFormats.TopLeft)
 
 
-        ' Format(CamposGlob, "000") zero-pads to three digits, so 7 becomes "007". The same inputs
+        ' Format(NumeroEmpleadoSeleccionado, "000") zero-pads to three digits, so 7 becomes "007". The same inputs
         ' build the same path, so an earlier file with that name is overwritten. Save throws if
         ' that file is locked by another process.
-        Dim rutaPdf As String = ResourceTextLookup.GetDecryptedValue(1913765589, 1945073313, 1095826165) & modVariables.gl_Ad.NombreEmpresaSeleccionada & " RFC " & txtRFCEmpresa.Text & " Fecha " & _characterFilter.Replace(txtNombre.Text, _replacement) & " CAD_" & Format(CamposGlob, "000") & " ParaPago" & " " & Format(CamposGlob, "000") & " " & _characterFilter.Replace(txtRFCEmpresa.Text, _replacement) & ".pdf"
+        Dim rutaPdf As String = ResourceTextLookup.GetDecryptedValue(1913765589, 1945073313, 1095826165) & modVariables.gl_Ad.NombreEmpresaSeleccionada & " RFC " & txtRFCEmpresa.Text & " Fecha " & _characterFilter.Replace(txtNombre.Text, _replacement) & " CAD_" & Format(NumeroEmpleadoSeleccionado, "000") & " ParaPago" & " " & Format(NumeroEmpleadoSeleccionado, "000") & " " & _characterFilter.Replace(txtRFCEmpresa.Text, _replacement) & ".pdf"
         documento.Save(rutaPdf)
         ' Process.Start with a file path opens the file in the program associated with .pdf on
         ' this machine.

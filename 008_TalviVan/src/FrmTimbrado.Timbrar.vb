@@ -46,7 +46,7 @@ Partial Public Class FrmTimbrado
 
     ' Number that tells the payslip files apart: the number of the selected employee (first
     ' column of the list), 0 when there is none.
-    Private ReadOnly Property CamposGlob As Integer
+    Private ReadOnly Property NumeroEmpleadoSeleccionado As Integer
         Get
             If dgvEmpleadosTimbrables.CurrentRow Is Nothing Then Return 0
             Dim valor As Object = dgvEmpleadosTimbrables.CurrentRow.Cells(0).Value
@@ -159,7 +159,7 @@ Partial Public Class FrmTimbrado
             Using cmd As New SqlClient.SqlCommand("INSERT INTO RecibosTimbrados (IdEmpresaRegistrada, NumeroEmpleado, UUID, XmlTimbrado, FechaTimbrado, Prueba) " &
                                                  "VALUES (@IdEmpresaRegistrada, @NumeroEmpleado, @UUID, @XmlTimbrado, @FechaTimbrado, @Prueba)", con)
                 cmd.Parameters.AddWithValue("@IdEmpresaRegistrada", gl_Ad.IdEmpresaRegistradaSeleccionada)
-                cmd.Parameters.AddWithValue("@NumeroEmpleado", CamposGlob)
+                cmd.Parameters.AddWithValue("@NumeroEmpleado", NumeroEmpleadoSeleccionado)
                 cmd.Parameters.AddWithValue("@UUID", pUuid)
                 cmd.Parameters.AddWithValue("@XmlTimbrado", pXml)
                 cmd.Parameters.AddWithValue("@FechaTimbrado", pFecha)
