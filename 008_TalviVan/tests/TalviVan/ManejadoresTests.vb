@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test per form whose events were joined for issue 10, through the handler that does the
+''' One test per form whose events were joined to their handlers, through the handler that does the
 ''' form's work: the canteen incident change opened from the canteen settings and the count of
 ''' rotating schedules. The permit query's Agregar opens FrmPermisos, whose IniciaForma stops at
 ''' its first query (the name it passes as the extraction replaces its SQL), so it has none here.
