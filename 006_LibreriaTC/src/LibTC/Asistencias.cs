@@ -15,12 +15,12 @@ namespace LibreriaTC.LibTC
     public class Asistencias
     {
         TCRespuesta _respuesta;
-        ResAsistencias _ra;
+        ResAsistencias _resultado;
 
         public Asistencias()
         {
             this._respuesta = new TCRespuesta();
-            this._ra = new ResAsistencias();
+            this._resultado = new ResAsistencias();
         }
 
         /// <summary>
@@ -30,7 +30,7 @@ namespace LibreriaTC.LibTC
         /// <returns>ResAsistencias</returns>
         public async Task<ResAsistencias> GetAsistencias(PetAsistencias Parametros)
         {
-            this._ra = new ResAsistencias();
+            this._resultado = new ResAsistencias();
             HttpClient objCliente = new HttpClient();
 
             try
@@ -43,26 +43,26 @@ namespace LibreriaTC.LibTC
 
                 if (this._respuesta.Respuesta != 1)
                 {
-                    this._ra.Error.Respuesta = this._respuesta.Respuesta;
-                    this._ra.Error.Registros = this._respuesta.Registros;
-                    this._ra.Error.Tipo = this._respuesta.Tipo;
+                    this._resultado.Error.Respuesta = this._respuesta.Respuesta;
+                    this._resultado.Error.Registros = this._respuesta.Registros;
+                    this._resultado.Error.Tipo = this._respuesta.Tipo;
                 }
                 else if (this._respuesta.Respuesta == 1 && this._respuesta.Registros > 0)
                 {
-                    this._ra.ListaAsistencias = JsonConvert
+                    this._resultado.ListaAsistencias = JsonConvert
                         .DeserializeObject<ICollection<RegAsistencias>>(this._respuesta.Tipo);
 
-                    return this._ra;
+                    return this._resultado;
                 }
             }
             catch (Exception e)
             {
                 string Error = e.Message;
 
-                this._ra.Error.Respuesta = e.HResult;
-                this._ra.Error.Tipo = e.Message;
+                this._resultado.Error.Respuesta = e.HResult;
+                this._resultado.Error.Tipo = e.Message;
             }
-            return this._ra;
+            return this._resultado;
         }
 
  

@@ -73,7 +73,7 @@ namespace LibreriaTC.LibTC
 
         internal async Task<IEnumerable<TCTerminales>> GetTerminalesCliente(TCC_Ruta ruta)
         {
-            Collection<TCTerminales> _lt = new Collection<TCTerminales>();
+            Collection<TCTerminales> _terminales = new Collection<TCTerminales>();
 
             HttpClient objCliente = new HttpClient();
 
@@ -87,15 +87,15 @@ namespace LibreriaTC.LibTC
 
                 if (this._respuesta.Respuesta == 1 && this._respuesta.Registros > 0)
                 {
-                    _lt = JsonConvert.DeserializeObject<Collection<TCTerminales>>(this._respuesta.Tipo);
-                    return _lt;
+                    _terminales = JsonConvert.DeserializeObject<Collection<TCTerminales>>(this._respuesta.Tipo);
+                    return _terminales;
                 }
             }
             catch (Exception e)
             {
                 string Error = e.Message;
             }
-            return _lt;
+            return _terminales;
         }
 
         /// <summary>
@@ -109,7 +109,7 @@ namespace LibreriaTC.LibTC
 
         internal async Task<IEnumerable<TCClientes>> GetClientes(TCC_Ruta ruta)
         {
-            IEnumerable<TCClientes> _ic = new HashSet<TCClientes>();
+            IEnumerable<TCClientes> _clientes = new HashSet<TCClientes>();
 
             HttpClient objCliente = new HttpClient();
 
@@ -121,18 +121,18 @@ namespace LibreriaTC.LibTC
 
                 string sJson = await response.Content.ReadAsStringAsync();
 
-                _ic = JsonConvert.DeserializeObject<IEnumerable<TCClientes>>(sJson);
+                _clientes = JsonConvert.DeserializeObject<IEnumerable<TCClientes>>(sJson);
 
-                if (_ic.Count() > 0)
+                if (_clientes.Count() > 0)
                 {
-                    return _ic;
+                    return _clientes;
                 }
             }
             catch (Exception e)
             {
                 string error = e.Message;
             }
-            return _ic;
+            return _clientes;
         }       
     }
 }

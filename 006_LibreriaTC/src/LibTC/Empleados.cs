@@ -264,21 +264,21 @@ namespace LibreriaTC.LibTC
                     return respuesta;
                 }
 
-                TCEmpleados cliente = new TCEmpleados();
+                TCEmpleados empleado = new TCEmpleados();
 
-                cliente = JsonConvert.DeserializeObject<TCEmpleados>(respuesta.Tipo);
+                empleado = JsonConvert.DeserializeObject<TCEmpleados>(respuesta.Tipo);
 
-                cliente.Pin = _empleado.Pin;
-                cliente.Nsterminal = _empleado.Nsterminal;
-                cliente.Nombre = _empleado.Nombre;
-                cliente.AccesoMovil = _empleado.AccesoMovil;
-                cliente.Amusuario = _empleado.Amusuario;
-                cliente.Ampassword = _empleado.Ampassword;
-                cliente.IdAccMovil = _empleado.IdAccMovil;
+                empleado.Pin = _empleado.Pin;
+                empleado.Nsterminal = _empleado.Nsterminal;
+                empleado.Nombre = _empleado.Nombre;
+                empleado.AccesoMovil = _empleado.AccesoMovil;
+                empleado.Amusuario = _empleado.Amusuario;
+                empleado.Ampassword = _empleado.Ampassword;
+                empleado.IdAccMovil = _empleado.IdAccMovil;
 
-                uri = uri + "/" + cliente.Id.ToString();
+                uri = uri + "/" + empleado.Id.ToString();
 
-                HttpResponseMessage response = await client.PutAsync(uri, new JsonContent(cliente));
+                HttpResponseMessage response = await client.PutAsync(uri, new JsonContent(empleado));
                 response.EnsureSuccessStatusCode();
 
                 string content = await response.Content.ReadAsStringAsync();

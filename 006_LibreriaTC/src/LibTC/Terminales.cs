@@ -49,10 +49,10 @@ namespace LibreriaTC.LibTC
         internal async Task<TCTerminales> GetTerminal(TCC_Ruta ruta)
         {
             TCTerminales obtTerminal = new TCTerminales();
-            HttpClient c = new HttpClient();
+            HttpClient clienteHttp = new HttpClient();
             try
             {
-                HttpResponseMessage _response = await c.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
+                HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
                 _response.EnsureSuccessStatusCode();
                 string tRespuesta = await _response.Content.ReadAsStringAsync();
 
@@ -90,10 +90,10 @@ namespace LibreriaTC.LibTC
         internal async Task<string> GetTerminalToken(TCC_Ruta ruta)
         {
             string tRespuesta = string.Empty;
-            HttpClient c = new HttpClient();
+            HttpClient clienteHttp = new HttpClient();
             try
             {
-                HttpResponseMessage _response = await c.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
+                HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
@@ -123,14 +123,14 @@ namespace LibreriaTC.LibTC
         public async Task<IEnumerable<TCTerminales>> GetTerminalesTipo(int Tipo)
         {
             Collection<TCTerminales> tRespuesta = new Collection<TCTerminales>();
-            HttpClient c = new HttpClient();
+            HttpClient clienteHttp = new HttpClient();
             UriBuilder tUri = new UriBuilder(RUTA_TERMINALES);
             // Replaces any existing query; for Tipo 3 the request is
             // ".../Terminales?tipoTerminal=3".
             tUri.Query = "tipoTerminal=" + Tipo.ToString();
             try
             {
-                HttpResponseMessage _response = await c.GetAsync(tUri.Uri);
+                HttpResponseMessage _response = await clienteHttp.GetAsync(tUri.Uri);
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 // A JSON body of null would make this null, so callers should not assume a
@@ -153,7 +153,7 @@ namespace LibreriaTC.LibTC
         /// <returns>Objeto de respuesta de la operación</returns>
         public async Task<TCRespuesta> PutTerminal(int id, TCTerminales terminal)
         {
-            HttpClient c = new HttpClient();
+            HttpClient clienteHttp = new HttpClient();
             string tUri = RUTA_TERMINALES;
             TCRespuesta tRespuesta = new TCRespuesta();
             // Rejects before any request when the route id and the body id differ, reporting 400
@@ -169,7 +169,7 @@ namespace LibreriaTC.LibTC
 
             try
             {
-                HttpResponseMessage _response = await c.PutAsync(tUri, new JsonContent(terminal));
+                HttpResponseMessage _response = await clienteHttp.PutAsync(tUri, new JsonContent(terminal));
                 _response.EnsureSuccessStatusCode();
                 string tJson = await _response.Content.ReadAsStringAsync();
                 // EnsureSuccessStatusCode has already thrown for non-2xx, so the code below only
