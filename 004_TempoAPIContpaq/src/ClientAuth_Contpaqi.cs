@@ -17,8 +17,7 @@ namespace Tempo_API_Contpaq
             char[] delimitador = {','};
             // Scopes are split on commas without trimming, so spaces stay in each scope and an
             // empty string yields one empty scope. "a,b" gives ["a","b"].
-            string[] datos = scope.Split(delimitador);
-            scopes = datos;
+            scopes = scope.Split(delimitador);
             authDir = auth;
             callBack = call;
             signInPolicy = sip;
@@ -93,19 +92,17 @@ namespace Tempo_API_Contpaq
             var accounts = _publicClientApplication.GetAccountsAsync().GetAwaiter().GetResult();
             // If no account is cached, FirstOrDefault is null and the MsalUiRequiredException is
             // caught by DoAuthenticateAut.
-            var result = await _publicClientApplication.AcquireTokenSilent(scopes, accounts.FirstOrDefault())
+            return await _publicClientApplication.AcquireTokenSilent(scopes, accounts.FirstOrDefault())
                 .ExecuteAsync().ConfigureAwait(false);
-            return result;
         }
 
         public async Task<AuthenticationResult> AquireTokenInteractiveAsync(IEnumerable<string> scopes)
         {
             // The system browser is used here. ConfigureAwait(false) means the continuation may
             // run off the UI thread.
-            var authResult = await _publicClientApplication.AcquireTokenInteractive(scopes)
+            return await _publicClientApplication.AcquireTokenInteractive(scopes)
                 .WithUseEmbeddedWebView(false)
                 .ExecuteAsync().ConfigureAwait(false);
-            return authResult;
         }
 
         public async Task<AuthenticationResult> AuthenticateUserAsync()
