@@ -149,15 +149,15 @@ Partial Public Class FrmChecador
 
     Private Sub Color_Click(sender As Object, e As EventArgs) Handles BlancoTSMI.Click, SmogTSMI.Click, LavandaTSMI.Click, AzulTSMI.Click
         If sender Is BlancoTSMI Then
-            dw_color = Color.White
+            colorDeFondo = Color.White
         ElseIf sender Is SmogTSMI Then
-            dw_color = Color.WhiteSmoke
+            colorDeFondo = Color.WhiteSmoke
         ElseIf sender Is LavandaTSMI Then
-            dw_color = Color.Lavender
+            colorDeFondo = Color.Lavender
         Else
-            dw_color = Color.LightSteelBlue
+            colorDeFondo = Color.LightSteelBlue
         End If
-        tlpChecador.BackColor = dw_color
+        tlpChecador.BackColor = colorDeFondo
     End Sub
 
     Private Sub tsbAcercaDe_Click(sender As Object, e As EventArgs) Handles tsbAcercaDe.Click

@@ -136,7 +136,7 @@ Partial Public Class FrmChecador
     ''' <summary>
     ''' Color is a structure, so before any assignment this holds Color.Empty, not Nothing.
     ''' </summary>
-    Private dw_color As Color
+    Private colorDeFondo As Color
     Private blnDeboVerificarMiCapturaDeHuella As Boolean
     Private strMensajeAMostrar_A_Usuario As String
     ''' <summary>

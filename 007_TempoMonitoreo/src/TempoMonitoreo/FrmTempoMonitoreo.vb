@@ -154,7 +154,7 @@ Seguir:
     Private Sub dgvTerminales_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvTerminales.Sorted
         Call ColorearGRILLA(dgvTerminales, Color.White, Color.Lavender)
     End Sub
-    Private Sub dgvMonotoreo_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMonitoreo.Sorted
+    Private Sub dgvMonitoreo_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMonitoreo.Sorted
         Call ColorearGRILLA(dgvMonitoreo, Color.White, Color.Lavender)
     End Sub
     Private Sub dgvMonitoreo_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles dgvMonitoreo.RowsAdded

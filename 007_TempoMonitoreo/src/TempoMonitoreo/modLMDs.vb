@@ -10,8 +10,8 @@ Module modLMDs
     ''' "SQLX" give data source "PC01\SQLX".
     ''' </summary>
     Public Function CadenaDeConexion(ByVal pSistema As String, ByVal pBaseDatos As String) As String
-        Dim sCadenaDeConexion1 As New SqlConnectionStringBuilder
-        With sCadenaDeConexion1
+        Dim vConstructor As New SqlConnectionStringBuilder
+        With vConstructor
             .DataSource = modVariables.Settings.Servidor & "\" & modVariables.Settings.InstanciaTalviVan
             ' The catalog name is always upper-cased.
             .InitialCatalog = pBaseDatos.ToUpper
@@ -21,7 +21,7 @@ Module modLMDs
             ' Allows up to 300 seconds to open the connection.
             .ConnectTimeout = 300
         End With
-        Return sCadenaDeConexion1.ConnectionString
+        Return vConstructor.ConnectionString
     End Function
 
     Public Function Obtener_dsDeSQL(Optional ByVal pStrSQL As String = "", Optional ByVal pExtraccion As String = "", Optional ByVal pFiltro As String = "", Optional ByVal pSort As String = "", Optional ByVal pSistema As String = "", Optional ByVal pBaseDatos As String = "", Optional ByVal pConMensajeDeError As Boolean = True) As DataSet
