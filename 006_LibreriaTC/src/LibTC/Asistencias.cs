@@ -41,13 +41,13 @@ namespace LibreriaTC.LibTC
 
                 this._respuesta = JsonConvert.DeserializeObject<TCRespuesta>(_Result);
 
-                if (this._respuesta.Respuesta != 1)
+                if (this._respuesta.Respuesta != Constantes.RESPUESTA_OK)
                 {
                     this._resultado.Error.Respuesta = this._respuesta.Respuesta;
                     this._resultado.Error.Registros = this._respuesta.Registros;
                     this._resultado.Error.Tipo = this._respuesta.Tipo;
                 }
-                else if (this._respuesta.Respuesta == 1 && this._respuesta.Registros > 0)
+                else if (this._respuesta.Respuesta == Constantes.RESPUESTA_OK && this._respuesta.Registros > 0)
                 {
                     this._resultado.ListaAsistencias = JsonConvert
                         .DeserializeObject<ICollection<RegAsistencias>>(this._respuesta.Tipo);
@@ -153,7 +153,7 @@ namespace LibreriaTC.LibTC
             {
                 string Error = e.Message;
 
-                this._respuesta.Respuesta = 0;
+                this._respuesta.Respuesta = Constantes.RESPUESTA_NOK;
                 this._respuesta.Registros = 0;
                 this._respuesta.Tipo = Error;
             }

@@ -48,7 +48,7 @@ namespace LibreriaTC.LibTC
 
                 this._respuesta = JsonConvert.DeserializeObject<TCRespuesta>(_Result);
 
-                if (this._respuesta.Respuesta == 1 && this._respuesta.Registros == 1)
+                if (this._respuesta.Respuesta == Constantes.RESPUESTA_OK && this._respuesta.Registros == 1)
                 {
                     _token = this._respuesta.Tipo;
                     return _token;
@@ -85,7 +85,7 @@ namespace LibreriaTC.LibTC
 
                 this._respuesta = JsonConvert.DeserializeObject<TCRespuesta>(_Result);
 
-                if (this._respuesta.Respuesta == 1 && this._respuesta.Registros > 0)
+                if (this._respuesta.Respuesta == Constantes.RESPUESTA_OK && this._respuesta.Registros > 0)
                 {
                     _terminales = JsonConvert.DeserializeObject<Collection<TCTerminales>>(this._respuesta.Tipo);
                     return _terminales;

@@ -59,7 +59,7 @@ namespace LibreriaTC.LibTC
                 _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tRespuesta);
                 // Only a success flag of 1 with exactly one record counts as found; zero or
                 // several matches fall through and return an empty TCTerminales instead of null.
-                if (_respuesta.Respuesta == 1 && _respuesta.Registros == 1)
+                if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
                 {
                     // The envelope's Tipo field carries the terminal as a nested JSON string, so
                     // it is deserialized a second time into TCTerminales.
@@ -99,7 +99,7 @@ namespace LibreriaTC.LibTC
                 _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
                 // Same found rule as GetTerminal; any other answer yields string.Empty rather than
                 // null, and an exception is passed on to the caller.
-                if (_respuesta.Respuesta == 1 && _respuesta.Registros == 1)
+                if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
                 {
                     // Tipo is returned as-is, so whatever text the service puts there becomes the
                     // token.
