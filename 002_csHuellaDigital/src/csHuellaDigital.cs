@@ -28,9 +28,7 @@ namespace csHuellaDigital
         }
         private string  DisplayErrorMsg(string msg, uint ret)
         {
-            string cadenaErrorDescription;
-            cadenaErrorDescription = msg + ", " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
-            return cadenaErrorDescription;
+            return msg + ", " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
         }
         private bool SeDetectoDispositivo()
         {
@@ -81,9 +79,7 @@ namespace csHuellaDigital
 		    if (ret != 0)
 		    {
                 m_NBioAPI.CloseDevice(255);
-                string cadenaErrorDescription;
-                cadenaErrorDescription = "Error en la autodetección, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
-                return cadenaErrorDescription;
+                return "Error en la autodetección, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
 		    }else if (FingerStatus== false)
             {
                 m_NBioAPI.CloseDevice(255);
@@ -102,9 +98,7 @@ namespace csHuellaDigital
             {
                 m_NBioAPI.CloseDevice(255);
                 DisplayErrorMsg("Error", ret);
-                string cadenaErrorDescription;
-                cadenaErrorDescription = "Error en la captura de la huella, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
-                return cadenaErrorDescription;
+                return "Error en la captura de la huella, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
             }
             m_NBioAPI.GetTextFIRFromHandle(hCapturedFIR, out m_textFIR, true);
             return "TRUE";
@@ -145,19 +139,19 @@ namespace csHuellaDigital
             // Only the exact string "SI" runs detection and capture. Any other value skips both.
             if (pConAutoDeteccion == "SI")
             {
-                string pAutoDeteccion;
-                pAutoDeteccion = AutoDeteccion();
-                if (pAutoDeteccion != "TRUE")
+                string vAutoDeteccion;
+                vAutoDeteccion = AutoDeteccion();
+                if (vAutoDeteccion != "TRUE")
                 {
-                    return pAutoDeteccion;
+                    return vAutoDeteccion;
                 }
 
                 //Captura de huella
-                string pCapturaDeHuella;
-                pCapturaDeHuella = CapturaDeHuellaDactilar();
-                if (pCapturaDeHuella != "TRUE")
+                string vCapturaDeHuella;
+                vCapturaDeHuella = CapturaDeHuellaDactilar();
+                if (vCapturaDeHuella != "TRUE")
                 {
-                    return pCapturaDeHuella;
+                    return vCapturaDeHuella;
                 }
             }
             else
@@ -187,9 +181,7 @@ namespace csHuellaDigital
                     {
                         m_NBioAPI.CloseDevice(255);
                         DisplayErrorMsg("", ret);
-                        string cadenaErrorDescription;
-                        cadenaErrorDescription = "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
-                        return cadenaErrorDescription;
+                        return "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
                     }
                     else if (result)
                     {
@@ -244,18 +236,18 @@ namespace csHuellaDigital
         public string ProcesoDeVerificacionBinario(System.Data.DataView pDataView)
         {
 
-            string pAutoDeteccion;
-            pAutoDeteccion = AutoDeteccion();
-            if (pAutoDeteccion != "TRUE")
+            string vAutoDeteccion;
+            vAutoDeteccion = AutoDeteccion();
+            if (vAutoDeteccion != "TRUE")
             {
-                return pAutoDeteccion;
+                return vAutoDeteccion;
             }
             //Captura de huella
-            string pCapturaDeHuella;
-            pCapturaDeHuella = CapturaDeHuellaDactilar();
-            if (pCapturaDeHuella != "TRUE")
+            string vCapturaDeHuella;
+            vCapturaDeHuella = CapturaDeHuellaDactilar();
+            if (vCapturaDeHuella != "TRUE")
             {
-                return pCapturaDeHuella;
+                return vCapturaDeHuella;
             }
             uint ret;
             bool result;
@@ -275,9 +267,7 @@ namespace csHuellaDigital
                 {
                     m_NBioAPI.CloseDevice(255);
                     DisplayErrorMsg("", ret);
-                    string cadenaErrorDescription;
-                    cadenaErrorDescription = "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
-                    return cadenaErrorDescription;
+                    return "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
                 }
                 if (result)
                 {
