@@ -145,14 +145,14 @@ Module modFunciones
     End Sub
 
     Public Sub ColorearGRILLA(ByVal pDGV As DataGridView, ByVal pColorImpar As Color, ByVal pColorPar As Color)
-        Dim Tmp As Object
+        Dim vFila As Object
 
-        For Each Tmp In pDGV.Rows
+        For Each vFila In pDGV.Rows
 
-            If Tmp.Index Mod 2 = 0 Then
-                pDGV.Rows(CInt(Tmp.Index)).DefaultCellStyle.BackColor = pColorImpar
+            If vFila.Index Mod 2 = 0 Then
+                pDGV.Rows(CInt(vFila.Index)).DefaultCellStyle.BackColor = pColorImpar
             Else
-                pDGV.Rows(CInt(Tmp.Index)).DefaultCellStyle.BackColor = pColorPar
+                pDGV.Rows(CInt(vFila.Index)).DefaultCellStyle.BackColor = pColorPar
             End If
         Next
         '*****************************************************
