@@ -1,5 +1,5 @@
 // Stand-in for the DataMatrix.net library (DmtxImageEncoder), which NuGet does not serve here.
-// Only the members 008 calls (FrmTimbrado.7.vb); the symbol itself is encoded by the served
+// Only the members 008 calls (FrmTimbrado.ReciboPdf.vb); the symbol itself is encoded by the served
 // ZXing.Net DataMatrix writer and drawn here with the module size, margin and colours asked for.
 using System.Collections.Generic;
 using System.Drawing;

@@ -1,7 +1,7 @@
 // Stand-in for Microsoft Excel driven through Microsoft.Office.Interop.Excel (Excel is a host
 // program that is not here). 008 creates it with New Excel.Application (GenerarExcel.vb,
-// FrmCambioHorarioAutomatizado_usoExcelImage.vb, FrmInterfazIncidencias.20.vb,
-// FrmZKAdmonTerminalesComedor.8.vb). Only the members called: the sheets keep the cell values
+// FrmCambioHorarioAutomatizado_usoExcelImage.vb, FrmInterfazIncidencias.ExportacionExcel.vb,
+// FrmZKAdmonTerminalesComedor.ValidacionYControles.vb). Only the members called: the sheets keep the cell values
 // they are given, and Workbook.SaveAs writes them as an XML Spreadsheet 2003 file, which Excel
 // opens. Formatting (fonts, alignment, number formats, column widths) is accepted and dropped.
 using System;

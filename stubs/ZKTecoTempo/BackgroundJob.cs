@@ -1,5 +1,5 @@
 // Stand-in for the outside ZKTecoTempo.ZKBioTempo library, whose employee sync job 008 runs from
-// FrmIntegracionEmpleados.8.vb (New BackgroundJob With {.SyncResult = ...}, RunSyncAsync). The
+// FrmIntegracionEmpleados.Menus.vb (New BackgroundJob With {.SyncResult = ...}, RunSyncAsync). The
 // service it syncs with is not here: a plain stand-in, the job ends at once and changes nothing.
 using System.Threading.Tasks;
 
