@@ -15,12 +15,10 @@ namespace LibreriaTC.LibTC
     public class Asistencias
     {
         TCRespuesta _respuesta;
-        ResAsistencias _resultado;
 
         public Asistencias()
         {
             this._respuesta = new TCRespuesta();
-            this._resultado = new ResAsistencias();
         }
 
         /// <summary>
@@ -30,7 +28,7 @@ namespace LibreriaTC.LibTC
         /// <returns>ResAsistencias</returns>
         public async Task<ResAsistencias> GetAsistencias(PetAsistencias Parametros)
         {
-            this._resultado = new ResAsistencias();
+            ResAsistencias resultado = new ResAsistencias();
             HttpClient objCliente = new HttpClient();
 
             try
@@ -43,26 +41,26 @@ namespace LibreriaTC.LibTC
 
                 if (this._respuesta.Respuesta != Constantes.RESPUESTA_OK)
                 {
-                    this._resultado.Error.Respuesta = this._respuesta.Respuesta;
-                    this._resultado.Error.Registros = this._respuesta.Registros;
-                    this._resultado.Error.Tipo = this._respuesta.Tipo;
+                    resultado.Error.Respuesta = this._respuesta.Respuesta;
+                    resultado.Error.Registros = this._respuesta.Registros;
+                    resultado.Error.Tipo = this._respuesta.Tipo;
                 }
                 else if (this._respuesta.Respuesta == Constantes.RESPUESTA_OK && this._respuesta.Registros > 0)
                 {
-                    this._resultado.ListaAsistencias = JsonConvert
+                    resultado.ListaAsistencias = JsonConvert
                         .DeserializeObject<ICollection<RegAsistencias>>(this._respuesta.Tipo);
 
-                    return this._resultado;
+                    return resultado;
                 }
             }
             catch (Exception e)
             {
                 string Error = e.Message;
 
-                this._resultado.Error.Respuesta = e.HResult;
-                this._resultado.Error.Tipo = e.Message;
+                resultado.Error.Respuesta = e.HResult;
+                resultado.Error.Tipo = e.Message;
             }
-            return this._resultado;
+            return resultado;
         }
 
  

@@ -50,29 +50,21 @@ namespace LibreriaTC.LibTC
         {
             TCTerminales obtTerminal = new TCTerminales();
             HttpClient clienteHttp = new HttpClient();
-            try
-            {
-                HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
-                _response.EnsureSuccessStatusCode();
-                string tRespuesta = await _response.Content.ReadAsStringAsync();
+            // Network, non-success status and JSON errors are passed on to the caller, so a
+            // failure is not mistaken for a terminal that was not found.
+            HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
+            _response.EnsureSuccessStatusCode();
+            string tRespuesta = await _response.Content.ReadAsStringAsync();
 
-                _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tRespuesta);
-                // Only a success flag of 1 with exactly one record counts as found; zero or
-                // several matches fall through and return an empty TCTerminales instead of null.
-                if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
-                {
-                    // The envelope's Tipo field carries the terminal as a nested JSON string, so
-                    // it is deserialized a second time into TCTerminales.
-                    obtTerminal = JsonConvert.DeserializeObject<TCTerminales>(_respuesta.Tipo);
-                    return obtTerminal;
-                }
-            }
-            catch (Exception ex)
+            _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tRespuesta);
+            // Only a success flag of 1 with exactly one record counts as found; zero or
+            // several matches fall through and return an empty TCTerminales instead of null.
+            if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
             {
-                // Network, non-success status and JSON errors all end here and are passed on to
-                // the caller, so a failure is not mistaken for a terminal that was not found.
-                string msg = ex.Message;
-                throw;
+                // The envelope's Tipo field carries the terminal as a nested JSON string, so
+                // it is deserialized a second time into TCTerminales.
+                obtTerminal = JsonConvert.DeserializeObject<TCTerminales>(_respuesta.Tipo);
+                return obtTerminal;
             }
             return obtTerminal;
         }
@@ -91,26 +83,18 @@ namespace LibreriaTC.LibTC
         {
             string tRespuesta = string.Empty;
             HttpClient clienteHttp = new HttpClient();
-            try
+            HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
+            _response.EnsureSuccessStatusCode();
+            string tJson = await _response.Content.ReadAsStringAsync();
+            _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
+            // Same found rule as GetTerminal; any other answer yields string.Empty rather than
+            // null, and an exception is passed on to the caller.
+            if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
             {
-                HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
-                _response.EnsureSuccessStatusCode();
-                string tJson = await _response.Content.ReadAsStringAsync();
-                _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
-                // Same found rule as GetTerminal; any other answer yields string.Empty rather than
-                // null, and an exception is passed on to the caller.
-                if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
-                {
-                    // Tipo is returned as-is, so whatever text the service puts there becomes the
-                    // token.
-                    tRespuesta = _respuesta.Tipo;
-                    return tRespuesta;
-                }
-            }
-            catch (Exception ex)
-            {
-                string msg = ex.Message;
-                throw;
+                // Tipo is returned as-is, so whatever text the service puts there becomes the
+                // token.
+                tRespuesta = _respuesta.Tipo;
+                return tRespuesta;
             }
             return tRespuesta;
         }
@@ -128,21 +112,13 @@ namespace LibreriaTC.LibTC
             // Replaces any existing query; for Tipo 3 the request is
             // ".../Terminales?tipoTerminal=3".
             tUri.Query = "tipoTerminal=" + Tipo.ToString();
-            try
-            {
-                HttpResponseMessage _response = await clienteHttp.GetAsync(tUri.Uri);
-                _response.EnsureSuccessStatusCode();
-                string tJson = await _response.Content.ReadAsStringAsync();
-                // A JSON body of null would make this null, so callers should not assume a
-                // non-null result; an exception is passed on to the caller.
-                tRespuesta = JsonConvert.DeserializeObject<Collection<TCTerminales>>(tJson);
-                return tRespuesta;
-            }
-            catch (Exception ex)
-            {
-                string msg = ex.Message;
-                throw;
-            }
+            HttpResponseMessage _response = await clienteHttp.GetAsync(tUri.Uri);
+            _response.EnsureSuccessStatusCode();
+            string tJson = await _response.Content.ReadAsStringAsync();
+            // A JSON body of null would make this null, so callers should not assume a
+            // non-null result; an exception is passed on to the caller.
+            tRespuesta = JsonConvert.DeserializeObject<Collection<TCTerminales>>(tJson);
+            return tRespuesta;
         }
 
         /// <summary>
