@@ -1,7 +1,7 @@
 ''' <summary>
 ''' One test per form whose events were joined to their handlers, through the handler that does the
-''' form's work: the canteen incident change opened from the canteen settings and the count of
-''' rotating schedules. The permit query's Agregar opens FrmPermisos, whose IniciaForma stops at
+''' form's work: the canteen incident change opened from the canteen settings, the count of
+''' rotating schedules and the copy of Monday's second break in a new normal schedule. The permit query's Agregar opens FrmPermisos, whose IniciaForma stops at
 ''' its first query (the name it passes as the extraction replaces its SQL), so it has none here.
 ''' </summary>
 <Xunit.Collection("BaseDeDatos")>
@@ -57,6 +57,20 @@ Public Class ManejadoresTests
             frmRotativos.nupHorariosRotar.Value = 4
             Xunit.Assert.Equal(4, frmRotativos.bHorarioSeleccionado.Maximum)
             Xunit.Assert.Equal(4, frmRotativos.bHorarioSeleccionado.Value)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Leaving Monday's second-break start resets Sunday's break, then copies Monday's start to
+    ''' the rest of the week, Sunday included.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ElInicioDelBreak2DelLunesSeCopiaHastaElDomingo()
+        Using frmNuevo As New TalviVan.FrmHorarioNormalNuevo(-1)
+            frmNuevo.dtpLunesBreak2Entrada.Value = New DateTime(1900, 1, 1, 10, 0, 0)
+            GetType(System.Windows.Forms.Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(frmNuevo.dtpLunesBreak2Entrada, {EventArgs.Empty})
+            Xunit.Assert.Equal(New DateTime(1900, 1, 7, 10, 0, 0), frmNuevo.dtpDomingoBreak2Entrada.Value)
         End Using
     End Sub
 
