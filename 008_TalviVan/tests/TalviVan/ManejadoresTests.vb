@@ -1,8 +1,9 @@
 ''' <summary>
 ''' One test per form whose events were joined to their handlers, through the handler that does the
 ''' form's work: the canteen incident change opened from the canteen settings, the count of
-''' rotating schedules and the copy of Monday's second break in a new normal schedule. The permit query's Agregar opens FrmPermisos, whose IniciaForma stops at
-''' its first query (the name it passes as the extraction replaces its SQL), so it has none here.
+''' rotating schedules and the copy of Monday's second break in a new normal schedule. The permit
+''' query's Agregar opens FrmPermisos, whose IniciaForma stops at its first query (the name it
+''' passes as the extraction replaces its SQL), so it has none here.
 ''' </summary>
 <Xunit.Collection("BaseDeDatos")>
 Public Class ManejadoresTests
