@@ -55,7 +55,11 @@ Module modLMDs
                 Resultado = dths_Interno
             End Using
         Catch sqlx As SqlException
+            Resultado = New DataSet
+            If pConMensajeDeError Then MsgBox(sqlx.Message, MsgBoxStyle.Critical)
         Catch ex As Exception
+            Resultado = New DataSet
+            If pConMensajeDeError Then MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
 
         End Try
