@@ -12,7 +12,7 @@ Public Class DataGridViewEnter
 
 
     Public Function ProcessRightKey(keyData As Keys) As Boolean
-        If (keyData And Keys.KeyCode) = Keys.Return Then
+        If (keyData And Keys.KeyCode) = Keys.Return AndAlso Me.CurrentCell IsNot Nothing Then
             ' At the last cell of the last row a new item is added. DataSource must be a
             ' BindingSource or the cast fails.
             If (Me.CurrentCell.ColumnIndex = Me.ColumnCount - 1 AndAlso Me.CurrentCell.RowIndex = Me.RowCount - 1) Then
