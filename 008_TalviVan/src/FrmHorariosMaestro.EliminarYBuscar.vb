@@ -34,11 +34,13 @@ Partial Public Class FrmHorariosMaestro
 
             End If
 
-            ' A positive count shows a message with that count and exits without refreshing the
-            ' grid. Zero, negative or the untouched -1 refreshes the data set and recolors the
-            ' rows.
+            ' A positive count shows a message with that count, refreshes the data set, recolors
+            ' the rows and exits. Zero, negative or the untouched -1 refreshes the data set and
+            ' recolors the rows.
             If IdEliminados > 0 Then
                 MsgBox(ResourceStringKeeper.GetDecodedText(1089803292, 1921274653, 225288608) & IdEliminados & ResourceStringKeeper.GetDecodedText(1138930850, 1921274711, 225288588), MsgBoxStyle.Information, ResourceStringKeeper.GetDecodedText(1758139079, 1921275047, 225288662))
+                RefrescaDataSet()
+                ColorearGRILLA(dgvHorariosMaestro, Color.White, Color.Lavender)
                 Exit Sub
             Else
                 RefrescaDataSet()
@@ -229,9 +231,10 @@ Partial Public Class FrmHorariosMaestro
 
     ''' <summary>
     ''' Sends the two ids of the current row, each converted with CInt, plus -1 for the other two
-    ''' arguments. The grid must have a current row.
+    ''' arguments. With no current row nothing happens.
     ''' </summary>
     Private Sub OpenProjections(sender As System.Object, e As System.EventArgs) Handles tsbProyeccion.Click, tsmiProyeccion.Click
+        If dgvHorariosMaestro.CurrentRow Is Nothing Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         My.Application.DoEvents()
         LanzarProyecciones(Me, -1, CInt(dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1804420164, 1921279741, 225288678), dgvHorariosMaestro.CurrentRow.Index).Value), -1, CInt(dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(864663757, 1921279711, 225288676), dgvHorariosMaestro.CurrentRow.Index).Value))
