@@ -106,6 +106,7 @@ Partial Public Class FrmTimbrado
 
                 Dim cellTextBox As DataGridViewTextBoxEditingControl
                 cellTextBox = e.Control
+                RemoveHandler cellTextBox.KeyDown, AddressOf FilterNumericKeys
                 AddHandler cellTextBox.KeyDown, AddressOf FilterNumericKeys
 
             End If
@@ -120,12 +121,15 @@ Partial Public Class FrmTimbrado
              e.KeyCode <> Keys.D2 AndAlso e.KeyCode <> Keys.D3 AndAlso
              e.KeyCode <> Keys.D4 AndAlso e.KeyCode <> Keys.D5 AndAlso
              e.KeyCode <> Keys.D6 AndAlso e.KeyCode <> Keys.D7 AndAlso
-             e.KeyCode <> Keys.D8 AndAlso e.KeyCode <> Keys.D9 AndAlso e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.OemPeriod AndAlso e.KeyCode <> Keys.OemMinus AndAlso
+             e.KeyCode <> Keys.D8 AndAlso e.KeyCode <> Keys.D9 AndAlso e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.OemPeriod AndAlso e.KeyCode <> Keys.OemMinus AndAlso e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.Subtract AndAlso
              e.KeyCode <> Keys.NumPad0 AndAlso e.KeyCode <> Keys.NumPad1 AndAlso
              e.KeyCode <> Keys.NumPad2 AndAlso e.KeyCode <> Keys.NumPad3 AndAlso
              e.KeyCode <> Keys.NumPad4 AndAlso e.KeyCode <> Keys.NumPad5 AndAlso
              e.KeyCode <> Keys.NumPad6 AndAlso e.KeyCode <> Keys.NumPad7 AndAlso
              e.KeyCode <> Keys.NumPad8 AndAlso e.KeyCode <> Keys.NumPad9 Then
+                ' The typed character is dropped; Handled stays False so Delete, the arrows, Home
+                ' and End still reach the text box.
+                e.SuppressKeyPress = True
                 e.Handled = False
                 SendKeys.Send("")
             End If
