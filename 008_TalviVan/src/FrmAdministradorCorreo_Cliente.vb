@@ -138,6 +138,7 @@ Public Class FrmAdministradorCorreo_Cliente
             MsgBox("Debe establecer primero un servidor SMTP válido", vbInformation, Mensaje_emergente)
 
         End If
+        frmTestMail.Dispose()
 
     End Sub
 
