@@ -12,7 +12,7 @@ Partial Public Class FrmAjustesComedor
         Dim IdScheduleParaBorrar As Integer
         Dim Id_ScheduleNoBorrados As Integer
 
-        Dim numerosFilasEmpleados As Integer = Me.dgvEmpleadosRegistrados.Rows.Count
+        Dim numerosFilasEmpleados As Integer = Me.dgvEmpleadosRegistrados.SelectedRows.Count
         Dim verificacionNumerosFilasEmpleados As Integer = 0
         Dim contador As Integer = 0
 
@@ -28,6 +28,7 @@ Partial Public Class FrmAjustesComedor
 
                         _affectationCommand += "EXEC Sel_Ajustes_ComedorSchedule_One " & _selectedEmployeeId & ""
                         Id_Empleados_Schedule2 = modLMDs.Obtener_dsDeSQL(_affectationCommand, EmbeddedStringDecoder2.FetchResourceText(887263880, 41483552, 1053194146), EmbeddedStringDecoder2.FetchResourceText(549817808, 41483552, 1053194146), EmbeddedStringDecoder2.FetchResourceText(718696584, 41483552, 1053194146), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                        _affectationCommand = String.Empty
 
                         If Id_Empleados_Schedule2.Tables(0).Rows.Count = 0 Then
                             IdScheduleParaBorrar = 0
@@ -158,6 +159,7 @@ Partial Public Class FrmAjustesComedor
                     _selectedEmployeeId = drvSeleccion.Cells("Llave").Value    'Id Empleado
                     _affectationCommand += EmbeddedStringDecoder2.FetchResourceText(1926291735, 41471628, 1053194106) & _selectedEmployeeId & EmbeddedStringDecoder2.FetchResourceText(2024745412, 41471664, 1053194118)
                     Id_Empleados_Schedule2 = modLMDs.Obtener_dsDeSQL(_affectationCommand, EmbeddedStringDecoder2.FetchResourceText(768045517, 41471664, 1053194146), EmbeddedStringDecoder2.FetchResourceText(1908127732, 41471664, 1053194146), EmbeddedStringDecoder2.FetchResourceText(275506334, 41471664, 1053194146), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                    _affectationCommand = String.Empty
 
                     If Id_Empleados_Schedule2.Tables(0).Rows.Count = 0 Then
                         IdScheduleParaBorrar = 0
