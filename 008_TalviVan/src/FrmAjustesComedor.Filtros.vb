@@ -108,7 +108,7 @@ Partial Public Class FrmAjustesComedor
 
     Public Sub LanzarFiltro(ByVal pCampoDelFoco As String)
 
-        Dim Forma As FrmFiltraEmpleados
+        Dim Forma As FrmFiltraEmpleados = Nothing
         Dim X As String
 
         Try
@@ -166,12 +166,12 @@ Partial Public Class FrmAjustesComedor
                 End If
             End If
 
-            Forma.Dispose()
-            Cursor = Cursors.Default
-
-
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, My.Resources.Resource.String000001)
+
+        Finally
+            If Forma IsNot Nothing Then Forma.Dispose()
+            Cursor = Cursors.Default
 
         End Try
 
