@@ -120,8 +120,8 @@ Partial Public Class FrmAjustesComedor
     Sub RefrescaDatasetSinHorarios()
         Dim sSQL As String = String.Empty
 
-        sSQL += SELECT_Extraccion("HC.Numero_Empleado IS NULL AS [SinHorario]",
-                                   "NumeroEmpleado, " & gl_Ad.IdEmpresaRegistradaSeleccionada & gl_Ad.QueryEmpleados, "Clave,
+        sSQL += SELECT_Extraccion("HC.Numero_Empleado IS NULL AS [SinHorario], NumeroEmpleado, ",
+                                   " " & gl_Ad.IdEmpresaRegistradaSeleccionada & gl_Ad.QueryEmpleados, "Clave,
                                    Nombre,",
                                    ini_Ad.NombreDelSistemaChecador)
 
