@@ -134,6 +134,7 @@ Public Class FrmArbolDeHorarios
             ' relies on.
             Me.tvArbol.Sorted = False
         Catch ex As Exception
+            Me.tvArbol.EndUpdate()
             LanzarFormaDeExcepciones(ex, "Frm_ArbolDeHorarios: CrearArbolDeHorarios: ...")
         End Try
 
@@ -163,8 +164,8 @@ Public Class FrmArbolDeHorarios
                         "" & drv("semana") & "" &
                         " Horario general: " &
                         Microsoft.VisualBasic.Right(Space(5) & IIf(drv("id_plantilla") = 0, "0 (inactivo)", drv("id_plantilla")), 5))
-                ' The tag holds column 0, which is the same value used in the filter above.
-                tn.Tag = drv.Item(0)
+                ' The tag holds column 1, the node's own id, which its children use in their filter.
+                tn.Tag = drv.Item(1)
                 nodePadre.Nodes.Add(tn)
                 tn.ForeColor = System.Drawing.Color.Red
                 ' Column 1 of the row becomes the parent id for the next level. A row whose column
@@ -247,20 +248,22 @@ Public Class FrmArbolDeHorarios
         My.Application.DoEvents()
 
         ' The first character of the node text picks the editor ('H' or 'I'), and five characters
-        ' from position 9 are read as the schedule number, so any change to the text layout built
+        ' from position 9 (position 2 for nested nodes, which have no " Din. " prefix) are read as
+        ' the schedule number, so any change to the text layout built
         ' in CrearArbolDeHorarios or CargaHijosEnForma1 changes what is opened. Header rows start
         ' with spaces and match neither letter.
+        Dim posId As Integer = If(Mid(Me.tvArbol.SelectedNode.Text, 2, 5) = " Din.", 9, 2)
         If Mid(Me.tvArbol.SelectedNode.Text, 1, 1) = "H" Then
             modFunciones.LanzarHorariosNormal(Me,
                                               "Frm_ArbolDeHorarios",
-                                              CInt(Mid(Me.tvArbol.SelectedNode.Text, 9, 5).Trim),
+                                              CInt(Mid(Me.tvArbol.SelectedNode.Text, posId, 5).Trim),
                                               -1,
                                               "Recepción de turnos",
                                               -1)
         ElseIf Mid(Me.tvArbol.SelectedNode.Text, 1, 1) = "I" Then
             modFunciones.LanzarHorariosPorHoras(Me,
                                                 "Frm_ArbolDeHorarios",
-                                                CInt(Mid(Me.tvArbol.SelectedNode.Text, 9, 5).Trim),
+                                                CInt(Mid(Me.tvArbol.SelectedNode.Text, posId, 5).Trim),
                                                 -1,
                                                 "Asignación de horarios, por bloques de horas",
                                                 -1)
