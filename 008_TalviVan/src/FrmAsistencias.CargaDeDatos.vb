@@ -179,7 +179,7 @@ Partial Public Class FrmAsistencias
         lsp_Parametros.Add(New SqlParameter("Tarjeta", tsmiFiltroTarjeta.Checked.ToString))
         lsp_Parametros.Add(New SqlParameter("Compuesto", tsmiFiltroCompuesto.Checked.ToString))
         lsp_Parametros.Add(New SqlParameter("FiltroPassword", tsmiFiltroPassword.Checked.ToString))
-        lsp_Parametros.Add(New SqlParameter("FiltroSoloTarjeta", tsmiFiltroPassword.Checked.ToString))
+        lsp_Parametros.Add(New SqlParameter("FiltroSoloTarjeta", tsmiFiltroTarjeta.Checked.ToString))
         lsp_Parametros.Add(New SqlParameter("Palma", tsmiFiltroPalma.Checked.ToString))
         lsp_Parametros.Add(New SqlParameter("AccMovil", tsmiFiltroAccMovil.Checked.ToString))
         lsp_Parametros.Add(New SqlParameter("FiltroAccMovil", tsmiFiltroAccMovil.Checked.ToString))
