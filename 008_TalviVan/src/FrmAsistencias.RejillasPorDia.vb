@@ -22,10 +22,10 @@ Partial Public Class FrmAsistencias
         Dim dv, dv2, dv3, dv4, dv5, dv6, dv7, dv8, dv9 As DataView
 
         'Comienza visualizacion de las asistencias
-        strFecha1 = StrConv(DateAdd(DateInterval.Day, -4, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha1 = StrConv(DateAdd(DateInterval.Day, -4, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         ' The employee's PIN is taken from column 3 of the current employee row and inserted
-        ' unquoted, so it is compared as a number. The date is given as the es-ES "dd/MMM/yy" text
-        ' with proper case, inside a # date literal.
+        ' unquoted, so it is compared as a number. The date is given as the invariant "MM/dd/yyyy"
+        ' text, inside a # date literal.
         dv = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha1 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
 
         ' All nine views share Tables(0), so the OK column is added once, on the first load, and
@@ -43,49 +43,49 @@ Partial Public Class FrmAsistencias
         ' Inactive entries are only coloured while the inactive filter menu item is checked.
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias1)
 
-        strFecha2 = StrConv(DateAdd(DateInterval.Day, -3, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha2 = StrConv(DateAdd(DateInterval.Day, -3, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv2 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha2 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias2.DataSource = dv2
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias2, ResourceStringDecoder5.DecodeResource(1968995693, 1095414061, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias2)
 
-        strFecha3 = StrConv(DateAdd(DateInterval.Day, -2, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha3 = StrConv(DateAdd(DateInterval.Day, -2, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv3 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha3 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias3.DataSource = dv3
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias3, ResourceStringDecoder5.DecodeResource(1272003007, 1095414009, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias3)
 
-        strFecha4 = StrConv(DateAdd(DateInterval.Day, -1, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha4 = StrConv(DateAdd(DateInterval.Day, -1, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv4 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha4 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias4.DataSource = dv4
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias4, ResourceStringDecoder5.DecodeResource(834935064, 1095405493, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias4)
 
-        strFecha5 = StrConv(DateAdd(DateInterval.Day, 0, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha5 = StrConv(DateAdd(DateInterval.Day, 0, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv5 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha5 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias5.DataSource = dv5
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias5, ResourceStringDecoder5.DecodeResource(698381352, 1095405377, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias5)
 
-        strFecha6 = StrConv(DateAdd(DateInterval.Day, 1, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha6 = StrConv(DateAdd(DateInterval.Day, 1, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv6 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha6 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias6.DataSource = dv6
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias6, ResourceStringDecoder5.DecodeResource(729636893, 1095405085, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias6)
 
-        strFecha7 = StrConv(DateAdd(DateInterval.Day, 2, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha7 = StrConv(DateAdd(DateInterval.Day, 2, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv7 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha7 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias7.DataSource = dv7
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias7, ResourceStringDecoder5.DecodeResource(1958134696, 1095404969, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias7)
 
-        strFecha8 = StrConv(DateAdd(DateInterval.Day, 3, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha8 = StrConv(DateAdd(DateInterval.Day, 3, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv8 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha8 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias8.DataSource = dv8
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias8, ResourceStringDecoder5.DecodeResource(863687366, 1095404901, 1254668344))
         If tsmiFiltroInactivas.Checked Then ColorAttendanceRows(dgvAsistencias8)
 
-        strFecha9 = StrConv(DateAdd(DateInterval.Day, 4, dtpFecha5.Value).ToString("dd/MMM/yy", New CultureInfo("es-ES")), VbStrConv.ProperCase)
+        strFecha9 = StrConv(DateAdd(DateInterval.Day, 4, dtpFecha5.Value).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture), VbStrConv.ProperCase)
         dv9 = New DataView(_dataSetChecadas.Tables(0), "PIN = " & dgvEmpleados.CurrentRow.Cells(3).Value & " AND Fecha = #" & strFecha9 & "#", "Hora_Checada", DataViewRowState.CurrentRows)
         dgvAsistencias9.DataSource = dv9
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvAsistencias9, ResourceStringDecoder5.DecodeResource(1127516723, 1095404593, 1254668344))
@@ -154,11 +154,12 @@ Partial Public Class FrmAsistencias
     ''' then copied back whatever the user did in the dialog.
     ''' </summary>
     Private Sub ApplyEmployeeFilter()
+        Dim frmFiltraEmps As FrmFiltraEmpleados = Nothing
         Try
             Cursor = Cursors.WaitCursor
             Dim strFiltro As String = String.Empty
             My.Application.DoEvents()
-            Dim frmFiltraEmps As New FrmFiltraEmpleados
+            frmFiltraEmps = New FrmFiltraEmpleados
             With frmFiltraEmps
                 .strCampoDelFoco = "CToolStripLabel1"
                 .strTipoPeriodo = _filtroEmpleados.TipoPeriodo
@@ -210,6 +211,8 @@ Partial Public Class FrmAsistencias
             frmFiltraEmps.Dispose()
             Cursor = Cursors.Default
         Catch ex As Exception
+            If frmFiltraEmps IsNot Nothing Then frmFiltraEmps.Dispose()
+            Cursor = Cursors.Default
             LanzarFormaDeExcepciones(ex, ResourceStringDecoder5.DecodeResource(1509210564, 1095414429, 1254668312))
         End Try
     End Sub
