@@ -86,18 +86,20 @@ Partial Public Class FrmAsistencias
     End Sub
     'Helper method to update the header cell Checkbox.
     Private Sub PaintCheckCell(celda As DataGridViewCell)
+        Using g As Graphics = celda.DataGridView.CreateGraphics()
         Using b As New SolidBrush(celda.Style.BackColor)
-            celda.DataGridView.CreateGraphics().FillRectangle(b, celda.DataGridView.Bounds)
+            g.FillRectangle(b, celda.DataGridView.GetCellDisplayRectangle(celda.ColumnIndex, -1, False))
         End Using
         Dim checkedImage As Image = My.Resources.Resources.checked
         Dim uncheckedImage As Image = My.Resources.Resources.unchecked
         Dim x As Integer = CInt((celda.ContentBounds.Width - checkedImage.Width) / 2 - 1)
         Dim y As Integer = CInt((celda.ContentBounds.Height - uncheckedImage.Height) / 2 - 1)
         If _allChecked Then
-            celda.DataGridView.CreateGraphics().DrawImage(checkedImage, celda.ContentBounds.X + CInt(celda.ContentBounds.Width / 2) - 7, celda.ContentBounds.Y + 1)
+            g.DrawImage(checkedImage, celda.ContentBounds.X + CInt(celda.ContentBounds.Width / 2) - 7, celda.ContentBounds.Y + 1)
         Else
-            celda.DataGridView.CreateGraphics().DrawImage(uncheckedImage, celda.ContentBounds.X + CInt(celda.ContentBounds.Width / 2) - 7, celda.ContentBounds.Y + 1)
+            g.DrawImage(uncheckedImage, celda.ContentBounds.X + CInt(celda.ContentBounds.Width / 2) - 7, celda.ContentBounds.Y + 1)
         End If
+        End Using
     End Sub
     Private Sub SaveAttendance(sender As Object, e As EventArgs) Handles tsbInactivar.Click
         _allChecked = False
@@ -179,8 +181,10 @@ Partial Public Class FrmAsistencias
         If sender.CurrentRow IsNot Nothing Then
             If sender.CurrentRow.Cells(ResourceStringDecoder5.DecodeResource(917348792, 1095416783, 1254668344)).Value = ResourceStringDecoder5.DecodeResource(1146457889, 1095416779, 1254668316) Then
                 tsbInactivar.Visible = True
+                tsbActivar.Visible = False
             Else
                 tsbActivar.Visible = True
+                tsbInactivar.Visible = False
             End If
         End If
     End Sub
