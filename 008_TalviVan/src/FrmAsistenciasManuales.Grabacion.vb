@@ -113,7 +113,7 @@ Namespace TalviVan
                         ' other row is skipped without a message.
                         If row.Cells(ResourceStringDecoder9.DecodeResource(1477871722, 1993745443, 2101474385)).Value = ResourceStringDecoder9.DecodeResource(1928749368, 1993745455, 2101474393) Or row.Cells(ResourceStringDecoder9.DecodeResource(1099681478, 1993745491, 2101474385)).Value = ResourceStringDecoder9.DecodeResource(197656786, 1993745503, 2101474393) Then
                             Dim idAsignacion As Integer = 0
-                            Dim nombre As String = dgvEmpleados.Item(ResourceStringDecoder9.DecodeResource(370707350, 1993745481, 2101474379), dgvEmpleados.CurrentRow.Index).Value.ToString().ToUpper
+                            Dim nombre As String = dgvEmpleados.Item(ResourceStringDecoder9.DecodeResource(370707350, 1993745481, 2101474379), dgvEmpleados.SelectedRows(i).Index).Value.ToString().ToUpper
                             Dim clave_evento As Integer = 0
                             Dim ID_Empleado As Integer = 0
                             Dim RefID As Integer = 0
@@ -124,7 +124,7 @@ Namespace TalviVan
                             ' date. That row supplies the assignment id, event key, reference id
                             ' and employee id written below. FECHA is used as both bounds of the
                             ' date range.
-                            _dataView.RowFilter = ResourceStringDecoder9.DecodeResource(752961332, 1993745545, 2101474371) & nombre & ResourceStringDecoder9.DecodeResource(26953233, 1993745607, 2101474415) & FECHA & ResourceStringDecoder9.DecodeResource(1265678174, 1993745645, 2101474423) & FECHA
+                            _dataView.RowFilter = ResourceStringDecoder9.DecodeResource(752961332, 1993745545, 2101474371) & SqlText(nombre) & ResourceStringDecoder9.DecodeResource(26953233, 1993745607, 2101474415) & FECHA & ResourceStringDecoder9.DecodeResource(1265678174, 1993745645, 2101474423) & FECHA
                             If _dataView.Count = 0 Then
                                 MsgBox(ResourceStringDecoder9.DecodeResource(2106758937, 1993745765, 2101474341), MsgBoxStyle.Information, ResourceStringDecoder9.DecodeResource(417045457, 1993745813, 2101474381))
                                 Me.Cursor = Cursors.Default
@@ -142,9 +142,8 @@ Namespace TalviVan
                             idAsignacion = CInt(_dataView.Item(0)(ResourceStringDecoder9.DecodeResource(2119702956, 1993745903, 2101474383)))
                             RefID = CInt(_dataView.Item(0)(ResourceStringDecoder9.DecodeResource(130498585, 1993751045, 2101474375)))
                             ID_Empleado = CInt(_dataView.Item(0)(ResourceStringDecoder9.DecodeResource(948134164, 1993751099, 2101474375)))
-                            ' vAS is always read from the first selected employee, whatever the
-                            ' value of i.
-                            vAS = CInt(dgvEmpleados.SelectedRows.Item(0).Cells(ResourceStringDecoder9.DecodeResource(2108461423, 1993751127, 2101474377)).Value)
+                            ' vAS is read from selected row i, the same row as vAE.
+                            vAS = CInt(dgvEmpleados.SelectedRows.Item(i).Cells(ResourceStringDecoder9.DecodeResource(2108461423, 1993751127, 2101474377)).Value)
 
                             ' Each filter value builds a different statement batch. Only the third
                             ' branch uses vAS, the period key, the company id and the period
