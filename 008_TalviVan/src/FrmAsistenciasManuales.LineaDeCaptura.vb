@@ -76,9 +76,9 @@ Partial Public Class FrmAsistenciasManuales
             If dgvEmpleados.Visible = False Then
                 ' Setting blnEventosManualesAnteriores to True lifts the earlier-date check below.
                 If blnEventosManualesAnteriores = False Then
-                    ' Needs a current row; with none, CurrentRow is Nothing and reading Index
-                    ' throws.
-                    If CDate(dgvEventosManualesPorEmpleado.Item("Fecha", dgvEventosManualesPorEmpleado.CurrentRow.Index).Value) < CapturedAt Then
+                    ' Needs a current row; with none, CurrentRow is Nothing and the check is
+                    ' skipped.
+                    If dgvEventosManualesPorEmpleado.CurrentRow IsNot Nothing AndAlso CDate(dgvEventosManualesPorEmpleado.Item("Fecha", dgvEventosManualesPorEmpleado.CurrentRow.Index).Value) < CapturedAt Then
                         MsgBox("No es posible registrar capturas menores a la última, para consultar capturas anteriores haga clic en: Opciones > Consultar > Capturas Anteriores", MsgBoxStyle.Exclamation, "Sistema: " & NombreSistema)
                         Exit Sub
                     End If
