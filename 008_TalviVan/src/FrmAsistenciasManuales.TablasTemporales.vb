@@ -122,7 +122,7 @@ Partial Public Class FrmAsistenciasManuales
                 nr.Item("#") = Format(0, "00")
                 nr.Item("ano_dia_registro") = CDate(Format(DateAdd(DateInterval.Day, f, dtpFechaInicialAgr.Value), "yyyy-MM-dd") + " ")
 
-                nr.Item("observaciones") = "(dtpFecha, dtpHora, txtObservaciones, login_id, datecreated, datemodified, empleado_id)" + "VALUES ('" + FrmPrincipal.tsslNombreUsuario.Text + "', '" + CStr(CapturedAt)
+                nr.Item("observaciones") = txtObservaciones.Text
                 nr.Item("datecreated") = FrmPrincipal.tsslNombreUsuario.Text
                 nr.Item("situacion") = "ar"
             End If
