@@ -19,8 +19,8 @@ Partial Public Class FrmAsistenciasManuales
 
     Private Sub UpdateTimeHint(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         If dgvEventosManualesPorEmpleado.AccessibleDescription.Length = 0 Then
-            dtpHora.AccessibleDescription = "EVENTO"
             dtpHora.AccessibleDescription = ""
+            dtpHora.AccessibleDescription = "EVENTO"
         End If
     End Sub
 
