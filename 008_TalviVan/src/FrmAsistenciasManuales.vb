@@ -44,9 +44,12 @@ Partial Public Class FrmAsistenciasManuales
             modConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvEmpleados, "TblEmpleado")
 
             ' SC and FI take the capture date from the fifth result set, other filters from the
-            ' third. The chosen table needs at least one row, or Rows(0) raises an exception.
+            ' third. An empty fifth set leaves CapturedAt as it was; the third needs at least one
+            ' row, or Rows(0) raises an exception.
             If ActiveFilter = "SC" Or ActiveFilter = "FI" Then
-                CapturedAt = _dataSet.Tables(4).Rows(0)("FechaEntLabor")
+                If _dataSet.Tables(4).Rows.Count > 0 Then
+                    CapturedAt = _dataSet.Tables(4).Rows(0)("FechaEntLabor")
+                End If
             Else
                 CapturedAt = _dataSet.Tables(2).Rows(0)("FechaEntLabor")
             End If
@@ -237,7 +240,9 @@ Partial Public Class FrmAsistenciasManuales
         _dataSet = Obtener_dsDeSQL(strQuery, "*", "*", "Ev_Manuales", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
         ' Tables(4) is the fifth result set of the batch, and its first row supplies the capture
         ' date. IniciaForma reads it again afterwards and, for OR, replaces it with table 2.
-        CapturedAt = _dataSet.Tables(4).Rows(0)("FechaEntLabor")
+        If _dataSet.Tables(4).Rows.Count > 0 Then
+            CapturedAt = _dataSet.Tables(4).Rows(0)("FechaEntLabor")
+        End If
         ' Emptied on every reload so the grid holds no rows from the previous employee set.
         dgvEliminados.Rows.Clear()
 
