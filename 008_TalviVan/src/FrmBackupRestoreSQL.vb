@@ -4,6 +4,7 @@ Imports System.IO
 Namespace TalviVan
 Public Class FrmBackupRestoreSQL
     Dim cadena As String
+    Dim ejecucionCorrecta As Boolean
 
     ''' <summary>
     ''' Picks the mode from the caption prefix: "RESTAURAR" shows the file name entry, and
@@ -81,7 +82,7 @@ Public Class FrmBackupRestoreSQL
                     My.Application.DoEvents()
                     ' The typed name gets the same quote doubling. The file path joins folder,
                     ' backslash, generated prefix, typed name and extension label, in that order.
-                    cadena = "RESTORE DATABASE [" & ini_Ad.BaseDatosInstanciaTalviVan & "] FROM DISK = '" & txtUbicacion.Text.Trim() & "\" & lblNombreArchivo.Text & txtNombreDelArchivo.Text.Replace("'", "''") & lblFormato.Text & "' WITH REPLACE,  NORECOVERY, NOUNLOAD, STATS = 10" & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(442672118, 619183216, 569265803)
+                    cadena = "RESTORE DATABASE [" & ini_Ad.BaseDatosInstanciaTalviVan & "] FROM DISK = '" & txtUbicacion.Text.Trim().Replace("'", "''") & "\" & lblNombreArchivo.Text & txtNombreDelArchivo.Text.Replace("'", "''") & lblFormato.Text & "' WITH REPLACE,  NORECOVERY, NOUNLOAD, STATS = 10" & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(442672118, 619183216, 569265803)
                     Ejecutar("Restaurar", cadena)
                 End If
             ElseIf InStr(Text.ToUpper, "DESDEHACIA") > 0 Then
@@ -91,13 +92,14 @@ Public Class FrmBackupRestoreSQL
                     If opcion = MsgBoxResult.Yes Then
                         ' The current data is saved first through the "Hacia" step, before the
                         ' chosen backup replaces it.
-                        cadena = ResourceStringPool.GetDecodedText(1495458015, 619183522, 569265893) & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(1193112593, 619183544, 569265887) & txtUbicacion.Text.Trim() & ResourceStringPool.GetDecodedText(4144511, 619183674, 569265851) & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(1684449542, 619183748, 569265803)
+                        cadena = ResourceStringPool.GetDecodedText(1495458015, 619183522, 569265893) & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(1193112593, 619183544, 569265887) & txtUbicacion.Text.Trim().Replace("'", "''") & ResourceStringPool.GetDecodedText(4144511, 619183674, 569265851) & ini_Ad.BaseDatosInstanciaTalviVan & ResourceStringPool.GetDecodedText(1684449542, 619183748, 569265803)
                         Ejecutar("Hacia", cadena)
+                        If ejecucionCorrecta Then
                         tsslMensajes.Text = "Restaurando copia de seguridad..."
                         My.Application.DoEvents()
                         ' Single quotes in the file name are doubled so the name stays inside the
                         ' T-SQL string literal.
-                        cadena = "RESTORE DATABASE [" & ini_Ad.BaseDatosInstanciaTalviVan & "] FROM DISK = '" & txtUbicacion.Text & "\" & cmbCopiasDeSeguridad.Text.Replace("'", "''") & "' WITH REPLACE,  NORECOVERY, NOUNLOAD, STATS = 10"
+                        cadena = "RESTORE DATABASE [" & ini_Ad.BaseDatosInstanciaTalviVan & "] FROM DISK = '" & txtUbicacion.Text.Replace("'", "''") & "\" & cmbCopiasDeSeguridad.Text.Replace("'", "''") & "' WITH REPLACE,  NORECOVERY, NOUNLOAD, STATS = 10"
 
                         Ejecutar("Desde", cadena)
 
@@ -105,6 +107,7 @@ Public Class FrmBackupRestoreSQL
 
 
                         Application.Restart()
+                        End If
                     End If
                 End If
             End If
@@ -120,6 +123,7 @@ Public Class FrmBackupRestoreSQL
 
     Public Sub Ejecutar(pAccion As String, pBackup As String)
         Try
+            ejecucionCorrecta = False
             Dim SQLConnectionString As New SqlConnectionStringBuilder
             SQLConnectionString.ConnectionString = gl_Ad.CadenaConexionSQL
             ' Only the plain restore switches the initial catalog to master. The other actions
@@ -146,6 +150,7 @@ Public Class FrmBackupRestoreSQL
                     SQLCommand = New SqlCommand(pBackup, SQLConnection)
                     SQLCommand.CommandTimeout = 0
                     SQLCommand.ExecuteNonQuery()
+                    ejecucionCorrecta = True
                     My.Application.DoEvents()
                     tsslMensajes.Text = "Copia de seguridad restaurada satisfactoriamente."
                     If pAccion = "Restaurar" Then
