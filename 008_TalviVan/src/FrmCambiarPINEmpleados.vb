@@ -148,7 +148,7 @@ Public Class FrmCambiarPINEmpleados
                         If Not IsNumeric(dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value) Then
                             dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value = ""
                         Else
-                            If dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value <= 0 And dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value > 4 Then
+                            If dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value <= 0 Then
                                 dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value = ""
                             Else
                                 dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value = dgvEmpleadosTodos.CurrentRow.Cells("PIN").Value.ToString.Replace(" ", "")
@@ -182,7 +182,7 @@ Public Class FrmCambiarPINEmpleados
                                 xFila.DefaultCellStyle.ForeColor = Color.Red
                                 mvarlistoCambiarPIN = False
                             Else
-                                If (strMsgPins.Contains(",'" & xFila.Cells("PIN").Value.ToString & "'") Or strMsgPins.Contains(",'" & xFila.Cells("Codigo").Value.ToString & "'")) And (strAlta.Contains(",'" & xFila.Cells("Nombre").Value.ToString & "'") Or strAlta.Contains(",'" & xFila.Cells("NombreOriginal").Value.ToString & "'")) Then
+                                If (strMsgPins.Contains(",'" & xFila.Cells("PIN").Value.ToString & "'") Or strMsgPins.Contains(",'" & xFila.Cells("PinOriginal").Value.ToString & "'")) And (strAlta.Contains(",'" & xFila.Cells("PIN").Value.ToString & "'") Or strAlta.Contains(",'" & xFila.Cells("NombreOriginal").Value.ToString & "'")) Then
                                     xFila.DefaultCellStyle.ForeColor = Color.Red
                                     mvarlistoCambiarPIN = False
                                 Else
