@@ -30,10 +30,10 @@ Public Class FrmCambioHorarioAutomatizado
         Using dialogoArchivo As New OpenFileDialog() With {.Filter = "Excel Workbook|*.xlsx"}
             If dialogoArchivo.ShowDialog() = DialogResult.OK Then
                 ExcelToDataTable(dialogoArchivo.FileName)
+                Me.TextBox_FileName.Text = dialogoArchivo.FileName
             End If
-            ' This runs even when the dialog is cancelled, and dsExcel then still holds the last
-            ' workbook that was loaded.
-            Me.TextBox_FileName.Text = dialogoArchivo.FileName
+            ' When the dialog is cancelled, the box and dsExcel keep the last workbook that was
+            ' loaded.
         End Using
 
     End Sub
@@ -55,6 +55,7 @@ Public Class FrmCambioHorarioAutomatizado
             End Using
 
         Catch ex As Exception
+            dsExcel = New DataSet
             LanzarFormaDeExcepciones(ex, "Excel")
         End Try
 
@@ -91,9 +92,9 @@ Public Class FrmCambioHorarioAutomatizado
                     ' Counts every row read, including rows that fail a lookup or the assignment.
                     ContRegProcesado = ContRegProcesado + 1
 
-                    codEmpleado = Trim(dRow(colEmp))
-                    varToHor = Trim(dRow(colVar))
-                    codHorario = Trim(dRow(colHor))
+                    codEmpleado = Trim(dRow(colEmp).ToString())
+                    varToHor = Trim(dRow(colVar).ToString())
+                    codHorario = Trim(dRow(colHor).ToString())
 
                     ' A result of 0 means no active row matched for this company.
                     idEmpleado = Ejecuta_BusquedaToleranciaUsuario(codEmpleado, idEmpresa)
@@ -106,7 +107,7 @@ Public Class FrmCambioHorarioAutomatizado
                     idTolerancia = Ejecuta_BusquedaToleranciaHorario(codHorario, idEmpresa)
 
                     If idTolerancia = 0 Then
-                        sLogFalsos = sLogFalsos & vbCrLf & "No se encontro el nombre del horario: " & varToHor & ", con codigo de usuario: " & codEmpleado & "."
+                        sLogFalsos = sLogFalsos & vbCrLf & "No se encontro el nombre del horario: " & codHorario & ", con codigo de usuario: " & codEmpleado & "."
                         Continue For
                     End If
 
