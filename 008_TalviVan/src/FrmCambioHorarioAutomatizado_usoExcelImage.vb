@@ -35,16 +35,22 @@ Public Class FrmCambioHorarioAutomatizado_usoExcelImage
         saveFileDialog.ShowDialog()
 
         ' Verifica si el usuario seleccionó un archivo para guardar
-        If saveFileDialog.FileName <> "Guardar archivo Excel" Then
+        If saveFileDialog.FileName <> "" Then
             ' Guarda el archivo Excel en la ubicación especificada por el usuario
             libro.SaveAs(saveFileDialog.FileName)
 
             ' Muestra un mensaje indicando que el archivo se ha generado correctamente
             MessageBox.Show("El archivo Excel se ha generado correctamente en: " & saveFileDialog.FileName)
         End If
+    End Sub
 
+    Private Sub FrmCambioHorarioAutomatizado_usoExcelImage_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Cierra Excel si es necesario
+        libro.Close(False)
         excelApp.Quit()
+        ' Only a COM object (Excel itself) is released; ReleaseComObject throws on any other object.
+        If System.Runtime.InteropServices.Marshal.IsComObject(libro) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(libro)
+        If System.Runtime.InteropServices.Marshal.IsComObject(excelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
     End Sub
 
 

@@ -76,6 +76,11 @@ namespace Microsoft.Office.Interop.Excel
             new XDocument(new XProcessingInstruction("mso-application", "progid=\"Excel.Sheet\""), libro).Save(Convert.ToString(Filename));
         }
 
+        // Nothing is held open: the sheets live in memory until the workbook is dropped.
+        public void Close(object SaveChanges = null)
+        {
+        }
+
         private static bool EsNumero(object valor)
         {
             return valor is sbyte || valor is byte || valor is short || valor is ushort || valor is int || valor is uint
