@@ -8,8 +8,7 @@ Public Class FrmCambioIncidenciasComedor
     Private dvHorarios As DataView
     ''' <summary>
     ''' Collects one identifier per employee row that stopped at some step: Numero, Empleado or
-    ''' idEmpleado, depending on which step returned 0. Nothing in this class clears it between
-    ''' clicks.
+    ''' idEmpleado, depending on which step returned 0. It is cleared at the start of each click.
     ''' </summary>
     Private empleadosPorID As List(Of String) = New List(Of String)
 
@@ -55,6 +54,11 @@ Public Class FrmCambioIncidenciasComedor
 
     Private Sub btnProcesar_Click(sender As Object, e As EventArgs) Handles btnProcesar.Click
         Dim cont As Integer = 0
+        If dgvHorariosComedor.CurrentRow Is Nothing Then
+            MessageBox.Show("No existen registros para procesar.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
+        empleadosPorID.Clear()
         ' Needs a current row and the columns IdMAC and Nombre from the bound view.
         Dim idHorario As String = dgvHorariosComedor.CurrentRow.Cells("IdMAC").Value.ToString
         Dim nombre As String = dgvHorariosComedor.CurrentRow.Cells("Nombre").Value.ToString
@@ -90,6 +94,10 @@ Public Class FrmCambioIncidenciasComedor
                 End If
             Next
 
+            If empleadosPorID.Count > 0 Then
+                MessageBox.Show("Empleados no procesados: " & String.Join(", ", empleadosPorID), "TalviVan", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
+
             If cont > 0 Then
 
                 MessageBox.Show("Incidencias modificadas, para visualizar el log verificar el escritorio.", "TalviVan", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -114,7 +122,7 @@ Public Class FrmCambioIncidenciasComedor
 
     Private Function actualizaEmpleados(idMAC As Integer) As Integer
 
-        Dim cad As String = "update EmpleadoACambio SET IdEmpleado = t.IdEmpleadoNueva FROM EmpleadoACambio a, EmpleadoTraslado " & idMAC & " t WHERE t.IdEmpleadoTraslado = " & idMAC & " AND a.IdEmpleadoACambio = t.IdEmpleadoCambioAfecta;"
+        Dim cad As String = "update EmpleadoACambio SET IdEmpleado = t.IdEmpleadoNueva FROM EmpleadoACambio a, EmpleadoTraslado t WHERE t.IdEmpleadoTraslado = " & idMAC & " AND a.IdEmpleadoACambio = t.IdEmpleadoCambioAfecta;"
 
         Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoTraslado", True)
 
@@ -128,19 +136,19 @@ Public Class FrmCambioIncidenciasComedor
     End Function
 
     Private Function actualizaHorarioEmpleado(Pin As Integer, IdHorario As Integer) As Integer
-        Dim cad As String = "update EmpleadoACambio SET Borrado = 1 WHERE IndiceEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Pin = " & Pin & " AND IdHorario = " & IdHorario & " AND IdUsuario = " & gl_Ad.idUsuario & " AND FHA = " & Date.Today & ";"
+        Dim cad As String = "update EmpleadoACambio SET Borrado = 1 WHERE IndiceEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Pin = " & Pin & " AND IdHorario = " & IdHorario & " AND IdUsuario = " & gl_Ad.idUsuario & " AND FHA = '" & Date.Today.ToString("yyyyMMdd") & "';"
         Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
 
         If rowAfectados > 0 Then
             cad = "update EmpleadoCambio set Departamento = 0, "
             If cbxCCG.Checked Then
-                cad &= "IdHorarioCCG = " & rowAfectados & ", "
+                cad &= "IdHorarioCCG = " & IdHorario & ", "
             End If
             If cbxCCC.Checked Then
-                cad &= "IdHorarioCCC = " & rowAfectados & ", "
+                cad &= "IdHorarioCCC = " & IdHorario & ", "
             End If
             If cbxCCP.Checked Then
-                cad &= "IdHorarioCCP = " & rowAfectados & ", "
+                cad &= "IdHorarioCCP = " & IdHorario & ", "
             End If
 
             cad &= " where IdEmpleadoACambio = dbo.IdEmpleadoACambio;"
