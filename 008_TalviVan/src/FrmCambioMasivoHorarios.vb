@@ -95,6 +95,7 @@ Public Class FrmCambioMasivoHorarios
     Public Sub LlenarCombo(pArHorarios As Array)
         Try
             cmbHorarios.Items.Clear()
+            ReDim harHorarios(0)
 
             ' The loop starts at 1, so entry 0 of pArHorarios is never loaded into the combo or
             ' the lookup array.
