@@ -223,7 +223,7 @@ Partial Class FrmCentroCostos
         '
         Me.txtNumeroCentroCostos.BackColor = System.Drawing.Color.White
         Me.txtNumeroCentroCostos.Location = New System.Drawing.Point(247, 77)
-        Me.txtNumeroCentroCostos.Mask = "0,000.00"
+        Me.txtNumeroCentroCostos.Mask = "000000"
         Me.txtNumeroCentroCostos.Name = "txtNumeroCentroCostos"
         Me.txtNumeroCentroCostos.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.txtNumeroCentroCostos.ReadOnly = True
