@@ -232,7 +232,7 @@ Public Class FrmComedor
                 dtpHoraFinal.Value = CDate("01/01/1900 " & dgvHorasComedor.Item(3, dgvHorasComedor.CurrentRow.Index).Value)
 
                 cmbAplicaComedor.SelectedIndex = 0
-                If dgvHorasComedor.Item(6, dgvHorasComedor.CurrentRow.Index).Value.ToString.Trim.Length = 0 Then
+                If Convert.ToString(dgvHorasComedor.Item(6, dgvHorasComedor.CurrentRow.Index).Value).Trim.Length = 0 Then
                     eliminarhorario = 0
                 Else
                     ' Column 6 is converted to Integer here. A non-numeric value throws, and the
