@@ -119,7 +119,7 @@ Public Class FrmComedorSeleccionEmpleados
             FrmFiltraEmpleados.ShowDialog(Me)  ' Para que se despliegue 
 
             If FrmFiltraEmpleados.strFiltro = "NoFiltrar" Then
-                temp.RowFilter = "TodoLosEmpleados"
+                temp.RowFilter = String.Empty
                 GoTo TodaLaTabla
             End If
 
