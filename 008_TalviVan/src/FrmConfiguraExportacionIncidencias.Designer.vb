@@ -200,7 +200,8 @@ Partial Class FrmConfiguraExportacionIncidencias
         'txtPie
         '
         Me.txtPie.AllowDrop = True
-        Me.txtPie.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtPie.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtPie.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtPie.ImeMode = System.Windows.Forms.ImeMode.HangulFull
         Me.txtPie.Location = New System.Drawing.Point(269, 363)
@@ -242,7 +243,7 @@ Partial Class FrmConfiguraExportacionIncidencias
         '
         'FooterLabel
         '
-        Me.FooterLabel.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.FooterLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.FooterLabel.AutoSize = True
         Me.FooterLabel.Font = New System.Drawing.Font(ResourceStringDecoder82.Decode(540851758, 166133888, 1226422048), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FooterLabel.Location = New System.Drawing.Point(276, 347)
