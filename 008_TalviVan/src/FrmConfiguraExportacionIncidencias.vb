@@ -37,6 +37,11 @@ Public Class FrmConfiguraExportacionIncidencias
         ' starts. The node's grandparent text decides the drop. For one category any box accepts
         ' it. For the others the target box must also match, checked through a property read by
         ' name on the sender.
+        If tvEtiquetas.SelectedNode Is Nothing OrElse tvEtiquetas.SelectedNode.Parent Is Nothing _
+            OrElse tvEtiquetas.SelectedNode.Parent.Parent Is Nothing Then
+            e.Effect = DragDropEffects.None
+            Exit Sub
+        End If
         If tvEtiquetas.SelectedNode.Parent.Parent.Text.Contains(ResourceStringDecoder82.Decode(480333559, 166140030, 1226422022)) _
             Or (tvEtiquetas.SelectedNode.Parent.Parent.Text.Contains(ResourceStringDecoder82.Decode(553030030, 166140002, 1226422020)) And _
             CallByName(sender, ResourceStringDecoder82.Decode(843836912, 166140010, 1226422016), CallType.Get).ToString.Contains(ResourceStringDecoder82.Decode(935755930, 166140830, 1226422020))) _
@@ -82,9 +87,10 @@ Public Class FrmConfiguraExportacionIncidencias
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The file is overwritten, not appended to, using the system's default ANSI code page.
-            Dim txtArchivo As StreamWriter = New StreamWriter(rutaarchivo, False, System.Text.Encoding.Default)
-            txtArchivo.Write(ObtenerTextoParaGuardar)
-            txtArchivo.Close()
+            Using txtArchivo As StreamWriter = New StreamWriter(rutaarchivo, False, System.Text.Encoding.Default)
+                txtArchivo.Write(ObtenerTextoParaGuardar)
+                txtArchivo.Close()
+            End Using
 
             If File.Exists(rutaarchivo) = False Then
                 Me.Cursor = Cursors.Default
@@ -94,6 +100,7 @@ Public Class FrmConfiguraExportacionIncidencias
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             LanzarFormaDeExcepciones(ex, ResourceStringDecoder82.Decode(1316698188, 166140158, 1226422024))
         End Try
     End Sub
