@@ -233,8 +233,8 @@ Partial Public Class FrmConfiguraSistema
       MsgBox("La PUBLICIDAD de este sistema ahora SÍ aparecerá cada que e ejecute.", MsgBoxStyle.Information, Me.Text)
     Catch ex As Exception
       ' Any failure from the assignment or from Save ends up here. The exception object goes to
-      ' the shared error form together with a fixed message.
-      modFunciones.LanzarFormaDeExcepciones(ex, "Error al actualizar My.Settings: & ex.ToString")
+      ' the shared error form together with a message that includes its details.
+      modFunciones.LanzarFormaDeExcepciones(ex, "Error al actualizar My.Settings: " & ex.ToString)
     End Try
   End Sub
   ''' <summary>
