@@ -150,6 +150,7 @@ Partial Public Class FrmConsultaRegistros
     ''' </summary>
     Public Sub RefrescaDataSetHorarioNormal()
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         ' The old view is dropped first, so a load that throws leaves no view holding the previous
         ' employee's schedules.
@@ -178,8 +179,10 @@ Partial Public Class FrmConsultaRegistros
 
         _normalScheduleView = New DataView(_normalScheduleDataSet.Tables(0), TempoTextLoader.LoadTempoText(1425212014, 29690545, 2074946056), TempoTextLoader.LoadTempoText(269379926, 29690545, 2074946056), DataViewRowState.CurrentRows)
 
-        ' The default cursor is restored only on this path, after the view has been built.
+        Finally
+        ' The default cursor is restored whether or not the view was built.
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 End Class
 End Namespace
