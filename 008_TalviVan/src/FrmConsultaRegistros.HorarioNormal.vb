@@ -16,7 +16,7 @@ Partial Public Class FrmConsultaRegistros
     ''' Rebuilds the grid table from _normalScheduleView, one row per view row, in the view's current order.
     ''' </summary>
     Public Sub PoblarTablaDelServidorNormal()
-        Dim i As Int16
+        Dim i As Integer
         Dim dr As DataRow
         ' Clearing first means repeated calls replace the rows instead of appending duplicates.
         RotativeScheduleTable.Rows.Clear()
