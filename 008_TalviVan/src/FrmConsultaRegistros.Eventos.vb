@@ -129,6 +129,8 @@ Partial Public Class FrmConsultaRegistros
             Me.Cursor = Cursors.WaitCursor
             HorariosAjustes.ShowDialog()
         End If
+        ' ShowDialog does not dispose the form when it closes, so it is released here.
+        HorariosAjustes.Dispose()
 
         Me.Cursor = Cursors.Default
     End Sub
