@@ -131,7 +131,7 @@ Public Class FrmDepartamentos
 
                 CType(ctrl, MaskedTextBox).ReadOnly = pModo
 
-                If Me.status = "False" Then
+                If Me.status = "True" Then
                     ctrl.Text = String.Empty
                 End If
 
@@ -155,7 +155,7 @@ Public Class FrmDepartamentos
 
         If MsgBox("¿Desea eliminar el registro:" & Me.dgvDepartamentos.CurrentRow.Cells("cl_Departamento_V").Value & "?", 52, "Aviso") = (MsgBoxResult.Yes) Then
 
-            Dim nrows As Integer = modLMDs.Ejecutar_Afectacion("UPDATE cat_Departamento SET id_Active_B = 0 WHERE id_Departamento_N = " & Me.dgvDepartamentos.CurrentRow.Cells("cl_Departamento_N").Value, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "UPDATE", False)
+            Dim nrows As Integer = modLMDs.Ejecutar_Afectacion("UPDATE cat_Departamento SET id_Active_B = 0 WHERE id_Departamento_N = " & Me.dgvDepartamentos.CurrentRow.Cells("cl_Departamento_N").Value & " AND cve_cia = " & gl_Ad.IdEmpresaRegistradaSeleccionada, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "UPDATE", False)
 
             If nrows > 0 Then
                 MsgBox("El Registro ha sido eliminado satisfactoriamente", MsgBoxStyle.Information, "Aviso")
@@ -231,7 +231,8 @@ Public Class FrmDepartamentos
             strConsulta = strConsulta & "UPDATE cat_Departamento SET id_Departamento_N = " & Me.txtNumeroDepto.Text.Trim
             strConsulta += "," & " cl_Departamento_V = '" & Me.txtDepartamento.Text.Trim.Replace("'", "''") & "'," &
                 " Fch_actualizacion_D = getdate()" &
-                " WHERE id_Departamento_N = " & Me.dgvDepartamentos.CurrentRow.Cells("cl_Departamento_N").Value
+                " WHERE id_Departamento_N = " & Me.dgvDepartamentos.CurrentRow.Cells("cl_Departamento_N").Value &
+                " AND cve_cia = " & gl_Ad.IdEmpresaRegistradaSeleccionada
 
         End If
 
@@ -301,6 +302,7 @@ Public Class FrmDepartamentos
     Private Sub tsbAumentar_Click(sender As Object, e As EventArgs) Handles tsbAumentar.Click
         Dim strBase64 As String = String.Empty
 
+        Try
         Task.Run(Async Function()
                      strBase64 = Await FunNorrivo_Departamentos.ObtenerDepasInicioAsync(
                                                                                          iniMANTExt.tokenAut,
@@ -311,6 +313,11 @@ Public Class FrmDepartamentos
                                                                                          )
                  End Function
                  ).Wait()
+        Catch ex As Exception
+            MsgBox("Ocurrió un inconveniente" & vbNewLine &
+                   "Contacte a soporte técnico", MsgBoxStyle.Critical, "Aviso")
+            Return
+        End Try
         'Si necesito decir que se actualizó
         MsgBox("Cargue exitoso de depas en Persona" & vbNewLine &
                "Por favor, valide en Persona que estén los depas", MsgBoxStyle.Information, "Aviso")
