@@ -51,9 +51,9 @@ Public Class FrmDescansosRotativos_Ciclos
         dtpFechasIniciaTermina.MinDate = "1900"
         dtpFechasIniciaTermina.MaxDate = "2199"
 
-        ' Dates are bounded by dFechaDesde's year: the minimum is December of that year, and the
+        ' Dates are bounded by dFechaDesde's year: the minimum is December of the previous year, and the
         ' maximum is one year after January of that year.
-        dtpFechasIniciaTermina.MinDate = Format(dFechaDesde, "yyyy") + "1201" 'pone el mes en 12 de quien sabe que año
+        dtpFechasIniciaTermina.MinDate = Format(DateAdd(DateInterval.Year, -1, dFechaDesde), "yyyy") + "-12" 'pone el mes en 12 de quien sabe que año
 
         dtpFechasIniciaTermina.MaxDate = DateAdd(DateInterval.Year, 1, CDate(Format(dFechaDesde, "yyyy") + "-01"))
 
