@@ -158,10 +158,15 @@ Public Class FrmDescansosRotativos_Dias
             ContadorDeIndice += 1
 
             'Armar la Fecha para poder Marcarla en el Calendario
-            MarcadoDeFechasEnMC(ContadorDeIndice) = New Date( _
-                            CDate(gDRFila.Item(gc_strConstCampo_FechaDS)).Year, _
-                            CDate(gDRFila.Item(gc_strConstCampo_FechaDS)).Month, _
-                            CDate(gDRFila.Item(gc_strConstCampo_FechaDS)).Day)
+            ' A row read from cat_DiasDescanso holds a date, a row added here yyyyMMdd text.
+            If TypeOf gDRFila.Item(gc_strConstCampo_FechaDS) Is Date Then
+                MarcadoDeFechasEnMC(ContadorDeIndice) = CDate(gDRFila.Item(gc_strConstCampo_FechaDS)).Date
+            Else
+                MarcadoDeFechasEnMC(ContadorDeIndice) = Date.ParseExact( _
+                            gDRFila.Item(gc_strConstCampo_FechaDS).ToString, _
+                            "yyyyMMdd", _
+                            System.Globalization.CultureInfo.InvariantCulture)
+            End If
 
         Next
 
@@ -170,7 +175,7 @@ Public Class FrmDescansosRotativos_Dias
 
         My.Application.DoEvents()
         'Actualizar en la tsslNumeroDeElementos.Text, el número de elementos que tiene el Layout
-        tsslNumeroDeElementos.Text = Format(dtFechas.Rows.Count, "000")
+        tsslNumeroDeElementos.Text = Format(filas.Length, "000")
 
     End Sub
 
@@ -220,7 +225,7 @@ Public Class FrmDescansosRotativos_Dias
     Public Sub EliminarFilaDelDGV()
         If dgvDiasDescansoDeUnEmpleado.Rows.Count > 0 Then
 
-            Dim DRFilas() As DataRow = dtFechas.Select("IdEmpleadoReloj= " & dgvDiasDescansoDeUnEmpleado.Item("DayStr", dgvDiasDescansoDeUnEmpleado.CurrentRow.Index).Value & " AND MonthStr= " & dgvDiasDescansoDeUnEmpleado.Item("MonthStr", dgvDiasDescansoDeUnEmpleado.CurrentRow.Index).Value)
+            Dim DRFilas() As DataRow = dtFechas.Select("IdEmpleadoReloj= " & CStr(idEmpleadoRegistradoSeleccionado) & " AND DayStr= '" & dgvDiasDescansoDeUnEmpleado.Item("DayStr", dgvDiasDescansoDeUnEmpleado.CurrentRow.Index).Value & "' AND MonthStr= '" & dgvDiasDescansoDeUnEmpleado.Item("MonthStr", dgvDiasDescansoDeUnEmpleado.CurrentRow.Index).Value & "' AND YearStr= '" & dgvDiasDescansoDeUnEmpleado.Item("YearStr", dgvDiasDescansoDeUnEmpleado.CurrentRow.Index).Value & "'")
             'Borrar
             For i As Integer = 0 To DRFilas.Length - 1
                 DRFilas(i).Delete()
