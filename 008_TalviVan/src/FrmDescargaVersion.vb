@@ -20,6 +20,7 @@ Public Class FrmDescargaVersion
             tbDireccionCarpeta.Text = My.Application.Info.DirectoryPath
             btnGuardarEn.Enabled = False
         End If
+        ValidaBotonDescargar()
     End Sub
     Public Sub HabilitarBotones(ByVal pHabilita As Boolean)
         tsbCancelar.Enabled = pHabilita
@@ -95,10 +96,12 @@ Public Class FrmDescargaVersion
             _Downloader.DownloadFileWithProgress(tbLinkDescarga.Text, _
                                     tbDireccionCarpeta.Text.TrimEnd(CChar("\")) & _
                                     GetURLFileName(tbLinkDescarga.Text))
-            ' If the download throws, the catch leaves the buttons disabled.
+            ' If the download throws, the catch enables the buttons again.
             HabilitarBotones(True)
             tsbDescargar.Enabled = True
         Catch ex As Exception
+            HabilitarBotones(True)
+            tsbDescargar.Enabled = True
             LanzarFormaDeExcepciones(ex, "tsbDescargar_Click")
         End Try
     End Sub
