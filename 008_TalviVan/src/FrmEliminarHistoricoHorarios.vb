@@ -65,7 +65,7 @@ Public Class FrmEliminarHistoricoHorarios
         If MsgBox("En aras de la integridad de datos, favor de tomar un respaldo de datos de la instancia de trabajo." & Chr(13) & _
                   "Está a punto de ejecutar una acción de borrado de registros, se sugiere que presente este evento cuando" & Chr(13) & _
                   "los responsables de la operación del sistema se encuentren disponibles, ya que será necesario  volver" & Chr(13) & _
-                  "a capturar algunos de los registros borrados./n¿Desea hacer una copia de seguridad de la base de datos?", _
+                  "a capturar algunos de los registros borrados." & Chr(13) & "¿Desea hacer una copia de seguridad de la base de datos?", _
                   MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Requerimiento de seguridad") = MsgBoxResult.Yes Then
             EjecutaRespaldarRestaurar(Me, "Respaldar")
         End If
