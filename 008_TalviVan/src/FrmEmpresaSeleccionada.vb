@@ -29,7 +29,16 @@ Partial Public Class FrmEmpresaSeleccionada
             End If
             ' Image.FromFile keeps the file open for as long as the image exists. It throws on
             ' content that is not a valid image, whatever the extension.
-            pbLogotipo.Image = Image.FromFile(OFD.FileName)
+            Dim nuevaImagen As Image
+            Try
+                nuevaImagen = Image.FromFile(OFD.FileName)
+            Catch ex As OutOfMemoryException
+                MsgBox("El archivo seleccionado no es una imágen válida, favor de seleccionar otra imágen.", MsgBoxStyle.Information, "TalviVan")
+                Exit Sub
+            End Try
+            Dim imagenAnterior As Image = pbLogotipo.Image
+            pbLogotipo.Image = nuevaImagen
+            If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
             ' Set only after the image loaded, so a failed load leaves the flag unchanged.
             _customLogoLoaded = True
         End If
