@@ -118,11 +118,11 @@ Public Class FrmEmpresasExtP
     End Sub
 
     Private Function f_InsEmpCia(ByVal idempresa As String) As Boolean
-        ' True only when no loaded row has idEmpresa greater than or equal to the given id. For
-        ' example, with loaded ids 3, 5 and 8, id "9" gives True and id "5" gives False. The id is
+        ' True only when a loaded row has idEmpresa equal to the given id. For
+        ' example, with loaded ids 3, 5 and 8, id "5" gives True and id "9" gives False. The id is
         ' pasted into the filter text, so it must be numeric for the expression to parse.
-        Dim dv As New DataView(ds.Tables(0), "idEmpresa>=" & idempresa, "idEmpresa", DataViewRowState.CurrentRows)
-        If dv.Count = 0 Then
+        Dim dv As New DataView(ds.Tables(0), "idEmpresa=" & idempresa, "idEmpresa", DataViewRowState.CurrentRows)
+        If dv.Count > 0 Then
             Return True
         Else
             Return False
