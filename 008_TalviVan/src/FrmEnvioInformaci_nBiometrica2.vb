@@ -41,10 +41,12 @@ Public Class FrmEnvioInformaciónBiometrica2
             Dim sucursalId As String = row("IdSucursal").ToString().Trim()
 
             ' Agregar al combo y al diccionario
-            cbxTerminales.Items.Add(sucursal)
-            ' Each branch name may appear only once, because Dictionary.Add throws on a repeated
+            ' Each branch name is added only once, because Dictionary.Add throws on a repeated
             ' key.
-            diccionarioSucursales.Add(sucursal, sucursalId)
+            If Not diccionarioSucursales.ContainsKey(sucursal) Then
+                cbxTerminales.Items.Add(sucursal)
+                diccionarioSucursales.Add(sucursal, sucursalId)
+            End If
         Next
     End Sub
 
@@ -147,6 +149,10 @@ Public Class FrmEnvioInformaciónBiometrica2
 
 
         ' A terminal row must be selected, because SelectedRows(0) throws on an empty selection.
+        If dgvTerminales.SelectedRows.Count = 0 Then
+            MessageBox.Show("Seleccione una terminal.", "Atención", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         resp_general = ClsTerminales.RegistrarComandos_BioDataPuntoAPunto(Api_Resources.jwtoken, ClaveSucursal, dgvTerminales.SelectedRows(0).Cells(ResourceStringTableFourteen.DecodeText(1221890643, 568197447, 2143522295)).Value.ToString().Trim(), tipo, arrayPersonas, pkempleado)
 
         modZK_Funciones.LanzarBitacora(Me, resp_general, "Error")
