@@ -25,9 +25,9 @@ Public Class FrmEnvioinformaciónbiometrica
             Dim terminalModelo As String = row("Id_Lector").ToString().Trim()
             cbxTerminales.Items.Add(terminalKey)
 
-            ' Dictionary.Add throws if two terminals have the same trimmed name, and running this
+            ' Only the first terminal with a given trimmed name is mapped, and running this
             ' a second time would also add every item to the combo again.
-            mapeoTerminales.Add(terminalKey, terminalModelo)
+            If Not mapeoTerminales.ContainsKey(terminalKey) Then mapeoTerminales.Add(terminalKey, terminalModelo)
         Next
     End Sub
 
@@ -193,6 +193,7 @@ Public Class FrmEnvioinformaciónbiometrica
         Dim frmOpciones As New FrmOpcionesAvanzadas
         MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         frmOpciones.ShowDialog()
+        frmOpciones.Dispose()
     End Sub
 
     Private Sub tsbSalir_Click(sender As Object, e As EventArgs) Handles tsbSalir.Click
