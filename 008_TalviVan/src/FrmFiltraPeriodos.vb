@@ -36,9 +36,9 @@ Public Class FrmFiltraPeriodos
         If gl_Ad.PerteneceAContpaq() Then
             strSqlCmd &= SELECT_Extraccion("idperiodo, numeroperiodo, txtperiodo, ejercicio, desde, hasta, tipoperiodo", "atperiodo", "ejercicio", ini_Ad.NombreDelSistemaDeNominas)
             strSqlCmd &= " inner join empleados on empleados.ultperiodonom=atperiodo.idperiodo and empleados.ultejerciciocalendariodenominas=atperiodo.ejercicio and empleados.tipodeperiodo=atperiodo.tipoperiodo"
+            strSqlCmd &= SELECT_Extraccion("ejercicio, tipoperiodo", "atperiodo", "group by ejercicio, tipoperiodo", ini_Ad.NombreDelSistemaDeNominas)
             strSqlCmd &= SELECT_Extraccion("idperiodo, numeroperiodo, txtperiodo, ejercicio, desde, hasta, tipoperiodo", "atperiodo", "ejercicio", ini_Ad.NombreDelSistemaDeNominas)
             strSqlCmd &= " inner join empleados on empleados.ultperiodosimick=atperiodo.idperiodo and empleados.ultejerciciocalendariodenominas=atperiodo.ejercicio and empleados.tipodeperiodo=atperiodo.tipoperiodo"
-            strSqlCmd &= SELECT_Extraccion("ejercicio, tipoperiodo", "atperiodo", "group by ejercicio, tipoperiodo", ini_Ad.NombreDelSistemaDeNominas)
         Else
             strSqlCmd &= SELECT_Extraccion("tipodenomina, periodo, numperiodo, ejercicio, ini as desde, fin as hasta, dianop as dias", "cal_periodos where idestudio=" & gl_Ad.IdEmpresaRegistradaSeleccionada & " and periodo in (select ultimoperiodopago FROM empleados)", "ejercicio", ini_Ad.NombreDelSistemaChecador)
             strSqlCmd &= " union " & vbNewLine
