@@ -82,7 +82,7 @@ Public Class FrmGafete
 
         Dim Tbl As DataTable = Nothing
 
-        Tbl = Obtener_dsDeSQL("" & SELECT_Extraccion("Sistema_Empresas", "IdEmpresaOriginal ='" & gl_Ad.IdEmpresaRegistradaSeleccionada, "IdCliente", ini_Ad.NombreDelSistemaChecador), _
+        Tbl = Obtener_dsDeSQL("" & SELECT_Extraccion("Sistema_Empresas", "IdEmpresaOriginal ='" & gl_Ad.IdEmpresaRegistradaSeleccionada & "'", "IdCliente", ini_Ad.NombreDelSistemaChecador), _
                               "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0)
 
         pbEmpresa.Image = ExtraeImagen(Tbl, "Logo")
@@ -131,7 +131,7 @@ Public Class FrmGafete
 
         e.Graphics.DrawString(Me.lblEmpleado_PIN.Text, New Font(Me.lblEmpleado_PIN.Font.Name, Me.lblEmpleado_PIN.Font.Size, Me.lblEmpleado_PIN.Font.Style), System.Drawing.Brushes.Black, Me.lblEmpleado_PIN.Location.X, Me.lblEmpleado_PIN.Location.Y)
 
-        e.Graphics.DrawString(Me.lblEtiqueta_Empleado.Text, New Font(Me.lblEtiqueta_Empleado.Font.Name, Me.lblEmpleado_Nombre.Font.Size, Me.lblEtiqueta_Empleado.Font.Style), System.Drawing.Brushes.Black, Me.lblEtiqueta_Empleado.Location.X, Me.lblEtiqueta_Empleado.Location.Y)
+        e.Graphics.DrawString(Me.lblEtiqueta_Empleado.Text, New Font(Me.lblEtiqueta_Empleado.Font.Name, Me.lblEtiqueta_Empleado.Font.Size, Me.lblEtiqueta_Empleado.Font.Style), System.Drawing.Brushes.Black, Me.lblEtiqueta_Empleado.Location.X, Me.lblEtiqueta_Empleado.Location.Y)
 
         ' Only the first 30 characters are printed, and shorter text is printed unchanged.
         e.Graphics.DrawString(Mid(Me.lblEmpleado_Nombre.Text, 1, 30), New Font(Me.lblEmpleado_Nombre.Font.Name, Me.lblEmpleado_Nombre.Font.Size, Me.lblEmpleado_Nombre.Font.Style), System.Drawing.Brushes.Black, Me.lblEmpleado_Nombre.Location.X, Me.lblEmpleado_Nombre.Location.Y)
