@@ -40,7 +40,7 @@ Public Class FrmGenerarEventosEnBaseA
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGrabar.Click
         ' FormClosing reads this title.
-        Me.Text = My.Application.Mensaje8
+        Me.Text = My.Application.Mensaje7
         Me.Close()
     End Sub
 
