@@ -26,7 +26,6 @@ Public Class FrmGrabarComedor
         Try
 
             Me.Text = "Grabar_Realizado"
-            TxtBuscarH.Clear()
 
             ' Crea el datatable donde se almacenarán los datos seleccionados
             Seleccionados = New DataTable
@@ -41,6 +40,7 @@ Public Class FrmGrabarComedor
                 ' reordered to 0, 2, 3, 1 to match the column order of crearEstructuratabla.
                 Seleccionados.Rows.Add(rowView.Cells(0).Value.ToString(), rowView.Cells(2).Value.ToString(), rowView.Cells(3).Value.ToString(), rowView.Cells(1).Value.ToString())
             Next
+            TxtBuscarH.Clear()
 
             Me.Close()
 
@@ -58,7 +58,7 @@ Public Class FrmGrabarComedor
         LimpiarCampos()
     End Sub
 
-    Private Sub FrmGrabarComedor_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmGrabarComedor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
 
             ' The window title doubles as the outcome flag. Only the accept paths set it to this
@@ -128,7 +128,6 @@ Public Class FrmGrabarComedor
 
         Try
             Me.Text = "Grabar_Realizado"
-            TxtBuscarH.Clear()
 
             ' Crea el datatable donde se almacenarán los datos seleccionados
             Seleccionados = New DataTable
@@ -144,6 +143,7 @@ Public Class FrmGrabarComedor
                 ' crearEstructuratabla.
                 Seleccionados.Rows.Add(rowView.Cells(0).Value.ToString(), rowView.Cells(2).Value.ToString(), rowView.Cells(3).Value.ToString(), rowView.Cells(1).Value.ToString())
             Next
+            TxtBuscarH.Clear()
 
             Me.Close()
 
