@@ -302,8 +302,8 @@ Partial Public Class FrmHorarioNormalNuevo
     End Sub
 
     ''' <summary>
-    ''' This is the only reset in this file bound with Handles. The others run only through handlers
-    ''' attached elsewhere.
+    ''' This and ResetSundayBreak2 are the only resets in this file bound with Handles. The
+    ''' others run only through handlers attached elsewhere.
     ''' </summary>
     Private Sub ResetMondayBreak2() Handles chkLunesAplicarBreak2.CheckedChanged
         dtpLunesBreak2Entrada.Enabled = chkLunesAplicarBreak2.Checked
@@ -347,7 +347,7 @@ Partial Public Class FrmHorarioNormalNuevo
         dtpSabadoBreak2Salida.Value = New DateTime(1900, 1, 1, 0, 0, 0)
     End Sub
 
-    Private Sub ResetSundayBreak2() Handles dtpLunesBreak2Entrada.Leave
+    Private Sub ResetSundayBreak2() Handles chkDomingoAplicarBreak2.CheckedChanged
         dtpDomingoBreak2Entrada.Enabled = chkDomingoAplicarBreak2.Checked
         dtpDomingoBreak2Entrada.Value = New DateTime(1900, 1, 1, 0, 0, 0)
         dtpDomingoBreak2Salida.Enabled = chkDomingoAplicarBreak2.Checked
@@ -385,7 +385,7 @@ Partial Public Class FrmHorarioNormalNuevo
     ''' gives 08, then ":", then 30, then a space. _numPadDigitsTyped is one field shared by every
     ''' picker in the list, so a count begun in one picker carries over to the next.
     ''' </summary>
-    Private Sub HandleShortcutKeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dtpDomingoBreak2Entrada.KeyDown, dtpLunesBreak2Entrada.KeyDown, dtpLunesBreak2Salida.KeyDown, dtpMiercolesBreak2Entrada.KeyDown, dtpMiercolesBreak2Salida.KeyDown, dtpMartesBreak2Entrada.KeyDown, dtpMartesBreak2Salida.KeyDown, dtpJuevesBreak2Entrada.KeyDown, dtpJuevesBreak2Salida.KeyDown, dtpViernesBreak2Entrada.KeyDown, dtpViernesBreak2Salida.KeyDown, dtpSabadoBreak2Entrada.KeyDown, dtpSabadoBreak2Salida.KeyDown
+    Private Sub HandleShortcutKeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dtpDomingoBreak2Entrada.KeyDown, dtpDomingoBreak2Salida.KeyDown, dtpLunesBreak2Entrada.KeyDown, dtpLunesBreak2Salida.KeyDown, dtpMiercolesBreak2Entrada.KeyDown, dtpMiercolesBreak2Salida.KeyDown, dtpMartesBreak2Entrada.KeyDown, dtpMartesBreak2Salida.KeyDown, dtpJuevesBreak2Entrada.KeyDown, dtpJuevesBreak2Salida.KeyDown, dtpViernesBreak2Entrada.KeyDown, dtpViernesBreak2Salida.KeyDown, dtpSabadoBreak2Entrada.KeyDown, dtpSabadoBreak2Salida.KeyDown
         ' Only NumPad0 to NumPad9 are counted. Digits from the main keyboard row fall to the
         ' branch below.
         If (e.KeyCode >= Keys.NumPad0) And (e.KeyCode <= Keys.NumPad9) Then
