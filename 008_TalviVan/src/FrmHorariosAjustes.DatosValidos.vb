@@ -198,7 +198,7 @@ Partial Public Class FrmHorariosAjustes
             ElseIf CInt(txtMinsMaxToleraRegresaComida_Retardo.Text) = 0 Then
                 MsgBox("Las minutos máximos tolerados para registrar un retardo en el regreso de comida son obligatorios", vbInformation, "Campos obligatorios")
                 txtMinsMaxToleraRegresaComida_Retardo.Focus()
-            ElseIf DatePart(DateInterval.WeekOfYear, mcSeleccionarSemana.SelectionStart) > DatePart(DateInterval.WeekOfYear, Today) And DatePart(DateInterval.Year, mcSeleccionarSemana.SelectionStart) >= DatePart(DateInterval.Year, Today) Then
+            ElseIf mcSeleccionarSemana.SelectionStart.Date.AddDays(1 - DatePart(DateInterval.Weekday, mcSeleccionarSemana.SelectionStart)) > Today.AddDays(1 - DatePart(DateInterval.Weekday, Today)) Then
                 tcConfiguracion.SelectedIndex = 3
                 mcSeleccionarSemana.Focus()
                 MsgBox("La semana seleccionada aún no inicia, debe reducir ese valor", vbInformation, "Datos inválidos")
