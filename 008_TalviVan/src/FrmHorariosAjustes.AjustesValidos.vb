@@ -119,6 +119,8 @@ Partial Public Class FrmHorariosAjustes
 
         End If
 
+        Me.Cursor = Cursors.Default
+
         ' False when strTipoDeHorario matches none of the three types.
         Return blnResultado
 
@@ -139,7 +141,7 @@ Partial Public Class FrmHorariosAjustes
 
             ' With -1 the filter stays empty, so every settings row is copied.
             If pIdEmpleadoRegistrado <> -1 Then
-                p_strFiltro = "(IdTurno = 0 AND IdEmpleado = " & pIdEmpleadoRegistrado & ") OR (IdTurno = " & pIdEmpleadoRegistrado & " AND IdEmpleado = 0) OR (IdTurno <> 0 AND IdEmpleado = " & pIdEmpleadoRegistrado
+                p_strFiltro = "(IdTurno = 0 AND IdEmpleado = " & pIdEmpleadoRegistrado & ") OR (IdTurno <> 0 AND IdEmpleado = 0) OR (IdTurno <> 0 AND IdEmpleado = " & pIdEmpleadoRegistrado & ")"
             End If
 
             ' ToTable makes a separate copy, so the form values written below never reach
