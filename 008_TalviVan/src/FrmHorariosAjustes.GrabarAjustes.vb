@@ -87,10 +87,9 @@ Partial Public Class FrmHorariosAjustes
                             strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(1903649956, 1578516984, 1293714791) & intCveTurno
                             strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(377783091, 1578516988, 1293714785) & intIdHorarioDetalleAuxiliarAjustes
                             strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(932962010, 1578516976, 1293714785) & intIdTipoDeDeterminanteDeTurno
-                            ' This assumes the current culture prints dtFechaAjuste day first, as
-                            ' dd/MM/yyyy, where characters 0-1 are the day, 3-4 the month and 6-9
-                            ' the year. A month-first culture swaps day and month.
-                            strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(1308468371, 1578516982, 1293714787) & Format(New Date(Convert.ToInt32(dtFechaAjuste.ToString().Substring(6, 4)), Convert.ToInt32(dtFechaAjuste.ToString().Substring(3, 2)), Convert.ToInt32(dtFechaAjuste.ToString().Substring(0, 2))), ResourceTextDecoder3.FetchEmbeddedText(397589827, 1578516744, 1293714759)) & ResourceTextDecoder3.FetchEmbeddedText(260736428, 1578516746, 1293714791)
+                            ' Only the date part of dtFechaAjuste is kept, taken from its year,
+                            ' month and day.
+                            strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(1308468371, 1578516982, 1293714787) & Format(New Date(dtFechaAjuste.Year, dtFechaAjuste.Month, dtFechaAjuste.Day), ResourceTextDecoder3.FetchEmbeddedText(397589827, 1578516744, 1293714759)) & ResourceTextDecoder3.FetchEmbeddedText(260736428, 1578516746, 1293714791)
                             strCondicion &= ResourceTextDecoder3.FetchEmbeddedText(1674698351, 1578516736, 1293714787)
                             Ejecutar_Afectacion(strCondicion, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceTextDecoder3.FetchEmbeddedText(715351799, 1578516740, 1293714785), True)
                             ' Clear the statement so the next matching turno does not append to
@@ -108,19 +107,25 @@ Partial Public Class FrmHorariosAjustes
                             If (intHoraInicio = 1 And intHoraFin = 2) Or (intHoraInicio = 0 And intHoraFin = 0) Then
                                 ' In VB these locals keep their value from the previous turno when
                                 ' declared without an initializer inside the loop, so a lookup
-                                ' below that returns no rows reuses the last turno's time, or the
-                                ' default Date on the first pass.
+                                ' below that returns no rows skips the exit rewrite for this turno.
                                 Dim dtHoraInicio As Date
                                 Dim dtFechaSalida As Date
                                 Dim dtHoraSalida As Date
+                                Dim blnEncontrado As Boolean = False
 
                                 For Each drDia As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(1919999861, 1578518086, 1293714731) & Mid(Format(dtFechaAjuste, ResourceTextDecoder3.FetchEmbeddedText(1471724587, 1578518134, 1293714805)), 1, 8) & ResourceTextDecoder3.FetchEmbeddedText(675214821, 1578519320, 1293715447), ResourceTextDecoder3.FetchEmbeddedText(1681769477, 1578519320, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(475049822, 1578519320, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1539542552, 1578519320, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                     strParametroEstado = CStr(drDia(ResourceTextDecoder3.FetchEmbeddedText(1723975326, 1578519326, 1293714787)))
+                                    blnEncontrado = True
                                 Next
+                                If Not blnEncontrado Then Continue For
+                                blnEncontrado = False
 
                                 For Each drHoraInicio As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(1529552815, 1578519286, 1293714829) & strParametroEstado & ResourceTextDecoder3.FetchEmbeddedText(84291377, 1578519044, 1293714763) & intIdHorarioDetalleAuxiliarAjustes & ResourceTextDecoder3.FetchEmbeddedText(1721921973, 1578519154, 1293714731), ResourceTextDecoder3.FetchEmbeddedText(1020797622, 1578519154, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(982032061, 1578519154, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1515086325, 1578519154, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                     dtHoraInicio = CDate(drHoraInicio(ResourceTextDecoder3.FetchEmbeddedText(31584824, 1578518940, 1293714815)))
+                                    blnEncontrado = True
                                 Next
+                                If Not blnEncontrado Then Continue For
+                                blnEncontrado = False
 
                                 Dim dtFechaBase As Date = dtFechaAjuste
                                 Dim strHoraInicio As String = dtHoraInicio.Hour & ResourceTextDecoder3.FetchEmbeddedText(178299062, 1578518920, 1293714793)
@@ -132,15 +137,23 @@ Partial Public Class FrmHorariosAjustes
                                 If intHoraInicio = 1 And intHoraFin = 2 Then
                                     For Each drFechaSalida As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(181175434, 1578519000, 1293714763) & Mid(Format(dtFechaAjuste, ResourceTextDecoder3.FetchEmbeddedText(220950388, 1578518984, 1293714805)), 1, 8) & ResourceTextDecoder3.FetchEmbeddedText(1495093601, 1578519026, 1293714815), ResourceTextDecoder3.FetchEmbeddedText(576311952, 1578519026, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1727084997, 1578519026, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(2070601579, 1578519026, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                         dtFechaSalida = CDate(drFechaSalida(ResourceTextDecoder3.FetchEmbeddedText(1936043926, 1578519008, 1293714795)))
+                                        blnEncontrado = True
                                     Next
+                                    If Not blnEncontrado Then Continue For
+                                    blnEncontrado = False
 
                                     For Each drEstado As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(870303076, 1578518878, 1293714731) & Mid(Format(dtFechaSalida, ResourceTextDecoder3.FetchEmbeddedText(1192284371, 1578518862, 1293714805)), 1, 8) & ResourceTextDecoder3.FetchEmbeddedText(482799298, 1578520304, 1293715447), ResourceTextDecoder3.FetchEmbeddedText(1608604493, 1578520304, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1499197076, 1578520304, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(869079895, 1578520304, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                         strUltimoEstado = CStr(drEstado(ResourceTextDecoder3.FetchEmbeddedText(1944012002, 1578520310, 1293714787)))
+                                        blnEncontrado = True
                                     Next
+                                    If Not blnEncontrado Then Continue For
+                                    blnEncontrado = False
 
                                     For Each drHoraSalida As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(749453230, 1578520012, 1293714819) & strUltimoEstado & ResourceTextDecoder3.FetchEmbeddedText(571544836, 1578519834, 1293714763) & intIdHorarioDetalleAuxiliarAjustes & ResourceTextDecoder3.FetchEmbeddedText(745140941, 1578519880, 1293714731), ResourceTextDecoder3.FetchEmbeddedText(810946415, 1578519880, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1284032708, 1578519880, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(2021971643, 1578519880, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                         dtHoraSalida = CDate(drHoraSalida(ResourceTextDecoder3.FetchEmbeddedText(2093257180, 1578519924, 1293714809)))
+                                        blnEncontrado = True
                                     Next
+                                    If Not blnEncontrado Then Continue For
 
                                     Dim CveAjusteSalida As String = String.Empty
                                     Dim NombreAjusteSalida As String = String.Empty
@@ -162,11 +175,16 @@ Partial Public Class FrmHorariosAjustes
                                     dtFechaSalida = dtFechaAjuste
                                     For Each drEstado As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(111708757, 1578521278, 1293714731) & Mid(Format(dtFechaSalida, ResourceTextDecoder3.FetchEmbeddedText(2031130511, 1578521262, 1293714805)), 1, 8) & ResourceTextDecoder3.FetchEmbeddedText(14325285, 1578520656, 1293715447), ResourceTextDecoder3.FetchEmbeddedText(369118721, 1578520656, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1309837579, 1578520656, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1599501716, 1578520656, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                         strUltimoEstado = CStr(drEstado(ResourceTextDecoder3.FetchEmbeddedText(367813875, 1578520662, 1293714787)))
+                                        blnEncontrado = True
                                     Next
+                                    If Not blnEncontrado Then Continue For
+                                    blnEncontrado = False
 
                                     For Each drHoraSalida As DataRow In Obtener_dsDeSQL(ResourceTextDecoder3.FetchEmbeddedText(13799611, 1578522412, 1293714819) & strUltimoEstado & ResourceTextDecoder3.FetchEmbeddedText(2094464992, 1578522490, 1293714763) & intIdHorarioDetalleAuxiliarAjustes & ResourceTextDecoder3.FetchEmbeddedText(852687864, 1578522280, 1293714731), ResourceTextDecoder3.FetchEmbeddedText(445710806, 1578522280, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(1487853732, 1578522280, 1293714789), ResourceTextDecoder3.FetchEmbeddedText(940354935, 1578522280, 1293714789), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
                                         dtHoraSalida = CDate(drHoraSalida(ResourceTextDecoder3.FetchEmbeddedText(637912574, 1578522324, 1293714809)))
+                                        blnEncontrado = True
                                     Next
+                                    If Not blnEncontrado Then Continue For
 
                                     Dim CveAjusteSalida As String = String.Empty
                                     Dim NombreAjusteSalida As String = String.Empty
