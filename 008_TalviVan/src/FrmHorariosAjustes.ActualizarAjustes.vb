@@ -182,12 +182,12 @@ Partial Public Class FrmHorariosAjustes
                 For intTurno As Integer = 1 To p_arTurnos.GetLength(0) - 1
                     If _vistaTurnos(intFila)(ResourceTextDecoder3.FetchEmbeddedText(736278230, 1578507684, 1293714757)) = p_arTurnos(intTurno) Then
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1986180618, 1578507746, 1293714779)
-                        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2053755424, 1578507614, 1293714729) & txtMinsAnterioresHoraTurnoEntrada.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(98769554, 1578507408, 1293714727) & txtMinsAnterioresHoraTurnoSalida.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(373285140, 1578507476, 1293714721) & txtMinsPosterioresHoraTurnoSalida.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(420033340, 1578507274, 1293714723) & txtMinsAnterioresHoraComidaEntrada.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(1399290932, 1578507330, 1293714733) & txtMinsPosterioresHoraComidaEntrada.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(620977159, 1578525624, 1293714723) & txtMinsPosterioresHoraComidaSalida.Text &
+                        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(2053755424, 1578507614, 1293714729) & TextoNumericoSQL(txtMinsAnterioresHoraTurnoEntrada.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(98769554, 1578507408, 1293714727) & TextoNumericoSQL(txtMinsAnterioresHoraTurnoSalida.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(373285140, 1578507476, 1293714721) & TextoNumericoSQL(txtMinsPosterioresHoraTurnoSalida.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(420033340, 1578507274, 1293714723) & TextoNumericoSQL(txtMinsAnterioresHoraComidaEntrada.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(1399290932, 1578507330, 1293714733) & TextoNumericoSQL(txtMinsPosterioresHoraComidaEntrada.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(620977159, 1578525624, 1293714723) & TextoNumericoSQL(txtMinsPosterioresHoraComidaSalida.Text) &
                             ResourceTextDecoder3.FetchEmbeddedText(1664440607, 1578525654, 1293714763) & IIf(chkAplicarComidaAbierta.Checked, 1, 0)
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(860499669, 1578525456, 1293714783)
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(550928182, 1578525514, 1293714735)
@@ -198,16 +198,16 @@ Partial Public Class FrmHorariosAjustes
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1623713358, 1578525388, 1293714785)
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(769567457, 1578525206, 1293714783)
                         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1415281719, 1578525272, 1293714775) & IIf(chkAplicarCriterios.Checked, ResourceTextDecoder3.FetchEmbeddedText(848156931, 1578525276, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(968004411, 1578525264, 1293714785)) &
-                            ResourceTextDecoder3.FetchEmbeddedText(506929830, 1578525308, 1293714809) & txtHrExSenDE.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(1776113237, 1578525084, 1293714757) & txtHrExSenHASTA.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(71019011, 1578525062, 1293714815) & txtHrExDobDE.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(1491540872, 1578525094, 1293714757) & txtHrExDobHASTA.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(12152090, 1578525120, 1293714815) & txtHrExTriDE.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(704130811, 1578525152, 1293714757) & txtHrExTriHASTA.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(356392504, 1578524968, 1293714781) & txtMaximoHorasExtrasEnUnDia.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(2069348475, 1578525032, 1293714725) & txtMaximoHorasExtrasEnUnPeriodo.Text &
-                            ResourceTextDecoder3.FetchEmbeddedText(1328787877, 1578524832, 1293714733) & cmbIncidenciaHorasExtrasExcedentes.Text.Trim.ToUpper &
-                            ResourceTextDecoder3.FetchEmbeddedText(958458622, 1578524922, 1293714767) & txtMinsHE_Multiplos.Text &
+                            ResourceTextDecoder3.FetchEmbeddedText(506929830, 1578525308, 1293714809) & TextoNumericoSQL(txtHrExSenDE.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(1776113237, 1578525084, 1293714757) & TextoNumericoSQL(txtHrExSenHASTA.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(71019011, 1578525062, 1293714815) & TextoNumericoSQL(txtHrExDobDE.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(1491540872, 1578525094, 1293714757) & TextoNumericoSQL(txtHrExDobHASTA.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(12152090, 1578525120, 1293714815) & TextoNumericoSQL(txtHrExTriDE.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(704130811, 1578525152, 1293714757) & TextoNumericoSQL(txtHrExTriHASTA.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(356392504, 1578524968, 1293714781) & TextoNumericoSQL(txtMaximoHorasExtrasEnUnDia.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(2069348475, 1578525032, 1293714725) & TextoNumericoSQL(txtMaximoHorasExtrasEnUnPeriodo.Text) &
+                            ResourceTextDecoder3.FetchEmbeddedText(1328787877, 1578524832, 1293714733) & cmbIncidenciaHorasExtrasExcedentes.Text.Trim.ToUpper.Replace("'", "''") &
+                            ResourceTextDecoder3.FetchEmbeddedText(958458622, 1578524922, 1293714767) & TextoNumericoSQL(txtMinsHE_Multiplos.Text) &
                             ResourceTextDecoder3.FetchEmbeddedText(965504325, 1578524700, 1293714759) & IIf(chkHrExAntesHET.Checked, ResourceTextDecoder3.FetchEmbeddedText(178181649, 1578524688, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(710397792, 1578524692, 1293714785)) &
                             ResourceTextDecoder3.FetchEmbeddedText(671626937, 1578524716, 1293714765) & IIf(chkHrExDespuesHST.Checked, ResourceTextDecoder3.FetchEmbeddedText(2038757360, 1578524704, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(982635072, 1578524708, 1293714785)) &
                             ResourceTextDecoder3.FetchEmbeddedText(521406348, 1578524798, 1293714767) & IIf(chkHrExComidaNoReg.Checked, ResourceTextDecoder3.FetchEmbeddedText(366894124, 1578524786, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(2142817563, 1578524790, 1293714785)) &
@@ -291,16 +291,16 @@ Partial Public Class FrmHorariosAjustes
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1896206356, 1578528258, 1293714785)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1576843775, 1578528332, 1293714783)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1943137628, 1578528324, 1293714797)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(507386545, 1578528366, 1293714815) & txtHrExSenDE.Text & ResourceTextDecoder3.FetchEmbeddedText(76180826, 1578528352, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1257328197, 1578528128, 1293714757) & txtHrExSenHASTA.Text & ResourceTextDecoder3.FetchEmbeddedText(680220593, 1578528130, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(169183640, 1578528172, 1293714815) & txtHrExDobDE.Text.Trim.ToUpper & ResourceTextDecoder3.FetchEmbeddedText(77716971, 1578528174, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(882293773, 1578528206, 1293714757) & txtHrExDobHASTA.Text & ResourceTextDecoder3.FetchEmbeddedText(762892089, 1578528192, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1951046951, 1578528234, 1293714815) & txtHrExTriDE.Text & ResourceTextDecoder3.FetchEmbeddedText(1588436214, 1578528236, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1201344685, 1578528012, 1293714757) & txtHrExTriHASTA.Text & ResourceTextDecoder3.FetchEmbeddedText(1977373211, 1578528014, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1716348354, 1578528086, 1293714781) & txtMaximoHorasExtrasEnUnDia.Text & ResourceTextDecoder3.FetchEmbeddedText(473335337, 1578528072, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1831151791, 1578527880, 1293714725) & txtMaximoHorasExtrasEnUnPeriodo.Text & ResourceTextDecoder3.FetchEmbeddedText(1827906885, 1578527882, 1293714791)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(474245357, 1578527938, 1293714733) & cmbIncidenciaHorasExtrasExcedentes.Text.Trim.ToUpper & ResourceTextDecoder3.FetchEmbeddedText(799746457, 1578527942, 1293714785)
-        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1618314699, 1578527774, 1293714765) & txtMinsHE_Multiplos.Text & ResourceTextDecoder3.FetchEmbeddedText(1923097565, 1578527760, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(507386545, 1578528366, 1293714815) & TextoNumericoSQL(txtHrExSenDE.Text) & ResourceTextDecoder3.FetchEmbeddedText(76180826, 1578528352, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1257328197, 1578528128, 1293714757) & TextoNumericoSQL(txtHrExSenHASTA.Text) & ResourceTextDecoder3.FetchEmbeddedText(680220593, 1578528130, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(169183640, 1578528172, 1293714815) & TextoNumericoSQL(txtHrExDobDE.Text.Trim.ToUpper) & ResourceTextDecoder3.FetchEmbeddedText(77716971, 1578528174, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(882293773, 1578528206, 1293714757) & TextoNumericoSQL(txtHrExDobHASTA.Text) & ResourceTextDecoder3.FetchEmbeddedText(762892089, 1578528192, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1951046951, 1578528234, 1293714815) & TextoNumericoSQL(txtHrExTriDE.Text) & ResourceTextDecoder3.FetchEmbeddedText(1588436214, 1578528236, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1201344685, 1578528012, 1293714757) & TextoNumericoSQL(txtHrExTriHASTA.Text) & ResourceTextDecoder3.FetchEmbeddedText(1977373211, 1578528014, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1716348354, 1578528086, 1293714781) & TextoNumericoSQL(txtMaximoHorasExtrasEnUnDia.Text) & ResourceTextDecoder3.FetchEmbeddedText(473335337, 1578528072, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1831151791, 1578527880, 1293714725) & TextoNumericoSQL(txtMaximoHorasExtrasEnUnPeriodo.Text) & ResourceTextDecoder3.FetchEmbeddedText(1827906885, 1578527882, 1293714791)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(474245357, 1578527938, 1293714733) & cmbIncidenciaHorasExtrasExcedentes.Text.Trim.ToUpper.Replace("'", "''") & ResourceTextDecoder3.FetchEmbeddedText(799746457, 1578527942, 1293714785)
+        strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1618314699, 1578527774, 1293714765) & TextoNumericoSQL(txtMinsHE_Multiplos.Text) & ResourceTextDecoder3.FetchEmbeddedText(1923097565, 1578527760, 1293714791)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(111584509, 1578527794, 1293714759) & IIf(chkHrExAntesHET.Checked, ResourceTextDecoder3.FetchEmbeddedText(973307189, 1578527798, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(397302339, 1578527786, 1293714785)) & ResourceTextDecoder3.FetchEmbeddedText(2124441971, 1578527790, 1293714785)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1251521558, 1578527812, 1293714755) & IIf(chkHrExDespuesHST.Checked, ResourceTextDecoder3.FetchEmbeddedText(1635829298, 1578527864, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(1917811359, 1578527868, 1293714785)) & ResourceTextDecoder3.FetchEmbeddedText(6889706, 1578527856, 1293714785)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(1742494373, 1578529672, 1293714765) & IIf(chkHrExComidaNoReg.Checked, ResourceTextDecoder3.FetchEmbeddedText(1704124690, 1578529676, 1293714785), ResourceTextDecoder3.FetchEmbeddedText(2082253442, 1578529664, 1293714785)) & ResourceTextDecoder3.FetchEmbeddedText(856311651, 1578529668, 1293714785)
@@ -369,6 +369,15 @@ Partial Public Class FrmHorariosAjustes
         strFin = strSentenciaUPDATEAjustes
 
         Return strFin
+    End Function
+
+    Private Shared Function TextoNumericoSQL(ByVal pTexto As String) As String
+        If String.IsNullOrWhiteSpace(pTexto) Then Return pTexto
+        Dim decValor As Decimal
+        If Not Decimal.TryParse(pTexto, System.Globalization.NumberStyles.AllowLeadingWhite Or System.Globalization.NumberStyles.AllowTrailingWhite Or System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, decValor) Then
+            Throw New ArgumentException("Valor numérico no válido: " & pTexto)
+        End If
+        Return pTexto
     End Function
 End Class
 End Namespace
