@@ -176,9 +176,9 @@ Partial Public Class FrmHorariosAjustes
                 ' Checked takes the column value as a Boolean. A DBNull or text that cannot be
                 ' converted throws InvalidCastException.
                 chkAplicarTurnoDoble.Checked = dvDatosTurnoDoble(0).Item(ResourceTextDecoder3.FetchEmbeddedText(510531637, 1578618102, 1293714753))
-                ' The stored value is a total in minutes. Math.Round rounds to the nearest whole
-                ' hour and does not truncate, so 75 / 60 = 1.25 gives 1 hour.
-                nupHorasTD.Value = Math.Round(dvDatosTurnoDoble(0).Item(ResourceTextDecoder3.FetchEmbeddedText(198661438, 1578617912, 1293714759)) / 60)
+                ' The stored value is a total in minutes. Math.Floor keeps only the whole hours
+                ' and drops the remainder, so 75 / 60 = 1.25 gives 1 hour.
+                nupHorasTD.Value = Math.Floor(dvDatosTurnoDoble(0).Item(ResourceTextDecoder3.FetchEmbeddedText(198661438, 1578617912, 1293714759)) / 60)
                 ' This reads the same total-minutes column again and subtracts the hours already
                 ' placed in nupHorasTD, so it must stay after the line above. For 75 minutes: the
                 ' hours become 1 and the minutes become 75 - 60 = 15.
