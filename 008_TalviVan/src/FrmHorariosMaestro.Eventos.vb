@@ -79,13 +79,13 @@ Partial Public Class FrmHorariosMaestro
 
         _dataSet = Obtener_dsDeSQL(strSql, NOM_BD_INTERFAZ & ".DBO." & HorariosMaestrosNombres.HorariosMaestros, NOM_BD_INTERFAZ & "." & HorariosMaestrosNombres.HorariosMaestros, HorariosMaestrosNombres.HorariosMaestros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
-        _horariosView = New DataView(_dataSet.Tables(0), NOM_BD_INTERFAZ & "." & HorariosMaestrosNombres.HorariosMaestros, NOM_BD_INTERFAZ & "." & HorariosMaestrosNombres.HorariosMaestros, System.Data.DataViewRowState.CurrentRows)
+        _horariosView = New DataView(_dataSet.Tables(0), String.Empty, String.Empty, System.Data.DataViewRowState.CurrentRows)
 
         dgvHorariosMaestro.DataSource = _horariosView
 
         ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvHorariosMaestro, HorariosMaestrosNombres.HorariosMaestros)
 
-        tsslNumeroDeRegistros.Text = Format(dgvHorariosMaestro.RowCount, " Registros ")
+        tsslNumeroDeRegistros.Text = Format(dgvHorariosMaestro.RowCount, "#,##0") & " Registros "
 
         'Si el datagrid está vacio
         If dgvHorariosMaestro.RowCount = 0 Then
@@ -175,6 +175,7 @@ Partial Public Class FrmHorariosMaestro
                 forma.IniciarForma()
                 forma.ShowDialog()
                 forma.Close()
+                forma.Dispose()
             End If
         End If
 
@@ -223,6 +224,7 @@ Partial Public Class FrmHorariosMaestro
                 forma.IniciarForma()
                 forma.ShowDialog()
                 forma.Close()
+                forma.Dispose()
             End If
         End If
 
@@ -293,6 +295,7 @@ Partial Public Class FrmHorariosMaestro
                 forma.IniciarForma()
                 forma.ShowDialog()
                 forma.Close()
+                forma.Dispose()
             End If
         End If
 
@@ -316,7 +319,9 @@ Partial Public Class FrmHorariosMaestro
         dgvHorariosMaestro.Focus()
         ' Unlike HandleNormalNewClick, this reselects the last row explicitly, although
         ' RefrescaDataSet already does so when rows exist.
-        dgvHorariosMaestro.CurrentCell = dgvHorariosMaestro(dgvHorariosMaestro.Columns(HorariosMaestrosColumnas.IdHorarioMaestro).Index, dgvHorariosMaestro.RowCount - 1)
+        If dgvHorariosMaestro.RowCount > 0 Then
+            dgvHorariosMaestro.CurrentCell = dgvHorariosMaestro(dgvHorariosMaestro.Columns(HorariosMaestrosColumnas.IdHorarioMaestro).Index, dgvHorariosMaestro.RowCount - 1)
+        End If
 
         ColorearGRILLA(dgvHorariosMaestro, System.Drawing.Color.White, System.Drawing.Color.Lavender)
     End Sub
