@@ -94,7 +94,7 @@ Partial Public Class FrmHorariosMaestro
 
         _copiedScheduleName = dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1655296842, 1921255601, 225288648), dgvHorariosMaestro.CurrentRow.Index).Value
 
-        Dim parametros As String = _copiedScheduleName & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
+        Dim parametros As String = CStr(_copiedScheduleName).Replace("'", "''") & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
 
         Dim CantidadDeFilasAfectadas As Integer = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1335757830, 1921255449, 225288522) & parametros & ResourceStringKeeper.GetDecodedText(1542722169, 1921255537, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(812077999, 1921255541, 225288642), True)
 
@@ -165,13 +165,13 @@ Partial Public Class FrmHorariosMaestro
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringKeeper.GetDecodedText(1874677582, 1921258519, 225288642)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(350930588, 1921258609, 225288668)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(346939003, 1921258611, 225288644) & _copiedScheduleName & ResourceStringKeeper.GetDecodedText(1137718659, 1921258565, 225288660)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(346939003, 1921258611, 225288644) & CStr(_copiedScheduleName).Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1137718659, 1921258565, 225288660)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(809170389, 1921258925, 225288670)
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(2060220427, 1921258903, 225288700)).ToString & ResourceStringKeeper.GetDecodedText(1220293990, 1921258987, 225288642)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1098651676, 1921258989, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(2116912827, 1921258949, 225288686)).ToString.Trim & ResourceStringKeeper.GetDecodedText(1136005653, 1921258971, 225288640)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1098651676, 1921258989, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(2116912827, 1921258949, 225288686)).ToString.Trim.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1136005653, 1921258971, 225288640)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(1182541727, 1921258755, 225288702)).ToString & ResourceStringKeeper.GetDecodedText(1380008164, 1921258759, 225288642)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(618110219, 1921258777, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(1733995005, 1921258879, 225288672)).ToString.Trim & ResourceStringKeeper.GetDecodedText(2094080928, 1921258869, 225288640)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(618110219, 1921258777, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(1733995005, 1921258879, 225288672)).ToString.Trim.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(2094080928, 1921258869, 225288640)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1061590813, 1921258871, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(195031557, 1921258845, 225288656)).ToString & ResourceStringKeeper.GetDecodedText(2023477692, 1921258835, 225288640)
 
                 Dim timeFechaInicio As Date = Date.Parse(_hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(975160586, 1921259145, 225288672)).ToString)
@@ -190,8 +190,8 @@ Partial Public Class FrmHorariosMaestro
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1128536404, 1921259321, 225288594)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1810483650, 1921259277, 225288658)
 
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1892186106, 1921259279, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(222483517, 1921259367, 225288686)).ToString.Trim & ResourceStringKeeper.GetDecodedText(32640753, 1921259389, 225288640)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(2092795594, 1921259391, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(1282724355, 1921259353, 225288668)).ToString.Trim & ResourceStringKeeper.GetDecodedText(1691979389, 1921259359, 225288640)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1892186106, 1921259279, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(222483517, 1921259367, 225288686)).ToString.Trim.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(32640753, 1921259389, 225288640)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(2092795594, 1921259391, 225288644) & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(1282724355, 1921259353, 225288668)).ToString.Trim.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1691979389, 1921259359, 225288640)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1036273084, 1921259351, 225288654)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(64016830, 1921255587, 225288650)
 
