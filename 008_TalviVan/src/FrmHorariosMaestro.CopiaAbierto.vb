@@ -31,8 +31,8 @@ Partial Public Class FrmHorariosMaestro
 
         Dim Err = 0
         ' Earlier copy rows are deleted before the new copy is saved. Single quotes are doubled so
-        ' a name with an apostrophe stays inside the SQL literal.
-        Err = Ejecutar_Afectacion("Delete from HorariosMaestroDetalles_Copia where idUsuario = '" & nombreCopia.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(1575224700, 1921259709, 225288642), True)
+        ' a value with an apostrophe stays inside the SQL literal.
+        Err = Ejecutar_Afectacion("Delete from HorariosMaestroDetalles_Copia where idUsuario = '" & CStr(gl_Ad.idUsuario).Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(1575224700, 1921259709, 225288642), True)
         'mandamos lanzar esta por seguridad
         If Err > 0 Then
             ' A positive return from the delete is appended to the name, so a return of 2 gives a
