@@ -193,9 +193,9 @@ Partial Public Class FrmHorariosNormales
                                                                               cmbAplicaTurno.SelectedIndexChanged,
                                                                               cmbDiaSalidaComida.SelectedIndexChanged,
                                                                               cmbDiaEntradaComida.SelectedIndexChanged
-        ' This runs only when the combo that fired shows "SI". The lunch controls then follow
+        ' This runs when the combo that fired shows "SI" or is cmbAplicaComida. The lunch controls then follow
         ' cmbAplicaComida, and a "NO" there disables them.
-        If sender.Text.ToString.ToUpper = "SI" Then
+        If sender Is cmbAplicaComida OrElse sender.Text.ToString.ToUpper = "SI" Then
             If cmbAplicaComida.Text = "SI" Then
                 cmbDiaEntradaComida.Enabled = True
                 dtpEntradaComida.Enabled = True
@@ -295,12 +295,12 @@ Partial Public Class FrmHorariosNormales
             ' sort after "10".
             Dim tmp_strSQL As String = "Select Cast(MAX(Cast(cve_horario as bigint)) as int) as ID From Horario_Cat"
             _detailsDataSet = Obtener_dsDeSQL(tmp_strSQL, "DtsHorario_Cat", "dt_registros_encontrados", True, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-            If _detailsDataSet.Tables(0).Rows.Count > 0 Then
+            If _detailsDataSet.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(_detailsDataSet.Tables(0).Rows(0).Item("ID")) Then
                 ' The next ID is the current maximum plus one, for example 41 gives 42.
                 Dim siguienteId As Integer = Convert.ToUInt32(_detailsDataSet.Tables(0).Rows(0).Item("ID")) + 1
                 lblID.Text = siguienteId
             Else
-                ' 1 is used only when the query returns no rows at all.
+                ' 1 is used when the query returns no rows or no maximum.
                 lblID.Text = 1
             End If
         End If
