@@ -9,6 +9,7 @@ Partial Public Class FrmHorariosNormales
     ''' </summary>
     Public Sub RefrescaDataSet()
         Me.Cursor = Cursors.WaitCursor
+        Try
         ' The view is cleared before the query runs. If the load throws, the field stays Nothing
         ' rather than holding the previous company's rows.
         _horarioView = Nothing
@@ -65,8 +66,7 @@ Partial Public Class FrmHorariosNormales
         Else
             Me.dgvHorariosNormales.TabStop = True
             ' This assumes Tables(4) has at least one row whenever the filtered view of Tables(0)
-            ' is not empty. If it has none, Rows(0) throws and the method exits with the wait
-            ' cursor still set.
+            ' is not empty. If it has none, Rows(0) throws and the method exits by exception.
             Me.txtHorario.Text = CatalogTables.Tables(4).Rows(0)(ResourceStringDecoder52.Decode(1401938048, 458389309, 1887239675)).ToString.Trim
         End If
 
@@ -82,7 +82,9 @@ Partial Public Class FrmHorariosNormales
         ' the grid is bound to at this moment.
         Me.tsslNumeroDeElementos.Text = Format(Me.dgvHorariosNormales.RowCount, ResourceStringDecoder52.Decode(1326054129, 458389281, 1887239665))
 
+        Finally
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     ''' <summary>
