@@ -54,10 +54,10 @@ Partial Public Class FrmHorariosPorHoras
     Public Sub PoblarTablaDelServidor()
         Dim drtb As DataRow
         '-------------------------------------------------------------------
-        If _scheduleView(0).Item("IndexActivo21051117") = "True" Then
+        If _scheduleView.Count > 0 AndAlso _scheduleView(0).Item("IndexActivo21051117") = "True" Then
             LblStatusHorarioMaestro.Text = "Activo"
             LblStatusHorarioMaestroPic.Image = My.Resources.accept
-        ElseIf _scheduleView(0).Item("IndexActivo21051004") = "False" Then
+        ElseIf _scheduleView.Count > 0 AndAlso _scheduleView(0).Item("IndexActivo21051117") = "False" Then
             LblStatusHorarioMaestro.Text = "Horario Inactivo"
             LblStatusHorarioMaestroPic.Image = My.Resources.decline
         End If
@@ -108,7 +108,7 @@ Partial Public Class FrmHorariosPorHoras
         _scheduleTable.AcceptChanges()
         ' After the loop drtb is the last row added, so the label shows the id of the final view
         ' row.
-        lblID.Text = drtb("intId").ToString
+        If drtb IsNot Nothing Then lblID.Text = drtb("intId").ToString
         Call RelacionarTablaConDGV()
         ' The sum is calculated after the grid is bound, so it reads the freshly loaded rows.
         Call CalcularSumaHorasLaborales()
