@@ -114,7 +114,7 @@ Partial Public Class FrmHorariosPorHoras
         End If
         ' The name is upper-cased and single quotes are doubled, so a name like O'HARA becomes
         ' 'O''HARA' and the filter expression stays valid.
-        If CInt(_dataSetHorarios.Tables(1).Compute("count(IdHorarioMaestro)", "Horario = '" & txtHorario.Text.Trim.ToUpper().Replace("'", "''") & "'")) > 0 Then
+        If CInt(_dataSetHorarios.Tables(1).Compute("count(IdHorarioMaestro)", "Horario = '" & txtHorario.Text.Trim.ToUpper().Replace("'", "''") & "'" & If(strModo = "Edicion", " AND IdHorarioMaestro <> " & intIdHorarioMaestro, ""))) > 0 Then
             MsgBox("El nombre asignado a este nuevo horario ya está ocupado, por favor defina un nombre o escriba de manera distinta '" & txtHorario.Text.Trim.ToUpper() & "'" & " (No importa el uso de mayúsculas o minúsculas)", MsgBoxStyle.Information, "Validación") : txtHorario.Focus() : Exit Function
         End If
         ' Events already tied to this schedule id block the save.
