@@ -320,7 +320,7 @@ Partial Public Class FrmHorariosPorHoras
     ''' below.
     ''' </summary>
     Private Sub HandleGridKeyActions(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvHorariosPorHoras.KeyDown
-        If e.Shift And e.Alt And e.Shift Then
+        If e.Shift And e.Alt And e.Control Then
             VerTodasColumnasDelGrid(dgvHorariosPorHoras)
         End If
         If e.Control And e.KeyCode = Keys.Up Then
@@ -346,12 +346,14 @@ Partial Public Class FrmHorariosPorHoras
         If e.KeyCode = Keys.Delete Then
             e.Handled = True
             If strModo = ResourceDecoder13.DecryptResource13(1549861266, 968508950, 1468737130) Or strModo = ResourceDecoder13.DecryptResource13(957872545, 968508928, 1468737130) Then Exit Sub
+            dgvHorariosPorHoras.AccessibleDescription = ResourceDecoder13.DecryptResource13(1207718229, 968509020, 1468737134)
             dgvHorariosPorHoras.Rows.Remove(dgvHorariosPorHoras.CurrentRow)
             PoblarTablaTemporalCapturada()
             RelacionarTablaConDGV()
             If dgvHorariosPorHoras.RowCount > 0 Then
                 dgvHorariosPorHoras.CurrentCell = dgvHorariosPorHoras.Item(ResourceDecoder13.DecryptResource13(1984417256, 968508968, 1468737104), 0)
             End If
+            dgvHorariosPorHoras.AccessibleDescription = ResourceDecoder13.DecryptResource13(1640502256, 968509028, 1468737144)
             CalcularSumaHorasLaborales()
             cmbDiaEntradaTurno.Focus()
         End If
