@@ -79,6 +79,13 @@ Partial Public Class FrmHorariosPorHoras
 
     Private Sub ShowTable5Notice(sender As Object, e As EventArgs) Handles tsslFechaRegistro.Click
 
+        Try
+            If Me._dataSetHorarios.Tables(5).Rows.Count < 0 Then Exit Try
+        Catch ex As Exception
+            MsgBox("Inicie Sesion", MsgBoxStyle.Information, "TalviVan")
+            Exit Sub
+        End Try
+
         ' Table 5 holds the creation date of the selected record, and an empty table means nothing
         ' is selected.
         If Me._dataSetHorarios.Tables(5).Rows.Count = 0 Then
