@@ -133,9 +133,9 @@ Partial Public Class FrmHorariosRotativos
   End Sub
 
   Private Sub HandleKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-    ' Fires on any key pressed while Ctrl and Alt are held, and does not stop the Escape check
+    ' Fires on any key pressed while Ctrl, Alt and Shift are held, and does not stop the Escape check
     ' below.
-    If e.Control = True And e.Alt = True And e.Control = True Then
+    If e.Control = True And e.Alt = True And e.Shift = True Then
       LanzarFormaDeExcepciones_SCRIPT(EmbeddedStringDecoder.ReadDecodedString(958998851, 1108111555, 1314721343), strUltimoScript)
     End If
     If e.KeyCode = Keys.Escape Then
