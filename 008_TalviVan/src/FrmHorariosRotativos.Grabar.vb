@@ -213,6 +213,7 @@ Partial Public Class FrmHorariosRotativos
         End If
         ' This also restores the cursor when the adjustment check fails and nothing is saved.
         Me.Cursor = Cursors.Default
+        Me._canNavigate = True
     End Sub
 
     ''' <summary>
