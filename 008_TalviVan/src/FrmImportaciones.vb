@@ -8,6 +8,8 @@ Public Class FrmImportaciones
     Private totalLineas As Integer
     Private horario_P As String
     Private id_Horario As Integer
+    Private rutaArchivo_P As String
+    Private catalogo_P As String
 
     Private dsCombos As DataSet
     Private Sub FrmImportaciones_Load() Handles MyBase.Load
@@ -67,6 +69,9 @@ Public Class FrmImportaciones
             End If
 
             horario_P = cmbHorarios.Text
+            id_Horario = CInt(cmbHorarios.SelectedValue)
+            rutaArchivo_P = Me.txtRutaArchivo.Text.Trim
+            catalogo_P = CatalogoSeleccionado()
 
             Me.tsslPorcentaje.Text = "0 %"
             Me.tspbProgreso.Value = 0
@@ -89,8 +94,8 @@ Public Class FrmImportaciones
     Private Function bgwProceso_DoWork(ByVal worker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs) As Integer
         Try
             Dim vSentenciaSQL As String = String.Empty
-            Dim objFile As New StreamReader(Me.txtRutaArchivo.Text.Trim, System.Text.Encoding.GetEncoding(1252))
-            Dim objCat As New Catalogo(CatalogoSeleccionado())
+            Using objFile As New StreamReader(rutaArchivo_P, System.Text.Encoding.GetEncoding(1252))
+            Dim objCat As New Catalogo(catalogo_P)
             Dim vLinea As String = objFile.ReadLine
 
             While vLinea IsNot Nothing
@@ -309,6 +314,7 @@ Public Class FrmImportaciones
 
                     vLinea = objFile.ReadLine
                     contLineas += 1
+                    worker.ReportProgress(contLineas)
                 End If
             End While
 
@@ -337,6 +343,7 @@ Public Class FrmImportaciones
             End If
 
             Return totalLineas
+            End Using
 
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, "#bgwProceso_DoWork")
@@ -374,7 +381,7 @@ Public Class FrmImportaciones
 
     Private Sub tsbCancelar_Click(sender As Object, e As EventArgs) Handles tsbCancelar.Click
         bgwProceso.CancelAsync()
-        ActivarControles(True)
+        If Not bgwProceso.IsBusy Then ActivarControles(True)
     End Sub
 
     Private Sub bgwProceso_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwProceso.RunWorkerCompleted
