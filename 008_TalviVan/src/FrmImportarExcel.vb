@@ -12,11 +12,12 @@ Public Class FrmImportarExcel
         ' files" entry still allows either.
         Dim stringBusqueda = IIf(importacionTipo = "declaracion", "Archivos de Almacen (*.tempo*)|*.xlsx|Todos los archivos (*.*)|*.*", "Archivos de Almacen Alterno (*.tempo*)|*.xls|Todos los archivos (*.*)|*.*")
         Using openFD As New OpenFileDialog With {.Filter = stringBusqueda}
+            dsImportacion = Nothing
             If openFD.ShowDialog() = DialogResult.OK Then
                 ReadExcelFile(openFD.FileName)
             End If
             TextBox_FileName.Text = openFD.FileName
-            Button_Procesar.Enabled = True
+            Button_Procesar.Enabled = dsImportacion IsNot Nothing
         End Using
     End Sub
 
@@ -34,8 +35,7 @@ Public Class FrmImportarExcel
             End Using
 
         Catch ex As Exception
-            ' If reading fails, dsImportacion keeps its previous value, or Nothing on a first
-            ' attempt.
+            ' If reading fails, dsImportacion stays Nothing, so Procesar stays disabled.
             LanzarFormaDeExcepciones(ex, "Formato Excel")
         End Try
 
