@@ -136,9 +136,9 @@ Public Class FrmInactivacionMasivaDeEmpleados
                   ' Eliminando Usuario de Tempo Nube
                   'Cargar Empleados de Tempo Nube
                   CargarEmpeladosNUBE()
-                  ' This branch looks up the cloud employee by grid column 3, while the other
-                  ' branch uses column 2.
-                  Dim drEmpladoCtp = _clienteEmpleados.Select("Interno = " & dgvInactivarEmpleados.Item(3, Row.Index).Value)
+                  ' This branch looks up the cloud employee by grid column 2, as the other
+                  ' branch does.
+                  Dim drEmpladoCtp = _clienteEmpleados.Select("Interno = " & dgvInactivarEmpleados.Item(2, Row.Index).Value)
 
                   ' tempo nube
                   Dim modelo_AccMovil As AccMovilDto = objAccMovil.ObtenerAccMovil_TalviVan(Api_Resources.jwtoken, Api_Resources.model_Cliente_Dto.id, Api_Resources.model_TCSerie_Dto.id)
