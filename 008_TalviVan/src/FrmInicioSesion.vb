@@ -173,6 +173,7 @@ Public Class FrmInicioSesion
     Public Sub LanzarTempoMantenimiento()
         Dim pFormaMantenimiento As New TempoMantenimiento.FrmMantenimiento
         pFormaMantenimiento.ShowDialog(Me)
+        pFormaMantenimiento.Dispose()
         Me.txtNombreUsuario.Focus()
     End Sub
 
