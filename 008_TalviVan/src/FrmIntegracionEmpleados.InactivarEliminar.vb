@@ -33,7 +33,8 @@ Partial Public Class FrmIntegracionEmpleados
                 Dim idEmpleado As Integer = CInt(dgvEmpleadosSegunFiltro(ResourceStringLibrary.GetDecodedText(1470245712, 757906096, 1511038893), CInt(filaActual)).Value)
 
                 ' DefaultButton2 makes No the default, so pressing Enter does not confirm.
-                If MsgBox(ResourceStringLibrary.GetDecodedText(592711315, 757904714, 1511038783), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, ResourceStringLibrary.GetDecodedText(841803075, 757904740, 1511038871)) = MsgBoxResult.Yes Then
+                Dim confirmado As Boolean = MsgBox(ResourceStringLibrary.GetDecodedText(592711315, 757904714, 1511038783), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, ResourceStringLibrary.GetDecodedText(841803075, 757904740, 1511038871)) = MsgBoxResult.Yes
+                If confirmado Then
                     ' The flag picks which statement runs. Only the first statement also embeds
                     ' the current time, in the resource format.
                     If Not modVariables.gl_Ad.PerteneceAContpaq Then
@@ -54,8 +55,8 @@ Partial Public Class FrmIntegracionEmpleados
                     End If
                 End If
 
-                ' Cloud access is handled only when a cloud client is loaded.
-                If modVariables.Api_Resources.model_Cliente_Dto IsNot Nothing Then
+                ' Cloud access is handled only when confirmed and a cloud client is loaded.
+                If confirmado AndAlso modVariables.Api_Resources.model_Cliente_Dto IsNot Nothing Then
                     ' The cloud employee table is reloaded before the Select call, so it searches
                     ' current rows.
                     CargarEmpeladosNUBE()
@@ -117,9 +118,10 @@ Partial Public Class FrmIntegracionEmpleados
                     dgvEmpleadosSegunFiltro.CurrentCell = dgvEmpleadosSegunFiltro(ResourceStringLibrary.GetDecodedText(1232243314, 757902766, 1511038869), 0)
                 End If
             End If
-            Me.Cursor = Cursors.Default
         Catch ex As Exception
             modFunciones.LanzarFormaDeExcepciones(ex, ResourceStringLibrary.GetDecodedText(114362853, 757902766, 1511038853))
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
