@@ -187,7 +187,7 @@ Partial Public Class FrmIntegracionEmpleados
     Private Sub LiberaVistaAlCerrar(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' The view is released only after the form has closed, so the grid no longer uses it.
-        Me._filteredView.Dispose()
+        If Me._filteredView IsNot Nothing Then Me._filteredView.Dispose()
         Me._filteredView = Nothing
         ClearMemory()
 
