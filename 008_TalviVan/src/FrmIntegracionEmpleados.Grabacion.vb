@@ -22,7 +22,7 @@ Namespace TalviVan
                 ' Keeps only the digits 0 to 9 from the typed employee id, so "A-0123" becomes
                 ' "0123" before it goes into the lookup text.
                 Dim vIdEmpleadoFiltrado As String = New String(txtIdEmpleado.Text.ToString().Where(Function(c) c >= "0"c AndAlso c <= "9"c).ToArray())
-                dsEmpresa = Obtener_dsDeSQL("SELECT COUNT(*) AS IdEmpresaRegistrada,Idempresa,EmpleadoNoRegistrado,Limite FROM EmpresasRegistradasXInstancia WHERE IdEmpresaRegistrada=" & vIdEmpleadoFiltrado & " GROUP BY IdEmpresa,EmpleadoNoRegistrado,Limite", "Con", "Con", "Con", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                dsEmpresa = Obtener_dsDeSQL("SELECT IdEmpresaRegistrada,Idempresa,EmpleadoNoRegistrado,Limite FROM EmpresasRegistradasXInstancia WHERE IdEmpresaRegistrada=" & vIdEmpleadoFiltrado & " GROUP BY IdEmpresaRegistrada,IdEmpresa,EmpleadoNoRegistrado,Limite", "Con", "Con", "Con", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
                 Dim IdEmpresa As Integer = 0
                 Dim Limite As Integer = 0
