@@ -56,6 +56,8 @@ Partial Public Class FrmIntegracionEmpleados
 
                         MsgBox("No hay Empleados para Integrar ", MsgBoxStyle.Information, "Integración de Empleados")
 
+                        frmConsulta.Dispose()
+
                         Exit While
 
                     Else
@@ -313,13 +315,15 @@ Partial Public Class FrmIntegracionEmpleados
 
     Public Sub LanzarInactivacionMasiva()
 
+        Dim frmInactivacionEmpleados As FrmInactivacionMasivaDeEmpleados = Nothing
+
         Try
 
             My.Application.DoEvents()
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim frmInactivacionEmpleados As New FrmInactivacionMasivaDeEmpleados
+            frmInactivacionEmpleados = New FrmInactivacionMasivaDeEmpleados
             ' Inactivation reads the extra data set. Deletion and activation read the auxiliary
             ' one.
             frmInactivacionEmpleados.IniciaForma(_dataSetEmpleadosExtra.Tables(0), ObtenerFiltroEmpleados, "F_RadioBtnEmpleadosConAltaSinBaja", DataViewRowState.CurrentRows, (_employeeDataSet.Tables(2).Rows(0).Item(0)))
@@ -344,9 +348,14 @@ Partial Public Class FrmIntegracionEmpleados
 
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, "Inactivación de Empleados")
+        Finally
+            If frmInactivacionEmpleados IsNot Nothing Then frmInactivacionEmpleados.Dispose()
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
     Public Sub LanzarEliminacionMasiva()
+
+        Dim frmEliminacionEmpleados As FrmEliminacionMasivaDeEmpleados = Nothing
 
         Try
 
@@ -354,7 +363,7 @@ Partial Public Class FrmIntegracionEmpleados
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim frmEliminacionEmpleados As New FrmEliminacionMasivaDeEmpleados
+            frmEliminacionEmpleados = New FrmEliminacionMasivaDeEmpleados
             frmEliminacionEmpleados.IniciaForma(_dataSetEmpleadosAuxiliar.Tables(0), ObtenerFiltroEmpleados, "F_RadioBtnEmpleadosInactivosConCanastillo", DataViewRowState.CurrentRows, (_employeeDataSet.Tables(2).Rows(0).Item(0)))
 
             If frmEliminacionEmpleados.dgvEliminarEmpleados.RowCount = 0 Then
@@ -376,10 +385,15 @@ Partial Public Class FrmIntegracionEmpleados
 
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, "Eliminación de Empleados")
+        Finally
+            If frmEliminacionEmpleados IsNot Nothing Then frmEliminacionEmpleados.Dispose()
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
     Public Sub LanzarActivacionMasiva()
+
+        Dim frmActivacionEmpleados As FrmActivacionMasivaDeEmpleados = Nothing
 
         Try
 
@@ -387,7 +401,7 @@ Partial Public Class FrmIntegracionEmpleados
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim frmActivacionEmpleados As New FrmActivacionMasivaDeEmpleados
+            frmActivacionEmpleados = New FrmActivacionMasivaDeEmpleados
             frmActivacionEmpleados.IniciaForma(_dataSetEmpleadosAuxiliar.Tables(0), ObtenerFiltroEmpleados, "F_RadioBtnEmpleadosInactivosConBaja", DataViewRowState.CurrentRows, (_employeeDataSet.Tables(2).Rows(0).Item(0)))
 
             If frmActivacionEmpleados.dgvActivarEmpleados.RowCount = 0 Then
@@ -409,18 +423,22 @@ Partial Public Class FrmIntegracionEmpleados
 
         Catch ex As Exception
             LanzarFormaDeExcepciones(ex, "Activación de Empleados")
+        Finally
+            If frmActivacionEmpleados IsNot Nothing Then frmActivacionEmpleados.Dispose()
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
     Public Sub LanzarIntegracionDeEmpleados()
         While True
+            Dim frmIntegracionEmpleados As FrmIntegracionMasivaDeEmpleados = Nothing
             Try
 
                 My.Application.DoEvents()
 
                 Me.Cursor = Cursors.WaitCursor
 
-                Dim frmIntegracionEmpleados As New FrmIntegracionMasivaDeEmpleados
+                frmIntegracionEmpleados = New FrmIntegracionMasivaDeEmpleados
                 frmIntegracionEmpleados.Iniciarforma(_employeeDataSet.Tables(3), _employeeDataSet.Tables(2).Rows(0).Item(0), _schedules)
 
                 If frmIntegracionEmpleados.dgvIntegrarEmpleados.RowCount = 0 Then
@@ -451,6 +469,9 @@ Partial Public Class FrmIntegracionEmpleados
 
             Catch ex As Exception
                 LanzarFormaDeExcepciones(ex, "Integración de Empleados")
+            Finally
+                If frmIntegracionEmpleados IsNot Nothing Then frmIntegracionEmpleados.Dispose()
+                Me.Cursor = Cursors.Default
             End Try
 
             Exit While
