@@ -288,6 +288,7 @@ Partial Public Class FrmIntegracionEmpleados
 
         Do
 
+            Dim frmFL As FrmFiltraEmpleados = Nothing
             Try
 
                 Cursor = Cursors.WaitCursor
@@ -299,7 +300,7 @@ Partial Public Class FrmIntegracionEmpleados
                 '-------------------------------------------------------------------------------
                 'BLOQUE PARA FILTROS
                 '-------------------------------------------------------------------------------
-                Dim frmFL As New FrmFiltraEmpleados
+                frmFL = New FrmFiltraEmpleados
                 With frmFL
 
                     .strCampoDelFoco = pCampoDelFoco
@@ -335,11 +336,11 @@ Partial Public Class FrmIntegracionEmpleados
 
 
 
-                    ' "-1" is assigned to RowFilter unchanged and filtro is cleared; an empty
+                    ' "-1" clears both RowFilter and filtro; an empty
                     ' result jumps to Liberar without rebinding the grid.
                     If .strFiltro = "-1" Then
                         filtro = String.Empty
-                        _filteredView.RowFilter = "-1"
+                        _filteredView.RowFilter = filtro
                     Else
                         If .strFiltro.Length > 0 Then
                             filtro = .strFiltro
@@ -383,6 +384,8 @@ Liberar:
                 Cursor = Cursors.Default
                 Exit Sub
             Catch ex As Exception
+                If frmFL IsNot Nothing Then frmFL.Dispose()
+                Cursor = Cursors.Default
                 LanzarFormaDeExcepciones(ex, ResourceStringLibrary.GetDecodedText(1113488595, 757891700, 1511038853))
             End Try
         Loop Until True
@@ -471,9 +474,9 @@ Liberar:
 
 
 
-                ' With no current row, index 1 is used, so the grid then needs at least two rows;
+                ' With no current row, index 0 is used, so the grid then needs at least one row;
                 ' otherwise the Catch runs.
-                Dim renglon As Integer = 1
+                Dim renglon As Integer = 0
                 If dgvEmpleadosSegunFiltro.CurrentRow IsNot Nothing Then renglon = dgvEmpleadosSegunFiltro.CurrentRow.Index
 
                 Dim frmHM As New FrmHorariosMaestro
@@ -481,6 +484,7 @@ Liberar:
                 ' default only after the dialog closes.
                 frmHM.IniciarForma(CInt(dgvEmpleadosSegunFiltro.Item("CvEmpleado", renglon).Value))
                 frmHM.ShowDialog()
+                frmHM.Dispose()
                 Cursor = Cursors.Default
             Catch ex As Exception
                 LanzarFormaDeExcepciones(ex, ResourceStringLibrary.GetDecodedText(1241951806, 757891638, 1511038853))
@@ -513,6 +517,7 @@ Liberar:
                 Else
                     frmRC.ShowDialog()
                 End If
+                frmRC.Dispose()
 
                 Cursor = Cursors.Default
 
@@ -548,6 +553,7 @@ Liberar:
                 Else
                     frmRH.ShowDialog()
                 End If
+                frmRH.Dispose()
 
 
                 Cursor = Cursors.Default
