@@ -32,7 +32,7 @@ Partial Public Class FrmIntegracionEmpleados
                             If DesplegarEmpleadoDeNominas(dgvEmpleadosSegunFiltro.Item(col_contpaqidempleado.Index, registo).Value, dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value, True) Then
                                 ObtenerDatosEmpleadoPropiaDeTalviVan(dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value)
                                 result = ActivarInactivar_Modificar_Empleado_code()
-                                If GrabacionExitosa(result.ToString) Then tGrab = True Else tGrab = False
+                                If GrabacionExitosa(result.ToString) Then tGrab = True
                             Else
                                 ' Rows already flagged "A" are skipped, so they are neither
                                 ' updated again nor listed again in the warning.
@@ -134,7 +134,7 @@ Partial Public Class FrmIntegracionEmpleados
             My.Application.DoEvents()
             Me.Cursor = Cursors.WaitCursor
 
-            Dim Forma As New FrmCambioMasivoHorarios
+            Using Forma As New FrmCambioMasivoHorarios
             Forma.Iniciarforma(_schedules)
             ' The bulk form reports how many employees qualify through its status label. A
             ' non-numeric label makes CInt throw, which the handler below catches.
@@ -146,6 +146,7 @@ Partial Public Class FrmIntegracionEmpleados
                 ColorearGRILLA(dgvEmpleadosSegunFiltro, Color.White, Color.Lavender)
                 Forma.Dispose()
             End If
+            End Using
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
@@ -284,7 +285,7 @@ Partial Public Class FrmIntegracionEmpleados
             ' being reset on every keystroke once the dashed mask is in place.
             If sender.Mask <> "000-000-00-00" Then
                 sender.Mask = "000-000-00-00"
-                sender.Select(2, 0)
+                sender.Select(1, 0)
             End If
         End If
     End Sub
