@@ -23,7 +23,7 @@ Public Class FrmIntegracionEmpleadosZonaMóvil
         dtEmpWEB = funcEmpleado.ObtenerEmpleados(Api_Resources.jwtoken, v_numEmpleadosON, v_empleadoID)
         ' Clone copies the schema without rows, so both grids share the same columns and ImportRow
         ' between them keeps every field.
-        dtUbiNUBE = dtEmpWEB.Clone
+        If dtEmpWEB IsNot Nothing Then dtUbiNUBE = dtEmpWEB.Clone
 
         objAcc = funcAccMovil.ObtenerAccMovil_TalviVan(Api_Resources.jwtoken, CInt(v_numEmpleadosON), CInt(v_empresaidON))
         ' Kept for saving. Every detail record sent by Grabar carries this mobile access id.
@@ -112,7 +112,7 @@ Public Class FrmIntegracionEmpleadosZonaMóvil
             ' An employee in the baseline but no longer in this grid was moved right. For example,
             ' baseline 1,2,3 and grid 1,3 sends only employee 2. The filter is built by
             ' concatenation, so the id has to be numeric.
-            Dim drArray() As DataRow = _dtAPP.Select("empleadoId = " & _empleadoID)
+            Dim drArray() As DataRow = _dtAPP.Select("empleado_Id = " & _empleadoID)
 
             If drArray.Length = 0 Then
                 _dtAPPTemp.ImportRow(row)
@@ -146,7 +146,7 @@ Public Class FrmIntegracionEmpleadosZonaMóvil
             Dim _empleadoID = rowWEB("empleado_Id")
             ' Same comparison in the other direction: employees that left the right grid are set
             ' to UbiGPS off.
-            Dim drArray() As DataRow = _dtEmpWEB.Select("empleadoId = " & _empleadoID)
+            Dim drArray() As DataRow = _dtEmpWEB.Select("empleado_Id = " & _empleadoID)
 
             If drArray.Length = 0 Then
                 _dtEmpWEBTemp.ImportRow(rowWEB)
