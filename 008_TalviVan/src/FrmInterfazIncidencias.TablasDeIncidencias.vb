@@ -50,13 +50,14 @@ Partial Public Class FrmInterfazIncidencias
             ' registro and indice walk the same rows in step, so vista.Item(indice) is always the
             ' current registro. indice must advance for every row, including rows the check below
             ' skips.
+            dgvInterfaz.Item(pColumna, pFila).Style.ForeColor = Color.Black
             For Each registro In vista
-                ' Color is reset for every row in the view, so the cell ends green only if the
-                ' last matching row met one of the two conditions below.
-                dgvInterfaz.Item(pColumna, pFila).Style.ForeColor = Color.Black
                 ' Only rows whose column has this value are shown or colored. Other rows are
                 ' passed over but still count in indice.
                 If vista.Item(indice).Item(EncodedTextResourceReader.ReadEncodedText(1561902170, 714952696, 1440139479)) = EncodedTextResourceReader.ReadEncodedText(1665332373, 714952644, 1440139459) Then
+                    ' Color is reset for every shown row, so the cell ends green only if the
+                    ' last matching row met one of the two conditions below.
+                    dgvInterfaz.Item(pColumna, pFila).Style.ForeColor = Color.Black
                     dgvInterfaz.Item(pColumna, pFila).Style.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)
                     ' VB "And" does not short-circuit, so the column lookup on the right runs even
                     ' when PerteneceANorrivo is not 1.
