@@ -38,13 +38,13 @@ Namespace TalviVan
                 Dim vl_DtCloned As DataRow
 
                 For Each drow As DataGridViewRow In Me.dgvInterfaz.Rows 'Ciclo para todos los renglones del GridView
-                    vl_DiasRow = TimeEntryTable.Select("fecha='" & drow.Cells("DIAS").Value)
+                    vl_DiasRow = TimeEntryTable.Select("fecha='" & drow.Cells("DIAS").Value & "'")
                     If vl_DiasRow.Length > 0 Then
                         ' On this branch each time entry for the day is inserted as it stands. Its
                         ' Exceso is converted by a method called by name, and it keeps its own
                         ' TipoIncidencia, with no limit splitting.
                         If drow.Cells("Descanso").Value = EncodedTextResourceReader.ReadEncodedText(17529381, 714935162, 1440139465) Then
-                            vl_DiasRowCategoria = TimeEntryTable.Select("fecha='" & drow.Cells("DIAS").Value)
+                            vl_DiasRowCategoria = TimeEntryTable.Select("fecha='" & drow.Cells("DIAS").Value & "'")
                             For Each vl_drCI As DataRow In vl_DiasRowCategoria
                                 ' The employee id comes from the grid row and the day number from
                                 ' the first time-entry row.
@@ -112,8 +112,8 @@ Namespace TalviVan
                                     End If
                                     If Not vl_FechasExcedDia Then
                                         If vl_MinHorasExtras >= vl_TopeMinutosDia Then
-                                            vl_MinutosAcumuladosQuincena += vl_TopeMinutosDia
                                             vl_MinutosExcedentesDia = CInt(vl_TopeMinutosDia - vl_MinHorasExtras + vl_HorasExcedidas)
+                                            vl_MinutosAcumuladosQuincena += vl_MinutosExcedentesDia
                                             vl_MinutosAcumuladosDia += vl_HorasExcedidas
                                             InsertarIncidenciaGenerada(CInt(drow.Cells(EncodedTextResourceReader.ReadEncodedText(932166976, 714933838, 1440139457)).Value), CInt(vl_DiasRow(0)(EncodedTextResourceReader.ReadEncodedText(1234798387, 714933934, 1440139495))), vl_DrInci(EncodedTextResourceReader.ReadEncodedText(235743641, 714933940, 1440139469)), ConvertirMinutosEnHoras(vl_MinutosExcedentesDia), EncodedTextResourceReader.ReadEncodedText(1113534146, 714933950, 1440139457), EncodedTextResourceReader.ReadEncodedText(576709744, 714933948, 1440139461), EncodedTextResourceReader.ReadEncodedText(2077087874, 714933944, 1440139459), EncodedTextResourceReader.ReadEncodedText(359990557, 714934210, 1440139649), 0)
                                             vl_FechasExcedDia = True
@@ -248,7 +248,7 @@ Namespace TalviVan
                 Next drow 'Renglón del GridView
 
                 For Each drow As DataGridViewRow In Me.dgvInterfaz.Rows
-                    Dim vl_FechasDuplicadas() As DataRow = _incidenceData.Tables(3).Select("IdEmpleado='" & Me.dgvInterfaz(EncodedTextResourceReader.ReadEncodedText(658610758, 714938386, 1440139457), drow.Index).Value)
+                    Dim vl_FechasDuplicadas() As DataRow = _incidenceData.Tables(3).Select("IdEmpleado='" & Me.dgvInterfaz(EncodedTextResourceReader.ReadEncodedText(658610758, 714938386, 1440139457), drow.Index).Value & "'")
 
                     For Each drwr_Duplicado As DataRow In vl_FechasDuplicadas
                         Dim vl_FechaClave1 As Date = CDate(drwr_Duplicado("Cadena_Fecha"))
@@ -414,7 +414,7 @@ Namespace TalviVan
                                 ' moves only from 0 or 1, to 2/3 or 4/5. A row already past 1
                                 ' never gets a second suffix on CPMXTI.
                                 For Each drwEqAj As DataRow In _incidenceData.Tables(3).Rows
-                                    If drwEqAj.Item("IdEmpleado") = vl_IdEmpleado And drwEqAj.Item("Fecha") = Format(vl_FechaClave1, "dd/MM/yyyy") And drwEqAj.Item("Tipo") = "HExEq" Then
+                                    If drwEqAj.Item("IdEmpleado") = vl_IdEmpleado And drwEqAj.Item("Fecha") = Format(vl_FechaClave1, "dd/MM/yyyy") And drwEqAj.Item("Tipo_Fecha") = "HExEq" Then
                                         If _dayConfirmed <> 1 Then
                                             drwEqAj("Incidencia") = "Equiv Ajuste "
                                             _unconfirmedPayrollRows += 1
