@@ -40,6 +40,7 @@ Partial Public Class FrmInterfazIncidencias
         Dim VHHUti As Double
         Dim VSinIncS As String
         Dim VITHG As String
+        Dim VFilasConIncidencia As New System.Collections.Generic.List(Of DataRow)
 
         For Each HR As DataRow In TimeEntryTable.Rows
             If HR(EncodedTextResourceReader.ReadEncodedText(491997896, 714984976, 1440139511)) = 0 Then
@@ -234,6 +235,7 @@ Partial Public Class FrmInterfazIncidencias
                         ' are evaluated.
                         If VHHTempo <= ConvertirHorasEnMinutos(HR(EncodedTextResourceReader.ReadEncodedText(1346857375, 714988488, 1440139519))) / IIf(VIC > 7, 2, 1) Or HR(EncodedTextResourceReader.ReadEncodedText(1656202457, 714987520, 1440139519)) = 0 Then
                             InsertarIncidenciaGenerada(HR(EncodedTextResourceReader.ReadEncodedText(1728113474, 714987624, 1440139503)), HR(EncodedTextResourceReader.ReadEncodedText(1927576914, 714987592, 1440139495)), VITHG, VHHUti, VSinIncS, EncodedTextResourceReader.ReadEncodedText(1481795678, 714987606, 1440139461), EncodedTextResourceReader.ReadEncodedText(1726376887, 714987602, 1440139459), HR(EncodedTextResourceReader.ReadEncodedText(1158978380, 714987688, 1440139485)).ToString.Trim, 0)
+                            VFilasConIncidencia.Add(HR)
                         Else
                             ' The excess is how far the running total has gone past the limit. The
                             ' remainder is what this row can still keep. Example: limit 540,
@@ -246,16 +248,19 @@ Partial Public Class FrmInterfazIncidencias
                                 VHHResto = 0
                             End If
                             ' In long periods, the over-limit time is not trimmed row by row.
-                            ' Every row matching this ID and code filter is summed into VHHUti and
-                            ' zeroed. Then one incidence for the total is placed starting seven
+                            ' Every row matching this ID and code filter that has not already got
+                            ' its own incidence is summed into VHHUti and zeroed. Then one
+                            ' incidence for the total is placed starting seven
                             ' days after the period start. Only field values change, so the For
                             ' Each over TimeEntryTable.Rows can continue.
                             If VIC > 7 Then
                                 VHHUti = 0
                                 Dim VDTS As DataRow() = TimeEntryTable.Select(CStr(EncodedTextResourceReader.ReadEncodedText(357765963, 714987730, 1440139497) & HR(EncodedTextResourceReader.ReadEncodedText(1688748995, 714987834, 1440139503)) & EncodedTextResourceReader.ReadEncodedText(650040163, 714987806, 1440139483) & HR(EncodedTextResourceReader.ReadEncodedText(882354811, 714987876, 1440139469)) & EncodedTextResourceReader.ReadEncodedText(916651528, 714987874, 1440139461)))
                                 For Each STHR As DataRow In VDTS
-                                    VHHUti = VHHUti + STHR(EncodedTextResourceReader.ReadEncodedText(869425216, 714987888, 1440139477))
-                                    STHR(EncodedTextResourceReader.ReadEncodedText(1608972696, 714987854, 1440139477)) = 0
+                                    If Not VFilasConIncidencia.Contains(STHR) Then
+                                        VHHUti = VHHUti + STHR(EncodedTextResourceReader.ReadEncodedText(869425216, 714987888, 1440139477))
+                                        STHR(EncodedTextResourceReader.ReadEncodedText(1608972696, 714987854, 1440139477)) = 0
+                                    End If
                                 Next
                                 TimeEntryTable.AcceptChanges()
                                 VITHG = UbicarHHenFechaDisponible(HR(EncodedTextResourceReader.ReadEncodedText(1373250348, 714987958, 1440139503)), CDate(LblDesde.Text).AddDays(7), False)
