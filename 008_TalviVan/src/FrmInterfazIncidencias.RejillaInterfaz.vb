@@ -89,7 +89,9 @@ Partial Public Class FrmInterfazIncidencias
             ' and every event of the employee is shown.
             If dgvInterfaz.CurrentCell.ColumnIndex >= _firstColumnIndex Then
                 vConvertDB_DateFechaIni = Format(DateAdd(DateInterval.Day, _dayOffset, CDate(dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name.Substring(InStr(dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name, Environment.NewLine) + 1))), "MM/dd/yyyy").ToString
-                vFechaINI_AMOSTRAR = "And Week(fecha_checada)= " & DatePart(DateInterval.Weekday, CDate(vConvertDB_DateFechaIni), FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) & " AND DatePart('ww', fecha_checada)= " & DatePart(DateInterval.WeekOfYear, CDate(vConvertDB_DateFechaIni), FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1)
+                ' The text is month first, so it is read back with the invariant culture, not the form's.
+                Dim vDia As Date = Date.ParseExact(vConvertDB_DateFechaIni, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
+                vFechaINI_AMOSTRAR = " AND fecha_checada >= #" & Format(DateAdd(DateInterval.Day, 1 - Weekday(vDia, FirstDayOfWeek.Monday), vDia), "MM/dd/yyyy") & "# AND fecha_checada < #" & Format(DateAdd(DateInterval.Day, 8 - Weekday(vDia, FirstDayOfWeek.Monday), vDia), "MM/dd/yyyy") & "#"
             End If
 
             dgvEventosDelChecador.DataSource = New DataView(_incidenceData.Tables(1), "cveempleado = " & vIdEmpleado & vFechaINI_AMOSTRAR & "", "ordenentrada", DataViewRowState.CurrentRows)
