@@ -254,10 +254,13 @@ Partial Public Class FrmInterfazIncidencias
                 ActivarInactivarIncidencias("A")
 
                 'CAMBIAR EL COLOR DEL DOMINGO
-                Select Case CType(dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name, Date).DayOfWeek
-                    Case 0
-                        dgvInterfaz.Item(dgvInterfaz.CurrentCell.ColumnIndex, dgvInterfaz.CurrentCell.RowIndex).Style.ForeColor = Color.Green
-                End Select
+                If dgvInterfaz.CurrentCell.ColumnIndex > 2 Then
+                    Dim strDesplegar As String = dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name.Substring(InStr(dgvInterfaz.Columns(dgvInterfaz.CurrentCell.ColumnIndex).Name, Environment.NewLine) + 1)
+                    Select Case New Date(Convert.ToInt32(strDesplegar.Substring(6, 4)), Convert.ToInt32(strDesplegar.Substring(3, 2)), Convert.ToInt32(strDesplegar.Substring(0, 2))).DayOfWeek
+                        Case 0
+                            dgvInterfaz.Item(dgvInterfaz.CurrentCell.ColumnIndex, dgvInterfaz.CurrentCell.RowIndex).Style.ForeColor = Color.Green
+                    End Select
+                End If
                 tsslNumeroDeIncidenciasAplicadas.Text = _incidenceData.Tables(3).Compute("COUNT(CLAVEEVENTO)", "STATUS = 'A'")
             Else
                 MsgBox("Tu Usuario no tiene Acceso a Esta Forma.", MsgBoxStyle.Information, Titulo)
@@ -299,6 +302,8 @@ Partial Public Class FrmInterfazIncidencias
         ElseIf dgvIncidenciasSegunEventos.Item("DIASTRABAJADOS", pRow).Value = "-3" Then
             LblStatusIncidencia.ForeColor = Color.Red
             LblStatusIncidencia.Text = "BAJA IMSS"
+        Else
+            LblStatusIncidencia.Text = ""
         End If
         ' The absence colour is checked first and wins over the lateness colour. Either one
         ' replaces the colour set above.
