@@ -83,7 +83,7 @@ Partial Public Class FrmInterfazIncidencias
                               "                 ¿Está Usted seguro?"
                     intBoton += MsgBoxStyle.DefaultButton1
                 End If
-            ElseIf Me.LblEtiquetaPeriodo.Text.Trim.ToUpper = "QUICENAL" Then
+            ElseIf Me.LblEtiquetaPeriodo.Text.Trim.ToUpper = "QUINCENAL" Then
                 If tsslIncidenciasGenCal.Text.Trim = "ConI" Then
                     strMensaje = "Se van a generar las incidencias en " & ini_Ad.NombreDelSistemaDeNominas & "Nóminas para el Periodo Quincenal" & Format(vPeriodo, "00") & vbLf & _
                                  vbLf & _
@@ -174,11 +174,11 @@ Partial Public Class FrmInterfazIncidencias
         Dim v_intReturn As Integer = 0
         v_intReturn = Ejecutar_AfectacionAutomatica(_incidenceData.Tables(3), str_sqlNomDates, _
                                         ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
-        ' The row count replaces the returned value. An empty table gives -1 ("no records"), and
-        ' otherwise the number of incidences is reported.
+        ' An empty table gives -1 ("no records"). A positive returned value, or -1 for a table
+        ' with no pending changes, is replaced by the number of incidences; error codes are kept.
         If _incidenceData.Tables(3).Rows.Count = 0 Then
             v_intReturn = -1
-        ElseIf _incidenceData.Tables(3).Rows.Count > 0 Then
+        ElseIf _incidenceData.Tables(3).Rows.Count > 0 And (v_intReturn > 0 Or v_intReturn = -1) Then
             v_intReturn = _incidenceData.Tables(3).Rows.Count
         End If
 
