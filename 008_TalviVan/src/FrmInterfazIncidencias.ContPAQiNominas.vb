@@ -67,10 +67,9 @@ Partial Public Class FrmInterfazIncidencias
         ' whose handle already exists is just brought to the front.
         If _incidenceObservationForm.IsHandleCreated Then
         Else
-            Dim intFila = 1
+            Dim intFila = 0
 
-            ' Without a selected row, row index 1 is read, so the grid then needs at least two
-            ' rows.
+            ' Without a selected row, the first row (index 0) is read.
             If dgvIncidenciasSegunEventos.SelectedRows.Count > 0 Then intFila = dgvIncidenciasSegunEventos.SelectedRows.Item(0).Index
             _incidenceObservationForm.strObservaciones = dgvIncidenciasSegunEventos("Incidencia", intFila).Value
 
@@ -254,7 +253,7 @@ Partial Public Class FrmInterfazIncidencias
 
     Private Sub OnEventosKeyDown(sender As Object, e As KeyEventArgs) Handles dgvEventosDelChecador.KeyDown
 
-        If e.Shift And e.Alt And e.Shift Then
+        If e.Shift And e.Alt And e.Control Then
             VerTodasColumnasDelGrid(dgvEventosDelChecador)
         End If
     End Sub
