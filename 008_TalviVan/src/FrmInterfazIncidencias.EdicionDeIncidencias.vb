@@ -386,7 +386,9 @@ Noaccion:
                 Exit For
             End If
         Next
-        ParseLeadingNumber = ls_hora
+        If ls_hora.Length > 0 Then
+            ParseLeadingNumber = ls_hora
+        End If
     End Function
 
     '*************************************************************************************************************************
