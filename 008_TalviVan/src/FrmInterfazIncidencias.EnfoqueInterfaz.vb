@@ -8,8 +8,7 @@ Partial Class FrmInterfazIncidencias
     ''' selected row rather than the state left by an earlier visit.
     ''' </summary>
     Private Sub dgvInterfaz_GotFocus(sender As Object, e As EventArgs) Handles dgvInterfaz.GotFocus
-        ' With no rows this block is skipped, so the items keep whatever state they already had;
-        ' nothing here disables them.
+        ' With no rows the items are disabled and hidden, so no state from an earlier visit remains.
         If dgvInterfaz.RowCount > 0 Then
             tsbPanel.Enabled = True
             tsbPanel.Text = EncodedTextResourceReader.ReadEncodedText(132691908, 714979792, 1440139495)
@@ -23,6 +22,13 @@ Partial Class FrmInterfazIncidencias
             tsbHorario.Enabled = True
             tsbHorario.Text = EncodedTextResourceReader.ReadEncodedText(1426277692, 714979006, 1440139491)
             tsbHorario.ToolTipText = EncodedTextResourceReader.ReadEncodedText(2125475352, 714979050, 1440139507)
+        Else
+            tsbPanel.Enabled = False
+            tsbProyecciones.Visible = False
+            tsbProyecciones.Enabled = False
+            sepProyecciones.Visible = False
+            tsbHorario.Visible = False
+            tsbHorario.Enabled = False
         End If
         ' A grid can have rows and still no current cell, so this guard must come before reading
         ' CurrentCell.RowIndex below.
