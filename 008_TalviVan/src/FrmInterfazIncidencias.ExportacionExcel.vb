@@ -15,6 +15,7 @@ Partial Public Class FrmInterfazIncidencias
             Dim patron As New Regex(EncodedTextResourceReader.ReadEncodedText(867420320, 714967880, 1440139351))
             dgvInterfaz.CurrentCell.Value = dgvInterfaz.CurrentCell.Value.ToString.ToUpper.Replace(EncodedTextResourceReader.ReadEncodedText(840915631, 714967894, 1440139461), EncodedTextResourceReader.ReadEncodedText(1175010733, 714967894, 1440139463))
             Dim incidencias As String() = dgvInterfaz.CurrentCell.Value.ToString.Split(","c)
+            Dim nombreAnterior As String = String.Empty
             For indice As Integer = 0 To incidencias.Length - 1
                 ' Items in a list are comma-separated, so "8HE," leaves an empty item and returns
                 ' 6. A single item is never empty here, because of the length check above.
@@ -27,7 +28,6 @@ Partial Public Class FrmInterfazIncidencias
                 Dim cantidad As Double = ParseLeadingNumber(incidencias(indice))
                 Dim clave As String = ExtractIncidenciaText(incidencias(indice))
                 Dim nombre As String = LookupIncidenciaName(clave)
-                Dim nombreAnterior As String = nombre
                 Dim vista As New DataView(_dataSet.Tables(1), EncodedTextResourceReader.ReadEncodedText(1631837852, 714967894, 1440139463), EncodedTextResourceReader.ReadEncodedText(1785766695, 714967894, 1440139463), DataViewRowState.CurrentRows)
                 If gl_Ad.PerteneceAContpaq Then
                     vista.RowFilter = EncodedTextResourceReader.ReadEncodedText(1020808046, 714967980, 1440139485) & clave & EncodedTextResourceReader.ReadEncodedText(2067211262, 714967978, 1440139461)
@@ -48,6 +48,7 @@ Partial Public Class FrmInterfazIncidencias
                 If (nombre = nombreAnterior And nombre = EncodedTextResourceReader.ReadEncodedText(1211324733, 714968044, 1440139461) Or nombre = EncodedTextResourceReader.ReadEncodedText(501304870, 714968042, 1440139461) And nombreAnterior = EncodedTextResourceReader.ReadEncodedText(1607937774, 714968040, 1440139461) Or nombre = EncodedTextResourceReader.ReadEncodedText(1890362244, 714968054, 1440139461) And nombreAnterior = EncodedTextResourceReader.ReadEncodedText(1686486656, 714968052, 1440139461)) And incidencias.Length > 1 Then
                     Return 5
                 End If
+                nombreAnterior = nombre
             Next
         End If
         Return 0
@@ -129,7 +130,7 @@ Partial Public Class FrmInterfazIncidencias
         Dim resultado As String = String.Empty
         Dim Caracteres As Integer = 1
         For Each Letra As Char In pIncidencia.ToCharArray
-            If CStr(Letra) <> vbNullChar And Not IsNumeric(Letra) Then
+            If CStr(Letra) <> vbNullChar And Not IsNumeric(Letra) And Letra <> "."c Then
                 Caracteres = pIncidencia.IndexOf(Letra) + 1
                 Exit For
             End If
@@ -189,7 +190,7 @@ Partial Public Class FrmInterfazIncidencias
         Dim dtaHorasTrabajadas As DataTable = Me._incidenceData.Tables(3)
         Dim FilasHorasTrabajadas As DataRow()
         Dim idEmpleado As Integer = ObtenerIdEmpleadoRegistrado_CodigoEmpleado(CodEmp)
-        FilasHorasTrabajadas = dtaHorasTrabajadas.Select("CodEmp = " & idEmpleado & " AND Fecha = #" + fechaIncidencia + "#")
+        FilasHorasTrabajadas = dtaHorasTrabajadas.Select("CodEmp = " & idEmpleado & " AND Fecha = #" + Mid(fechaIncidencia, 4, 2) + "/" + Mid(fechaIncidencia, 1, 2) + "/" + Mid(fechaIncidencia, 7, 4) + "#")
         If FilasHorasTrabajadas Is Nothing Or FilasHorasTrabajadas.Length = 0 Then
             Return "-"
         Else
