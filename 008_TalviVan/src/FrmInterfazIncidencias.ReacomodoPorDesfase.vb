@@ -137,7 +137,7 @@ Partial Public Class FrmInterfazIncidencias
                                 InStr(Trim(CadenaTexto(0)), EncodedTextResourceReader.ReadEncodedText(446297604, 715030038, 1440139457), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(0)), EncodedTextResourceReader.ReadEncodedText(1367117240, 715030032, 1440139457), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(0)), EncodedTextResourceReader.ReadEncodedText(1067740675, 715030042, 1440139457), CompareMethod.Text) Or
-                                InStr(Trim(CadenaTexto(0)), EncodedTextResourceReader.ReadEncodedText(541384671, 715030116, 1440139457), CompareMethod.Text)) And
+                                InStr(Trim(CadenaTexto(0)), EncodedTextResourceReader.ReadEncodedText(541384671, 715030116, 1440139457), CompareMethod.Text)) <> 0 And
                                (InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(1013437871, 715030126, 1440139457), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(232599142, 715030122, 1440139459), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(1333544342, 715030132, 1440139457), CompareMethod.Text) Or
@@ -148,7 +148,7 @@ Partial Public Class FrmInterfazIncidencias
                                 InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(393127551, 715030102, 1440139457), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(734737389, 715030096, 1440139457), CompareMethod.Text) Or
                                 InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(1513518732, 715030106, 1440139457), CompareMethod.Text) Or
-                                InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(1523009446, 715030180, 1440139457), CompareMethod.Text)) Then
+                                InStr(Trim(CadenaTexto(I)), EncodedTextResourceReader.ReadEncodedText(1523009446, 715030180, 1440139457), CompareMethod.Text)) <> 0 Then
 
                                 Exit For
 
@@ -417,7 +417,7 @@ Partial Public Class FrmInterfazIncidencias
                         ' While that difference is positive, a pending code and a holiday code
                         ' that both hold this text are not paired. The holiday row is discarded
                         ' instead.
-                        If InStr(Trim(MotivoPendiente), EncodedTextResourceReader.ReadEncodedText(2076323601, 715028710, 1440139459), CompareMethod.Text) And InStr(Trim(MotivoEnNacional), EncodedTextResourceReader.ReadEncodedText(1103075417, 715028706, 1440139459), CompareMethod.Text) And Diferencia > 0 Then
+                        If InStr(Trim(MotivoPendiente), EncodedTextResourceReader.ReadEncodedText(2076323601, 715028710, 1440139459), CompareMethod.Text) <> 0 And InStr(Trim(MotivoEnNacional), EncodedTextResourceReader.ReadEncodedText(1103075417, 715028706, 1440139459), CompareMethod.Text) <> 0 And Diferencia > 0 Then
 
                             DtsFiltrosIncidencias.Tables(3).Rows(0).Delete()
 
@@ -441,8 +441,8 @@ Partial Public Class FrmInterfazIncidencias
 
                                     ' Truncar esta registro cuando encuentra la incidencia
                                     dgvIncidenciasSegunEventos.Rows(Z).Cells("Status").Value = "Sel"
-                                    ' Stops the holiday scan once the source entry is marked, so
-                                    ' one pending code fills one holiday slot.
+                                    ' Records that the source entry is marked. The holiday scan stops
+                                    ' after the insert, so one pending code fills one holiday slot.
                                     Encontrada = True
                                     Exit For
 
@@ -450,7 +450,7 @@ Partial Public Class FrmInterfazIncidencias
 
                             Next
 
-                            If Encontrada Then Exit For
+                            Exit For
 
                         End If
 
