@@ -143,9 +143,9 @@ Partial Public Class FrmInterfazIncidencias
                 ' The folio is compared without quotes, so it must be numeric text.
                 empleadoHistorico = New DataView(_workingDataSet.Tables(0), "Folio_EH = " & row("FolioEmp").ToString().Trim(), "", DataViewRowState.CurrentRows).ToTable()
 
-                If Not tipoDeIncidencia Is Nothing Then
+                If tipoDeIncidencia.Rows.Count > 0 AndAlso empleadoHistorico.Rows.Count > 0 Then
 
-                    ' If the code or folio has no match, Rows(0) throws.
+                    ' A row whose code or folio has no match is skipped.
                     aux_IdTipoIncidencia = tipoDeIncidencia.Rows(0)("Id_Incidencia").ToString().Trim()
                     aux_IdEmpleado = empleadoHistorico.Rows(0)("Cve_EmpleadoTempo").ToString().Trim()
 
@@ -159,7 +159,7 @@ Partial Public Class FrmInterfazIncidencias
                     aux_ModeloIncidencia.datee = aux_date
                     aux_ModeloIncidencia.tempId = "-7777"
 
-                    Dim aux_valor As String = ConvertToDecimalHours(row("Valor").ToString().Trim(), row("StatusLMD").ToString().Trim())
+                    Dim aux_valor As String = ConvertToDecimalHours(row("Valor").ToString().Trim(), row("Codigo").ToString().Trim())
 
                     aux_ModeloIncidencia.value = aux_valor
 
