@@ -43,6 +43,7 @@ Partial Public Class FrmInterfazIncidencias
     End Function
 
     Private Async Sub EnviarEliminacionIncidencias(ByVal dsInterfazNorrivoAuxiliarElimina As DataSet)
+        Try
         Dim strIDEmpresaIDAPI As String = String.Empty
         Dim lstEliminaDatos As New List(Of Model_POST_Incidencia)
 
@@ -65,10 +66,13 @@ Partial Public Class FrmInterfazIncidencias
         Next
         ' With no flagged rows, the service is never called and ReportAffectation never runs.
         If lstEliminaDatos.Count <= 0 Then Exit Sub
-        Dim resp As String = Await FunNorrivo_IncidenciasAPI.EliminarIncidencias(JsonConvert.SerializeObject(lstEliminaDatos).Replace(Chr(34) & Chr(34), Chr(34)), VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
+        Dim resp As String = Await FunNorrivo_IncidenciasAPI.EliminarIncidencias(JsonConvert.SerializeObject(lstEliminaDatos), VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
         ' This receives the whole table, unflagged rows included, and runs only after the service
         ' call returns.
         ReportAffectation(dsInterfazNorrivoAuxiliarElimina.Tables(0))
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "Se ha detectado una inconsistencia al momento de intentar eliminar las incidencias")
+        End Try
     End Sub
 
 End Class
