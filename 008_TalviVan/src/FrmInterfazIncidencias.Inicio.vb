@@ -199,7 +199,7 @@ Partial Public Class FrmInterfazIncidencias
 
         If strTipoPeriodo = "SIN PERIODOS" Then strTipoPeriodo = mc_TODOS
         If strEjercicio = "PERIODOS" Then strEjercicio = mc_strTODOS_
-        If strNumeroPeriodo = "SIN" Then strNumeroPeriodo = mc_strTODOS__
+        If Mid(LblPeriodoLargo.Text, 1, 3) = "SIN" Then strNumeroPeriodo = mc_strTODOS__
 
 
         If strTipoPeriodo = "TODOS..." And strEjercicio = "TODOS..." And strNumeroPeriodo = "TODOS..." Then pNombreNivel = mc_strNInicio
@@ -334,6 +334,7 @@ Partial Public Class FrmInterfazIncidencias
                 Me.tsslNumeroDeEventos.Text = Format$(_incidenceData.Tables(1).Rows.Count, "000")
 
                 If _incidenceData.Tables(3).Rows.Count = 0 Then        'si no hay incidencias en el periodo de TC
+                    _dayOffset = gl_Ad.DiasDesfaseDelPeriodoEnInterfaz
 
                     If _dayOffset <> 0 Then
                         Me.lblDiasDeDesfase.Text = "* Nota: Se utilizará la incidencia del día " & Math.Abs(_dayOffset)
@@ -347,8 +348,8 @@ Partial Public Class FrmInterfazIncidencias
                     ' Only the first row is read, since both branches exit the loop. The label
                     ' shows the magnitude only, so an offset of -2 or 2 both read día 2.
                     For Each row As DataRow In _incidenceData.Tables(3).Rows
-                        ' Overwrites the offset loaded from configuration in IniciarForma for the
-                        ' rest of the form's life.
+                        ' Overwrites the offset loaded from configuration in IniciarForma until a
+                        ' period without these rows is loaded.
                         _dayOffset = row(mc_strC_DiasDesfase)
                         If _dayOffset <> 0 Then
                             Me.lblDiasDeDesfase.Text = "** Id.Bio.: - Se utilizará la incidencia del día " & Math.Abs(_dayOffset)
@@ -421,6 +422,10 @@ Partial Public Class FrmInterfazIncidencias
             ' Any failure while building goes to the shared exception form with this tag instead
             ' of propagating.
             LanzarFormaDeExcepciones(ex, "U00-FrmInterfazIncidencias-CrearEstructuraInterfazINICIADA")
+            Me.Lbl_Leyenda_Frontal.Cursor = Cursors.Arrow
+            Me.Lbl_Leyenda_Frontal.UseWaitCursor = False
+            Me.Lbl_Leyenda_Frontal.Text = "CIERRE FORMA PARA SELECCIONAR UN PERIODO DE INCIDENCIAS"
+            HabilitarSolo_Periodo_Ayuda()
         End Try
 
     End Sub
