@@ -11,7 +11,7 @@ Partial Public Class FrmInterfazIncidencias
 		Dim SQL As String = String.Empty
 		Try
 			_employeeFilter = String.Empty
-			_employeeFilter &= "AND [ID_EMPRESA]='" & gl_Ad.IdEmpresaRegistradaSeleccionada
+			_employeeFilter &= "AND [ID_EMPRESA]='" & gl_Ad.IdEmpresaRegistradaSeleccionada & "' "
 
 			_employeeFilter += IIf(LblTipoPeriodo.Text <> "ninguno", "AND [TIPO]='" & LiteralSqlTexto(LblTipoPeriodo.Text.ToUpper) & "' ", " AND (1=1) ")
 			_employeeFilter += IIf(LblArea.Text <> "ninguno", "AND [AREA]='" & LiteralSqlTexto(LblArea.Text.Replace("Área", "").ToUpper) & "' ", " AND (1=1) ")
@@ -29,9 +29,9 @@ Partial Public Class FrmInterfazIncidencias
 
 			Dim RH_Es As String = String.Empty
 			For Each Estado As String In LblEstadoSeleccionado.Text.Split(",")
-				RH_Es &= ",%', '" & LiteralSqlTexto(Mid(Estado, 1, 2))
+				RH_Es &= " OR [RH_E] LIKE '%" & LiteralSqlTexto(Mid(Estado.Trim, 1, 2)) & "%'"
 			Next
-			_employeeFilter += IIf(LblEstadoSeleccionado.Text <> "ninguno", "AND [RH_E]='" & Mid(RH_Es, 2).Replace("','%', '", "','%','").ToUpper.Trim & "' ", " AND (1=1) ")
+			_employeeFilter += IIf(LblEstadoSeleccionado.Text <> "ninguno", "AND (" & Mid(RH_Es, 5).ToUpper.Trim & ") ", " AND (1=1) ")
 
 			Dim Txt_Incluir_periodos As String = String.Empty
 			Txt_Incluir_periodos &= " UNION ALL " & vbCrLf & " SELECT  " & vbCrLf & " '999999' AS [#Empleados] ,  " & vbCrLf & " 9999999999 AS [ID] ,  " & vbCrLf & " '01-01-1999' AS [DESDE] ,  " & vbCrLf & " '01-01-1999' AS [HASTA] ,  " & vbCrLf & " '%' AS [Código empleado] ,  " & vbCrLf & " '%' AS [Apellido paterno] ,  " & vbCrLf & " '%' AS [Apellido materno] ,  " & vbCrLf & " '%' AS [Nombre(s)] , " & vbCrLf & " '""& PERIODO ""' AS [Tipo de incidencia] ,  " & vbCrLf & " 'LMD' AS [Descripción de incidencia] ,  " & vbCrLf & " 'NA' AS [Cantidad] ,  " & vbCrLf & " 'NA' AS [Comentario] ,  " & vbCrLf & " 'NA' AS [Código incidencias] ,  " & vbCrLf & " 'NA' AS [Fecha de incidencia] ,   " & vbCrLf & " 'NA' AS [Usuario] ,  " & vbCrLf & " 'NA' AS [Modo] ,  " & vbCrLf & " 'NA' AS [ID_RH_EMPLEADOS] ,  " & vbCrLf & " 'NA' AS [ID_EMPRESA] ,  " & vbCrLf & " 'NA' AS [ID_PERIODO] ,  " & vbCrLf & " '* ' AS [PERIODO] , " & vbCrLf & " '* ' AS [NO_DE_SEMANA] ,  " & vbCrLf & " '* ' AS [NO_DE_QUINCENA] ,  " & vbCrLf & " '* ' AS [AREA] ,   " & vbCrLf & " '* ' AS [CENTRO_DE_COSTOS] ,  " & vbCrLf & " '* ' AS [DEPARTAMENTO] ,   " & vbCrLf & " '* ' AS [PUESTO] ,   " & vbCrLf & " '* ' AS [HORARIO_DEL_DIA] ,   " & vbCrLf & " '* ' AS [TIPO_DE_HORARIO] ,  " & vbCrLf & " '* ' AS [TIPOS_DE_EMPLEADO] , " & vbCrLf & " '* ' AS [INICIALES_TIPOS_DE_EMPLEADO] , " & vbCrLf & " '* ' AS [RH_E] "
