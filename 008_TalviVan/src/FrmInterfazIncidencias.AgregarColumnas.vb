@@ -64,9 +64,9 @@ Partial Public Class FrmInterfazIncidencias
         tabla.Rows.Clear()
         Dim incluir As Boolean = True
         Dim idActual As Integer = -1
-        ' The counter is a Short, so more than 32,768 rows in Tables(0) makes CShort throw an
-        ' OverflowException. An empty table gives an upper bound of -1, so the loop makes no pass.
-        For indiceFila As Short = 0 To CShort(_incidenceData.Tables(0).Rows.Count - 1)
+        ' The counter is an Integer, so it covers every row count a DataTable can hold.
+        ' An empty table gives an upper bound of -1, so the loop makes no pass.
+        For indiceFila As Integer = 0 To _incidenceData.Tables(0).Rows.Count - 1
             ' A grid row is made only when the id differs from the previous row's id, so Tables(0)
             ' must arrive grouped by id. A repeated id that is not adjacent yields a second grid
             ' row. Starting idActual at -1 makes the first row always count unless its id is -1.
