@@ -59,7 +59,7 @@ Partial Public Class FrmInterfazIncidencias
 
                     Dim ent = Format(CDate(pTurnos(i)("AESC_HORA_ENTRADA")), "yyyy-MM-dd HH:mm")
                     Dim snt = Format(CDate(pTurnos(i)("AESC_HORA_SALIDA")), "yyyy-MM-dd HH:mm")
-                    _intValue13 += DateDiff(DateInterval.Minute, CDate(ent), CDate(snt))
+                    If RegRes.ENT = String.Empty Or ent = RegRes.SNT_Anterior Then _intValue13 += DateDiff(DateInterval.Minute, CDate(ent), CDate(snt))
 
                     If RegRes.ENT = String.Empty And RegRes.SNT = String.Empty Then
                         RegRes.ENT = Format(CDate(pTurnos(i)("AESC_HORA_ENTRADA")), "yyyy-MM-dd HH:mm")
@@ -200,7 +200,7 @@ Partial Public Class FrmInterfazIncidencias
                             minutosCalculoHorasExtras = Math.Round((minutosCalculoHorasExtras / 60), MidpointRounding.AwayFromZero)
                             If minutosCalculoHorasExtras > 0 Then
                                 vMinutosExtras += minutosCalculoHorasExtras
-                                vtextoIncidenciaEXT = vtextoIncidenciaEXT & vHoraSnt & "-" & RegRes.SNT
+                                vtextoIncidenciaEXT = vtextoIncidenciaEXT & vHoraSnt & "-" & RegRes.SNT & " | "
                                 _accumulatedDelayMinutes += minutosCalculoHorasExtras
                             End If
                         End If
@@ -218,7 +218,7 @@ Partial Public Class FrmInterfazIncidencias
                     'ENTRADA MAL PFERA Y SALIDA EN REFRIGERIO
                     If vHoraEnt.Length > 0 And vHoraSnt.Length = 0 And pObligarENTySNT = "NO" Then
 
-                        If vHoraEnt < RegRes.ENT Then
+                        If vHoraEnt <= RegRes.ENT Then
                             vMinutosFaltaDentroTurno += DateDiff(DateInterval.Minute, CDate(RegRes.ENT), CDate(RegRes.SNT))
                             vTextoPonchesCalculo = vTextoPonchesCalculo & RegRes.ENT & "-" & RegRes.SNT & "| "
                         End If
@@ -247,7 +247,7 @@ Partial Public Class FrmInterfazIncidencias
 
                     'MARCAJERON SOLO SALIDA EN REFRIGERIO O FUERA DE TURNO, ENT VACIA
                     If vHoraEnt.Length = 0 And vHoraSnt.Length > 0 And pObligarENTySNT = "NO" Then
-                        If vHoraSnt > RegRes.SNT Then
+                        If vHoraSnt >= RegRes.SNT Then
                             vMinutosFaltaDentroTurno += DateDiff(DateInterval.Minute, CDate(RegRes.ENT), CDate(RegRes.SNT))
                             vTextoPonchesCalculo = vTextoPonchesCalculo & RegRes.ENT & "-" & RegRes.SNT & "| "
                         End If
