@@ -125,6 +125,7 @@ Partial Public Class FrmInterfazIncidencias
 
                 If minutos > 0 Then
                     pHTR = pHTR + minutos
+                    _accumulatedWorkedMinutes += minutos
                     Exit Sub
                 End If
             End If
@@ -187,6 +188,7 @@ Partial Public Class FrmInterfazIncidencias
                 AgregaObservacion(pObsHTR, minutos, MinutosTurno, CStr(pTurnoENT_Actual), CStr(pTurnoSNT_Actual), CStr(pTurnoENT_Actual), CStr(pTurnoSNT_Actual))
                 If minutos > 0 Then
                     pHTR = pHTR + minutos
+                    _accumulatedWorkedMinutes += minutos
                     Exit Sub
                 End If
             Else
