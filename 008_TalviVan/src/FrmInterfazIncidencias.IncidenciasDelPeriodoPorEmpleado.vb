@@ -26,7 +26,7 @@ Partial Public Class FrmInterfazIncidencias
             ' earlier pass does not persist on a day that is now clean.
             Me.dgvInterfaz.Item(Format(f, "ddd").ToUpper + Environment.NewLine + Format(f, "dd-MMM-yyyy"), pFila).Style.ForeColor = Color.Black
             Me.dgvInterfaz.Item(Format(f, "ddd").ToUpper + Environment.NewLine + Format(f, "dd-MMM-yyyy"), pFila).Style.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)
-            Me.dgvInterfaz.Item(Format(f, "ddd").ToUpper + Environment.NewLine + Format(f, "yyyy/MM/dd"), pFila).Value = ""
+            Me.dgvInterfaz.Item(Format(f, "ddd").ToUpper + Environment.NewLine + Format(f, "dd-MMM-yyyy"), pFila).Value = ""
 
             If gl_Ad.PerteneceAContpaq Then
 
