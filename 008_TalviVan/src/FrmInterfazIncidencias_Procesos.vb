@@ -42,6 +42,9 @@ Partial Public Class FrmInterfazIncidencias
             ' contiguous; a day that reappears later gets a fresh lookup.
             If Día_Anterior <> rowfila("Día ID") Then
                 Día_Anterior = rowfila("Día ID")
+                horas_extras_h1 = 0
+                horas_extras_h2 = 0
+                horas_extras_h3 = 0
                 'Buscamos los totales de horas extras y permisos para el día.
                 max_valor = TimeEntryTable.Compute("MAX(Orden)", "[Día ID] = " & Día_Anterior)
                 Dim rows() As DataRow = IncidentTable.Select("[Día ID] = " & Día_Anterior)
@@ -236,13 +239,13 @@ Partial Public Class FrmInterfazIncidencias
             pMinutos = 0
         End If
         ' Builds the text "hours.minutes" and parses it, so 135 minutes gives 2.15 (2 h 15 min),
-        ' not 2.25. CDbl parses under the current culture, so this only holds where "." is the
-        ' decimal separator.
-        Return Decimal.Round(CDec(CDbl(Fix(pMinutos / 60) & "." & Format((pMinutos - Fix(pMinutos / 60) * 60), "00"))), 2, MidpointRounding.ToEven)
+        ' not 2.25. The text is parsed with the invariant culture, so "." is always the decimal
+        ' separator.
+        Return Decimal.Round(CDec(Double.Parse(Fix(pMinutos / 60) & "." & Format((pMinutos - Fix(pMinutos / 60) * 60), "00"), System.Globalization.CultureInfo.InvariantCulture)), 2, MidpointRounding.ToEven)
     End Function
     Public Function ConvertirMinutosEnHoras(pMinutos As Double) As Double
         ' Unlike the Integer overload, negative minutes are not clamped to zero here.
-        Return Decimal.Round(CDec(CDbl(Fix(pMinutos / 60) & "." & Format((pMinutos - Fix(pMinutos / 60) * 60), "00"))), 2, MidpointRounding.ToEven)
+        Return Decimal.Round(CDec(Double.Parse(Fix(pMinutos / 60) & "." & Format((pMinutos - Fix(pMinutos / 60) * 60), "00"), System.Globalization.CultureInfo.InvariantCulture)), 2, MidpointRounding.ToEven)
     End Function
     Public Function ConvertirHorasEnMinutos(pHoras As Double) As Integer
         ' Inverse of ConvertirMinutosEnHoras: 2.15 gives 2*60 + 15 = 135. The fraction times 100
