@@ -92,7 +92,7 @@ Public Class FrmMovilAccesoMovil
     ''' assigned counters.
     ''' </summary>
     Private selectedAM As AccMovilDto
-    Private selectedDAM As DetAccMovilDto          'Variable a utilizar en la consulta detAccMovil bajo demanda 
+    Private selectedDAM As New DetAccMovilDto      'Variable a utilizar en la consulta detAccMovil bajo demanda 
 
     Private dt_activosMovil As DataTable
     Private dt_SerieCliente As DataTable
@@ -107,6 +107,7 @@ Public Class FrmMovilAccesoMovil
         If vgTokenCliente.Length <= 0 Then
             MsgBox(ResourceDecoder10.DecryptResource10(163764735, 1883181408, 956717534), MsgBoxStyle.Critical, ResourceDecoder10.DecryptResource10(1909575629, 1883181436, 956717492))
             Close()
+            Exit Sub
         End If
         m_tipoempleado = 2
         ' This must run before RefrescaDataSet, because it sets selectedAM and CargarDetAccMovil
@@ -293,6 +294,7 @@ Public Class FrmMovilAccesoMovil
             PoblarCampos_SeleccionEmpleados(frmSeleccion.pinEmpleado, frmSeleccion.nombreEmpleado, frmSeleccion.apellidoPaterno, frmSeleccion.apellidoMaterno, frmSeleccion.correoEmpleado)
         End If
         frmSeleccion.Close()
+        frmSeleccion.Dispose()
     End Sub
 
     Private Sub IntegracionMasiva()
@@ -303,6 +305,7 @@ Public Class FrmMovilAccesoMovil
         frmIntegracion.IniciarForma(modVariables.Api_Resources.model_TCSerie_Dto.tokenCliente, modVariables.Api_Resources.model_TCSerie_Dto.NumeroSerie, modVariables.Api_Resources.jwtoken, m_idcliente, m_idSerie, m_enviarCorreo, terminalesDispoCN)
         frmIntegracion.ShowDialog()
         frmIntegracion.Close()
+        frmIntegracion.Dispose()
         LimpiarDatos()
         RefrescaDataSet()
         Actualizar_AccesosDisponibles_Api()
@@ -648,8 +651,9 @@ Public Class FrmMovilAccesoMovil
         selectedDAM.fechaTermino = fechaFin.AddTicks(9999L)
         selectedDAM.fechaAsignacion = DateTime.Now
         selectedDAM.UbiGPS = False
-        selectedDAM = ftcDetAccMovil.RegistrarDetAccMovil(modVariables.Api_Resources.jwtoken, selectedDAM)
-        If selectedDAM IsNot Nothing Then
+        Dim registro As DetAccMovilDto = ftcDetAccMovil.RegistrarDetAccMovil(modVariables.Api_Resources.jwtoken, selectedDAM)
+        If registro IsNot Nothing Then
+            selectedDAM = registro
             registrado = True
         Else
             registrado = False
@@ -737,8 +741,8 @@ Public Class FrmMovilAccesoMovil
             TextBox_PinEmpleado.Text = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(1043539038, 1883177318, 956717478), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
             Presentar_NombreApellido()
             TextBox_Correo.Text = CStr(DataGridView_EmpleadosIntegrados(ResourceDecoder10.DecryptResource10(955629837, 1883177332, 956717490), DataGridView_EmpleadosIntegrados.CurrentRow.Index).Value)
-            ' The password box gets a fixed text, not the stored password. Saving an edit without
-            ' retyping sends that text as the new password and in the mail.
+            ' The password box gets a fixed text, not the stored password. Edit mode clears it, so
+            ' an edit needs the password typed again.
             TextBox_Contrasena.Text = ResourceDecoder10.DecryptResource10(375578871, 1883177342, 956717478)
         End If
     End Sub
@@ -860,10 +864,11 @@ Public Class FrmMovilAccesoMovil
         End If
         If ActivarInactivar_Modificar_Empleado_AccMovil(ResourceDecoder10.DecryptResource10(572069229, 1883178162, 956717490)) Then
             MsgBox(ResourceDecoder10.DecryptResource10(479277985, 1883178212, 956717454), MsgBoxStyle.Information, ResourceDecoder10.DecryptResource10(520957515, 1883178228, 956717488))
+            If LiberarDetAccMovil() Then
+                DecrementarAsignados()
+            End If
         End If
-        ' Release, decrement and quota reload run whatever the unlink result was.
-        LiberarDetAccMovil()
-        DecrementarAsignados()
+        ' The quota reload runs whatever the unlink result was.
         Actualizar_AccesosDisponibles_Api()
     End Sub
 
@@ -956,7 +961,10 @@ Public Class FrmMovilAccesoMovil
                 End If
             Next
             If encontrado = 0 Then
+                Dim cmGrid As CurrencyManager = CType(DataGridView_EmpleadosIntegrados.BindingContext(DataGridView_EmpleadosIntegrados.DataSource), CurrencyManager)
+                cmGrid.SuspendBinding()
                 DataGridView_EmpleadosIntegrados.Rows(filaGrid.Index).Visible = False
+                cmGrid.ResumeBinding()
             ElseIf encontrado > 0 Then
                 m_sinEmpleadosVisibles = False
             End If
@@ -1031,6 +1039,7 @@ Public Class FrmMovilAccesoMovil
                 m_modoModificar = True
                 HabilitarControles(ResourceDecoder10.DecryptResource10(307965484, 1883191396, 956717490))
                 Set_Variables()
+                TextBox_Contrasena.Text = String.Empty
             End If
         Else
             MsgBox(ResourceDecoder10.DecryptResource10(1596106510, 1883191386, 956717466), MsgBoxStyle.Information, ResourceDecoder10.DecryptResource10(1205840397, 1883178922, 956717488))
@@ -1042,6 +1051,7 @@ Public Class FrmMovilAccesoMovil
         Dim frmCorreo As New FrmAdministradorCorreo_Cliente()
         frmCorreo.ShowDialog()
         frmCorreo.Close()
+        frmCorreo.Dispose()
     End Sub
 
     Private Sub FrmMovilAccesoMovil_FormClosing(sender As Object, e As FormClosingEventArgs)
@@ -1067,6 +1077,7 @@ Public Class FrmMovilAccesoMovil
         Dim frmCorreo As New FrmAdministradorCorreo_Cliente()
         frmCorreo.ShowDialog()
         frmCorreo.Close()
+        frmCorreo.Dispose()
     End Sub
 
     Private Sub IntegracionMasivaMovilToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IntegracionMasivaMovilToolStripMenuItem.Click
@@ -1133,6 +1144,7 @@ Public Class FrmMovilAccesoMovil
     Private Sub AbrirZonaEmpresa()
         Dim frmZona As New FrmMovilZonaEmpresa()
         frmZona.ShowDialog()
+        frmZona.Dispose()
     End Sub
 
     Private Sub EliminarUbicacionGPS()
@@ -1152,11 +1164,13 @@ Public Class FrmMovilAccesoMovil
     Private Sub AbrirIntegracionEmpleadosZona()
         Dim frmIntegracion As New FrmIntegracionEmpleadosZonaMóvil()
         frmIntegracion.ShowDialog()
+        frmIntegracion.Dispose()
     End Sub
 
     Private Sub CreaciónDeZonaMovilPorEmpleadoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreaciónDeZonaMovilPorEmpleadoToolStripMenuItem.Click
         Dim frmZona As New FrmMovilZonaEmpleado()
         frmZona.ShowDialog()
+        frmZona.Dispose()
     End Sub
 
     Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
