@@ -32,13 +32,12 @@ Public Class FrmMovilEvidenciaSeleccionada
         If Not imgByte Is Nothing AndAlso imgByte.Length > 0 Then
 
             Dim byteArray As Byte() = imgByte
-            Using memoryStream As New MemoryStream(byteArray)
+            Dim memoryStream As New MemoryStream(byteArray)
 
                 img_Evidencia = Image.FromStream(memoryStream)
 
                 PictureBox1.Image = img_Evidencia
 
-            End Using
         Else
             ' With no photo bytes, the designer's default image stays in the picture box and only
             ' the note becomes visible.
