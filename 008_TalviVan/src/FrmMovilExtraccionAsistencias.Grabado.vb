@@ -54,9 +54,9 @@ Partial Public Class FrmMovilExtraccionAsistencias
 
                 LlavedeAsistencia = "B5113"
                 a_Folio = dgvRegistros.Item(6, Entrada.Index).Value.ToString()
-                Mes = CDate(dgvRegistros.Item(3, Entrada.Index).Value).Year
+                Mes = CDate(dgvRegistros.Item(3, Entrada.Index).Value).Month
                 _filteredView.RowFilter = Nothing
-                _filteredView.RowFilter = "Folio = '" & a_Folio & "' AND FechaDeAsistencia = '" & FechaHaciaANSI(dgvRegistros.Item(3, Entrada.Index).Value) & "' AND FechaDeAsistenciaHASTA = '" & FechaHaciaANSI(dgvRegistros.Item(20, Entrada.Index).Value)
+                _filteredView.RowFilter = "Folio = '" & a_Folio & "' AND FechaDeAsistencia = '" & FechaHaciaANSI(dgvRegistros.Item(3, Entrada.Index).Value) & "' AND FechaDeAsistenciaHASTA = '" & FechaHaciaANSI(dgvRegistros.Item(20, Entrada.Index).Value) & "'"
                 If _filteredView.Count = 0 Then
                     Numero_de_Registros_Errores += "Renglón " & Strings.Right("    " & (Entrada.Index + 1).ToString, 4) & " De " & Format(CDate(dgvRegistros.Item(3, Entrada.Index).Value), "ddd dd/MM/yyyy") & " " & dgvRegistros.Item(1, Entrada.Index).Value & "-" & dgvRegistros.Item(2, Entrada.Index).Value & "-N_N_E-E" & vbLf
                     numeroRegistrosAfectados += 1
@@ -77,9 +77,9 @@ Partial Public Class FrmMovilExtraccionAsistencias
                     Insercion_Registros &= ",'','',''"
                     Insercion_Registros &= ",1000"
                     Insercion_Registros &= ",''"
-                    Insercion_Registros &= ",'" & Entrada.Cells.Item(9).Value.ToString
+                    Insercion_Registros &= ",'" & Entrada.Cells.Item(9).Value.ToString.Replace("'", "''")
                     Insercion_Registros &= "'"
-                    Insercion_Registros += ",'" & dgvRegistros.Item(5, Entrada.Index).Value
+                    Insercion_Registros += ",'" & Convert.ToString(dgvRegistros.Item(5, Entrada.Index).Value).Replace("'", "''")
                     Dim a_Clave As String
                     Select Case dgvRegistros.Item(12, Entrada.Index).Value
                         Case 1000
