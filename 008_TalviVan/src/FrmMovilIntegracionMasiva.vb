@@ -123,6 +123,7 @@ Public Class FrmMovilIntegracionMasiva
             ' stays in use for the lookups in ValidarRegistroEmpleado.
             registros_TCNUBE.Tables.Add(tablaEmpleados_MovilTC.Copy())
             registros_TCNUBE.Tables(registros_TCNUBE.Tables.Count - 1).TableName = "TablaTCNUBE"
+            bdd_MovilTC = registros_TCNUBE.Tables.Count - 1
 
             registros_TCNUBE.Tables.Add(tablaUsuariosMovil_TC.Copy())
             registros_TCNUBE.Tables(registros_TCNUBE.Tables.Count - 1).TableName = "TablaTCNub"
@@ -271,11 +272,11 @@ Public Class FrmMovilIntegracionMasiva
             ' employee.
             While Not isTrue
                 contrasenaGenerada = fGen.GenerateRandomPassword
-                isTrue = Not fGen.ValidarContrasena(contrasenaGenerada)
+                contrasenaValida = fGen.ValidarContrasena(contrasenaGenerada) = 0
                 If contrasenaGenerada = ultimaContrsenaGenerada Then
                     isTrue = False
                 Else
-                    If Not contrasenaValida Then
+                    If contrasenaValida Then
                         isTrue = True
                     End If
                 End If
@@ -389,7 +390,7 @@ Public Class FrmMovilIntegracionMasiva
 
             If selectMovilTC(NombreCol_Estatus) Then
                 'el empleado está activo, no se hace nada y continua el flujo.
-                estado = estado
+                estado = True
             Else
                 'empleado con estatus inactivo se debe activar
                 estado = ActivarInactivar_Modificar_Empleado_AccMovil(ACCION_ACTIVAR_EMPLEADO)
@@ -492,8 +493,8 @@ Public Class FrmMovilIntegracionMasiva
                 funcUsu.model_Usuario.email = correoMovil
                 funcUsu.model_Usuario.password = contrasenaGenerada
             Case ACCION_ACTIVARUSUARIO
-                funcUsu.model_Usuario.estatus = estatusInactivoBDDMovil
-                funcUsu.model_Usuario.idTipoUsuario = 0
+                funcUsu.model_Usuario.estatus = estatusActivoBDDMovil
+                funcUsu.model_Usuario.idTipoUsuario = idEmpleado_TC
             Case ACCION_MODIFICAR_USER
                 funcUsu.model_Usuario.password = correoMovil
                 funcUsu.model_Usuario.idTipoUsuario = idEmpleado_TC
@@ -542,6 +543,7 @@ Public Class FrmMovilIntegracionMasiva
 
     Public Function RegistrarDetAccMovil() As Boolean
         Dim fechaTermino As DateTime = New Date(2099, 12, 31, 23, 59, 59, 999)
+        If model_DetAccMovil_Dto Is Nothing Then model_DetAccMovil_Dto = New DetAccMovilDto
         model_DetAccMovil_Dto.id = 0
         model_DetAccMovil_Dto.accMovilId = model_AccMovil_Dto.id
         model_DetAccMovil_Dto.empleadoId = idEmpleado_TC
