@@ -22,7 +22,7 @@ Public Class FrmMovilSeleccionEmpleadosTC
     Private s_NumeroSerie_TC As String
     Private s_token_dispositivo As String
     Private can_idCliente As Integer
-    Private _FilasAmarillas As List(Of Integer)
+    Private _FilasAmarillas As New List(Of Integer)
     Private _Query As String
 
     ''' <summary>
@@ -61,6 +61,7 @@ Public Class FrmMovilSeleccionEmpleadosTC
             ' Table is added as a copy because a DataTable can belong to only one DataSet, and
             ' adding one that is already owned throws.
             _dsEmpleados_TCNube.Tables.Add(_dtEmpleadosRecibidos.Copy)
+            _TablaDatosMarcajes = _dsEmpleados_TCNube.Tables.Count - 1
 
             ' No filter is applied here. Hiding is done per grid row, so any rebind shows every
             ' employee until the comparison runs again.
@@ -91,9 +92,9 @@ Public Class FrmMovilSeleccionEmpleadosTC
         ' With no current row, seleccionoEmpleado stays False, but the form still closes.
         If DataGridView_EmpleadosTC.CurrentRow IsNot Nothing Then
             pinEmpleado = DataGridView_EmpleadosTC("PIN", DataGridView_EmpleadosTC.CurrentRow.Index).Value
-            nombreEmpleado = DataGridView_EmpleadosTC("Nombre", DataGridView_EmpleadosTC.CurrentRow.Index).Value
-            apellidoPaterno = DataGridView_EmpleadosTC("Apellido_Paterno", DataGridView_EmpleadosTC.CurrentRow.Index).Value
-            apellidoMaterno = Trim(DataGridView_EmpleadosTC("Apellido_Materno", DataGridView_EmpleadosTC.CurrentRow.Index).Value)
+            nombreEmpleado = Convert.ToString(DataGridView_EmpleadosTC("Nombre", DataGridView_EmpleadosTC.CurrentRow.Index).Value)
+            apellidoPaterno = Convert.ToString(DataGridView_EmpleadosTC("Apellido_Paterno", DataGridView_EmpleadosTC.CurrentRow.Index).Value)
+            apellidoMaterno = Trim(Convert.ToString(DataGridView_EmpleadosTC("Apellido_Materno", DataGridView_EmpleadosTC.CurrentRow.Index).Value))
             ' A null e-mail becomes an empty string.
             correoEmpleado = Trim(IIf(DataGridView_EmpleadosTC("Correo", DataGridView_EmpleadosTC.CurrentRow.Index).Value Is DBNull.Value, String.Empty, DataGridView_EmpleadosTC("Correo", DataGridView_EmpleadosTC.CurrentRow.Index).Value))
             seleccionoEmpleado = True
@@ -104,14 +105,14 @@ Public Class FrmMovilSeleccionEmpleadosTC
     End Sub
 
 
-    Private Sub DataGridView_EmpleadosTC_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView_EmpleadosTC.CellClick
+    Private Sub DataGridView_EmpleadosTC_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView_EmpleadosTC.CellClick, DataGridView_EmpleadosTC.RowEnter
         ' Header clicks report row -1, and Rows(-1) would throw.
         If e.RowIndex < 0 Then
             Return
         End If
 
-        ' Yellow marks employees already in the cloud, so they cannot be picked. Only cell clicks
-        ' change this state.
+        ' Yellow marks employees already in the cloud, so they cannot be picked. Cell clicks, row
+        ' entry and each comparison pass set this state.
         If DataGridView_EmpleadosTC.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.Yellow Then
             ToolStripButton_Seleccionar.Enabled = False
         Else
@@ -138,6 +139,7 @@ Public Class FrmMovilSeleccionEmpleadosTC
 
                     If mostrarTodo = False Then
                         ' dejo el resgistro como no visible para que no aparezca en la tabla el empleado
+                        DataGridView_EmpleadosTC.CurrentCell = Nothing
                         DataGridView_EmpleadosTC.Rows(dgvRow.Index).Visible = False
                     Else
                         ' pinto de amarillo que indica que ya está existe en la nube como empleado.
@@ -152,6 +154,7 @@ Public Class FrmMovilSeleccionEmpleadosTC
         Next
 
         RestaurarFilasAmarillas()
+        ToolStripButton_Seleccionar.Enabled = DataGridView_EmpleadosTC.CurrentRow Is Nothing OrElse DataGridView_EmpleadosTC.CurrentRow.DefaultCellStyle.BackColor <> Color.Yellow
         DataGridView_EmpleadosTC.ClearSelection()
     End Sub
 
