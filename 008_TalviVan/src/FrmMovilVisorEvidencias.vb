@@ -42,6 +42,7 @@ Public Class FrmMovilVisorEvidencias
         Else
             MsgBox("Aplicación no asignada al equipo.", vbCritical, "TalviVan")
             Close()
+            Return
         End If
 
         ' The pickers are set before the query because ConsultaTCMovilSQL reads their values. The
@@ -211,9 +212,12 @@ ini_Ad.NombreDelSistemaChecador)
         dsEvidencia_DB = Nothing
         dsEvidencia_DB = ObtenerEvidencia_TalviVan()
 
-        ' Any matching local row counts as evidence present. The cloud is asked only when none
-        ' matches.
-        If dsEvidencia_DB.Tables(0).Rows.Count > 0 Then
+        ' A matching local row with its location and photo filled counts as evidence present. The
+        ' cloud is asked otherwise.
+        If dsEvidencia_DB.Tables(0).Rows.Count > 0 AndAlso
+            Not IsDBNull(dsEvidencia_DB.Tables(0).Rows(0)("Latitud")) AndAlso
+            Not IsDBNull(dsEvidencia_DB.Tables(0).Rows(0)("Longitud")) AndAlso
+            Not IsDBNull(dsEvidencia_DB.Tables(0).Rows(0)("Fotografia")) Then
             igualarVariables_Evidencia()
         Else
             If ExtraerEvidencia_Nube() = False Then
@@ -280,6 +284,8 @@ ini_Ad.NombreDelSistemaChecador)
             End If
 
 
+        Else
+            ExtraerEvidencia_Nube = False
         End If
         Me.Cursor = Cursors.Default
         If Not ExtraerEvidencia_Nube Then
@@ -484,6 +490,8 @@ ini_Ad.NombreDelSistemaChecador)
                 MessageBox.Show("No se encontrarón registros", "TalviVan", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
+        Else
+            Exit Sub
         End If
         MessageBox.Show("Fallo conexión", "TalviVan", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Exit Sub
