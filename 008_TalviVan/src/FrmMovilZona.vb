@@ -90,11 +90,15 @@ Public Class FrmMovilZona
             .Latitud = Me.tbxLatitud.Text
             .Radio = Me.nudRadio.Value
             .Status = "A"
-            ' The API result replaces the form's model, so a Nothing result reports failure below
-            ' and leaves the model empty.
-            modelo_UbiGPS = funcionesUbicacionGPS.RegistrarUbicacionGPS(Api_Resources.jwtoken, modelo_UbiGPS)
+            ' The API result replaces the form's model; a Nothing result reports failure and
+            ' keeps the model as it was sent.
+            Dim resultado As UbicaGPSDto = funcionesUbicacionGPS.RegistrarUbicacionGPS(Api_Resources.jwtoken, modelo_UbiGPS)
+            If resultado Is Nothing Then Return False
+            modelo_UbiGPS = resultado
         End With
-        Return modelo_UbiGPS IsNot Nothing
+        idMaterial = modelo_UbiGPS.Id
+        actualizarMaterial = True
+        Return True
     End Function
 
     Private Function actualizarUnidadMedida() As Boolean
