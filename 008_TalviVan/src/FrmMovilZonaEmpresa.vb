@@ -31,6 +31,7 @@ Public Class FrmMovilZonaEmpresa
     Private Sub tsbAgregar_Click(sender As Object, e As EventArgs) Handles tsbAgregar.Click
         Dim _frmZona As New FrmMovilZona()
         _frmZona.ShowDialog()
+        _frmZona.Dispose()
         ' Reloads whatever the dialog result was.
         RefrescarData()
     End Sub
@@ -44,6 +45,7 @@ Public Class FrmMovilZonaEmpresa
             }
             _frmZona.EditarFormulario()
             _frmZona.ShowDialog()
+            _frmZona.Dispose()
             RefrescarData()
         End If
     End Sub
