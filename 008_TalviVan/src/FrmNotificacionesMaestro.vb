@@ -146,6 +146,10 @@ Public Class FrmNotificacionesMaestro
                             Exit Sub
                         End If
                     ElseIf pModo = "Modificar" Then
+                        If dgvNotificacionesMaestro.CurrentRow Is Nothing Then
+                            Me.Cursor = Cursors.Default
+                            Exit Sub
+                        End If
                         ' Column 0 is the first column selected, IdNotificacionesMaestro. The row
                         ' index is kept so the same position can be selected again after the
                         ' refresh.
