@@ -24,9 +24,11 @@ Public Class FrmNubeSeleccionEmpleadosTC
                                         ini_Ad.NombreDelSistemaChecador)
         dsEmpleados = Obtener_dsDeSQL(strMandato, "", "dsEmpleados", "strMandato",
                                       ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-        ' With zero rows the grid is not cleared and keeps its earlier rows.
+        ' With zero rows the grid is cleared so it matches the data set.
         If dsEmpleados.Tables(0).Rows.Count > 0 Then
             llenarDGV(dsEmpleados.Tables(0).Select())
+        Else
+            DataGridView_Empleados.Rows.Clear()
         End If
 
     End Sub
@@ -37,7 +39,7 @@ Public Class FrmNubeSeleccionEmpleadosTC
         For Each RowSelected As DataRow In filaObtenidas
             ' Values go in by column position: the first to idEmpleadoRegistrado, the second to
             ' NombreLargo.
-            DataGridView_Empleados.Rows.Add(RowSelected("NumEmina").ToString, RowSelected("IdEmpleado").ToString)
+            DataGridView_Empleados.Rows.Add(RowSelected("IdEmpleado").ToString, RowSelected("NumEmina").ToString)
         Next
     End Sub
 
