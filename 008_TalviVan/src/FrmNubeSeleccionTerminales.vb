@@ -114,7 +114,10 @@ Public Class FrmNubeSeleccionTerminales
 
                 If (str_ID_NubeTerminal) = (str_numeroTerminal_Genreal) Then
                     If mostrarTodo = False Then
+                        Dim cm As CurrencyManager = CType(DataGridView_Terminales_Inactivas.BindingContext(DataGridView_Terminales_Inactivas.DataSource), CurrencyManager)
+                        cm.SuspendBinding()
                         DataGridView_Terminales_Inactivas.Rows(dgvFila.Index).Visible = False
+                        cm.ResumeBinding()
                     Else
                         DataGridView_Terminales_Inactivas.Rows(dgvFila.Index).Visible = True
                         DataGridView_Terminales_Inactivas.Rows(dgvFila.Index).DefaultCellStyle.BackColor = Color.Yellow
