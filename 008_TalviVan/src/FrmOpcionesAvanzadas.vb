@@ -24,6 +24,7 @@ Public Class FrmOpcionesAvanzadas
         Dim frm As New FrmNubeSeleccionTerminales
         MessageBox.Show("Actualizar Terminales", "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Call CargarNumeroTerminal_Serie_ID_Terminal()
+        If IdTerminalSeleccionado <= 0 Then Exit Sub
         ' A new employee list request is posted only when no UserInfo command is waiting for a
         ' reply.
         If Verificar_Existe_Comando_Pendiente(IdTerminalSeleccionado, "ActualizarListaEmpleados") = True Then
@@ -62,6 +63,7 @@ Public Class FrmOpcionesAvanzadas
         ' The dialog's dsSeleccionado is read after Close, while this instance still holds it.
         ' Nothing here means no rows were chosen.
         Dim dt As DataTable = Empleados.dsSeleccionado
+        Empleados.Dispose()
         ObtenerEmpleados_TC("ActualizarListaEmpleados")
         If dt IsNot Nothing
             ' Each selected row becomes its own SetUserInfo command, so N selected employees post
@@ -149,8 +151,9 @@ Public Class FrmOpcionesAvanzadas
         Dim frm As New FrmNubeSeleccionTerminales
 
         Call CargarNumeroTerminal_Serie_ID_Terminal()
-        ' Stops when the dialog returned no serial, before any command is checked or sent.
-        If numeroSerieTerminal Is Nothing Then Exit Sub
+        ' Stops when the dialog returned no serial, or one the service does not list, before any
+        ' command is checked or sent.
+        If numeroSerieTerminal Is Nothing OrElse IdTerminalSeleccionado <= 0 Then Exit Sub
         If Verificar_Existe_Comando_Pendiente(IdTerminalSeleccionado, "ActualizarListaEmpleados") = True Then
             If EnviarEmpleados_AllEmpleadosTerminal() = True Then
                 MessageBox.Show("Empleados Enviados Correctamente al terminal", "Envío Exitoso", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -169,8 +172,10 @@ Public Class FrmOpcionesAvanzadas
         frm.Close
 
         ' The serial from the dialog is matched against the terminals the service lists for this
-        ' client. If nothing matches, IdTerminalSeleccionado keeps the value from an earlier call.
+        ' client. If nothing matches, IdTerminalSeleccionado is left at zero.
         numeroSerieTerminal = frm.numeroSerie_Terminal
+        frm.Dispose()
+        IdTerminalSeleccionado = 0
         Dim obj_Funciones_Terminales=new Funciones_Terminales()
         Dim lstTerminales =
                 obj_Funciones_Terminales.ObtenerTerminales_TalviVan_Series_TokenCliente (
@@ -196,7 +201,7 @@ Public Class FrmOpcionesAvanzadas
 
     Private Sub Btn_ComandoPendiente_Click(sender As Object, e As EventArgs) Handles btnReenvioComando.Click
         Call CargarNumeroTerminal_Serie_ID_Terminal()
-        ' Zero means no terminal id was ever resolved, so no refresh is requested.
+        ' Zero means no terminal id was resolved for the selected serial, so no refresh is requested.
         If IdTerminalSeleccionado > 0 Then
             Dim obj_Funciones_Comandos=new Funciones_Comandos()
             If obj_Funciones_Comandos.RefrescarComandos(modvariables.Api_Resources.jwtoken, IdTerminalSeleccionado) Then
@@ -243,8 +248,10 @@ Public Class FrmOpcionesAvanzadas
         If Rango.DialogResult = DialogResult.OK Then
             FechaInicio = Rango.dtpDesde.Value
             FechaFinal = Rango.dtpHasta.Value
+            Rango.Dispose()
             Return True
         Else
+            Rango.Dispose()
             Return False
         End If
     End Function
