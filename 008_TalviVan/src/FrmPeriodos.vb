@@ -173,7 +173,7 @@ Public Class FrmPeriodos
             If Not lgb_ExisteElKey(lnd_Nodo,
                                    nudEjercicio.Value.ToString) Then
                 'Agrega el ejercicio al arbol
-                tvTiposPeriodos.Nodes(lnd_Nodo.Text).Nodes.Add(
+                tvTiposPeriodos.Nodes(lnd_Nodo.Name).Nodes.Add(
                     nudEjercicio.Value.ToString,
                     nudEjercicio.Value.ToString,
                     1)
@@ -193,6 +193,7 @@ Public Class FrmPeriodos
         Dim lgb_Existe As Boolean = False
 
         For Each lds_Fila As DataRow In dt_Remoto.Rows
+            If lds_Fila.RowState = DataRowState.Deleted Then Continue For
             If lds_Fila("IdTipoPeriodo") = pIdTipoPeriodo And lds_Fila("Ejercicio") = pEjercicio _
                     And (lds_Fila("Inicio") = Format(pInicio, "dd/MMM/yy") _
                     Or lds_Fila("Termina") = Format(pFinal, "dd/MMM/yy")) Then
@@ -230,7 +231,7 @@ Public Class FrmPeriodos
                 lnd_Nodo = tvTiposPeriodos.SelectedNode.Parent.Parent
             End If
 
-            gl_PeriodosxEjercicio.RowFilter = "IdTipoPeriodo=" & lnd_Nodo.Text _
+            gl_PeriodosxEjercicio.RowFilter = "IdTipoPeriodo=" & lnd_Nodo.Name _
                 & ResourceStringDecoder42.Decode(923850816, 440258827, 1539437692)
             Dim ln_Diasl As Integer = gl_PeriodosxEjercicio(0)("Dias")
             Dim la_Fecha As Date = dtpFechaInicio.Value
@@ -247,7 +248,7 @@ Public Class FrmPeriodos
                             & " al " _
                             & Format(la_Fecha.AddDays(ln_Diasl - 1), "dd/MMM")
 
-                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Text).Nodes(nudEjercicio.Value.ToString),
+                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Name).Nodes(nudEjercicio.Value.ToString),
                                                ls_Registro) Then
                             If Not lgb_ExisteElPeriodo(gl_PeriodosxEjercicio(0)("IdTipoPeriodo"),
                                                        nudEjercicio.Value,
@@ -270,7 +271,7 @@ Public Class FrmPeriodos
                             & " al " _
                             & Format(dtpFechaFinal.Value, "dd/MMM")
 
-                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Text).Nodes(nudEjercicio.Value.ToString),
+                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Name).Nodes(nudEjercicio.Value.ToString),
                                                ls_Registro) Then
                             If Not lgb_ExisteElPeriodo(gl_PeriodosxEjercicio(0)("IdTipoPeriodo"),
                                                        nudEjercicio.Value,
@@ -313,7 +314,7 @@ Public Class FrmPeriodos
                             & " al " _
                             & Format(ld_Slide, "dd/MMM")
 
-                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Text).Nodes(nudEjercicio.Value.ToString),
+                        If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Name).Nodes(nudEjercicio.Value.ToString),
                                                ls_Registro) Then
                             If Not lgb_ExisteElPeriodo(gl_PeriodosxEjercicio(0)("IdTipoPeriodo"),
                                                        nudEjercicio.Value,
@@ -337,7 +338,7 @@ Public Class FrmPeriodos
                     & " al " _
                     & Format(dtpFechaFinal.Value, "dd/MMM")
 
-                If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Text).Nodes(nudEjercicio.Value.ToString),
+                If Not lgb_ExisteElKey(tvTiposPeriodos.Nodes(lnd_Nodo.Name).Nodes(nudEjercicio.Value.ToString),
                                        ls_Registro) Then
                     If Not lgb_ExisteElPeriodo(gl_PeriodosxEjercicio(0)("IdTipoPeriodo"),
                                                nudEjercicio.Value,
@@ -403,7 +404,7 @@ Public Class FrmPeriodos
         dr("IdPeriodo") = 1
         dr("Ejercicio") = nudEjercicio.Value
         dr("Inicio") = Format(pInicia, "dd/MMM/yy")
-        dr("InicioAbr") = Format(pInicia, "yyyy-MM-dd")
+        dr("InicioAbr") = Format(pInicia, "dd/MMM/yyyy")
         dr("Termina") = Format(pTermina, "dd/MMM/yy")
         dr("FinalAbr") = Format(pTermina, "dd/MMM/yyyy")
         dr("Afectacion") = ResourceStringDecoder42.Decode(1742824301, 440259301, 1539437690)
@@ -515,6 +516,7 @@ Public Class FrmPeriodos
             If Ejecutar_Afectacion(ls_Sql, ini_Ad.NombreDelSistemaChecador,
                                    ini_Ad.BaseDatosInstanciaTalviVan,
                                    ResourceStringDecoder42.Decode(78166977, 440258177, 1539437690), True) > 0 Then
+                dt_Remoto.AcceptChanges()
                 lgs_Filtrar()
                 lgs_ModoTiposPeriodos()
                 lgb_Modo(False)
@@ -873,11 +875,11 @@ Public Class FrmPeriodos
                 MsgBox(ResourceStringDecoder42.Decode(1503051396, 440255477, 1539437614), MsgBoxStyle.Information,
                        ResourceStringDecoder42.Decode(1217475666, 440255461, 1539437678))
             End If
-        End If
 
-        For ll_Fila = dgvPeriodos.Rows.Count To 1 Step -1
-            dgvPeriodos.Rows.RemoveAt(ll_Fila - 1)
-        Next
+            For ll_Fila = dgvPeriodos.Rows.Count To 1 Step -1
+                dgvPeriodos.Rows.RemoveAt(ll_Fila - 1)
+            Next
+        End If
 
         lgs_Filtrar()
 
@@ -962,11 +964,11 @@ Public Class FrmPeriodos
                 MsgBox(ResourceStringDecoder42.Decode(434209361, 440268903, 1539437614), MsgBoxStyle.Information,
                        ResourceStringDecoder42.Decode(1087518136, 440268887, 1539437678))
             End If
-        End If
 
-        For ll_Fila = dgvPeriodos.Rows.Count To 1 Step -1
-            dgvPeriodos.Rows.RemoveAt(ll_Fila - 1)
-        Next
+            For ll_Fila = dgvPeriodos.Rows.Count To 1 Step -1
+                dgvPeriodos.Rows.RemoveAt(ll_Fila - 1)
+            Next
+        End If
 
         lgs_Filtrar()
 
