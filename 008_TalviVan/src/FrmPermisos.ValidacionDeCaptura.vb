@@ -75,12 +75,12 @@ Partial Public Class FrmPermisos
                 End If
             End If
             If Format(dteTS1, "yyyy/MM/dd HH:mm") >= Format(nFila.Cells(1).Value, "yyyy/MM/dd HH:mm") Then
-                If Format(dtpTermina.Value, "yyyy/MM/dd HH:mm") <= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") Then
+                If Format(dteTS2, "yyyy/MM/dd HH:mm") <= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") Then
                     MsgBox("La fecha elegida interfiere con otro permiso capturado.", vbInformation, "Nota")
                     txtObservaciones.Focus()
                     Exit Function
                 End If
-                If Format(dteTS1, "yyyy/MM/dd HH:mm") <= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") AndAlso Format(dtpTermina.Value, "yyyy/MM/dd HH:mm") >= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") Then
+                If Format(dteTS1, "yyyy/MM/dd HH:mm") <= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") AndAlso Format(dteTS2, "yyyy/MM/dd HH:mm") >= Format(nFila.Cells(2).Value, "yyyy/MM/dd HH:mm") Then
                     MsgBox("La fecha elegida interfiere con otro permiso capturado.", vbInformation, "Nota")
                     txtObservaciones.Focus()
                     Exit Function
