@@ -44,7 +44,7 @@ Inicio:
 
                 ' Only the first three characters of evento choose the code, and any other prefix
                 ' shows as "???".
-                Select Case fila.Item("evento").ToString.Substring(0, 3)
+                Select Case Microsoft.VisualBasic.Left(fila.Item("evento").ToString, 3)
                     Case "ASI"
                         fil_nvo.Item("Evento") = "ASI"
                     Case "PER"
