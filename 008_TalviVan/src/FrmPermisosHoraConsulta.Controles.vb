@@ -112,6 +112,7 @@ Partial Public Class FrmPermisosHoraConsulta
             .IniciaForma(ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, False, ResourceStringLoaderFour.DecodeString(382530736, 443866281, 867678605))
         End With
         frmVisorConsultas.ShowDialog()
+        frmVisorConsultas.Dispose()
 
     End Sub
 
