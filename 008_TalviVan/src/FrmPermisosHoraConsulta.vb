@@ -11,17 +11,18 @@ Partial Public Class FrmPermisosHoraConsulta
         Dim Frm As New FrmPermisos
         Frm.IniciaForma()
         Frm.ShowDialog()
+        Frm.Dispose()
 
     End Sub
 
 
     Private Sub dtpFechaInicial_Leave(sender As DateTimePicker, e As EventArgs) Handles dtpFechaInicial.Leave
 
-        ' When the start passes the end, the end is moved to match and this pass does not reload
-        ' the grid.
+        ' When the start passes the end, the end is moved to match and the grid is reloaded.
         If dtpFechaInicial.Value > dtpFechaFinal.Value Then
 
             dtpFechaFinal.Value = dtpFechaInicial.Value
+            LoadPermisos()
 
         Else
 
@@ -33,11 +34,12 @@ Partial Public Class FrmPermisosHoraConsulta
 
     Private Sub dtpFechaFinal_Leave(sender As Object, e As EventArgs) Handles dtpFechaFinal.Leave
 
-        ' When the end falls before the start, the start is moved to match and this pass does not
-        ' reload the grid.
+        ' When the end falls before the start, the start is moved to match and the grid is
+        ' reloaded.
         If dtpFechaFinal.Value < dtpFechaInicial.Value Then
 
             dtpFechaInicial.Value = dtpFechaFinal.Value
+            LoadPermisos()
 
         Else
 
@@ -72,6 +74,7 @@ Partial Public Class FrmPermisosHoraConsulta
             dr_nrow("Puesto") = dr_row("Puesto")
             dr_nrow("Status") = dr_row("Status")
             dr_nrow("Autorizo") = dr_row("Autorizo")
+            dr_nrow("FchYHrCap") = dr_row("FchYHrCap")
             dr_nrow("FchYHrAut") = dr_row("FchYHrAut")
             dr_nrow("MOTIVO_CANCELACION") = dr_row("MOTIVO_CANCELACION")
             dr_nrow("AclaracionesSoli") = dr_row("AclaracionesSoli")
@@ -83,8 +86,8 @@ Partial Public Class FrmPermisosHoraConsulta
         ' Formats are set after binding because the columns are looked up by name and must already
         ' exist in the grid.
         dgvPermisos.DataSource = _permisosTable
-        dgvPermisos.Columns("FchYHrCap").DefaultCellStyle.Format = "dd/MM/yyyy hh: mm:ss"
-        dgvPermisos.Columns("FchYHrAut").DefaultCellStyle.Format = "dd/MM/yyyy hh: mm:ss"
+        dgvPermisos.Columns("FchYHrCap").DefaultCellStyle.Format = "dd/MM/yyyy HH:mm:ss"
+        dgvPermisos.Columns("FchYHrAut").DefaultCellStyle.Format = "dd/MM/yyyy HH:mm:ss"
         modConfiguracion.ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvPermisos, NombreConfiguracionDgv)
 
     End Sub
