@@ -136,9 +136,9 @@ Partial Public Class FrmPermutarHorarios
                 txtTurnoEmpleado1.Text = "ESTE EMPLEADO NO TIENE UN HORARIO ASIGNADO PARA HOY"
             End If
 
-            ' filtroTurno is only set when the flag is "True", so this fires whenever the flag is
-            ' "False" and overwrites the text set above.
-            If (dgvEmpleado1.Item("LunesEmpleado1", dgvEmpleado1.CurrentRow.Index).Value = "False" And filtroTurno = "") Then
+            ' filtroTurno stays empty on the rotating path when no week was computed, so this
+            ' fires then and overwrites the text set above.
+            If (dgvEmpleado1.Item("LunesEmpleado1", dgvEmpleado1.CurrentRow.Index).Value = "True" And filtroTurno = "") Then
                 txtTurnoEmpleado1.Text = "ESTE DÍA LE TOCA DESCANSO SEGÚN EL CÁLCULO DEL HORARIO, NO PUEDE SER PERMUTADO."
             End If
         Catch ex As Exception
