@@ -25,7 +25,7 @@ Partial Public Class FrmPermutarHorarios
                 If Me.dgvEmpleado2.Item("EMPL_CODIGO", Me.dgvEmpleado2.CurrentRow.Index).Value = "LIBRE" And (rbConOtroEmpleado.Checked Or rbExtension.Checked) Then
                     ' Only the first extension row for the shift is read; when there is none,
                     ' dvExtensionT(0) throws and the Catch below reports it.
-                    Dim dvExtensionT As New DataView(_scheduleDataSet.Tables(2), "TURN_CODIGO='" & Me.dgvEmpleado2.Item("EMPL_TURNO", Me.dgvEmpleado2.CurrentRow.Index).Value, "TURN_CODIGO", DataViewRowState.CurrentRows)
+                    Dim dvExtensionT As New DataView(_scheduleDataSet.Tables(2), "TURN_CODIGO='" & Me.dgvEmpleado2.Item("EMPL_TURNO", Me.dgvEmpleado2.CurrentRow.Index).Value & "'", "TURN_CODIGO", DataViewRowState.CurrentRows)
                     ''Se obtiene la fecha de inicio de la extension del turno del empleado
                     Dim fechadeVigencia As Integer = DateDiff(DateInterval.WeekOfYear, CDate(Format(dvExtensionT(0).Item("TMEM_FECHAINICIO"), "dd/MM/yy")), dtpFechaPermuta.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1)
                     ' Adds one when the swap date falls after the start, so a date 10 days past a
@@ -59,7 +59,7 @@ Partial Public Class FrmPermutarHorarios
                     sWhere2 = "TURN_CODIGO='" & cbHorarios.SelectedValue
                 End If
                 ''Se realiza la consulta
-                Dim dvExtension As New DataView(_scheduleDataSet.Tables(1), sWhere2 + sWhere + sWhere3, "TURN_CODIGO", DataViewRowState.CurrentRows)
+                Dim dvExtension As New DataView(_scheduleDataSet.Tables(1), sWhere2 + "' AND " + sWhere + " AND " + sWhere3, "TURN_CODIGO", DataViewRowState.CurrentRows)
                 ' Item(0) throws when no row matches the filter; the Catch reports it, and the
                 ' text box and the stored times keep their previous values.
                 Dim drExtension As DataRowView = dvExtension.Item(0)
@@ -145,7 +145,7 @@ Partial Public Class FrmPermutarHorarios
     Private Sub LimpiaDatosHorario()
         If cbHorarios.AccessibleName = CÓDIGO_DEL_TURNO Then
             '' Buscar el número de semanas del ciclo que tiene el turno seleccionado
-            _scheduleView.RowFilter = "TURN_CODIGO='" + cbHorarios.SelectedValue.ToString
+            _scheduleView.RowFilter = "TURN_CODIGO='" + cbHorarios.SelectedValue.ToString + "'"
             ''Limpia el maximo del perfil rotativo
             Me.nupPerfilRotativo.Maximum = _scheduleView(0).Item("TURN_NUMEROSEMANAS").ToString
             If Me.nupPerfilRotativo.Maximum > 1 Then
