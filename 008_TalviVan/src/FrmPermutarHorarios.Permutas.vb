@@ -27,8 +27,9 @@ Partial Public Class FrmPermutarHorarios
                 Fi("FechaDeCambio") = _sourceView(f)("FechaDeCambio")
                 Fi("NumeroDeHorario") = _sourceView(f)("NumeroDeHorario")
                 Fi("DiasDesfase") = Trim(_sourceView(f)("DiasDesfase"))
+                Fi("TipoDeCambio") = _sourceView(f)("TipoDeCambio")
                 ' Turno rows copy the shift fields, and Horario or Cambio Horarios rows copy the
-                ' schedule fields. Any other type copies neither set.
+                ' schedule fields. Permuta or Extension rows copy the day and offset fields.
                 If Trim(_sourceView(f)("TipoDeCambio")) = "Turno" Then
                     Fi("AplicaAlDia") = _sourceView(f)("AplicaAlDia")
                     Fi("Hr_Observacion") = _sourceView(f)("Hr_Observacion")
@@ -42,6 +43,10 @@ Partial Public Class FrmPermutarHorarios
                         Fi("Hr_dia33_0") = _sourceView(f)("Hr_dia33_0")
                         Fi("Hr_Retardo") = _sourceView(f)("Hr_Retardo")
                         Fi("Hr_TipoDeRetardo") = _sourceView(f)("Hr_TipoDeRetardo")
+                    ElseIf Trim(_sourceView(f)("TipoDeCambio")) = "Permuta" Or Trim(_sourceView(f)("TipoDeCambio")) = "Extension" Then
+                        Fi("AplicaAlDia") = _sourceView(f)("AplicaAlDia")
+                        Fi("Hr_Desfase") = _sourceView(f)("Hr_Desfase")
+                        Fi("Hr_dia11_5") = _sourceView(f)("Hr_dia11_5")
                     End If
                 End If
                 Fi("IdUsuario") = modVariables.gl_Ad.idUsuario
@@ -75,13 +80,15 @@ Partial Public Class FrmPermutarHorarios
             Next
 
             Dim Dv2 As DataView = New DataView(_scheduleDataSet.Tables(2), "NumeroEmpleado=" & numeroEmpleado, "FechaDeCambio", DataViewRowState.CurrentRows)
-            ' Whole weeks from this employee's earliest FechaDeCambio to the chosen date. Dv2(0)
-            ' requires at least one row for the employee in table 2.
-            IP = CInt(DateDiff(DateInterval.WeekOfYear, CDate(Format(Dv2(0)("FechaDeCambio"), "dd/MM/yyyy")), dtpFechaPermuta.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
+            ' Whole weeks from this employee's earliest FechaDeCambio to the chosen date. Without
+            ' a cycle length or a row for the employee in table 2, IP stays 1.
+            If DiasDeCiclo > 0 AndAlso Dv2.Count > 0 Then
+                IP = CInt(DateDiff(DateInterval.WeekOfYear, CDate(Format(Dv2(0)("FechaDeCambio"), "dd/MM/yyyy")), dtpFechaPermuta.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
 
-            ' Maps the week count into 1..DiasDeCiclo. For example, 10 weeks in a 4-day cycle
-            ' gives 10 Mod 4 + 1 = 3. A DiasDeCiclo of 0 throws DivideByZeroException.
-            IP = IP Mod DiasDeCiclo + 1
+                ' Maps the week count into 1..DiasDeCiclo. For example, 10 weeks in a 4-day cycle
+                ' gives 10 Mod 4 + 1 = 3.
+                IP = IP Mod DiasDeCiclo + 1
+            End If
         End If
 
         Fi("Hr_FechaDeCambio") = _permutaCounter
