@@ -17,10 +17,10 @@ Partial Public Class FrmPermutarHorarios
         Dim lHoraDeEntrada1, lHoraDeSalida1, lHoraDeSalida2, lHoraDeEntrada2 As Double
         ' Each time becomes its hour digits followed by its minute digits, read as a number: 8:30
         ' gives "830", which is 830. Only equality between these values is tested below.
-        lHoraDeEntrada1 = CStr(_exitTime.Hour) & CStr(_exitTime.Minute)
-        lHoraDeSalida1 = CStr(_breakTime.Hour) & CStr(_breakTime.Minute)
-        lHoraDeEntrada2 = CStr(_entryTime.Hour) & CStr(_entryTime.Minute)
-        lHoraDeSalida2 = CStr(_endDate.Hour) & CStr(_endDate.Minute)
+        lHoraDeEntrada1 = CStr(_exitTime.Hour) & Format(_exitTime.Minute, "00")
+        lHoraDeSalida1 = CStr(_breakTime.Hour) & Format(_breakTime.Minute, "00")
+        lHoraDeEntrada2 = CStr(_entryTime.Hour) & Format(_entryTime.Minute, "00")
+        lHoraDeSalida2 = CStr(_endDate.Hour) & Format(_endDate.Minute, "00")
         Dim lEnc As Integer = 0
 
         If rbConOtroEmpleado.Checked = False And rbExtension.Checked = False Then
