@@ -238,6 +238,7 @@ Partial Public Class FrmPermutarHorarios
                     numTurnoEmp2 = String.Empty
                     totalTurnosEmp2 = String.Empty
                     Ejecutar_Afectacion(queryPermuta, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceDecoder11.DecryptResource11(3769459, 1710972307, 1355178384), True)
+                    queryPermuta = String.Empty
                     If filaPermuta.Cells(ResourceDecoder11.DecryptResource11(1790435337, 1710972315, 1355178396)).Value.ToString().Trim() = ResourceDecoder11.DecryptResource11(766055412, 1710972295, 1355178392) Then
                         queryPermuta = String.Empty
                         _pendingQuery = ResourceDecoder11.DecryptResource11(1044295305, 1710971951, 1355178492) & Mid(Format(fechaEntradaPermuta, ResourceDecoder11.DecryptResource11(2094506849, 1710971935, 1355178372)), 1, 8) & ResourceDecoder11.DecryptResource11(728472321, 1710965495, 1355178892) & filaPermuta.Cells(ResourceDecoder11.DecryptResource11(2015293862, 1710965471, 1355178428)).Value & ResourceDecoder11.DecryptResource11(34023936, 1710965065, 1355178266) & diaActual & ResourceDecoder11.DecryptResource11(634200218, 1710964803, 1355178338)
