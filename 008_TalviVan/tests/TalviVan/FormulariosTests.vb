@@ -87,4 +87,15 @@ Public Class FormulariosTests
         End Try
     End Sub
 
+    ''' <summary>Enter in a grid with no current cell, as when it holds no rows, keeps the default move.</summary>
+    <Xunit.Fact>
+    Public Sub EnterEnUnaRejillaSinCeldaActualNoFalla()
+        Using dgv As New TalviVan.DataGridViewEnter
+            dgv.Columns.Add("Concepto", "Concepto")
+            dgv.AllowUserToAddRows = False
+            Xunit.Assert.Null(dgv.CurrentCell)
+            dgv.ProcessRightKey(System.Windows.Forms.Keys.Return)
+        End Using
+    End Sub
+
 End Class
