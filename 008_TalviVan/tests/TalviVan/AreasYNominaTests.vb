@@ -101,6 +101,37 @@ Public Class AreasYNominaTests
     End Function
 
     ''' <summary>
+    ''' Accepting a listed payroll company picks that company (mend of FrmEmpresasExtP.vb).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaEmpresaDeNominaListadaSeEligeAlAceptar()
+        Dim empresas As New DataTable
+        empresas.Columns.Add("idEmpresa", GetType(Integer))
+        For Each columna As String In {"InstanceID", "Name", "Aliass", "RFC", "StreetAddress", "Municipality", "ZipCode", "FederalEntity", "Suburb", "idBaseDatosTalviVan"}
+            empresas.Columns.Add(columna)
+        Next
+        empresas.Rows.Add(3, "emp-3", "EMPRESA TRES", "TRES", "ETR240101AB1", "AV. 3", "CENTRO", "01000", "CDMX", "CENTRO", "13")
+        empresas.Rows.Add(5, "emp-5", "EMPRESA CINCO", "CINCO", "ECI240101AB1", "AV. 5", "CENTRO", "01000", "CDMX", "CENTRO", "14")
+        Dim dsEmpresas As New DataSet
+        dsEmpresas.Tables.Add(empresas)
+        Dim sInstancia As String = VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID
+        Try
+            Using frmEmpresas As New TalviVan.FrmEmpresasExtP
+                ' The list the form reads from the database, bound as MostrarDatosDeBaseDatos binds it.
+                GetType(TalviVan.FrmEmpresasExtP).GetField("ds", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frmEmpresas, dsEmpresas)
+                frmEmpresas.dgvEmpresas.DataSource = New DataView(empresas, "idEmpresa > 0", "idEmpresa", DataViewRowState.CurrentRows)
+                frmEmpresas.Show()
+                frmEmpresas.dgvEmpresas.CurrentCell = frmEmpresas.dgvEmpresas.Rows(0).Cells(2)
+                frmEmpresas.ToolStripButton2.PerformClick()
+                Xunit.Assert.True(frmEmpresas.SeSelecciono)
+                Xunit.Assert.Equal(3, frmEmpresas.EmpresaAIntegrar.idEmpresa)
+            End Using
+        Finally
+            VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID = sInstancia
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' An incidence is created and then deleted, sent as FrmInterfazIncidencias sends it (its
     ''' date as "date" on create, as "datee" on delete), in the company picked in FrmEmpresasExtP.
     ''' </summary>
