@@ -69,6 +69,23 @@ Public Class FormulariosTests
         Xunit.Assert.Equal("diciembre", TalviVan.FrmObservacionDeIncidencia.MesDeNumeroHaciaLetra(New Date(2024, 12, 1)))
     End Sub
 
+    ''' <summary>
+    ''' A rest day added in the calendar (its date kept as yyyyMMdd text) shows in bold on the
+    ''' refresh (mend of FrmDescansosRotativos_Dias.vb).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnDescansoAgregadoSeMarcaEnElCalendario()
+        Dim dtFechas As New DataTable
+        dtFechas.Columns.Add("IdEmpleadoReloj", GetType(Integer))
+        dtFechas.Columns.Add("cds_Fecha")
+        dtFechas.Rows.Add(0, "20240305")
+        Using frmDias As New TalviVan.FrmDescansosRotativos_Dias With {.dtFechas = dtFechas}
+            frmDias.RefrescarFechasEnMC()
+            Xunit.Assert.Equal({New Date(2024, 3, 5)}, frmDias.mcDescansos.BoldedDates)
+            Xunit.Assert.Equal("001", frmDias.tsslNumeroDeElementos.Text)
+        End Using
+    End Sub
+
     <Xunit.Fact>
     Public Sub ElTamanoDeLaDescargaSeMuestraEnLaUnidadQueCabe()
         Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
