@@ -54,6 +54,7 @@ Public Class FrmEnvioInformaciónBiometrica2
         Dim Opc As New FrmOpcionesAvanzadas
         MessageBox.Show(ResourceStringTableFourteen.DecodeText(849523591, 568199147, 2143521893), "Atención", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Opc.ShowDialog()
+        Opc.Dispose()
     End Sub
 
     Private Sub tsbComandos_Click(sender As Object, e As EventArgs) Handles tsbComandos.Click
