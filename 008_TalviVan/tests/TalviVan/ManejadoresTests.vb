@@ -62,8 +62,7 @@ Public Class ManejadoresTests
     End Sub
 
     ''' <summary>
-    ''' Leaving Monday's second-break start resets Sunday's break, then copies Monday's start to
-    ''' the rest of the week, Sunday included.
+    ''' Leaving Monday's second-break start copies it to the rest of the week, Sunday included.
     ''' </summary>
     <Xunit.Fact>
     Public Sub ElInicioDelBreak2DelLunesSeCopiaHastaElDomingo()
@@ -72,6 +71,20 @@ Public Class ManejadoresTests
             GetType(System.Windows.Forms.Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                 Invoke(frmNuevo.dtpLunesBreak2Entrada, {EventArgs.Empty})
             Xunit.Assert.Equal(New DateTime(1900, 1, 7, 10, 0, 0), frmNuevo.dtpDomingoBreak2Entrada.Value)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Leaving Monday's second-break start keeps the second-break return already copied to Sunday.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ElRegresoDelBreak2DelDomingoSeConservaAlSalirDelInicioDelLunes()
+        Dim alSalir As Reflection.MethodInfo = GetType(System.Windows.Forms.Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using frmNuevo As New TalviVan.FrmHorarioNormalNuevo(-1)
+            frmNuevo.dtpLunesBreak2Salida.Value = New DateTime(1900, 1, 1, 10, 30, 0)
+            alSalir.Invoke(frmNuevo.dtpLunesBreak2Salida, {EventArgs.Empty})
+            alSalir.Invoke(frmNuevo.dtpLunesBreak2Entrada, {EventArgs.Empty})
+            Xunit.Assert.Equal(New DateTime(1900, 1, 7, 10, 30, 0), frmNuevo.dtpDomingoBreak2Salida.Value)
         End Using
     End Sub
 
