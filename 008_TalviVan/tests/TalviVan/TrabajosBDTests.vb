@@ -387,6 +387,26 @@ Public Class TrabajosBDTests
         End Using
     End Sub
 
+    ''' <summary>The badge shows the logo saved for the selected company.</summary>
+    <Xunit.Fact>
+    Public Sub ElGafeteMuestraElLogoDeLaEmpresaElegida()
+        Dim arLogo As Byte()
+        Using bmp As New Drawing.Bitmap(4, 3), ms As New IO.MemoryStream
+            bmp.Save(ms, Drawing.Imaging.ImageFormat.Png)
+            arLogo = ms.ToArray
+        End Using
+        _bd.Ejecutar("INSERT INTO Sistema_Empresas (IdEmpresaOriginal, Logo) VALUES (92, @Logo)", "@Logo", arLogo)
+        Empresa(92)
+
+        Using visor As New System.Windows.Forms.Timer With {.Interval = 50}, frmGafete As New TalviVan.FrmGafete
+            ' A failing query opens the error viewer, which is closed so the test ends.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            frmGafete.RefrescaDataset()
+            Xunit.Assert.Equal(New Drawing.Size(4, 3), frmGafete.pbEmpresa.Image.Size)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The punches of the attendance sheet go into the punch table of the selected company; a
     ''' row without PIN or with a date that cannot be read is rejected.
