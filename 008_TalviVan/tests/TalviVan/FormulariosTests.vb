@@ -115,4 +115,25 @@ Public Class FormulariosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The settings checked for one employee take that employee's rows and none of another
+    ''' employee.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LosAjustesDeUnEmpleadoTomanSusRenglones()
+        Dim dtAjustes As New DataTable
+        For Each sColumna As String In {"IdAjuste", "IdTurno", "IdEmpleado"}
+            dtAjustes.Columns.Add(sColumna, GetType(Integer))
+        Next
+        dtAjustes.Columns.Add("Nombre", GetType(String))
+        dtAjustes.Rows.Add(1, 0, 5, "GENERAL")
+        dtAjustes.Rows.Add(2, 3, 5, "MATUTINO")
+        dtAjustes.Rows.Add(3, 3, 9, "MATUTINO")
+        dtAjustes.AcceptChanges()
+        Using frmAjustes As New TalviVan.FrmHorariosAjustes
+            Dim dtEmpleado As DataTable = frmAjustes.ObtenerTabla_tbAjustes(5, New String() {"", "VESPERTINO"}, dtAjustes)
+            Xunit.Assert.Equal({1, 2}, dtEmpleado.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("IdAjuste"))).ToArray)
+        End Using
+    End Sub
+
 End Class
