@@ -100,8 +100,8 @@ Partial Public Class FrmHorariosNormales
     End Sub
 
     Private Sub OnGridKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvHorariosNormales.KeyDown
-        ' Shift+Alt shows every grid column.
-        If e.Shift = True And e.Alt = True And e.Shift = True Then
+        ' Ctrl+Shift+Alt shows every grid column.
+        If e.Shift = True And e.Alt = True And e.Control = True Then
             VerTodasColumnasDelGrid(dgvHorariosNormales)
         End If
         If e.Control = True And e.KeyCode = Keys.Up Then
