@@ -137,12 +137,14 @@ Partial Public Class FrmHorariosNormales
             If strModo = "Alta" Or strModo = "Borrar" Then
                 Exit Sub
             Else
+                dgvHorariosNormales.AccessibleDescription = "Modificar fila del DGV"
                 dgvHorariosNormales.Rows.Remove(dgvHorariosNormales.CurrentRow)
                 PoblarTablaTemporalCapturada() 'recupera los datos capturados y expande el DataSet
                 RelacionarTablaConDGV()        'Poblar la tabla con los datos capturados... 
                 If dgvHorariosNormales.RowCount > 0 Then
                     dgvHorariosNormales.CurrentCell() = dgvHorariosNormales(0, 0)
                 End If
+                dgvHorariosNormales.AccessibleDescription = ""
                 CalcularSumaHorasLaborales()
                 'Disponer de los controles para nueva captura...
                 cmbDiaEntradaTurno.Focus()
@@ -154,7 +156,7 @@ Partial Public Class FrmHorariosNormales
 
     Private Sub OnGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvHorariosNormales.CellEnter
 
-        ' The grid's text is empty except while the Enter handler rebuilds the rows. CellEnter
+        ' The grid's text is empty except while the Enter or Delete handler rebuilds the rows. CellEnter
         ' events raised by that rebuild must not reload the capture controls.
         If dgvHorariosNormales.AccessibleDescription.Length = 0 Then
             ' Switch the flag off while the controls are filled from the row, then restore it.
