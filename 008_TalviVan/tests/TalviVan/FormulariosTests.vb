@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Rules the forms' own helpers hold and the jobs rest on: the note written for each worked
 ''' interval of a manual incidence, the condition that keeps a mobile attendance from being stored
-''' twice, and the date, day, month and size texts the screens and queries use.
+''' twice, the date, day, month and size texts the screens and queries use, and the by-hours
+''' schedule's check for a name already taken.
 ''' </summary>
 Public Class FormulariosTests
 
@@ -133,6 +134,35 @@ Public Class FormulariosTests
         Using frmAjustes As New TalviVan.FrmHorariosAjustes
             Dim dtEmpleado As DataTable = frmAjustes.ObtenerTabla_tbAjustes(5, New String() {"", "VESPERTINO"}, dtAjustes)
             Xunit.Assert.Equal({1, 2}, dtEmpleado.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("IdAjuste"))).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Saving an edited by-hours schedule again under its own name is no duplicate; the name of
+    ''' another schedule still is.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnHorarioPorHorasEditadoSeGuardaConSuPropioNombre()
+        Dim dsHorarios As New DataSet
+        For i As Integer = 0 To 7
+            dsHorarios.Tables.Add()
+        Next
+        dsHorarios.Tables(1).Columns.Add("IdHorarioMaestro", GetType(Integer))
+        dsHorarios.Tables(1).Columns.Add("Horario", GetType(String))
+        dsHorarios.Tables(1).Rows.Add(5, "TURNOS A")
+        dsHorarios.Tables(1).Rows.Add(6, "TURNOS B")
+        dsHorarios.Tables(7).Columns.Add("IdEvento", GetType(Integer))
+        dsHorarios.Tables(7).Columns.Add("IdHorarioEsp", GetType(Integer))
+        Using respuestas As New Mensajes, frmPorHoras As New TalviVan.FrmHorariosPorHoras
+            GetType(TalviVan.FrmHorariosPorHoras).GetField("_dataSetHorarios", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frmPorHoras, dsHorarios)
+            frmPorHoras.strModo = "Edicion"
+            frmPorHoras.intIdHorarioMaestro = 5
+            frmPorHoras.dgvHorariosPorHoras.Columns.Add("IdTurno", "IdTurno")
+            frmPorHoras.dgvHorariosPorHoras.Rows.Add(1)
+            frmPorHoras.txtHorario.Text = "Turnos A"
+            Xunit.Assert.True(frmPorHoras.DatosValidos())
+            frmPorHoras.txtHorario.Text = "Turnos B"
+            Xunit.Assert.False(frmPorHoras.DatosValidos())
         End Using
     End Sub
 
