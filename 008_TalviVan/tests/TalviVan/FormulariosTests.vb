@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Rules the forms' own helpers hold and the jobs rest on: the note written for each worked
 ''' interval of a manual incidence, the condition that keeps a mobile attendance from being stored
-''' twice, the date, day, month and size texts the screens and queries use, and the by-hours
-''' schedule's check for a name already taken.
+''' twice, the date, day, month and size texts the screens and queries use, the by-hours
+''' schedule's check for a name already taken and the schedule list's projections with no row.
 ''' </summary>
 Public Class FormulariosTests
 
@@ -163,6 +163,18 @@ Public Class FormulariosTests
             Xunit.Assert.True(frmPorHoras.DatosValidos())
             frmPorHoras.txtHorario.Text = "Turnos B"
             Xunit.Assert.False(frmPorHoras.DatosValidos())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' With no schedule in the list (a type filter that matches none), the projections button does
+    ''' nothing.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LasProyeccionesSinHorariosEnLaListaNoHacenNada()
+        Using frmMaestro As New TalviVan.FrmHorariosMaestro
+            frmMaestro.tsbProyeccion.PerformClick()
+            Xunit.Assert.Equal(System.Windows.Forms.Cursors.Default, frmMaestro.Cursor)
         End Using
     End Sub
 
