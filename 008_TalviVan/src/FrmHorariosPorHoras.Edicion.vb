@@ -97,6 +97,13 @@ Partial Public Class FrmHorariosPorHoras
 
     Private Sub ShowTable6Notice(sender As Object, e As EventArgs) Handles tsslFechaModificacion.Click
 
+        Try
+            If Me._dataSetHorarios.Tables(6).Rows.Count < 0 Then Exit Try
+        Catch ex As Exception
+            MsgBox("Inicie Sesion", MsgBoxStyle.Information, "TalviVan")
+            Exit Sub
+        End Try
+
         ' Table 6 holds the modification date, and it may have no rows.
         If Me._dataSetHorarios.Tables(6).Rows.Count = 0 Then
             MsgBox("Sin registros.", MsgBoxStyle.Information, "TalviVan")
