@@ -315,6 +315,16 @@ Public Class NubeYFiltroTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub LaIntegracionDeEmpleadosSeCierraSinVistaCargada()
+        ' No view was built (its query did not load): closing the screen still works.
+        Using frm As New TalviVan.FrmIntegracionEmpleados
+            frm.Show()
+            frm.Close()
+            Xunit.Assert.True(frm.IsDisposed)
+        End Using
+    End Sub
+
+    <Xunit.Fact>
     Public Sub UnEmpleadoRegistradoEnLaNubeQuedaEnLaListaDelClienteYSeModifica()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]}")
