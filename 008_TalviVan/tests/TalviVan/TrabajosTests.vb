@@ -55,4 +55,26 @@ Public Class TrabajosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A file the Excel reader cannot read leaves the import nothing to process.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnArchivoQueNoEsExcelNoDejaProcesarLaImportacion()
+        Dim sArchivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "importacion-" & Guid.NewGuid.ToString("N") & ".xls")
+        IO.File.WriteAllText(sArchivo, "no es una hoja")
+        Try
+            Using respuestas As New Mensajes(sArchivo),
+                  errores As New System.Windows.Forms.Timer With {.Interval = 50},
+                  frmImportar As New TalviVan.FrmImportarExcel With {.importacionTipo = "Empleados"}
+                AddHandler errores.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+                errores.Start()
+                GetType(TalviVan.FrmImportarExcel).GetMethod("Button_Buscar_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmImportar, Nothing)
+                Xunit.Assert.Equal(sArchivo, frmImportar.TextBox_FileName.Text)
+                Xunit.Assert.False(frmImportar.Button_Procesar.Enabled)
+            End Using
+        Finally
+            IO.File.Delete(sArchivo)
+        End Try
+    End Sub
+
 End Class
