@@ -225,9 +225,9 @@ Partial Public Class FrmInterfazIncidencias
             End If
 
         End If
-        ' This is true when Shift and Alt are both held, with any key, and it runs in addition to
-        ' the F2, Insert and Delete handling above.
-        If (e.Shift And e.Alt) And e.Shift Then
+        ' This is true when Shift, Alt and Control are all held, with any key, and it runs in
+        ' addition to the F2, Insert and Delete handling above.
+        If (e.Shift And e.Alt) And e.Control Then
             VerTodasColumnasDelGrid(dgvInterfaz)
         End If
     End Sub
@@ -273,7 +273,7 @@ Partial Public Class FrmInterfazIncidencias
                 MsgBox("Tu Usuario no tiene Acceso a Esta Forma.", MsgBoxStyle.Information, Titulo)
             End If
         End If
-        If (e.Shift And e.Alt) And e.Shift Then
+        If (e.Shift And e.Alt) And e.Control Then
             VerTodasColumnasDelGrid(dgvIncidenciasSegunEventos)
         End If
     End Sub
