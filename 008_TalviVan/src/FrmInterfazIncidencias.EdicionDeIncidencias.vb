@@ -375,8 +375,8 @@ Noaccion:
     ' Descripicion             : Retorna las horas escritas al inicio de la incidencia
     '*************************************************************************************************************************
     Private Function ParseLeadingNumber(ByVal pIncidencia As String) As Double
-        ' Collects the leading digits and dots and converts them to Double through the implicit
-        ' string conversion. For example, "2.5HE" gives 2.5.
+        ' Collects the leading digits and dots and parses them with the invariant culture, so "."
+        ' is the decimal point in any culture. For example, "2.5HE" gives 2.5.
         ParseLeadingNumber = 0
         Dim ls_hora As String = String.Empty
         For Each letra In pIncidencia.ToCharArray
@@ -387,7 +387,7 @@ Noaccion:
             End If
         Next
         If ls_hora.Length > 0 Then
-            ParseLeadingNumber = ls_hora
+            ParseLeadingNumber = Double.Parse(ls_hora, Globalization.CultureInfo.InvariantCulture)
         End If
     End Function
 
