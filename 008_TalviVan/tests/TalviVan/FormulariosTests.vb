@@ -23,6 +23,59 @@ Public Class FormulariosTests
         Xunit.Assert.Equal("08:10-16:00 470/480 min (turno 08:00-16:00); 17:00-18:00 60/60 min (turno 17:00-18:00)", sObservacion)
     End Sub
 
+    ''' <summary>Minutes turn into h.mm hours the same way under Spanish culture.</summary>
+    <Xunit.Fact>
+    Public Sub LasHorasDeUnaIncidenciaSeLeenIgualEnEspanol()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' The form itself switches to Spanish, where "," is the decimal separator.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+            Using frm As New TalviVan.FrmInterfazIncidencias
+                ' 135 minutes are 2 h 15 min, written 2.15.
+                Xunit.Assert.Equal(2.15, frm.ConvertirMinutosEnHoras(135))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Overtime spread over tiers: a day without its own allowance takes nothing left over from
+    ''' the day before.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnDiaSinHorasExtrasNoTomaLoQueSobroDelDiaAnterior()
+        Dim horas As New DataTable
+        For Each sColumna As String In {"Día ID", "Orden", "Horas", "Empleado_ID"}
+            horas.Columns.Add(sColumna, GetType(Integer))
+        Next
+        horas.Columns.Add("Fecha", GetType(Date))
+        For Each sColumna As String In {"Horas_H1", "Horas_H1_texto", "Tipo_Incidencia"}
+            horas.Columns.Add(sColumna)
+        Next
+        ' Day 1 allows 40 minutes and its row uses 10; day 2 allows none, so its 50 minutes all
+        ' stay in H1 and nothing left over from day 1 is taken.
+        horas.Rows.Add(1, 40, 10, 7, New Date(2024, 3, 4))
+        horas.Rows.Add(2, 0, 50, 7, New Date(2024, 3, 5))
+        Dim limites As New DataTable
+        limites.Columns.Add("Día ID", GetType(Integer))
+        For Each sColumna As String In {"Desde_H1", "Hasta_H1", "Desde_H2", "Hasta_H2", "Desde_H3", "Hasta_H3"}
+            limites.Columns.Add("Permisos_Horas_" & sColumna, GetType(Integer))
+        Next
+        limites.Rows.Add(1, 1, 60, 61, 120, 0, 0)
+        limites.Rows.Add(2, 1, 60, 61, 120, 0, 0)
+
+        Using frm As New TalviVan.FrmInterfazIncidencias
+            Dim campos As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            GetType(TalviVan.FrmInterfazIncidencias).GetField("TimeEntryTable", campos).SetValue(frm, horas)
+            GetType(TalviVan.FrmInterfazIncidencias).GetField("IncidentTable", campos).SetValue(frm, limites)
+            frm.Obtener_H1_H2_H3()
+            Dim resultado As DataTable = CType(GetType(TalviVan.FrmInterfazIncidencias).GetField("TimeEntryTable", campos).GetValue(frm), DataTable)
+            Xunit.Assert.Equal(10, CInt(resultado.Select("[Día ID] = 1")(0)("Horas_H1")))
+            Xunit.Assert.Equal(50, CInt(resultado.Select("[Día ID] = 2")(0)("Horas_H1")))
+        End Using
+    End Sub
+
     <Xunit.Fact>
     Public Sub UnaAsistenciaMovilNoSeGuardaDosVecesElMismoDia()
         Dim sEsperado As String = " WHERE NOT EXISTS (SELECT 1 FROM Tempo_Asistencias WHERE IdEmpleado = 7 AND CONVERT(CHAR(8), Fecha, 112) = '20240305')"
