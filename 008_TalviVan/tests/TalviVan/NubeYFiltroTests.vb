@@ -190,6 +190,35 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The zone editor saved twice, as the user presses Guardar again on the open form (FrmMovilZona
+    ''' mend): the second save updates the zone the first registered.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnaZonaGuardadaDosVecesSeRegistraUnaVezYSeActualiza()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]}"),
+              respuestas As New Mensajes
+            Dim token As String = IniciarSesionDeSerie(nube)
+            Try
+                Using zona As New TalviVan.FrmMovilZona
+                    zona.tbxNombreUbicacion.Text = "PLANTA"
+                    zona.tbxLatitud.Text = "19.5"
+                    zona.tbxLongitud.Text = "-99.2"
+                    zona.tsbGuardar.PerformClick()
+                    zona.tbxNombreUbicacion.Text = "PLANTA NORTE"
+                    zona.tsbGuardar.PerformClick()
+                End Using
+                Dim zonas As List(Of TalviVan.UbicaGPSDto) = New TalviVan.Funciones_UbicaGPS().ObtenerUbicacionGPS(token, 7, 0)
+                Xunit.Assert.Equal({"PLANTA NORTE"}, zonas.Select(Function(z) z.Nombre).ToArray)
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"Ubicacion Autorizada guardada con éxito", "Ubicacion Autorizada actualizada con éxito"}, respuestas.Textos)
+        End Using
+    End Sub
+
     <Xunit.Fact>
     Public Sub LaZonaMovilPorEmpresaListaLasZonasActivasDeLaEmpresaYBorraLaSeleccionada()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
@@ -347,6 +376,30 @@ Public Class NubeYFiltroTests
                 TalviVan.Api_Resources.model_Cliente_Dto = Nothing
                 TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
             End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The employees chosen in FrmNubeSeleccionEmpleadosTC for a cloud terminal are those of the selected
+    ''' rows, looked up by IdEmpleado (FrmNubeSeleccionEmpleadosTC mend).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LosEmpleadosElegidosParaLaTerminalSonLosDeLasFilasSeleccionadas()
+        Dim empleados As New DataTable
+        empleados.Columns.Add("IdEmpleado", GetType(Integer))
+        empleados.Columns.Add("NumEmina", GetType(String))
+        empleados.Rows.Add(11, "0007")
+        empleados.Rows.Add(12, "0008")
+        Using frm As New TalviVan.FrmNubeSeleccionEmpleadosTC
+            Dim ds As New DataSet
+            ds.Tables.Add(empleados)
+            GetType(TalviVan.FrmNubeSeleccionEmpleadosTC).GetField("dsEmpleados", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, ds)
+            frm.Show()
+            frm.llenarDGV(empleados.Select())
+            frm.DataGridView_Empleados.ClearSelection()
+            frm.DataGridView_Empleados.Rows(1).Selected = True
+            frm.tlsb_Procesar.PerformClick()
+            Xunit.Assert.Equal({12}, frm.dsSeleccionado.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("IdEmpleado"))).ToArray)
         End Using
     End Sub
 
