@@ -406,7 +406,8 @@ Public Class NubeYFiltroTests
     ''' <summary>
     ''' Attendance asked from a cloud terminal by FrmOpcionesAvanzadas: the terminal chosen in its
     ''' dialog and a date range queue one GetAttLog command in the stand-in (S4 port), which stays
-    ''' pending, so a second request is refused and FrmVisorComandos lists it as pending. The
+    ''' pending, so a second request is refused and FrmVisorComandos lists it as pending. A
+    ''' terminal dialog then closed without a choice sends no employee list update to T11. The
     ''' dialog's local-terminal query shows the error viewer, which is closed.
     ''' </summary>
     <Xunit.Fact>
@@ -418,9 +419,15 @@ Public Class NubeYFiltroTests
               respuestas As New Mensajes, frm As New TalviVan.FrmOpcionesAvanzadas, reloj As New System.Windows.Forms.Timer With {.Interval = 50}
             IniciarSesionDeSerie(nube)
             nube.Iniciar(Hosts.Nube.PuertoComandos)
-            ' The dialogs are modal: T11's row is chosen, then 1 to 3 May 2024.
+            ' The dialogs are modal: T11's row is chosen, then 1 to 3 May 2024; later terminal
+            ' dialogs are closed.
+            Dim bElegir As Boolean = True
             AddHandler reloj.Tick, Sub()
                                        For Each terminales As TalviVan.FrmNubeSeleccionTerminales In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmNubeSeleccionTerminales).Where(Function(f) f.Modal).ToList
+                                           If Not bElegir Then
+                                               terminales.tsbSalir.PerformClick()
+                                               Continue For
+                                           End If
                                            Dim fila As System.Windows.Forms.DataGridViewRow = terminales.DataGridView_Terminales_Inactivas.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).FirstOrDefault(Function(r) "T11".Equals(r.Cells("SerieTerminal").Value))
                                            If fila Is Nothing Then Continue For
                                            terminales.DataGridView_Terminales_Inactivas.CurrentCell = fila.Cells.Cast(Of System.Windows.Forms.DataGridViewCell).First(Function(c) c.Visible)
@@ -437,6 +444,8 @@ Public Class NubeYFiltroTests
                 frm.Show()
                 frm.btnEnvioAsistencias.PerformClick()
                 frm.btnEnvioAsistencias.PerformClick()
+                bElegir = False
+                frm.btnActualizarEmpleados.PerformClick()
                 Using visor As New TalviVan.FrmVisorComandos
                     visor.Show()
                     visor.tscbTerminales.SelectedIndex = 1
@@ -447,7 +456,7 @@ Public Class NubeYFiltroTests
                 TalviVan.Api_Resources.model_Cliente_Dto = Nothing
                 TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
             End Try
-            Xunit.Assert.Equal({"Comando de asistencias correctamente programado", "Ya existe un comando ejecutándose, por favor vuelve a intentarlo más tarde."}, respuestas.Textos)
+            Xunit.Assert.Equal({"Comando de asistencias correctamente programado", "Ya existe un comando ejecutándose, por favor vuelve a intentarlo más tarde.", "Actualizar Terminales"}, respuestas.Textos)
         End Using
     End Sub
 
