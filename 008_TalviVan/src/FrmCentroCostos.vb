@@ -143,7 +143,7 @@ Public Class FrmCentroCostos
     End Sub
 
     Protected Overridable Function Eliminar() As Integer
-        Return Ejecutar_Afectacion("DELETE FROM CATALOGO_CENTRO_COSTOS WHERE NumeroCentroCostos = " & Me.dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " ",
+        Return Ejecutar_Afectacion("DELETE FROM CATALOGO_CENTRO_COSTOS WHERE NumeroCentroCostos = " & Me.dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " AND IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " ",
                                    ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False)
     End Function
 
@@ -191,7 +191,7 @@ Public Class FrmCentroCostos
             miSQL &= "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ", " & txtNumeroCentroCostos.Text.Trim & ", '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "') "
         ElseIf TipoDeOperacion = "M" Then
             miSQL &= "UPDATE CATALOGO_CENTRO_COSTOS SET NumeroCentroCostos= " & txtNumeroCentroCostos.Text.Trim
-            miSQL += ", Nombre= '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " "
+            miSQL += ", Nombre= '" & txtCentroCostos.Text.Trim.Replace("'", "''") & "' WHERE NumeroCentroCostos = " & dgvCentroCostos.CurrentRow.Cells("NumeroCentroCostos").Value & " AND IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " "
         End If
         If Ejecutar_Afectacion(miSQL, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False) > 0 Then
             Resultado = True
