@@ -193,7 +193,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
         ' The result is hours with the minutes written after the point, not a decimal fraction.
         ' For example, 150 minutes gives 2.30 and 45 minutes gives 0.45. Negative input is clamped
         ' to zero first, so an overdrawn remainder yields 0.
-        Return Math.Round(CDec(CDbl(CStr((Fix(pMinutos / 60))) & "." & Format(((pMinutos) - ((Fix(pMinutos / 60)) * 60)), "00"))), 2, MidpointRounding.ToEven)
+        Return Math.Round(CDec(Double.Parse(CStr((Fix(pMinutos / 60))) & "." & Format(((pMinutos) - ((Fix(pMinutos / 60)) * 60)), "00"), System.Globalization.CultureInfo.InvariantCulture)), 2, MidpointRounding.ToEven)
     End Function
 
     '--- Funcion que convierte horas en minutos 
