@@ -125,10 +125,9 @@ Partial Public Class FrmHorariosNormales
                                     strComandoDeActualizacion = strComandoDeActualizacion & "" & CStr(intIdEmpleado)
                                     strComandoDeActualizacion = strComandoDeActualizacion & "IdHorarioMaestro=" & CStr(lngResultado)
                                     strComandoDeActualizacion = strComandoDeActualizacion & " ,                    Dia=" & CStr(intDia)
-                                    ' The date is rebuilt from its ToString text on the assumption
-                                    ' that it reads day/month/year. "25/03/2024 00:00:00" gives
-                                    ' year 2024, month 3, day 25.
-                                    strComandoDeActualizacion = strComandoDeActualizacion & ",ClaveHorario ='" & Format(New Date(Convert.ToInt32(dtFechaAsistencia.ToString.Substring(6, 4)), Convert.ToInt32(dtFechaAsistencia.ToString.Substring(3, 2)), Convert.ToInt32(dtFechaAsistencia.ToString.Substring(0, 2))), cFormatoDeFechaCorta) & "',"
+                                    ' Only the date part is kept, taken from its year, month and
+                                    ' day.
+                                    strComandoDeActualizacion = strComandoDeActualizacion & ",ClaveHorario ='" & Format(New Date(dtFechaAsistencia.Year, dtFechaAsistencia.Month, dtFechaAsistencia.Day), cFormatoDeFechaCorta) & "',"
                                     strComandoDeActualizacion += ""
                                     Ejecutar_Afectacion(strComandoDeActualizacion, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, cNombreDelModuloReloj, True)
 
