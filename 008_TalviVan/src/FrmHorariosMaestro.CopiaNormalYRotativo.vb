@@ -91,7 +91,7 @@ Reintentar:
 Reintentar:
         _copiedScheduleName = CStr(dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1996169058, 1921284447, 225288648), dgvHorariosMaestro.CurrentRow.Index).Value)
 
-        Dim strAccion As String = _copiedScheduleName + ResourceStringKeeper.GetDecodedText(877040791, 1921284779, 225288650)
+        Dim strAccion As String = _copiedScheduleName.Replace("'", "''") + ResourceStringKeeper.GetDecodedText(877040791, 1921284779, 225288650)
         Dim intFilasAfectadas As Integer = 0
         intFilasAfectadas = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1902341374, 1921284647, 225288522) & strAccion & ResourceStringKeeper.GetDecodedText(1204424733, 1921284639, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(155761721, 1921284627, 225288642), True)
 
