@@ -6,6 +6,9 @@ cd "$(dirname "$0")"
 # One X server for the whole run (the forms need a display).
 [ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
 export MONO_IOMAP=all
+# Mono's file dialogs reopen the folder they last saw (kept in ~/.mono/mwf_config); when that
+# folder is gone, as an earlier clone's is, Save shows a message that no test answers.
+rm -f "$HOME/.mono/mwf_config"
 dotnet build TalviVan.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null | head -1)
