@@ -179,7 +179,10 @@ Partial Public Class FrmPermutarHorarios
 
       Else
         dto_ = fecha_.Date.Add(dto1.TimeOfDay)  'esta es la fecha de checada de origen
-        fecha__ = fecha_.AddDays(1)
+        fecha__ = fecha_
+        If dts2.Date > dto1.Date Then
+          fecha__ = fecha_.AddDays(1)
+        End If
         dts_ = fecha__.Date.Add(dts2.TimeOfDay)
 
         strSQL += ResourceDecoder11.DecryptResource11(502998343, 1710986117, 1355178154)
