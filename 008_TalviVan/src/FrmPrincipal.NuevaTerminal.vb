@@ -32,6 +32,7 @@ Partial Public Class FrmPrincipal
                     MsgBox("Falta la clave del 'ADMIN'", MsgBoxStyle.Information, "Agregar clave Admin")
                 End If
             End If
+            frmExtraccion.Dispose()
         End If
 
     End Sub
