@@ -89,6 +89,7 @@ Partial Class FrmPrincipal
                     ' The editor is modal, so this handler does not return until it closes.
                     Dim fi As New FrmTiposPeriodos()
                     fi.ShowDialog()
+                    fi.Dispose()
                 End If
             End If
 Fin:
@@ -96,7 +97,8 @@ Fin:
             ' stays on.
             Me.Cursor = Cursors.Default
         Catch ex As Exception
-            ' Any failure goes to the shared exception form; the cursor is not reset on this path.
+            ' Any failure goes to the shared exception form; the cursor is reset first on this path.
+            Me.Cursor = Cursors.Default
             modFunciones.LanzarFormaDeExcepciones(ex, ToolTipTextReader2.DecodeToolTipText(640128785, 655894661, 166393012))
         End Try
     End Sub
