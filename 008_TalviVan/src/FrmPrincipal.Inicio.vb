@@ -395,18 +395,21 @@ Tag_inicio:
                         Dim condicion As Integer = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort1, My.Settings.SPort1)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                         url = IIf(My.Settings.Desarrollo, My.Settings.S2D, My.Settings.S2)
                         condicion = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort2, My.Settings.SPort2)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                         url = IIf(My.Settings.Desarrollo, My.Settings.S3D, My.Settings.S3)
                         condicion = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort3, My.Settings.SPort3)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                     End If
@@ -419,18 +422,21 @@ Tag_inicio:
                         Dim condicion As Integer = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort1, My.Settings.SPort1)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                         url = IIf(My.Settings.Desarrollo, My.Settings.S2D, My.Settings.S2)
                         condicion = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort2, My.Settings.SPort2)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                         url = IIf(My.Settings.Desarrollo, My.Settings.S3D, My.Settings.S3)
                         condicion = PuertoSeleccion(My.Settings.Desarrollo, My.Settings.SDPort3, My.Settings.SPort3)
                         If Prueba_PuertosComunicacion(url, condicion) = False Then
                             Close()
+                            Exit Try
                         End If
 
                     End If
