@@ -66,7 +66,7 @@ Partial Public Class FrmPrincipal
 
             ' Ejecutar_Afectacion returning -1 is treated as an error. This only warns; the login
             ' still goes on.
-            If modLMDs.Ejecutar_Afectacion("if not exists (select * from MMSQLTalviVan.dbo.TcCentroDeControlPermisosDeSistemaCFG where SistemaChecador=NULL) insert into MMSQLTalviVan.dbo.TcCentroDeControlPermisosDeSistemaCFG (SistemaChecador) values (NULL)", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, "TALVIVAN_CENTRAL", True) = -1 Then
+            If modLMDs.Ejecutar_Afectacion("if not exists (select * from MMSQLTalviVan.dbo.TcCentroDeControlPermisosDeSistemaCFG where SistemaChecador IS NULL) insert into MMSQLTalviVan.dbo.TcCentroDeControlPermisosDeSistemaCFG (SistemaChecador) values (NULL)", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, "TALVIVAN_CENTRAL", True) = -1 Then
                 MsgBox("Error. Avise a DALVIZO.", MsgBoxStyle.Exclamation, "FrmPrincipal.InicioSesion")
             End If
 
