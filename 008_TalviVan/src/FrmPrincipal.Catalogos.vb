@@ -159,6 +159,7 @@ Partial Public Class FrmPrincipal
                     ' runs only afterwards.
                     Dim dpt As New FrmDepartamentos
                     dpt.ShowDialog()
+                    dpt.Dispose()
 
                 End If
 
@@ -217,6 +218,7 @@ Partial Public Class FrmPrincipal
                     ' This is modal. Control returns here only after the editor is closed.
                     Dim ps As New FrmPuestos
                     ps.ShowDialog()
+                    ps.Dispose()
 
                 End If
                 Me.Cursor = Cursors.Default
