@@ -159,8 +159,9 @@ Partial Public Class FrmPrincipal
                 FormaMTO.blnInicioCorrectoDeLaForma = True
                 FormaMTO.IniciaForma()
                 If FormaMTO.blnInicioCorrectoDeLaForma Then
-                    FormaMTO.ShowDialog() : FormaMTO.Dispose()
+                    FormaMTO.ShowDialog()
                 End If
+                FormaMTO.Dispose()
             End If
             Cursor = Cursors.Default
         Catch ex As Exception : LanzarFormaDeExcepciones(ex, ToolTipTextReader2.DecodeToolTipText(1484636156, 655938063, 166393012)) : End Try
@@ -300,7 +301,7 @@ Partial Public Class FrmPrincipal
             FormaMTO.IniciarForma()
             ' The menus are rebuilt once the users dialog closes, so the menu configuration is
             ' read again after any edits made there.
-            FormaMTO.ShowDialog()
+            FormaMTO.ShowDialog() : FormaMTO.Dispose()
             ConfigurarTodosLosMenus(ToolTipTextReader2.DecodeToolTipText(165519913, 655940941, 166393012))
         End If
         Cursor = Cursors.Default
@@ -329,7 +330,7 @@ Partial Public Class FrmPrincipal
             MsgBox(ToolTipTextReader2.DecodeToolTipText(348461821, 655940659, 166393086), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1137211939, 655940643, 166392996))
         Else
             My.Application.DoEvents() : Cursor = Cursors.WaitCursor
-            Dim FormaMT As New FrmNotificacionesMaestro : FormaMT.IniciarForma() : FormaMT.ShowDialog(Me)
+            Dim FormaMT As New FrmNotificacionesMaestro : FormaMT.IniciarForma() : FormaMT.ShowDialog(Me) : FormaMT.Dispose()
         End If
         Cursor = Cursors.Default
     End Sub
@@ -368,6 +369,9 @@ Partial Public Class FrmPrincipal
         Navegador.Url = New Uri(gl_Ad.Pagina_Novedades)
         Navegador.AllowNavigation = True
         Navegador.ScriptErrorsSuppressed = True
+        Dim FormaNav As New Form With {.WindowState = FormWindowState.Maximized}
+        Navegador.Dock = DockStyle.Fill : FormaNav.Controls.Add(Navegador)
+        FormaNav.ShowDialog(Me) : FormaNav.Dispose()
     End Sub
 
     Private Sub OpenTerminalAdmin(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminalesAdministracionTSMI.Click
@@ -448,6 +452,7 @@ Partial Public Class FrmPrincipal
         ElseIf Forma.intCantidadEmpleadosRegistrados = -1 Then
             MsgBox(ToolTipTextReader2.DecodeToolTipText(1844095369, 655941517, 166393030), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1616917722, 655941501, 166392996))
         End If
+        Forma.Dispose()
     End Sub
 
     ''' <summary>
