@@ -151,6 +151,7 @@ Partial Public Class FrmPrincipal
         frmZK.IniciarForma(pTipoTerminal)
         frmZK.ShowDialog()
         frmZK.Close()
+        frmZK.Dispose()
     End Sub
 
     '8-oct-2014 BTN EXTRAER HUELLAS DIGITALES
@@ -202,6 +203,7 @@ Partial Public Class FrmPrincipal
             Dim Forma As New FrmEmpresaSeleccionada
             Forma.IniciarForma()
             Forma.ShowDialog()
+            Forma.Dispose()
         End If
 
         ' This runs on both branches and only after the modal dialog returns, so the wait cursor
@@ -488,7 +490,7 @@ Partial Public Class FrmPrincipal
                     tsmiMenUbicado = tlsComedor_Reportes
                     'SEPARAMOS SI EXISTEN LOS _ PARA CONSTRUIR LOS SUBMENUS
                     If strNombreDeReporte.Contains(".frx") Then
-                        Dim strArrayDeReportes() As String = strNombreDeReporte.Split(CChar("_"))
+                        Dim strArrayDeReportes() As String = strNombreDeReporte.Split(CChar("."))
                         For Each sNomTemp As String In strArrayDeReportes
                             If sNomTemp <> "frx" And sNomTemp <> "LabelOficialRLC11P36UC" Then
 
