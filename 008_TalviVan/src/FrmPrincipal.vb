@@ -23,14 +23,16 @@ Partial Public Class FrmPrincipal
     Public Conexión As String = "CONNECTION_STRING_PLACEHOLDER"
 
     Public Sub New()
-        ' Errors from InitializeComponent are shown but not rethrown, so the form is still
-        ' created, possibly with only some controls.
+        ' Errors from InitializeComponent are shown and then rethrown, so no partly built
+        ' form is returned to the caller.
         Try
             InitializeComponent()
         Catch ex As InvalidOperationException
             MsgBox("No se pudo iniciar la ventana principal.", MsgBoxStyle.OkOnly)
+            Throw
         Catch ex As Exception
             MsgBox("Ocurrió un error al iniciar la ventana principal.", MsgBoxStyle.OkOnly)
+            Throw
         End Try
     End Sub
 
