@@ -144,6 +144,7 @@ Public Class FrmProyeccionDeEventos_Preliminar
 
         If e.KeyCode = Keys.Add Then
             Incremental()
+            e.SuppressKeyPress = True
 
             Exit Sub
         End If
