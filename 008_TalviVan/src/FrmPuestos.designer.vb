@@ -229,7 +229,7 @@ Partial Class FrmPuestos
         Me.txtNumeroPuesto.BackColor = System.Drawing.Color.White
         Me.txtNumeroPuesto.Location = New System.Drawing.Point(329, 95)
         Me.txtNumeroPuesto.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.txtNumeroPuesto.Mask = "0"
+        Me.txtNumeroPuesto.Mask = "000000"
         Me.txtNumeroPuesto.Name = "txtNumeroPuesto"
         Me.txtNumeroPuesto.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.txtNumeroPuesto.ReadOnly = True

@@ -227,7 +227,7 @@ Public Class FrmPuestos
         If pMode = "NUEVO" Then
             sSql += "INSERT INTO temppuestos ([Clave], [pNumero] ,[pPuesto]) "
             ' The description's apostrophes are doubled for the SQL literal. The number goes in as
-            ' typed, and the "0" mask allows one digit.
+            ' typed, and the "000000" mask allows up to six digits.
             sSql = sSql & "VALUES(" & gl_Ad.IdEmpresaRegistradaSeleccionada & "," & txtNumeroPuesto.Text.Trim & ",'" & txtPuesto.Text.Trim.Replace("'", "''") & "')"
         Else
             If pMode = "UPDATE" Then
