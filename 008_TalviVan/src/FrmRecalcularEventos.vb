@@ -307,7 +307,9 @@ Public Class FrmRecalcularEventos
         RefrescaDataset()
 
         ' Ligamos nuevamente
-        LlenarGrid_Asistencias()
+        If dts IsNot Nothing Then
+            LlenarGrid_Asistencias()
+        End If
     End Sub
 
     Private Sub dgvAsistencias_Click(sender As Object, e As EventArgs)
@@ -391,8 +393,9 @@ Public Class FrmRecalcularEventos
                     If intContadorLote = 0 Then
                         strConsulta = String.Empty
                     End If
-                    If intContador = 1 Then
+                    If strEncabezado <> String.Empty Then
                         strConsulta += strEncabezado
+                        strEncabezado = String.Empty
                     End If
 
                     If dgvrAsistencia.Cells("").Value <> "" Then
@@ -439,6 +442,10 @@ Public Class FrmRecalcularEventos
                 ClearMemory()
             Next
 
+            If intContadorLote > 0 Then
+                Ejecutar_AfectacionDevuelveString(strConsulta, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "")
+            End If
+
             ' Reloads from the database so the grids and counters show the events just stored
             ' rather than anything left in memory.
             LimpiarForma()
@@ -455,11 +462,12 @@ Public Class FrmRecalcularEventos
 
             Dim StrMensajeEventosSinEmpleados As String = String.Empty
             If CInt(tsslAsistenciasSegunEmpleadosSel.Text.Trim) <> NumeroDeeventos Then
-                StrMensajeEventosSinEmpleados = vbCrLf & "De las cuales " & tsslAsistenciasSegunEmpleadosSel.Text.Trim & " tienen eventos."
+                StrMensajeEventosSinEmpleados = vbCrLf & "De las cuales " & NumeroDeeventos & " tienen eventos."
             End If
 
             ' Liberamos recursos
             ClearMemory()
+            blnGeneracionExitosa = True
             MsgBox("Se han calculado " & NumeroDeeventos & " eventode asistencia." & StrMensajeEventosSinEmpleados, MsgBoxStyle.Information, "Aviso")
 
         Catch ex As Exception
