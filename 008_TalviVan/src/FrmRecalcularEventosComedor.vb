@@ -56,7 +56,7 @@ Public Class FrmRecalcularEventosComedor
             ' Only the day, month and year of the stored dates are used. The bounds are set to the
             ' start of the first day and the end of the last day, so any time of day is ignored.
             Dim strFechaDesde As String = dFechaDesde.Day.ToString.PadLeft(2, "0") + "/" + dFechaDesde.Month.ToString.PadLeft(2, "0") + "/" & dFechaDesde.Year & " 00:00:00.000"
-            Dim strFechaHasta As String = dFechaHasta.Day.ToString.PadLeft(2, "0") + "/" + dFechaHasta.Month.ToString.PadLeft(2, "0") + "/" & dFechaHasta.Year & " 23:59:59.999"
+            Dim strFechaHasta As String = dFechaHasta.Day.ToString.PadLeft(2, "0") + "/" + dFechaHasta.Month.ToString.PadLeft(2, "0") + "/" & dFechaHasta.Year & " 23:59:59.997"
 
             ' por aquí se puede recuperar la fecha en formato yyyyMMdd, donde se combinan las fechas y se cambia el formato
             ' esto se hace para poder usar el formato correspondiente en la base de datos
@@ -244,7 +244,7 @@ Public Class FrmRecalcularEventosComedor
     Sub Extraer_Asistencias_y_Eventos()
 
         RefrescaDataset()
-        LlenarGrid_Asistencias()
+        If dsAsistenciasYEventos IsNot Nothing Then LlenarGrid_Asistencias()
     End Sub
     Private Sub RefrescarEventos(ByVal sender As Object, ByVal e As System.EventArgs)
         LlenarGrid_Eventos()
@@ -368,6 +368,11 @@ Public Class FrmRecalcularEventosComedor
 
                 ClearMemory()
             Next
+
+            If intRegsProcesados_Parciales > 0 Then
+                HabilitarShowWindow("[" & intIntervalo & "/" & intRegsProcesados_General, Color.White, Color.Blue, False, "Grabando Cambios")
+                Ejecutar_AfectacionDevuelveString(strValores_a_Insertar, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "frmRecalcular1")
+            End If
 
             ' Reloading after the writes lets the totals and message below reflect the rewritten
             ' records.
