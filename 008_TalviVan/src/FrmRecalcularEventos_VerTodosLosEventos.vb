@@ -20,7 +20,7 @@ Public Class FrmRecalcularEventos_VerTodosLosEventos
     Me.pvModo = pModo
 
     If pModo = "VerEventosEmpleadosSeleccionados" Then
-      Me.tsbVerEmpleadosEventos.Text = "&Ver sólo empleados con eventos"
+      Me.tsbVerEmpleadosEventos.Text = "Ver Empleados Con Eventos"
       Me.tsbVerEmpleadosEventos.Visible = True
       Me.tsbVerEmpleadosEventos.Enabled = True
       Me.sepVerEmpleadosSeleccionados.Visible = True
