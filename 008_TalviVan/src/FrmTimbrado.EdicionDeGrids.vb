@@ -109,7 +109,7 @@ Partial Public Class FrmTimbrado
                 SendKeys.Send("{BS}")
                 SendKeys.Send("{BS}")
             End If
-            If dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing Then
+            If dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing AndAlso Not IsDBNull(dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) AndAlso dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.Trim <> "" Then
                 dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Convert.ToDouble(dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value).ToString("0.00", CultureInfo.InvariantCulture)
             Else
                 dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "0.00"
@@ -126,32 +126,32 @@ Partial Public Class FrmTimbrado
         ' The loop stops one row short, so the grid's new-row placeholder is not summed when
         ' adding rows is allowed.
         For i = 0 To dgvPercepciones.Rows.Count - 2
-            If dgvPercepciones.Rows(i).Cells("ColumImporteTotalGravado").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumImporteTotalGravado").Value.ToString.Trim = " " Then
+            If dgvPercepciones.Rows(i).Cells("ColumImporteTotalGravado").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumImporteTotalGravado").Value.ToString.Trim = "" Then
                 SumGravado += 0.0
             Else
                 SumGravado += Convert.ToDouble(dgvPercepciones.Rows(i).Cells("ColumImporteTotalGravado").Value)
             End If
-            If dgvPercepciones.Rows(i).Cells("ColumImporteExento").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumImporteExento").Value.ToString.Trim = " " Then
+            If dgvPercepciones.Rows(i).Cells("ColumImporteExento").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumImporteExento").Value.ToString.Trim = "" Then
                 SumExento += 0.0
             Else
                 SumExento += Convert.ToDouble(dgvPercepciones.Rows(i).Cells("ColumImporteExento").Value)
             End If
 
 
-            If dgvPercepciones.Rows(i).Cells("ColumHorasdobles").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumHorasdobles").Value.ToString.Trim = " " Then
+            If dgvPercepciones.Rows(i).Cells("ColumHorasdobles").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumHorasdobles").Value.ToString.Trim = "" Then
                 SumHorasDobles += 0.0
             Else
                 SumHorasDobles += Convert.ToDouble(dgvPercepciones.Rows(i).Cells("ColumHorasdobles").Value)
             End If
-            If dgvPercepciones.Rows(i).Cells("ColumHorassimples").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumHorassimples").Value.ToString.Trim = " " Then
+            If dgvPercepciones.Rows(i).Cells("ColumHorassimples").Value Is Nothing OrElse dgvPercepciones.Rows(i).Cells("ColumHorassimples").Value.ToString.Trim = "" Then
                 SumHorassimples += 0.0
             Else
                 SumHorassimples += Convert.ToDouble(dgvPercepciones.Rows(i).Cells("ColumHorassimples").Value)
             End If
         Next
 
-        txtGravadoPercepciones.Text = SumHorasDobles.ToString
-        txtExentoPercepciones.Text = SumHorassimples.ToString
+        txtGravadoPercepciones.Text = SumGravado.ToString
+        txtExentoPercepciones.Text = SumExento.ToString
 
         ' Column 3 is upper-cased after the totals, so the totals above never see this change.
         If e.ColumnIndex = 3 And dgvPercepciones.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing Then
@@ -190,30 +190,30 @@ Partial Public Class FrmTimbrado
     ''' </summary>
     Private Sub AttachIncapacidadKeyFilter(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgvIncapacidades.EditingControlShowing
         If Not (dgvIncapacidades.CurrentCell.ColumnIndex = 0) Then
-            ' A new KeyDown handler is attached each time an editing control is shown.
+            ' The KeyDown handler is detached and attached again each time an editing control is shown.
+            RemoveHandler DirectCast(e.Control, DataGridViewTextBoxEditingControl).KeyDown, AddressOf FilterIncapacidadesKeys
             AddHandler DirectCast(e.Control, DataGridViewTextBoxEditingControl).KeyDown, AddressOf FilterIncapacidadesKeys
         End If
     End Sub
     Private Sub FilterIncapacidadesKeys(ByVal sender As Object, ByVal e As KeyEventArgs)
         If dgvIncapacidades.CurrentCell.ColumnIndex = 1 Then
-            ' Column 1 takes only top-row and keypad digits plus Backspace. A rejected key is not
-            ' blocked here. It is left unhandled, and a SendKeys sequence is queued after it.
+            ' Column 1 takes only top-row and keypad digits plus Backspace. A rejected key is
+            ' suppressed here so it never reaches the cell.
             If Not (e.KeyCode = Keys.D0 OrElse e.KeyCode = Keys.D1 OrElse e.KeyCode = Keys.D2 OrElse e.KeyCode = Keys.D3 OrElse e.KeyCode = Keys.D4 OrElse e.KeyCode = Keys.D5 OrElse e.KeyCode = Keys.D6 OrElse e.KeyCode = Keys.D7 OrElse e.KeyCode = Keys.D8 OrElse e.KeyCode = Keys.D9) AndAlso Not (e.KeyCode = Keys.Back) AndAlso Not (e.KeyCode = Keys.NumPad0) AndAlso Not (e.KeyCode = Keys.NumPad1) AndAlso Not (e.KeyCode = Keys.NumPad2) AndAlso Not (e.KeyCode = Keys.NumPad3) AndAlso Not (e.KeyCode = Keys.NumPad4) AndAlso Not (e.KeyCode = Keys.NumPad5) AndAlso Not (e.KeyCode = Keys.NumPad6) AndAlso Not (e.KeyCode = Keys.NumPad7) AndAlso Not (e.KeyCode = Keys.NumPad8) AndAlso Not (e.KeyCode = Keys.NumPad9) Then
-                e.Handled = False
-                SendKeys.Send("\{BS}")
+                e.SuppressKeyPress = True
             End If
         ElseIf dgvIncapacidades.CurrentCell.ColumnIndex = 2 Then
             ' Column 2 also accepts the main period key, minus and Enter. The keypad decimal key
             ' is not in the list.
             If Not (e.KeyCode = Keys.D0 OrElse e.KeyCode = Keys.D1 OrElse e.KeyCode = Keys.D2 OrElse e.KeyCode = Keys.D3 OrElse e.KeyCode = Keys.D4 OrElse e.KeyCode = Keys.D5 OrElse e.KeyCode = Keys.D6 OrElse e.KeyCode = Keys.D7 OrElse e.KeyCode = Keys.D8 OrElse e.KeyCode = Keys.D9) AndAlso Not (e.KeyCode = Keys.Back) AndAlso Not (e.KeyCode = Keys.OemPeriod) AndAlso Not (e.KeyCode = Keys.OemMinus) AndAlso Not (e.KeyCode = Keys.NumPad0) AndAlso Not (e.KeyCode = Keys.NumPad1) AndAlso Not (e.KeyCode = Keys.NumPad2) AndAlso Not (e.KeyCode = Keys.NumPad3) AndAlso Not (e.KeyCode = Keys.NumPad4) AndAlso Not (e.KeyCode = Keys.NumPad5) AndAlso Not (e.KeyCode = Keys.NumPad6) AndAlso Not (e.KeyCode = Keys.NumPad7) AndAlso Not (e.KeyCode = Keys.NumPad8) AndAlso Not (e.KeyCode = Keys.NumPad9) AndAlso Not (e.KeyCode = Keys.Enter) Then
-                e.Handled = False
-                SendKeys.Send("\{BS}")
+                e.SuppressKeyPress = True
             End If
         End If
     End Sub
 
     Private Sub AttachHorasKeyFilter(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgvHorasExtras.EditingControlShowing
         If Not (dgvHorasExtras.CurrentCell.ColumnIndex = 0) Then
+            RemoveHandler DirectCast(e.Control, DataGridViewTextBoxEditingControl).KeyDown, AddressOf FilterHorasExtrasKeys
             AddHandler DirectCast(e.Control, DataGridViewTextBoxEditingControl).KeyDown, AddressOf FilterHorasExtrasKeys
         End If
     End Sub
@@ -221,15 +221,13 @@ Partial Public Class FrmTimbrado
         ' Columns 1 and 2 take digits and Backspace only.
         If dgvHorasExtras.CurrentCell.ColumnIndex = 1 Or dgvHorasExtras.CurrentCell.ColumnIndex = 2 Then
             If Not (e.KeyCode = Keys.D0 OrElse e.KeyCode = Keys.D1 OrElse e.KeyCode = Keys.D2 OrElse e.KeyCode = Keys.D3 OrElse e.KeyCode = Keys.D4 OrElse e.KeyCode = Keys.D5 OrElse e.KeyCode = Keys.D6 OrElse e.KeyCode = Keys.D7 OrElse e.KeyCode = Keys.D8 OrElse e.KeyCode = Keys.D9) AndAlso Not (e.KeyCode = Keys.Back) AndAlso Not (e.KeyCode = Keys.NumPad0) AndAlso Not (e.KeyCode = Keys.NumPad1) AndAlso Not (e.KeyCode = Keys.NumPad2) AndAlso Not (e.KeyCode = Keys.NumPad3) AndAlso Not (e.KeyCode = Keys.NumPad4) AndAlso Not (e.KeyCode = Keys.NumPad5) AndAlso Not (e.KeyCode = Keys.NumPad6) AndAlso Not (e.KeyCode = Keys.NumPad7) AndAlso Not (e.KeyCode = Keys.NumPad8) AndAlso Not (e.KeyCode = Keys.NumPad9) Then
-                e.Handled = False
-                SendKeys.Send("\{BS}")
+                e.SuppressKeyPress = True
             End If
         ElseIf dgvHorasExtras.CurrentCell.ColumnIndex = 3 Then
             ' Column 3 accepts minus and Enter but no period key, so a fraction cannot be typed
             ' here even though the cell is later formatted to two decimals.
             If Not (e.KeyCode = Keys.D0 OrElse e.KeyCode = Keys.D1 OrElse e.KeyCode = Keys.D2 OrElse e.KeyCode = Keys.D3 OrElse e.KeyCode = Keys.D4 OrElse e.KeyCode = Keys.D5 OrElse e.KeyCode = Keys.D6 OrElse e.KeyCode = Keys.D7 OrElse e.KeyCode = Keys.D8 OrElse e.KeyCode = Keys.D9) AndAlso Not (e.KeyCode = Keys.Back) AndAlso Not (e.KeyCode = Keys.OemMinus) AndAlso Not (e.KeyCode = Keys.NumPad0) AndAlso Not (e.KeyCode = Keys.NumPad1) AndAlso Not (e.KeyCode = Keys.NumPad2) AndAlso Not (e.KeyCode = Keys.NumPad3) AndAlso Not (e.KeyCode = Keys.NumPad4) AndAlso Not (e.KeyCode = Keys.NumPad5) AndAlso Not (e.KeyCode = Keys.NumPad6) AndAlso Not (e.KeyCode = Keys.NumPad7) AndAlso Not (e.KeyCode = Keys.NumPad8) AndAlso Not (e.KeyCode = Keys.NumPad9) AndAlso Not (e.KeyCode = Keys.Enter) Then
-                e.Handled = False
-                SendKeys.Send("\{BS}")
+                e.SuppressKeyPress = True
             End If
         End If
     End Sub
