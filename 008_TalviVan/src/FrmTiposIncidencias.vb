@@ -33,7 +33,7 @@ Public Class FrmTiposIncidencias
     Private Sub TiposIncidencias_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Try
 
-            dgvTiposIncidencias.AccessibleDescription = "1"
+            dgvTiposIncidencias.AccessibleDescription = "0"
             If dgvTiposIncidencias.Rows.Count > 0 Then
                 dgvTiposIncidencias.Select()
             End If
@@ -176,11 +176,11 @@ Public Class FrmTiposIncidencias
         Dim query As String = String.Empty
         If Operacion = "Nuevo" Then
             query &= "Insert into TiposIncidencias (liTemIdEmpresa, litemMnemonico, litemAlias, litemNombre, litemTipo)"
-            query &= " Values(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ",'" & txtMnemonico.Text.Trim & "', '" & txtAlias.Text.Trim & "','" & txtNombre.Text.Trim & "','" & TipoIncidencia() & "')"
+            query &= " Values(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ",'" & txtMnemonico.Text.Trim.Replace("'", "''") & "', '" & txtAlias.Text.Trim.Replace("'", "''") & "','" & txtNombre.Text.Trim.Replace("'", "''") & "','" & TipoIncidencia() & "')"
         ElseIf Operacion = "Modificar" Then
 
-            query &= "Update TiposIncidencias set litemMnemonico= '" & txtMnemonico.Text.Trim & "', litemAlias = '" & txtAlias.Text.Trim & "', liTemTipo ='" & TipoIncidencia() & "'"
-            query += ", litemNombre = '" & txtNombre.Text.Trim & "', litemFechaUltimaActualizacion=getdate() where liTemId=" & dgvTiposIncidencias.CurrentRow.Cells("liTemId").Value & ""
+            query &= "Update TiposIncidencias set litemMnemonico= '" & txtMnemonico.Text.Trim.Replace("'", "''") & "', litemAlias = '" & txtAlias.Text.Trim.Replace("'", "''") & "', liTemTipo ='" & TipoIncidencia() & "'"
+            query += ", litemNombre = '" & txtNombre.Text.Trim.Replace("'", "''") & "', litemFechaUltimaActualizacion=getdate() where liTemId=" & dgvTiposIncidencias.CurrentRow.Cells("liTemId").Value & ""
         End If
 
         If Ejecutar_Afectacion(query, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", False) > 0 Then
@@ -229,11 +229,15 @@ Public Class FrmTiposIncidencias
 
     Private Sub tsbAumentar_Click(sender As Object, e As EventArgs) Handles tsbAumentar.Click
         Dim CreatedTypeId As String = String.Empty
-        Task.Run(Async Function()
-                     CreatedTypeId = Await FunNorrivo_TiposIncidencias.CrearTiposIncidenciaAsync(iniMANTExt.tokenAut, iniMANTExt.InstanceID, iniMANTExt.Base_address, iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
-                 End Function).Wait()
-        MsgBox("Se actualizaron los Tipos de Incidencia ", MsgBoxStyle.Information, "Mantenimiento Tipos de Incidencias")
-        CargarDatos()
+        Try
+            Task.Run(Async Function()
+                         CreatedTypeId = Await FunNorrivo_TiposIncidencias.CrearTiposIncidenciaAsync(iniMANTExt.tokenAut, iniMANTExt.InstanceID, iniMANTExt.Base_address, iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
+                     End Function).Wait()
+            MsgBox("Se actualizaron los Tipos de Incidencia ", MsgBoxStyle.Information, "Mantenimiento Tipos de Incidencias")
+            CargarDatos()
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "")
+        End Try
     End Sub
 
     Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
