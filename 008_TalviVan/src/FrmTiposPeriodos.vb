@@ -113,7 +113,8 @@ Public Class FrmTiposPeriodos
         If MsgBox("¿Desea eliminar el tipo de periodo " & dgvTiposPeriodos.CurrentRow.Cells("TIPO_PERIODO").Value & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Confirmar eliminación") = MsgBoxResult.Yes Then
 
             mintResultado = Ejecutar_Afectacion("DELETE FROM MELNENIX_TIPOS_DE_PERIODO " &
-                                                 "WHERE TIPO_PERIODO = '" & TextoLiteralSql(dgvTiposPeriodos.CurrentRow.Cells("TIPO_PERIODO").Value) & "'",
+                                                 "WHERE TIPO_PERIODO = '" & TextoLiteralSql(dgvTiposPeriodos.CurrentRow.Cells("TIPO_PERIODO").Value) & "'" &
+                                                 " AND IdEmpresaRegistrada = " & gl_Ad.IdEmpresaRegistradaSeleccionada,
                                                  ini_Ad.NombreDelSistemaChecador,
                                                  ini_Ad.BaseDatosInstanciaTalviVan,
                                                  "Eliminar tipo de periodo", False)
@@ -209,9 +210,9 @@ Public Class FrmTiposPeriodos
         For Each ctl As Control In Me.Controls
             If TypeOf ctl Is MaskedTextBox Then
                 CType(ctl, MaskedTextBox).ReadOnly = pModo
-                ' Only in ACTUALIZAR mode is the text overwritten. NUEVO keeps whatever the boxes
-                ' held.
-                If mstrTipoDeOperacion = "ACTUALIZAR" Then ctl.Text = "--"
+                ' Only in NUEVO mode is the text cleared. ACTUALIZAR keeps the values loaded from
+                ' the selected row.
+                If mstrTipoDeOperacion = "NUEVO" Then ctl.Text = String.Empty
             End If
         Next
     End Sub
@@ -239,7 +240,8 @@ Public Class FrmTiposPeriodos
             ' The old name comes from the selected grid row. The grid is hidden while editing, so
             ' that row stays the one chosen before Modificar.
             mstrComandoSql += ", TIPO_PERIODO = '" & TextoLiteralSql(txtTipoPeriodo.Text.Trim) &
-                              "' WHERE TIPO_PERIODO = '" & TextoLiteralSql(dgvTiposPeriodos.CurrentRow.Cells("TIPO_PERIODO").Value) & "'"
+                              "' WHERE TIPO_PERIODO = '" & TextoLiteralSql(dgvTiposPeriodos.CurrentRow.Cells("TIPO_PERIODO").Value) & "'" &
+                              " AND IdEmpresaRegistrada = " & gl_Ad.IdEmpresaRegistradaSeleccionada
         End If
 
         mintResultado = Ejecutar_Afectacion(mstrComandoSql,
