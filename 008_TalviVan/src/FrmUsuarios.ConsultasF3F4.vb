@@ -51,7 +51,7 @@ Partial Public Class FrmUsuarios
 
                 ' Single quotes in the chosen name are doubled so that it stays inside the SQL
                 ' string literal, e.g. Ventas 'A' becomes Ventas ''A''.
-                Dim filtro As String = " AND Departamento LIKE'%" & retorno.Replace("'", "''") & "%'"
+                Dim filtro As String = " AND Departamento LIKE '%" & retorno.Replace("'", "''") & "%'"
 
                 If rbUnicamenteDepartamento.Checked = True Then
                     ' filtro starts with a space, so the duplicate check compares the trimmed
@@ -73,6 +73,7 @@ Partial Public Class FrmUsuarios
                         ' Once a condition exists, the new one is joined with OR and inserted
                         ' before each line break already in the text.
                         If (txtCriterios.Text.ToString.Contains("AND ")) Then
+                            If Not txtCriterios.Text.ToString.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
                             txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
                         ElseIf txtCriterios.Text.ToString.Contains("OR ") Then
                             txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, String.Empty)
@@ -92,7 +93,7 @@ Partial Public Class FrmUsuarios
                     If (txtCriterios.Text.ToString.Contains(Trim(filtro.Replace(" LIKE '%", " NOT LIKE '%")))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
-                        If txtCriterios.Text.ToString.Contains(" LIKE '%") Then
+                        If txtCriterios.Text.ToString.Contains("Departamento LIKE '%") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterios.Text = String.Empty
                             Else
@@ -182,9 +183,9 @@ Fin:
                     If (txtCriterioEmpleados.Text.ToString.Contains(Trim(filtro))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
-                        ' An include condition is never added next to NOT IN conditions unless the
+                        ' An include condition is never added next to <> conditions unless the
                         ' user first agrees to clear the list.
-                        If txtCriterioEmpleados.Text.ToString.Contains(" NOT IN (") Then
+                        If txtCriterioEmpleados.Text.ToString.Contains(" <> ") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterioEmpleados.Text = String.Empty
                             Else
@@ -193,6 +194,7 @@ Fin:
                         End If
 
                         If (txtCriterioEmpleados.Text.ToString.Contains("AND ")) Then
+                            If Not txtCriterioEmpleados.Text.ToString.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
                             txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
                         ElseIf txtCriterioEmpleados.Text.ToString.Contains("OR ") Then
                             txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, String.Empty)
@@ -210,9 +212,9 @@ Fin:
                     If (txtCriterioEmpleados.Text.ToString.Contains(Trim(filtro))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
-                        ' Existing IN conditions block an exclusion unless the user agrees to
+                        ' Existing = conditions block an exclusion unless the user agrees to
                         ' clear the list.
-                        If txtCriterioEmpleados.Text.ToString.Contains(" IN (") Then
+                        If txtCriterioEmpleados.Text.ToString.Contains(" = ") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterioEmpleados.Text = String.Empty
                             Else
