@@ -183,20 +183,20 @@ Public Class FrmVacacionesIncapacidades
             '1.- Valida que la fecha de inicio a registrar 
             '    no inicie en alguna fecha dada 01/02/2022
             '    en dgvIncidencias 01/02/2022 01/02/2022
-            If CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Termina").Value.ToString) Then
+            If CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd")) Then
                 Mensaje = "Existe al menos 1 registro cuya fecha de inicio supera el rango que desea registrar"
                 Exit For
-            ElseIf CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Termina").Value.ToString) Then
+            ElseIf CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd")) Then
                 Mensaje = "Existe al menos 1 registro cuya fecha de terminación supera el rango que desea registrar"
                 Exit For
                 '2.- Valida que fecha inicio o terminación esté dentro de un rango dado 01/02/2022 01/02/2022
                 '    en dgvIncidencias 01/01/2022 02/03/2022
-            ElseIf CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Termina").Value.ToString) And (CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Termina").Value.ToString)) Then
+            ElseIf CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd")) And (CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd"))) Then
                 Mensaje = "Existe al menos 1 registro cuyas fechas (inicio y terminación) está contenidas dentro del rango que desea registrar"
                 Exit For
                 '3.- Valida que fecha inicio o terminación esté dentro de un rango dado 01/02/2022 01/02/2022
                 '    en dgvIncidencias 01/01/2022 09/03/2022
-            ElseIf CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Termina").Value.ToString) And (CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Item.Cells("Fecha_Inicio").Value.ToString) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) <= CInt(Item.Cells("Fecha_Termina").Value.ToString)) Then
+            ElseIf CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaInicio.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd")) And (CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) >= CInt(Format(CDate(Item.Cells("Fecha_Inicio").Value), "yyyyMMdd")) And CInt(Format(dtpFechaTermina.Value, "yyyyMMdd")) <= CInt(Format(CDate(Item.Cells("Fecha_Termina").Value), "yyyyMMdd"))) Then
                 Mensaje = "Existe al menos 1 registro cuyas fechas (inicio y terminación) cubre por completo el rango que desea registrar"
                 Exit For
             End If
