@@ -354,8 +354,8 @@ Public Class FrmVisorDeConsultas
     End Sub
 
     ''' <summary>
-    ''' PreviewKeyDown handles the same Enter key before this handler and also sets the return
-    ''' values.
+    ''' PreviewKeyDown handles the same Enter key before this handler and, outside CATALOGO mode,
+    ''' also sets the return values.
     ''' </summary>
     Private Sub dgvConsulta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvConsulta.KeyDown
         If e.KeyCode = Keys.Enter Then
@@ -489,7 +489,7 @@ Public Class FrmVisorDeConsultas
 
     Private Sub dgvConsulta_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles dgvConsulta.PreviewKeyDown
         If e.KeyCode = Keys.Enter Then
-            If blnRetornaId Then
+            If blnRetornaId AndAlso Trim(TipoFiltro) <> "CATALOGO" Then
                 If dgvConsulta.RowCount > 0 Then
                     If strNombreDeLaConsulta = "Consulta_Empleados" Then
                         ParametroDeRetorno = dgvConsulta.Item(0, dgvConsulta.CurrentRow.Index).Value.ToString.Trim
@@ -512,13 +512,13 @@ Public Class FrmVisorDeConsultas
             Else
                 ' The current cell's value becomes the criterion. The caret is then moved right so
                 ' further typing continues after the copied text.
-                txtCriterio.Text = dgvConsulta.CurrentCell.Value
                 txtCriterio.Focus()
+                txtCriterio.Text = dgvConsulta.CurrentCell.Value
                 System.Windows.Forms.SendKeys.Send("{RIGHT}")
                 System.Windows.Forms.SendKeys.Send("{RIGHT}")
 
             End If
-        ElseIf e.KeyCode = Keys.Alt And e.KeyCode = Keys.B Then
+        ElseIf e.Alt And e.KeyCode = Keys.B Then
         Else
             Select Case e.KeyCode
                 ' Codes 48–57 are the top-row digits, 96–105 the keypad digits and 65–90 the
@@ -526,7 +526,7 @@ Public Class FrmVisorDeConsultas
                 ' txtCriterio. Any other key clears it.
                 Case 48 To 57, 96 To 105, 65 To 90
                     txtCriterio.Focus()
-                    txtCriterio.Text = ChrW(e.KeyCode)
+                    txtCriterio.Text = ChrW(If(e.KeyCode >= Keys.NumPad0, CInt(e.KeyCode) - 48, CInt(e.KeyCode)))
                     System.Windows.Forms.SendKeys.Send("{RIGHT}")
                 Case Else
                     txtCriterio.Text = String.Empty
@@ -742,8 +742,8 @@ Public Class FrmVisorDeConsultas
         ' A lowercase a is not typed; it shows LblAdicionarFiltro and returns focus to the grid.
         ' An uppercase A is typed normally.
         If e.KeyChar = "a" Then
-            LblAdicionarFiltro.Visible = True
             dgvConsulta.Focus()
+            LblAdicionarFiltro.Visible = True
             e.Handled = True
         End If
     End Sub
@@ -817,21 +817,21 @@ MuestraError: 'El txtCriterio presenta un error
                     If strOperador = ">" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " > ")
                     If strOperador = ">=" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " >= ")
                     If strOperador = "<" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " < ")
-                    If strOperador = "<=" Then CadenaDeFiltros = CadenaDeFiltros
+                    If strOperador = "<=" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " <= ")
                     If strOperador = "<>" Then CadenaDeFiltros = CadenaDeFiltros.Replace(" LIKE ", " NOT LIKE ")
                 Case "SYSTEM.INT32"
                     ' The number is converted to text so that a prefix match works: 12 matches 12,
                     ' 120 and 1234.
                     CadenaDeFiltros = "CONVERT(" & txtCampo.Text & ", 'System.String') LIKE '" & txtCriterio.Text.Trim & "%'"
                     If strOperador = "=" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " = ")
-                    If strOperador = ">" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " > ")
-                    If strOperador = ">=" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " >= ")
-                    If strOperador = "<" Then CadenaDeFiltros = CadenaDeFiltros.Replace("%'", "'").Replace(" LIKE ", " < ")
-                    If strOperador = "<=" Then CadenaDeFiltros = CadenaDeFiltros
+                    If strOperador = ">" Then CadenaDeFiltros = txtCampo.Text & " > " & txtCriterio.Text.Trim
+                    If strOperador = ">=" Then CadenaDeFiltros = txtCampo.Text & " >= " & txtCriterio.Text.Trim
+                    If strOperador = "<" Then CadenaDeFiltros = txtCampo.Text & " < " & txtCriterio.Text.Trim
+                    If strOperador = "<=" Then CadenaDeFiltros = txtCampo.Text & " <= " & txtCriterio.Text.Trim
                     If strOperador = "<>" Then CadenaDeFiltros = CadenaDeFiltros.Replace(" LIKE ", " NOT LIKE ")
                 ' Date, decimal and boolean columns always use =, whatever operator is selected.
                 Case "SYSTEM.DATETIME"
-                    CadenaDeFiltros = txtCampo.Text & " = #" & txtCriterio.Text.Trim & "#"
+                    CadenaDeFiltros = txtCampo.Text & " = #" & CDate(txtCriterio.Text.Trim).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Case "SYSTEM.DECIMAL"
                     CadenaDeFiltros = txtCampo.Text & " = " & txtCriterio.Text.Trim
                 Case "SYSTEM.BOOLEAN"
