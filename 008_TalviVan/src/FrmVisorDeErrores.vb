@@ -11,6 +11,7 @@ Public Class FrmVisorDeErrores
     ''' unless revealed.
     ''' </summary>
     Public Sub IniciarForma(ByVal pTitulo As String, ByVal pMensajeDeError As String, Optional ByVal p_strSQL As String = "")
+        Me.Text = pTitulo
         rtbExcepciones.Text = pMensajeDeError
         mSQL_ = p_strSQL
         rtbExcepciones.Focus()
@@ -41,8 +42,8 @@ Public Class FrmVisorDeErrores
 #Region " TOOL STRIP "
 
     Private Sub tsbEnviarHaciaArchivo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEnviarHaciaArchivo.ButtonClick
-        ' "C:" plus the "\" added later puts the file in the root of drive C.
-        EnviarHaciaArchivo("C:")
+        ' The user's Documents folder plus the "\" added later puts the file inside that folder.
+        EnviarHaciaArchivo(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
     End Sub
 
     Private Sub IndicarCarpetaTSMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndicarCarpetaTSMI.Click
