@@ -212,7 +212,7 @@ Public Class FrmVisordeConsultaExt
                     End If
 
                 Case Else
-                    str_ValorACriterio = Me.txtCampo.Text & " LIKE '" & Me.txtCriterio.Text.Trim & "%'"
+                    str_ValorACriterio = Me.txtCampo.Text & " LIKE '" & Me.txtCriterio.Text.Trim.Replace("'", "''") & "%'"
                     If str_Operador = "=" Then
                         str_ValorACriterio = str_ValorACriterio.Replace(" LIKE ", " = ").Replace("%'", "'")
                     End If
@@ -226,10 +226,10 @@ Public Class FrmVisordeConsultaExt
                         str_ValorACriterio = str_ValorACriterio.Replace(" LIKE '", " IS ").Replace("%'", String.Empty).Replace("'%", String.Empty)
                     End If
                     If str_Operador = "IS NOT" Then
-                        str_ValorACriterio = str_ValorACriterio
+                        str_ValorACriterio = str_ValorACriterio.Replace(" LIKE '", " IS NOT ").Replace("%'", String.Empty).Replace("'%", String.Empty)
                     End If
                     If str_Operador = ">=" Then
-                        str_ValorACriterio = str_ValorACriterio.Replace(" LIKE ", " >= ")
+                        str_ValorACriterio = str_ValorACriterio.Replace(" LIKE ", " >= ").Replace("%'", "'")
                     End If
 
             End Select
@@ -435,11 +435,13 @@ Public Class FrmVisordeConsultaExt
 
             Me.txtCampo.Text = Me.dgvConsulta.Columns(Me.dgvConsulta.CurrentCell.ColumnIndex).Name
 
-            ' Stores the column's .NET type name, e.g. System.String. DatosValidos, ObtenerFiltro
+            ' Stores NUMERO, FECHA or TEXTO for numeric, date and boolean columns, otherwise the
+            ' column's .NET type name, e.g. System.String. DatosValidos, ObtenerFiltro
             ' and txtCriterio_GotFocus branch on this label.
-            Me.LblTipoDeDatoDelCampo.Text = Me.dgvConsulta.Columns(Me.dgvConsulta.CurrentCell.ColumnIndex).ValueType.ToString
+            Me.LblTipoDeDatoDelCampo.Text = TipoDeDatoDelCampo(Me.dgvConsulta.Columns(Me.dgvConsulta.CurrentCell.ColumnIndex).ValueType)
 
             If Me.strColumnaImagen.Length > 0 Then
+                Dim imgAnterior As Image = btnImagenConsulta.BackgroundImage
                 ' A DBNull image shows the question-mark resource instead.
                 If Not IsDBNull(Me.dgvConsulta.Item(Me.strColumnaImagen, Me.dgvConsulta.CurrentRow.Index).Value) Then
                     btnImagenConsulta.BackgroundImage = BytesHaciaImagen(Me.dgvConsulta.Item(Me.strColumnaImagen, Me.dgvConsulta.CurrentRow.Index).Value)
@@ -453,10 +455,23 @@ Public Class FrmVisordeConsultaExt
                 If mFrmImagenAmpliada.IsHandleCreated Then
                     mFrmImagenAmpliada.pbImagenAmpliada.Image = btnImagenConsulta.BackgroundImage
                 End If
+                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             End If
         End If
 
     End Sub
+
+    Private Function TipoDeDatoDelCampo(ByVal pTipo As Type) As String
+        Select Case Type.GetTypeCode(pTipo)
+            Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32, TypeCode.Int64, TypeCode.UInt64, TypeCode.Decimal, TypeCode.Double, TypeCode.Single
+                Return "NUMERO"
+            Case TypeCode.DateTime
+                Return "FECHA"
+            Case TypeCode.Boolean
+                Return "TEXTO"
+        End Select
+        Return pTipo.ToString
+    End Function
 
     ''' <summary>
     ''' strTipoExtraccionSELECT must be assigned before this call, since its Length is read here. A
