@@ -53,7 +53,7 @@ Partial Public Class FrmZKAdmonTerminales
         For iA = 0 To 34
             ' Indexes 0 to 34 fill N01 to N35 in order, so the returned array must hold at least
             ' 35 items.
-            sSqlInfoTerminales += TextoLiteralSql(sInfoAccedenciaTerminal(iA)) & ","
+            sSqlInfoTerminales += TextoLiteralSql(sInfoAccedenciaTerminal(iA)) & If(iA < 34, ",", ")")
         Next iA
 
         ' This only builds the statement text. Nothing is executed here.
