@@ -88,6 +88,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
     Public Sub EliminarAdministradoresDeLaTerminal()
         Cursor = Cursors.WaitCursor
+        Try
         ' A current row must be selected in the grid, since every value below is read from it.
         Dim DriverSeleccionado As String = dgvTerminales.Item("DriverSeleccionado", dgvTerminales.CurrentRow.Index).Value.ToString.Trim
         Dim objetoZK As New Object
@@ -104,9 +105,9 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
         Dim retorno As String
         retorno = objetoZK.Obtener_Empleado_Administrador("", dgvTerminales.Item("NumeroDeConexion", dgvTerminales.CurrentRow.Index).Value, dgvTerminales.Item("", dgvTerminales.CurrentRow.Index).Value, dgvTerminales.Item("", dgvTerminales.CurrentRow.Index).Value)
-        ' Only the first 16 characters of the reply are kept, so anything after them is ignored
+        ' Only the first 17 characters of the reply are kept, so anything after them is ignored
         ' when it is compared with the status strings.
-        retorno = Mid(retorno, 1, 16)
+        retorno = Mid(retorno, 1, 17)
 
         If retorno = "TODO_NORMAL" Then
             Dim respuesta As String = String.Empty
@@ -118,9 +119,11 @@ Partial Public Class FrmZKAdmonTerminalesComedor
             End If
 
         ElseIf retorno = "ERROR_DE_CONEXION" Then
-            MsgBox("Los administradores han sido eliminados de la terminal", vbExclamation, "Obteniendo EmpleadosAdm_ZK")
+            MsgBox("No se pudo conectar con la terminal", vbExclamation, "Obteniendo EmpleadosAdm_ZK")
         End If
-        Cursor = Cursors.Default
+        Finally
+            Cursor = Cursors.Default
+        End Try
     End Sub
 
     Public Sub LlenarElGridDeTerminales()
