@@ -151,7 +151,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
                 End If
                 If _connectionStatus = "Modelo Lector: SF100" Then
                     txtAlgoritmoFacial.Text = 7
-                Else
+                ElseIf _connectionStatus <> "Modelo Lector: MB20-VL" Then
                     txtAlgoritmoFacial.Text = "252"
                 End If
                 ' Pads the serial to 13 characters, e.g. "12345" becomes "0000000012345". Longer
@@ -266,11 +266,12 @@ SalirProbar:
             Dim numero_ID As Integer = dgvTerminales.Item("Entrada_ID", dgvTerminales.CurrentRow.Index).Value
             Dim bitacora As String = String.Empty
             Try
-                ' Zero affected rows counts as not deleted. It jumps past the log and the grid
-                ' refresh.
+                ' Zero affected rows counts as not deleted. It shows the log and jumps past the
+                ' grid refresh.
                 If Ejecutar_Afectacion("exec sp_ZK_Borrar_TerminalesComedor " & numero_ID,
                                        ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "Disponibles", True) = 0 Then
                     bitacora = bitacora & vbNewLine & "Borrado no efectuado por SP"
+                    LanzarBitacora(Me, bitacora, "Bitácora")
                     GoTo SalirBorrar
                 End If
                 ' Refreshes before the row count below is checked, so the count reflects the
@@ -281,6 +282,7 @@ SalirProbar:
                                         & vbNewLine & vbNewLine _
                                         & ex.Message & vbNewLine _
                                         & ex.StackTrace.ToString.Trim & vbNewLine
+                LanzarBitacora(Me, bitacora, "Bitácora")
                 GoTo SalirBorrar
             End Try
             ' Three-digit ID for the log, e.g. 7 becomes "007".
