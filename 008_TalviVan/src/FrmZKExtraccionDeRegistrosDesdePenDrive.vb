@@ -30,7 +30,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
         tsbSalir.Visible = False
         HabilitarBotones("LIMPIAR")
         cmbQueEmpresas.SelectedIndex = 0
-        Dim cantidadTerminales As Integer = CInt(lblCantidadTerminalesHabilitadas.Text)
+        Dim cantidadTerminales As Integer = CInt(Val(lblCantidadTerminalesHabilitadas.Text))
         If MsgBox("¿Desea hacer primero un respaldo y restauración de datos del sistema?", vbQuestion + vbYesNo, EmbeddedTextCache.LookupEmbeddedString(1501721852, 628165608, 12991459)) = vbYes Then
             EjecutaRespaldarRestaurar(Me, "RESTAURAR")
         End If
@@ -88,7 +88,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
         Dim dgvDatosTerminales As New DataGridView
         dgvDatosTerminales.DataSource = New DataView(dsNoEncontrados.Tables(1), "Habilitada = 1", EmbeddedTextCache.LookupEmbeddedString(302098551, 628164072, 12991475), DataViewRowState.CurrentRows)
         'Imprimir en pantalla
-        lblCantidadTerminalesHabilitadas.Text = Format(dgvDatosTerminales.Rows.Count, "0 Terminales")
+        lblCantidadTerminalesHabilitadas.Text = Format(CType(dgvDatosTerminales.DataSource, DataView).Count, "0 Terminales")
     End Sub
 
     Private Sub tsbExtraer_Click(sender As Object, e As EventArgs) Handles tsbExtraer.Click
@@ -131,7 +131,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                 Dim lineaEnTurno As String
                 gl_Archivo_ASIS_TMP = ofdPenDrive.FileName
 
-                Dim srFile As New StreamReader(gl_Archivo_ASIS_TMP)
+                Using srFile As New StreamReader(gl_Archivo_ASIS_TMP)
                 Dim Campos As Collections.ArrayList
 
                 lineaEnTurno = "."
@@ -156,6 +156,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
                     Dim TarjetasZK() As String
                     TarjetasZK = lineaEnTurno.Split(vbTab)
+                    If TarjetasZK.Length < 5 Then Continue Do
 
                     Dim id As String = TarjetasZK(0).Trim()
                     Dim fecha As String = TarjetasZK(1).Trim()
@@ -209,6 +210,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                     End If
                 Loop Until lineaEnTurno Is Nothing
                 srFile.Close()
+                End Using
 
                 If dtRegistrosArchivo.Rows.Count > 0 Then
                     For indiceFila As Integer = 0 To dtRegistrosArchivo.Rows.Count - 1
@@ -318,6 +320,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
             Dim dmlSQL_Coordinador As String = String.Empty
             Dim filasNPTot As Integer = 0
             Dim iFilaNPTot As Integer = 500
+            Dim bLoteAbierto As Boolean = False
 
             sSQL_update_Append_EncabezadoTERMINALES += EmbeddedTextCache.LookupEmbeddedString(625176567, 628171396, 12991455)
             sSQL_update_Append_EncabezadoTERMINALES += EmbeddedTextCache.LookupEmbeddedString(195731773, 628171514, 12991433)
@@ -359,6 +362,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                         dmlSQL_Coordinador += EmbeddedTextCache.LookupEmbeddedString(873223726, 628173350, 12991315)
                     End If
 
+                    If sSQL_Append_PieTERMINALES.Length = 0 Then
                     If gl_TipoExtraccion = EmbeddedTextCache.LookupEmbeddedString(1859328729, 628173352, 12991485) Then
                         sSQL_update_Append_EncabezadoTERMINALES += EmbeddedTextCache.LookupEmbeddedString(378465816, 628173282, 12991301)
                     Else
@@ -374,7 +378,9 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                     sSQL_Append_PieTERMINALES += EmbeddedTextCache.LookupEmbeddedString(1561982614, 628174330, 12991285)
                     sSQL_Append_PieTERMINALES += EmbeddedTextCache.LookupEmbeddedString(1384671484, 628173956, 12991285)
                     sSQL_Append_PieTERMINALES += EmbeddedTextCache.LookupEmbeddedString(1565183623, 628167566, 12991221)
-                    If filasNPTot = 0 Then
+                    End If
+                    If Not bLoteAbierto Then
+                        bLoteAbierto = True
                         dmlSQL_Coordinador = String.Empty
                         dmlSQL_Coordinador += sSQL_update_Append_EncabezadoTERMINALES
                     End If
@@ -427,8 +433,9 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
 
                         'Punto para grabar las lineas que se han ido agregando
                         filasNPTot += 1
-                        If drFilaActiva.Index + 1 = dgvRegistros.Rows.Count Or filasNPTot = iFilaNPTot Then
+                        If drFilaActiva.Index + 1 = dgvRegistros.Rows.Count Or filasNPTot >= iFilaNPTot Then
                             filasNPTot = 0
+                            bLoteAbierto = False
                             dmlSQL_Coordinador += sSQL_Append_PieTERMINALES
                             HabilitarShowWindow("Pasando datos a TalviVan.", Color.White, Color.Blue, False, "Ejecutando Operaciones en el Servidor SQL.")
 
@@ -494,8 +501,9 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                         dmlSQL_Coordinador += EmbeddedTextCache.LookupEmbeddedString(1001756524, 628170618, 12991483)
 
                         filasNPTot += 1
-                        If drFilaActiva.Index + 1 = dgvRegistros.Rows.Count Or filasNPTot = iFilaNPTot Then
+                        If drFilaActiva.Index + 1 = dgvRegistros.Rows.Count Or filasNPTot >= iFilaNPTot Then
                             filasNPTot = 0
+                            bLoteAbierto = False
                             dmlSQL_Coordinador += sSQL_Append_PieTERMINALES
                             HabilitarShowWindow("Pasando datos a TalviVan.", Color.White, Color.Blue, False, "Ejecutando Operaciones en el Servidor SQL.")
 
@@ -520,6 +528,20 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                     End If
                 End If
             Next
+
+            If bLoteAbierto Then
+                dmlSQL_Coordinador += sSQL_Append_PieTERMINALES
+                If gl_TipoExtraccion = EmbeddedTextCache.LookupEmbeddedString(1946775209, 628167568, 12991485) Then
+                    sResultadoSQL = modLMDs.Ejecutar_AfectacionDevuelveString(dmlSQL_Coordinador, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, EmbeddedTextCache.LookupEmbeddedString(1290162912, 628168136, 12991479))
+                Else
+                    sResultadoSQL = modLMDs.Ejecutar_AfectacionDevuelveString(dmlSQL_Coordinador, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, EmbeddedTextCache.LookupEmbeddedString(826155102, 628170292, 12991479))
+                End If
+                If sResultadoSQL.Length > 0 Then
+                    Dim Res As Integer = InStr(sResultadoSQL, "=", CompareMethod.Text)
+                    iMovientos_GRABADOS += CInt(Mid(sResultadoSQL, 1, Res - 1))
+                    iMovientos_ERRORES += CInt(Mid(sResultadoSQL, Res + 1))
+                End If
+            End If
 
             If iMovientos_GRABADOS + iMovientos_ERRORES > 0 Then
                 Dim sLOGProgre As String = String.Empty
