@@ -57,10 +57,10 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
 
         Dim strCadenaSQL As String = String.Empty
         strCadenaSQL &= SELECT_Extraccion("", ls_CamposEmpleados, "Empleados", ini_Ad.NombreDelSistemaChecador)    '--------0 TRABAJADORES ACTIVOS DE CONTPAQ
-        strCadenaSQL &= " UNION "
+        strCadenaSQL &= " ; "
         strCadenaSQL &= SELECT_Extraccion("IdEmpleadoFinal", "TerminalesSerial_No", "TerminalesDeCapturaDeRegistros", ini_Ad.NombreDelSistemaChecador)     '--------1 TRABAJADORES CON REGISTROS
         '--Se Lee la TABLA DE DE TERMINALES ACTIVAS
-        strCadenaSQL &= " UNION "
+        strCadenaSQL &= " ; "
         strCadenaSQL &= "SELECT *,'Asistente: '+NOMBRE AS [CONCATENAR]  " &
                         "FROM [dbo].[Terminales] ord "
 
