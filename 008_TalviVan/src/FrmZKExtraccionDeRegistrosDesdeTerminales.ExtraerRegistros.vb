@@ -38,7 +38,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                 End If
                 HabilitarShowWindow("Extrayendo los registros de la terminal " & dgvTerminales.Item("ColLabelNombrePc", row.index).Value, Color.White, Color.Blue, False, "Exportando")
                 Dim cade As String = lector.DescargarRegistrosDeLaTerminal1("Registros", dgvTerminales.Item("ColLabelNombrePc", row.index).Value, dgvTerminales.Item("ColKeyIpp", row.index).Value, dgvTerminales.Item("ColValueNumTerminal", row.index).Value)
-                cade = Mid(cade, 1, 16)
+                cade = Mid(cade, 1, Len("EL PROCESO SE REALIZO CORRECTAMENTE"))
                 '<<verificando que funciono la descargar de la extraccion de registro
                 If cade = "EL PROCESO SE REALIZO CORRECTAMENTE" Then
                     '<<verificando que el producto autorizado sea la de un cliente
@@ -85,7 +85,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                     For Each dw As DataRow In _registrosTable.Rows
                         ' The whole accumulated table is rechecked for each terminal, including
                         ' rows kept from earlier terminals.
-                        If (dw.Item("DateTime") < Format(_fechaInicial, "dd/MM/yyyy") Or dw.Item("DateTime") > Format(_endDate, "dd/MM/yyyy")) Then
+                        If (CDate(dw.Item("DateTime")) < CDate(_fechaInicial).Date Or CDate(dw.Item("DateTime")) >= CDate(_endDate).Date.AddDays(1)) Then
                             dw.Delete()
                         Else
                             ' Despite its name, _excludedKeys holds the keys that are kept. It
