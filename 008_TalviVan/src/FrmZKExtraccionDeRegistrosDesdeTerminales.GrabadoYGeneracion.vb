@@ -38,6 +38,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(209852441, 1694180696, 1081720506)
             sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(378065102, 1694180084, 1081720506)
             sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(1737497288, 1694179984, 1081720506)
+            Dim sQueryInsertBase As String = sQueryInsert
 
             For Each ofila As DataGridViewRow In dgvRegistros.Rows
                 HabilitarShowWindow("Revisando Registro #" & ofila.Index + 1, Color.White, Color.Blue, False, ResourceStringBank.GetDecodedText(2144092456, 1694179852, 1081720544))
@@ -58,7 +59,6 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                         dgvRegistros.Item(ResourceStringBank.GetDecodedText(1393003434, 1694179834, 1081720536), ofila.Index).Value &
                         ResourceStringBank.GetDecodedText(1970762444, 1694179828, 1081720540) &
                         ResourceStringBank.GetDecodedText(1062006163, 1694179824, 1081720538)
-                    nNumeroDeRegistrosEIPEnElQuery = nNumeroDeRegistrosEIPEnElQuery + 1
                 ElseIf _cloudDataView.Count > 1 Then
                     sMsgGrabacionsRegistrosFallida += "ZK USUARIO res." & Strings.Right("0000" & (ofila.Index + 1).ToString, 4) &
                         ResourceStringBank.GetDecodedText(2134648649, 1694179716, 1081720464) &
@@ -69,7 +69,6 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                         dgvRegistros.Item(ResourceStringBank.GetDecodedText(1546670841, 1694183128, 1081720536), ofila.Index).Value &
                         ResourceStringBank.GetDecodedText(646329211, 1694183130, 1081720540) &
                         ResourceStringBank.GetDecodedText(26639993, 1694183126, 1081720538)
-                    nNumeroDeRegistrosEIPEnElQuery = nNumeroDeRegistrosEIPEnElQuery + 1
                 Else
                     nUNIDADADMVA = _cloudDataView(0)("NUM_EVENTO_CHC")
                     nIdUsuarioChecador = _cloudDataView(0)("REGCHECADAS_CATCHR_idTrabajador")
@@ -92,20 +91,16 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                         nNumeroDeRegistrosDeHorarioLaboral = CInt(fila("LMDHORARIOSCGR_CVE_PRIMER_REGISTRO_EN_TC"))
                     Next
 
-                    If bHorarioEsDiaInhabil = True And nNumeroDeRegistrosDeHorarioLaboral = 2 Then
-                        sQueryFULL = sQueryFULL & ResourceStringBank.GetDecodedText(1696083954, 1694182562, 1081720446)
-                    End If
-
                     If nNumeroDeRegistrosDeHorarioLaboral = 2 Then
-                        sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(1408498490, 1694182888, 1081720424)
+                        sQueryInsert = sQueryInsertBase & ResourceStringBank.GetDecodedText(1408498490, 1694182888, 1081720424)
                     Else
-                        sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(1661363217, 1694182720, 1081720438)
+                        sQueryInsert = sQueryInsertBase & ResourceStringBank.GetDecodedText(1661363217, 1694182720, 1081720438)
                     End If
                     sQueryInsert = sQueryInsert & ResourceStringBank.GetDecodedText(2140326408, 1694182052, 1081720386)
                     If nNumeroDeRegistrosDeHorarioLaboral = 2 Then
-                        sQueryDetalle = sQueryDetalle & ResourceStringBank.GetDecodedText(1315471744, 1694182380, 1081720422)
+                        sQueryDetalle = ResourceStringBank.GetDecodedText(1315471744, 1694182380, 1081720422)
                     Else
-                        sQueryDetalle = sQueryDetalle & ResourceStringBank.GetDecodedText(236472642, 1694182214, 1081720436)
+                        sQueryDetalle = ResourceStringBank.GetDecodedText(236472642, 1694182214, 1081720436)
                     End If
                     sQueryDetalle = sQueryDetalle & ResourceStringBank.GetDecodedText(586839592, 1694181540, 1081720384)
                     sQueryDetalle = sQueryDetalle & ResourceStringBank.GetDecodedText(99762317, 1694181858, 1081720344)
@@ -115,6 +110,10 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                     If nNumeroDeRegistrosEIPEnElQuery = 0 Then
                         sQueryFULL = String.Empty
                         sQueryFULL = sQueryFULL & sQueryInsert
+                    End If
+
+                    If bHorarioEsDiaInhabil = True And nNumeroDeRegistrosDeHorarioLaboral = 2 Then
+                        sQueryFULL = sQueryFULL & ResourceStringBank.GetDecodedText(1696083954, 1694182562, 1081720446)
                     End If
 
                     If nNumeroDeRegistrosDeHorarioLaboral = 2 Then
@@ -259,6 +258,16 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                 End If
 
             Next
+
+            If nNumeroDeRegistrosEIPEnElQuery > 0 Then
+                sQueryFULL = sQueryFULL & sQueryDetalle
+                sSalida = modLMDs.Ejecutar_AfectacionDevuelveString(sQueryFULL, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "Generando Proceso Automático de Eventos/Amonestaciones de Faltas de Asistencia")
+                If sSalida.Length > 0 Then
+                    Dim j As Integer = InStr(sSalida, "|", CompareMethod.Text)
+                    nInsertadosExitosos = nInsertadosExitosos + CInt(Mid(sSalida, 1, j - 1))
+                    nNoInsertadosPorDuplicados = nNoInsertadosPorDuplicados + CInt(Mid(sSalida, j + 1))
+                End If
+            End If
 
             If nInsertadosExitosos + nNoInsertadosPorDuplicados > 0 Then
                 sMsgGrabacionsRegistrosFallida = "Sistema: " & ini_Ad.NombreDelSistemaChecador &
