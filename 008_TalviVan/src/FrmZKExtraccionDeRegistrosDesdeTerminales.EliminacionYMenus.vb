@@ -53,7 +53,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                                                          ini_Ad.BaseDatosInstanciaTalviVan,
                                                          True)
             Dim dvEventosGenerados As New DataView(dsRegistros.Tables(0),
-                                                   "ZK_IdRegistro",
+                                                   String.Empty,
                                                    "ZK_IdRegistro",
                                                    DataViewRowState.CurrentRows)
             ' The events window opens only when today's query returned at least one row.
@@ -107,7 +107,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                 EliminacionCorrecta = Mid(EliminacionCorrecta, 1, 16)
                 If EliminacionCorrecta = "Medio de comunic" Then 'No se conecto con la terminal
                     ' Reads back from the terminal to decide whether the records are really gone.
-                    Dim strNumRegistro As String = zkTerminal.Leer_Registro_EmpleadoV2(CInt(dgvTerminales.Item("Clave", rFila.Index).Value)) 'Verificando que se haya borrado el registro
+                    Dim strNumRegistro As String = zkTerminal.Leer_Registro_EmpleadoV2(CLng(dgvTerminales.Item("Clave", rFila.Index).Value)) 'Verificando que se haya borrado el registro
                     If strNumRegistro = "No Verify Code" Then 'Se Borro el Registro
                         ' Select returns an array, so removing rows from the table does not
                         ' disturb this loop.
@@ -125,7 +125,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
                         strMensaje += ControlChars.NewLine & "El Registro:  " & Microsoft.VisualBasic.Right(ResourceStringBank.GetDecodedText(652126677, 1694195266, 1081720536) & dgvTerminales.Item("Clave", rFila.Index).Value, 3) &
                                             " NO fue eliminado, es momento de intentarlo de nuevo..."
                     End If
-                ElseIf EliminacionCorrecta = "Eliminación exito" Then 'se logro borrar
+                ElseIf EliminacionCorrecta = "Eliminación exit" Then 'se logro borrar
                     strMensaje += ControlChars.NewLine & "El registro:  " & Microsoft.VisualBasic.Right(ResourceStringBank.GetDecodedText(1627304942, 1694195626, 1081720536) & dgvTerminales.Item("Clave", rFila.Index).Value, 3) &
                                         " Fue eliminado correctamente"
                 End If
