@@ -21,6 +21,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             ApplyEmployeeFilter(True)
             StartExtraction()
         End If
+        tmpPer.Dispose()
     End Sub
 
     Private Sub ApplyEmployeeFilter(Optional pPorPeriodo As Boolean = False)
@@ -70,6 +71,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             Next
 
         End If
+        tmpEmp.Dispose()
     End Sub
 
     Public Function CargarTerminales_Nube() As Integer
