@@ -294,6 +294,7 @@ Partial Class FrmZKRegistrarInformacionBiometrica
         'chkManoDer
         '
         Me.chkManoDer.BorderStyle = BorderStyle.None
+        Me.chkManoDer.CheckOnClick = True
         Me.chkManoDer.FormattingEnabled = True
         Me.chkManoDer.Items.AddRange(New Object() {"Meñique", "Anular", "Medio", "Indice", "Pulgar"})
         Me.chkManoDer.Location = New Point(86, 42)
