@@ -157,6 +157,7 @@ Public Class FrmZKRegistrarInformacionBiometrica
     End Sub
 
     Private Sub chkManoIzqCaptuar_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkManoIzqCaptuar.SelectedValueChanged
+        If Me.chkManoIzqCaptuar.SelectedIndex = -1 Then Exit Sub
         For i_ei As Integer = 0 To chkManoIzqCaptuar.Items.Count - 1
             ' As in the right-hand handler, this compares the index with SelectedIndex, not the
             ' item captions "1" to "5".
@@ -173,6 +174,7 @@ Public Class FrmZKRegistrarInformacionBiometrica
     End Sub
 
     Private Sub chkManoDerCaptuar_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkManoDerCaptuar.SelectedValueChanged
+        If Me.chkManoDerCaptuar.SelectedIndex = -1 Then Exit Sub
         For i_ed As Integer = 0 To Me.chkManoDerCaptuar.Items.Count - 1
             ' GetItemText is given the index itself, not the item, so it returns the index as
             ' text. The comparison is really "index = SelectedIndex", which leaves only the
@@ -308,6 +310,7 @@ Public Class FrmZKRegistrarInformacionBiometrica
                 Me.pbCaptura3.Image = My.Resources.Resources.button_cancel
                 Me.iFingervein = 0
                 MsgBox("Operacion no terminada correctementetementet", MsgBoxStyle.Exclamation, "TalviVan")
+                Exit Sub
             End If
             ' A failed scan steps the counter back, so the retry lands in the same capture box.
             Me.iFingervein -= 1
