@@ -285,10 +285,13 @@ Public Class FrmZKSincronizaEmpleadosTerminales
     End Sub
 
     ''' <summary>
-    ''' Needs a current row in both grids and a CodigoHabilitacion column in the terminal grid.
+    ''' Needs a current row in the terminal grid and a CodigoHabilitacion column in it. Returns
+    ''' without changes when the employee grid has no current row.
     ''' Callers check that the terminal grid has rows before calling.
     ''' </summary>
     Public Sub DesplegarHuellasEmpleado()
+
+        If dgvEmpleados.CurrentRow Is Nothing Then Exit Sub
 
         If dgvTerminalesDestino.CurrentRow.Cells.Item("CodigoHabilitacion").Value = "TERMINAL NO HABILITADA" Or dgvTerminalesDestino.CurrentRow.Cells.Item("CodigoHabilitacion").Value = "TERMINAL ZK NO ENCONTRADA" Then
             vw_BioData.RowFilter = "" & dgvEmpleados.Item("", dgvEmpleados.CurrentRow.Index).Value & "" & dgvTerminalesDestino.Item("", dgvTerminalesDestino.CurrentRow.Index).Value & ""
