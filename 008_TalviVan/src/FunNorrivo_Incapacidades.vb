@@ -53,6 +53,7 @@ Module FunNorrivo_Incapacidades
                 consulta = consulta & ") "
                 consulta = consulta + "VALUES ("
                 consulta = consulta + "'" & EscaparSql(idEmpresaRegistrada) & "'"
+                consulta = consulta + ", NULL"
                 consulta = consulta + ", '" & EscaparSql(inc.ID) & "'"
                 consulta = consulta + ", '" & EscaparSql(inc.EmployeeID) & "'"
                 consulta = consulta + ", '" & EscaparSql(inc.IncidentTypeID) & "'"
