@@ -37,8 +37,10 @@ Module FunNorrivo_IncidenciasAPI
             For Each item As Model_Incidencias In Respuesta
                 Lista_Incorrectas += "(" & idEmpresaRegistrada & "," & item.ID & "),"
             Next
-            Lista_Incorrectas += ")) AS base (idEmpresa,ID)) AS norrivo"
-            Lista_Incorrectas += "ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+            Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
+            Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
+            Lista_Incorrectas += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+            Lista_Incorrectas += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
             vIncidencias = Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             vIncidencias = ""
         Else
@@ -65,7 +67,7 @@ Module FunNorrivo_IncidenciasAPI
     Public Async Function ObtenerIncidenciasInterfazAsync() As Task(Of Object)
         Dim strRespuesta As String = Await Tempo_API_Contpaq.Norrivo.Incidencias.ObtenerIncidenciasEmpleadosAsync(iniMANTExt.tokenAut, iniMANTExt.InstanceID, iniMANTExt.Base_address, iniMANTExt.Primary_key)
         Dim strNuevaLinea As String = vbNewLine
-        strRespuesta = strRespuesta.Replace(vbNullString, vbLf)
+        strRespuesta = strRespuesta.Replace(vbCrLf, vbLf)
 
         If strRespuesta.Contains("No hay clasificación de puesto para esta clave de identificación - 204") Or strRespuesta.Contains("Error en clave de identificación - 404") Or strRespuesta.Contains("Los rubros deben ciclo para jerarquizar - 409") Or strRespuesta.Contains("La comunidad es incorrecta o no está registrada") Or strRespuesta.Contains("Ha ocurrido un error, vuelva a intentar más tarde") Then
             Return strNuevaLinea
@@ -76,8 +78,10 @@ Module FunNorrivo_IncidenciasAPI
                 For Each item As Model_Incidencias In Respuesta
                     Lista_Incorrectas += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & "," & item.ID & "),"
                 Next
-                Lista_Incorrectas += ")) AS norrivo (idEmpresa,ID)) AS norrivo"
-                Lista_Incorrectas += "ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+                Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
+                Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
+                Lista_Incorrectas += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+                Lista_Incorrectas += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
                 Return Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             Else
                 Return Ejecutar_AfectacionDevuelveString("SELECT * FROM luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
