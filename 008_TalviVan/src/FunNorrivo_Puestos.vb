@@ -98,7 +98,7 @@ Module FunNorrivo_Puestos
                 stringAfectacionPuestos += ",DepStatus=1"
                 stringAfectacionPuestos += ",DepName='" & TextoSql(itemPuesto.Name) & "'"
                 stringAfectacionPuestos += ",DepDesc='" & TextoSql(itemPuesto.Name) & "'" & vbNewLine
-                stringAfectacionPuestos += "Where DepName='" & TextoSql(itemPuesto.Name) & "' and IdEmpresasRegistradasNorrivo=" & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada
+                stringAfectacionPuestos += "Where IdEmpresasRegistradasNorrivo=" & idEmpresaRegistrada & " and (DepId='" & TextoSql(itemPuesto.ID) & "' or (DepName='" & TextoSql(itemPuesto.Name) & "' and Not Exists (Select * from cmx_Norrivo_Departamento where IdEmpresasRegistradasNorrivo=" & idEmpresaRegistrada & " and DepId='" & TextoSql(itemPuesto.ID) & "')))"
                 stringAfectacionPuestos += vbNewLine
                 i = i + 1
             Next
