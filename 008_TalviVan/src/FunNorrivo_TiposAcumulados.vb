@@ -3,6 +3,10 @@ Imports Newtonsoft.Json
 Namespace TalviVan
 Module FunNorrivo_TiposAcumulados
 
+    Private Function EscaparSql(ByVal valor As String) As String
+        Return If(valor, String.Empty).Replace("'", "''")
+    End Function
+
     Private Sub Nueva_EditarMDLocal(ByVal mdl As List(Of Model_TiposAcumulados), ByVal idEmpresa As String)
         'Variables Necesarias para la actualización a MD Local
         Dim strSQL = String.Empty
@@ -27,7 +31,7 @@ Module FunNorrivo_TiposAcumulados
             If ExisteID = False Then
                 strSQL += LabelTextReader.ReadLabelText(838069101, 1407329104, 696720383)
                 strSQL += LabelTextReader.ReadLabelText(1396866364, 1407329154, 696720335)
-                strSQL += LabelTextReader.ReadLabelText(1798919437, 1407329268, 696720335) & _Nombre & LabelTextReader.ReadLabelText(288998233, 1407329232, 696720325) & idEmpresa & LabelTextReader.ReadLabelText(86583180, 1407329244, 696720357)
+                strSQL += LabelTextReader.ReadLabelText(1798919437, 1407329268, 696720335) & EscaparSql(_Nombre) & LabelTextReader.ReadLabelText(288998233, 1407329232, 696720325) & idEmpresa & LabelTextReader.ReadLabelText(86583180, 1407329244, 696720357)
             End If
         Next
 
@@ -64,13 +68,13 @@ Module FunNorrivo_TiposAcumulados
             'Delete Update e insert según sea el caso
             Dim Sql = TooltipStringDecoder.Decode(328492461, 1597371814, 214386704)
             For Each Registro As Model_TiposAcumulados In ListasModelos
-                Sql &= TooltipStringDecoder.Decode(1161558040, 1597371948, 214386842) & idEmpresaRegistrada & TooltipStringDecoder.Decode(1010844207, 1597371910, 214386694) & Registro.ID & TooltipStringDecoder.Decode(1948184961, 1597371924, 214386690)
+                Sql &= TooltipStringDecoder.Decode(1161558040, 1597371948, 214386842) & idEmpresaRegistrada & TooltipStringDecoder.Decode(1010844207, 1597371910, 214386694) & EscaparSql(CStr(Registro.ID)) & TooltipStringDecoder.Decode(1948184961, 1597371924, 214386690)
                 Sql &= TooltipStringDecoder.Decode(1781097712, 1597372112, 214386860)
                 Sql &= TooltipStringDecoder.Decode(716197439, 1597372122, 214386710)
-                Sql &= TooltipStringDecoder.Decode(1660005843, 1597372120, 214386706) & Registro.ID & TooltipStringDecoder.Decode(1034468108, 1597372194, 214386710) & Registro.Name & TooltipStringDecoder.Decode(1865577373, 1597372196, 214386710) & Registro.TypeOfAccumulated & TooltipStringDecoder.Decode(1943778686, 1597372200, 214386708) & idEmpresaRegistrada
+                Sql &= TooltipStringDecoder.Decode(1660005843, 1597372120, 214386706) & EscaparSql(CStr(Registro.ID)) & TooltipStringDecoder.Decode(1034468108, 1597372194, 214386710) & EscaparSql(CStr(Registro.Name)) & TooltipStringDecoder.Decode(1865577373, 1597372196, 214386710) & EscaparSql(CStr(Registro.TypeOfAccumulated)) & TooltipStringDecoder.Decode(1943778686, 1597372200, 214386708) & idEmpresaRegistrada
                 Sql &= TooltipStringDecoder.Decode(687419010, 1597372208, 214386712)
                 Sql &= TooltipStringDecoder.Decode(848022397, 1597372178, 214386702)
-                Sql &= TooltipStringDecoder.Decode(1487598167, 1597372326, 214386756) & Registro.Name & TooltipStringDecoder.Decode(1925186390, 1597372302, 214386744) & Registro.TypeOfAccumulated & TooltipStringDecoder.Decode(857628696, 1597372406, 214386744) & idEmpresaRegistrada & TooltipStringDecoder.Decode(333235884, 1597372360, 214386694) & Registro.ID & TooltipStringDecoder.Decode(239669620, 1597372364, 214386708)
+                Sql &= TooltipStringDecoder.Decode(1487598167, 1597372326, 214386756) & EscaparSql(CStr(Registro.Name)) & TooltipStringDecoder.Decode(1925186390, 1597372302, 214386744) & EscaparSql(CStr(Registro.TypeOfAccumulated)) & TooltipStringDecoder.Decode(857628696, 1597372406, 214386744) & idEmpresaRegistrada & TooltipStringDecoder.Decode(333235884, 1597372360, 214386694) & EscaparSql(CStr(Registro.ID)) & TooltipStringDecoder.Decode(239669620, 1597372364, 214386708)
                 Sql &= TooltipStringDecoder.Decode(1214299416, 1597372376, 214386716)
             Next
 
