@@ -44,9 +44,9 @@ Namespace TalviVan
                     mListado_TiposIncidencias = Nothing
                 End If
             End If
-            ' An empty but non-null list still reaches the execute call, with only the statement
-            ' prefix and no rows.
-            If mListado_TiposIncidencias IsNot Nothing Then
+            ' An empty list is skipped, so the statement is never run with only its prefix and no
+            ' rows.
+            If mListado_TiposIncidencias IsNot Nothing AndAlso mListado_TiposIncidencias.Count > 0 Then
                 ' There is no column list, so each tuple must match the table's column count and
                 ' order exactly. INSERT IGNORE skips rows that collide with an existing unique
                 ' key, so rerunning the sync does not fail on types already stored.
@@ -84,6 +84,7 @@ Namespace TalviVan
                 Next
                 ' All types go in one multi-row statement. A failure affects the whole batch, not
                 ' a single row.
+                mSQL = mSQL.TrimEnd(","c)
                 mResp_TiposIncidencias = Ejecutar_AfectacionDevuelveString(mSQL, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "Obtener tipos de incidencias.")
             End If
             Return mResp_TiposIncidencias
@@ -115,7 +116,7 @@ Namespace TalviVan
             m_pIT.name = "VACACIONES"
             m_pIT.incidenceType = 3
             m_pIT.considerationType = 1
-            ' getsSalary is True only for VAC, ENG, CGMEC, CGMENP and PAT. The rest are sent as
+            ' getsSalary is True only for VAC, ENG, CGMEC, CGMENP, PAT and PGS. The rest are sent as
             ' unpaid.
             m_pIT.getsSalary = True
             m_pIT.decreasesSeventhDay = False
@@ -203,7 +204,7 @@ Namespace TalviVan
             m_pIT.name = "PERMISO CON GOCE SUELDO"
             m_pIT.incidenceType = 3
             m_pIT.considerationType = 1
-            m_pIT.getsSalary = False
+            m_pIT.getsSalary = True
             m_pIT.decreasesSeventhDay = False
             m_pIT.accummulatedTypes = mArr_AT
             MconsultaJSON = Await Tempo_API_Contpaq.Norrivo.TiposIncidencias.CrearTiposIncidenciaAsync(JsonConvert.SerializeObject(m_pIT), True, tokenAut, instanceID, baseURL, keySuscription)
@@ -269,12 +270,10 @@ Namespace TalviVan
             MconsultaJSON = Await Tempo_API_Contpaq.Norrivo.TiposIncidencias.CrearTiposIncidenciaAsync(JsonConvert.SerializeObject(m_pIT), True, tokenAut, instanceID, baseURL, keySuscription)
             MDArm_Respuesta = JsonConvert.DeserializeObject(Of Model_Response_V1)(MconsultaJSON)
             'INTEGRACION DE INCIDENCIAS
-            Task.Run(Async Function()
-                         resp = Await ObtenerTiposIncidenciasInicioAsync(tokenAut, instanceID, baseURL, keySuscription, idEmpresaRegistrada)
-                     End Function).Wait()
-            ' DeserializeObject yields Nothing for an empty response body. In that case this call
-            ' throws instead of returning text.
-            Return MDArm_Respuesta.ToString()
+            resp = Await ObtenerTiposIncidenciasInicioAsync(tokenAut, instanceID, baseURL, keySuscription, idEmpresaRegistrada)
+            ' DeserializeObject yields Nothing for an empty response body. In that case an empty
+            ' string is returned.
+            Return If(MDArm_Respuesta Is Nothing, String.Empty, MDArm_Respuesta.ToString())
         End Function
 
     End Module
