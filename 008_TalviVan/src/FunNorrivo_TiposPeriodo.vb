@@ -70,7 +70,7 @@ Module FunNorrivo_TiposPeriodo
                 strSQL &= ResourceStringsFour.ResolveFourthString(37573140, 1672623393, 90601742)
                 strSQL &= ResourceStringsFour.ResolveFourthString(1910080180, 1672623551, 90601980) & TextoSQL(lista.Name) & ResourceStringsFour.ResolveFourthString(578014137, 1672623521, 90601856) & TextoSQL(lista.PaymentDays) & ResourceStringsFour.ResolveFourthString(1829261696, 1672623743, 90601916) & TextoSQL(lista.SeventhDays) & ResourceStringsFour.ResolveFourthString(992102293, 1672623659, 90601930)
                 strSQL &= ResourceStringsFour.ResolveFourthString(1996047170, 1672623821, 90601920) & TextoSQL(lista.Name) & ResourceStringsFour.ResolveFourthString(471833945, 1672623781, 90601910) & TextoSQL(lista.PaymentDays) & ResourceStringsFour.ResolveFourthString(184332264, 1672623973, 90601950)
-                strSQL &= ResourceStringsFour.ResolveFourthString(31365298, 1672623873, 90601978) & TextoSQL(lista.Name) & ResourceStringsFour.ResolveFourthString(96032048, 1672624017, 90601966) & CStr(gl_Ad.IdEmpresaRegistradaSeleccionada)
+                strSQL &= ResourceStringsFour.ResolveFourthString(31365298, 1672623873, 90601978) & TextoSQL(lista.Name) & ResourceStringsFour.ResolveFourthString(96032048, 1672624017, 90601966) & TextoSQL(idEmpresaRegistrada)
                 strSQL &= ResourceStringsFour.ResolveFourthString(1299074895, 1672624005, 90601874)
             Next
             IdUltimoRegistro = modLMDs.Ejecutar_AfectacionDevuelveString(strSQL, ini_Ad.NombreDelSistemaChecador,
