@@ -27,7 +27,7 @@ Module FunNorrivo_Vacaciones
             ' The incidence row uses the globally selected company, while the vacation rows use
             ' the idEmpresaRegistrada parameter.
             Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada &
-                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada
+                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada & ");"
 
             For Each vac In _ListVacaciones
                 ' Each record appends its own MERGE, so the whole list runs as one batch in a
@@ -58,7 +58,7 @@ Module FunNorrivo_Vacaciones
             Dim Sql As String = "MERGE INTO BD_SISTEMES_CONTROL.FALTAS_INCIDENCIAS AS TARGET"
             Sql = Sql & " USING (SELECT '" & EscaparSql(idEmpleado) & "' AS EMPLEADO) AS SOURCE"
             Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada &
-                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada
+                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada & ");"
 
             ResInsertarVacaciones = Ejecutar_AfectacionDevuelveString(Sql, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, Chr(39) & "ConInsertVacacioneInici" & Chr(39))
         End If
