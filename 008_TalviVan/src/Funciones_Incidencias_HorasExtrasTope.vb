@@ -150,7 +150,7 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
         If pMinutos < 0 Then pMinutos = 0
         ' The input is split into whole hours and leftover minutes (150 gives 2 and 30), and the
         ' result is rounded to two decimals.
-        Return CDbl(Math.Round(CDec(CDbl(CStr(Fix(pMinutos / 60)) & "-" & Format(pMinutos - (Fix(pMinutos / 60) * 60), ResourceStringDecoder3.DecodeResource(1998286595, 1626079269, 1464628013)))), 2))
+        Return CDbl(Math.Round(CDec(Double.Parse(CStr(Fix(pMinutos / 60)) & "." & Format(pMinutos - (Fix(pMinutos / 60) * 60), ResourceStringDecoder3.DecodeResource(1998286595, 1626079269, 1464628013)), System.Globalization.CultureInfo.InvariantCulture)), 2))
     End Function
 
     Public Function ConvertirHorasEnMinutos(ByVal pHoras As Double) As Integer
@@ -345,6 +345,7 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
             drs = dsInterfazDeIncidenciasTOPE.Tables(3).Select("IDEMPLEADO = " & pIdEmpleadoRegistrado & " AND FECHA = #" & Format(dtFechaEvaluar, "yyyy-MM-dd").ToString & "#")
             If drs.Length > 0 Then
                 abortar = False
+                bandera = False
                 For Each drIncidencia In drs
                     '-Si es una horas extras dobles, triples o parcial
                     '-Inserta normalmente siempre y cuando no se detecte que ya hay una incidencia capturada manualmente.
