@@ -63,6 +63,9 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
             ' before the loop calls that helper. If no HorasExtras rows match PIN, Compute returns
             ' DBNull and the Integer assignment above throws, which ends in the Catch.
             intMax0 = drSumatoria
+            ' Until a free date is located, the inserts for this employee start from the first
+            ' row's date.
+            If drConfiguraciones.Length > 0 Then dtMaxFechaTiempoTriple = Format(CDate(drConfiguraciones(0)("Fecha")), "MM/dd/yyyy")
 
             For Each drConfiguracion As DataRow In drConfiguraciones
                 '--- Determinar si se ha llegado al numero de dias de las horas triples si entra a la logica para calcular las horas triples
@@ -165,15 +168,15 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     End If
                 End If
             Next
-            ' The amount is recomputed as the total minus the weekday maximum rather than taken
+            ' The amount is recomputed as the total minus the hours already inserted rather than taken
             ' from the accumulated space. If that difference is negative, ConvertirMinutosEnHoras
             ' turns it into 0.00. The entry goes to the double concept at a free date searched
             ' from dtMaxFechaTiempoTriple.
             If intEspacioDeHoras > 0 Then
                 '--- si el espacio de horas sumado es mayor a cero quiere decir que toda la incidencia no cabio en las horas triples
-                intEspacioDeHoras = drSumatoria - intMax01
+                intEspacioDeHoras = drSumatoria - intHorasEnFondo
 
-                InsertarIncidenciaGenerada(PIN, drMaximos(0)("IdConcepto"), UbicarHHenFechaDisponible(PIN, dtMaxFechaTiempoTriple, IIf(intAcumuladorCantidad <= intMax02, True, False), XorResourceReader.ReadXorResource(1532272372, 851641375, 1772274008)), ConvertirMinutosEnHoras(intEspacioDeHoras), strDrConceptoDoble, "", XorResourceReader.ReadXorResource(1325900195, 851641365, 1772274010), XorResourceReader.ReadXorResource(209990844, 851641705, 1772273690) & drMax02 & XorResourceReader.ReadXorResource(585700164, 851641719, 1772273984) & drMax01, 0)
+                InsertarIncidenciaGenerada(PIN, drMaximos(0)("IdConcepto"), UbicarHHenFechaDisponible(PIN, Date.ParseExact(CStr(dtMaxFechaTiempoTriple), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture), IIf(intAcumuladorCantidad <= intMax02, True, False), XorResourceReader.ReadXorResource(1532272372, 851641375, 1772274008)), ConvertirMinutosEnHoras(intEspacioDeHoras), strDrConceptoDoble, "", XorResourceReader.ReadXorResource(1325900195, 851641365, 1772274010), XorResourceReader.ReadXorResource(209990844, 851641705, 1772273690) & drMax02 & XorResourceReader.ReadXorResource(585700164, 851641719, 1772273984) & drMax01, 0)
             End If
 
             '--- si se manda a este punto se notifica el cambio
@@ -333,6 +336,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
         Dim dr() As DataRow, drAgregar As DataRow
         Dim blnFechaEncontrada As Boolean = False, blnFechaEncontradaTiempoExtra As Boolean = False
         Dim dtcerodoble22 As Date = "#1/1/2001#"
+        Dim blnDioLaVuelta As Boolean = False
         ' This stays True unless the search wraps all the way round to pFecha without finding a
         ' free date.
         blnExcedentes = True
@@ -355,10 +359,10 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                             dtcerodoble22 = dtFechaAgregada
                         End If
                         ' A DT01 day is skipped like an HE1 day only when pCabe is False and
-                        ' pTipoHE is "DT01". Otherwise the row loop stops without marking the day
-                        ' taken, so that date is used.
+                        ' pTipoHE is "DT01". Otherwise the remaining rows are still checked for a
+                        ' captured HE1, and without one that date is used.
                         If Not (pCabe = False And pTipoHE = "DT01") Then
-                            Exit For
+                            Continue For
                         End If
                         blnFechaEncontradaTiempoExtra = True
                         Exit For
@@ -371,10 +375,12 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     ' After the last column the search wraps to the first column date.
                     If dtFechaAgregada > dtFechaFin Then
                         dtFechaAgregada = dtFechaInicial
+                        blnDioLaVuelta = True
                     End If
-                    ' Arriving back at the starting date means every day was taken. The fallback
-                    ' is dtcerodoble22, which holds the first DT01 date when one was recorded.
-                    If dtFechaAgregada = CDate(pFecha) Then
+                    ' Arriving back at or past the starting date after wrapping means every day was
+                    ' taken. The fallback is dtcerodoble22, which holds the first DT01 date when one
+                    ' was recorded.
+                    If blnDioLaVuelta And dtFechaAgregada >= CDate(pFecha).Date Then
                         strFecha = dtcerodoble22
                         blnExcedentes = False
                         Exit While
@@ -432,8 +438,8 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     pAcumuladoTemp += pDataRow(XorResourceReader.ReadXorResource(1483878953, 851646771, 1772273990))
                     pCantidad = pDataRow(XorResourceReader.ReadXorResource(1639382108, 851646811, 1772273990))
                 Else
-                    ' In this branch pAcumuladoTemp is not advanced, so the caller has to adjust
-                    ' the accumulator itself.
+                    ' In this branch pAcumuladoTemp advances by the requested amount.
+                    pAcumuladoTemp += intCantidadDeHorasExtras
                     pCantidad = intCantidadDeHorasExtras
                 End If
                 Return strIncidencia
