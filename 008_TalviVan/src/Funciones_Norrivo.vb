@@ -57,7 +57,7 @@ Public Class Funciones_Norrivo
 
         ' Validamos sí contiene estructura para la clase de respuesta
         Dim Valida_Estructura As String = Validar_JsonToClass(Of Model_Response_V1)(json:=data)
-        If Valida_Estructura.Length > 0 Then
+        If Valida_Estructura = "OK_Object" Then
             Dim result As Model_Response_V1 = JsonConvert.DeserializeObject(Of Model_Response_V1)(data)
 
             MsgBox("type: " + result.type + vbCrLf +
@@ -67,13 +67,13 @@ Public Class Funciones_Norrivo
         Else
             ' Intentamos la clase alterna 2
             Valida_Estructura = Validar_JsonToClass(Of Model_Response_OtherUnknown)(json:=data)
-            If Valida_Estructura.Length > 0 Then
+            If Valida_Estructura = "OK_Object" Then
                 Dim result As Model_Response_OtherUnknown = JsonConvert.DeserializeObject(Of Model_Response_OtherUnknown)(data)
 
                 MsgBox("Codigo: " + result.statusCode.ToString() + vbCrLf +
                    "message: " + result.message, MsgBoxStyle.Information, APINorrivo.Utilidades.ProgramName)
             Else
-                ' Reached for text that matches neither shape, including text that is not JSON.
+                ' Reached for arrays and for text that matches neither shape, including text that is not JSON.
                 MsgBox("Se encontró un error no controlado" & vbCrLf & data, MsgBoxStyle.Exclamation, APINorrivo.Utilidades.ProgramName)
             End If
         End If
@@ -94,7 +94,7 @@ Public Class Funciones_Norrivo
         Try
             Dim jsonArray As JArray = JArray.Parse(json)
             ' All returns True for an empty array, so "[]" yields "OK_Array".
-            If jsonArray.All(Function(item) ValidaJsonStruct(Of T)(item)) Then
+            If jsonArray.All(Function(item) TypeOf item Is JObject AndAlso ValidaJsonStruct(Of T)(item)) Then
                 Return "OK_Array"
             End If
         Catch ex As JsonReaderException
