@@ -122,7 +122,7 @@ Public Class Funciones_Terminales
         With model_actualizar_terminal
             .id = modelo_terminal.Id
             .serieTerminal = modelo_terminal.SerieTerminal
-            .deviceName = model_actualizar_terminal.deviceName
+            .deviceName = modelo_terminal.DeviceName
             .aliasName = modelo_terminal.AliasName
             .deptId = modelo_terminal.DeptId
             .iplocal = modelo_terminal.Iplocal
