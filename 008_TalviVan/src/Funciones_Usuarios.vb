@@ -49,7 +49,7 @@ Public Class Funciones_Usuarios
                     Else
 
                         ' Any other mix of filters takes the first user returned by the service.
-                        If Me.listaUsuarios.Count > 0 AndAlso Me.listaUsuarios(0).email.ToString IsNot Nothing Then
+                        If Me.listaUsuarios.Count > 0 AndAlso Me.listaUsuarios(0).email IsNot Nothing Then
                             Me.model_Usuario = Me.listaUsuarios.FirstOrDefault()
                         End If
                     End If
