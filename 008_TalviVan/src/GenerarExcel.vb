@@ -12,6 +12,7 @@ Public Class GenerarExcel
     Dim oBook As Excel.Workbook = oApp.Workbooks.Add
 
     Public Sub GenerateExcelFile()
+        Try
         Dim CreateSheetOne As Excel.Worksheet = Me.crearHojaInfo()
 
         Dim sfd As New SaveFileDialog
@@ -23,8 +24,10 @@ Public Class GenerarExcel
             oBook.SaveAs(sfd.FileName)
             MessageBox.Show("Archivo generado en " & sfd.FileName)
         End If
+        Finally
         ' Excel is quit whether or not the workbook was saved.
         oApp.Quit()
+        End Try
     End Sub
 
 
