@@ -66,6 +66,9 @@ Public Class GoogleMapHelper
                 mdatapoints &= "{lat:" & Me.POINTDATA(i, 0) & ",lon:" & Me.POINTDATA(i, 1) & ",url: '" & Me.POINTDATA(i, 2) & "',img: '" & Assamlypath & Me.POINTDATA(i, 3) & "'}"
             End If
         Next
+        If Me.POINTDATA.GetLength(0) > 0 Then
+            mdatapoints &= "||"
+        End If
         mdatapoints &= "'End'"
 
         map_template.Replace(MARKER_DATA_PLACEHOLDER, mdatapoints)
@@ -132,9 +135,10 @@ Public Class GoogleMapHelper
             File.Delete(mFile)
         End If
 
-        Dim sWriter As StreamWriter = File.CreateText(mFile)
-        sWriter.Write(content.ToString())
-        sWriter.Close()
+        Using sWriter As StreamWriter = File.CreateText(mFile)
+            sWriter.Write(content.ToString())
+            sWriter.Close()
+        End Using
         ' Always True. Failures surface as exceptions to the caller.
         Return True
     End Function
