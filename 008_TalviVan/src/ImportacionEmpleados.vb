@@ -46,7 +46,7 @@ Public Class ImportacionEmpleados
             For Each rw As DataRow In dsImportacion.Tables(0).Rows
 
                 CantidadEncontrada += 1
-                If Validaciones(rw) = True Then
+                If Validaciones(rw) = False Then
 
                     CantidadRegistrosImportados = CantidadRegistrosImportados + 1
 
@@ -64,7 +64,7 @@ Public Class ImportacionEmpleados
 
     Private Function ValidarFormatodeColumnasExcel()
 
-        If dsImportacion.Tables(0).Columns(0).ColumnName = "APaterno" And dsImportacion.Tables(0).Columns(1).ColumnName = "AMaterno" And dsImportacion.Tables(0).Columns(2).ColumnName = "Nombre" And dsImportacion.Tables(0).Columns(3).ColumnName = "Nombre2" And dsImportacion.Tables(0).Columns(4).ColumnName = "ClaveEmpleado" And dsImportacion.Tables(0).Columns(5).ColumnName = "PerteneceAlHorario" And dsImportacion.Tables(0).Columns(6).ColumnName = "AfectaComerEnSitio" And dsImportacion.Tables(0).Columns(7).ColumnName = "HoraDeLlegada" And dsImportacion.Tables(0).Columns(8).ColumnName = "FaltasPermitidasEnElAnio" And dsImportacion.Tables(0).Columns(9).ColumnName = "TipoTrabajador" And dsImportacion.Tables(0).Columns(10).ColumnName = "Observaciones" Then
+        If dsImportacion.Tables(0).Columns.Count >= 11 AndAlso dsImportacion.Tables(0).Columns(0).ColumnName = "APaterno" AndAlso dsImportacion.Tables(0).Columns(1).ColumnName = "AMaterno" AndAlso dsImportacion.Tables(0).Columns(2).ColumnName = "Nombre" AndAlso dsImportacion.Tables(0).Columns(3).ColumnName = "Nombre2" AndAlso dsImportacion.Tables(0).Columns(4).ColumnName = "ClaveEmpleado" AndAlso dsImportacion.Tables(0).Columns(5).ColumnName = "PerteneceAlHorario" AndAlso dsImportacion.Tables(0).Columns(6).ColumnName = "AfectaComerEnSitio" AndAlso dsImportacion.Tables(0).Columns(7).ColumnName = "HoraDeLlegada" AndAlso dsImportacion.Tables(0).Columns(8).ColumnName = "FaltasPermitidasEnElAnio" AndAlso dsImportacion.Tables(0).Columns(9).ColumnName = "TipoTrabajador" AndAlso dsImportacion.Tables(0).Columns(10).ColumnName = "Observaciones" Then
             Return True
         Else
             MsgBox("El formato del Arhivo excel utilizado para importar es incorrecto", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Imposible continuar")
@@ -76,7 +76,7 @@ Public Class ImportacionEmpleados
     Private Function Validaciones(ByVal CurrentRow As DataRow) As Boolean
 
         'Valida la clave del empleado
-        If Ejecutar_AfectacionDevuelveString("Select * from V_INC_Empleados Where IdEmpresaRegistrada = " & ParIDEMpresa & " And ClaveEmpleado = '" & CurrentRow("ClaveEmpleado").ToString.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreT") Is Nothing Then
+        If Ejecutar_AfectacionDevuelveString("Select * from V_INC_Empleados Where IdEmpresaRegistrada = " & ParIDEMpresa & " And ClaveEmpleado = '" & CurrentRow("ClaveEmpleado").ToString.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreT") <> "" Then
 
             Nota += "La clave'" & CurrentRow("ClaveEmpleado") & "'" & " ya se encuentra en existencia ó  afecta la operación del programa," & vbCrLf
             Validaciones = False
@@ -99,32 +99,6 @@ Public Class ImportacionEmpleados
             If Ejecutar_AfectacionDevuelveString("Select * from V_INC_TiposDeDecisiones Where IdEmpresaRegistrada = " & ParIDEMpresa & " And NombreDelTipoDeDesicion = '" & CurrentRow("AfectaComerEnSitio").ToString.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreDelTipoDeDesicion") Is Nothing Then
 
                 Nota += "No se pudo encontrar el Tipo de Desicion '" & CurrentRow("AfectaComerEnSitio") & "'" & "Verifique que la Desicion exista así o ortográficamente ej: 'Permitir', 'Restringir' " & vbCrLf
-                Validaciones = False
-                Exit Function
-
-            End If
-
-        End If
-
-        'Valida AMaterno
-        If CurrentRow("AMaterno").ToString <> "" Then
-
-            If Ejecutar_AfectacionDevuelveString("Select * from V_INC_Empleados Where IdEmpresaRegistrada = " & ParIDEMpresa & " And AMaterno = '" & CurrentRow("AMaterno").ToString.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreT") Is Nothing Then
-
-                Nota += "El apellido materno '" & CurrentRow("AMaterno") & "'" & " del Empleado, ya se encuentra en existencia ó  afecta la operación del programa," & vbCrLf
-                Validaciones = False
-                Exit Function
-
-            End If
-
-        End If
-
-        'Valida FaltasPermitidasEnElAnio
-        If CurrentRow("FaltasPermitidasEnElAnio").ToString <> "" Then
-
-            If Ejecutar_AfectacionDevuelveString("Select * from V_INC_Empleados Where IdEmpresaRegistrada = " & ParIDEMpresa & " And FaltasPermitidasEnElAnio = '" & CurrentRow("FaltasPermitidasEnElAnio").ToString.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreT") Is Nothing Then
-
-                Nota += "Las Faltas Permitidas en el Año '" & CurrentRow("FaltasPermitidasEnElAnio") & "'" & " del Empleado, ya se encuentra en existencia ó  afecta la operación del programa," & vbCrLf
                 Validaciones = False
                 Exit Function
 
@@ -183,7 +157,7 @@ Public Class ImportacionEmpleados
             Tabla += "<tr>"
             Tabla += "<td colspan = 9 > </td><td>"
             Tabla += gl_Ad.IdEmpresaRegistradaSeleccionada & "</td><td>"
-            Tabla += AfectandoComplementoEnElSistema(NewRow.Item("ClaveEmpleado").ToString) & "</td>"
+            Tabla += AfectandoComplementoEnElSistema(NewRow.Item("PerteneceAlHorario").ToString) & "</td>"
             Tabla += "</tr><tr>"
 
             Tabla += "<td colspan = 8>" & NewRow.Item("APaterno") & "</td>"
@@ -228,7 +202,7 @@ Public Class ImportacionEmpleados
 
     Private Function AfectandoComplementoEnElSistema(ByVal NombreHorario As String)
 
-        Return Ejecutar_Afectacion("Select * from V_INC_Horarios Where IdEmpresaRegistrada = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " And NombreDelHorario = '" & NombreHorario.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreDelEmpleado", True)
+        Return Ejecutar_AfectacionDevuelveString("Select * from V_INC_Horarios Where IdEmpresaRegistrada = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " And NombreDelHorario = '" & NombreHorario.Replace("'", "''") & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "NombreDelHorario")
 
     End Function
 
