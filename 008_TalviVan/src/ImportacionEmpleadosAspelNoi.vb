@@ -76,12 +76,13 @@ Public Class ImportacionEmpleadosAspelNoi
 
             ValidaEstructuraExcel = False
 
-            If .Columns(0).ColumnName = "No.de empleado" And _
-                .Columns(1).ColumnName = "Nombre" And
-                .Columns(2).ColumnName = "R.F.C." And
-                .Columns(3).ColumnName = "Departamento" And
-                .Columns(4).ColumnName = "Puesto" And
-                .Columns(5).ColumnName = "Sucursal" And
+            If .Columns.Count >= 7 AndAlso
+                .Columns(0).ColumnName = "No.de empleado" AndAlso _
+                .Columns(1).ColumnName = "Nombre" AndAlso
+                .Columns(2).ColumnName = "R.F.C." AndAlso
+                .Columns(3).ColumnName = "Departamento" AndAlso
+                .Columns(4).ColumnName = "Puesto" AndAlso
+                .Columns(5).ColumnName = "Sucursal" AndAlso
                 .Columns(6).ColumnName = "Centro de costo" Then
                 Return True
             Else
@@ -169,7 +170,7 @@ Public Class ImportacionEmpleadosAspelNoi
         newRow("NombreAreaAcceso") = IIf(currentRow(6).ToString <> "NaN", currentRow(6), oGrupoNominaPorDefecto)
         newRow("IdMedioComunicacion") = oClasificacionFijosPorDefecto
         newRow("NombreJornada") = oClasificacionEventualPorDefecto
-        newRow("CentroUtilidad") = IIf(currentRow(7).ToString <> "NaN", currentRow(7), TextResourceReader.GetDecodedText(603143522, 223734019, 1421645824))
+        newRow("CentroUtilidad") = If(currentRow.Table.Columns.Count > 7 AndAlso currentRow(7).ToString <> "NaN", currentRow(7), TextResourceReader.GetDecodedText(603143522, 223734019, 1421645824))
 
         oDtEmpleadosAImportar.Rows.Add(newRow)
     End Function
@@ -177,14 +178,14 @@ Public Class ImportacionEmpleadosAspelNoi
         Dim smensajeDetallle As String = String.Empty
         smensajeDetallle += "BEGIN TRY " & vbNewLine
         smensajeDetallle += TextResourceReader.GetDecodedText(488789703, 223735711, 1421645852)
+        smensajeDetallle += "DECLARE @IdPuesto AS INT " & vbNewLine
+        smensajeDetallle += "DECLARE @IdAreaAcceso AS INT " & vbNewLine
 
         For Each CurrentRow As DataRow In oDtEmpleadosAImportar.Rows
 
 
-            smensajeDetallle += "DECLARE @IdPuesto AS INT " & vbNewLine
-            smensajeDetallle += "DECLARE @IdAreaAcceso AS INT " & vbNewLine
             smensajeDetallle += "SELECT @IdAreaAcceso  = idirarea" & _
-                "  FROM IR_AREAACCESO  WHERE idirarea= "
+                "  FROM IR_AREAACCESO  WHERE idEmpresa = "
             smensajeDetallle = smensajeDetallle & gl_Ad.IdEmpresaRegistradaSeleccionada & TextResourceReader.GetDecodedText(842020416, 223735775, 1421645878)
 
 
