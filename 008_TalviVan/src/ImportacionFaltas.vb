@@ -71,9 +71,7 @@ Public Class ImportacionFaltas
             If validarEmpleadoEmpresaCompatible(CurrentRow) Then
 
                 'Incrementar contadores
-                RegistrosAfectados += 1
-
-                InsertaFalta(CurrentRow)
+                If InsertaFalta(CurrentRow) Then RegistrosAfectados += 1
             End If
         Next
 
@@ -85,7 +83,7 @@ Public Class ImportacionFaltas
     Private Function validarColumnas() As Object
 
         'Buscamos las columnas existentes
-        If dsImportacion.Tables(0).Columns(0).ColumnName = MenuTextReader3.ReadMenuText(1077225505, 596150411, 1868961974) And dsImportacion.Tables(0).Columns(1).ColumnName = MenuTextReader3.ReadMenuText(1344852397, 596150439, 1868961964) And dsImportacion.Tables(0).Columns(2).ColumnName = MenuTextReader3.ReadMenuText(699606012, 596150481, 1868961978) Then
+        If dsImportacion.Tables(0).Columns.Count >= 3 AndAlso dsImportacion.Tables(0).Columns(0).ColumnName = MenuTextReader3.ReadMenuText(1077225505, 596150411, 1868961974) AndAlso dsImportacion.Tables(0).Columns(1).ColumnName = MenuTextReader3.ReadMenuText(1344852397, 596150439, 1868961964) AndAlso dsImportacion.Tables(0).Columns(2).ColumnName = MenuTextReader3.ReadMenuText(699606012, 596150481, 1868961978) Then
             Return True
         Else
             MsgBox(MenuTextReader3.ReadMenuText(1444955239, 596150329, 1868962008), MsgBoxStyle.Exclamation, MenuTextReader3.ReadMenuText(1280050579, 596150313, 1868961952))
@@ -100,6 +98,8 @@ Public Class ImportacionFaltas
 
             fechaDesde = dsImportacion.Tables(0).Compute(MenuTextReader3.ReadMenuText(1558272294, 596151071, 1868961956), MenuTextReader3.ReadMenuText(164925872, 596151071, 1868961968))
             FechaHasta = dsImportacion.Tables(0).Compute(MenuTextReader3.ReadMenuText(93780239, 596151091, 1868961956), MenuTextReader3.ReadMenuText(1040295520, 596151091, 1868961968))
+            fechaDesde = CDate(fechaDesde)
+            FechaHasta = CDate(FechaHasta)
 
             Return True
 
@@ -165,7 +165,7 @@ Public Class ImportacionFaltas
         CodigoEmpleado = obtenerInfoEmpleado(CodigoEmpleado, intIdEmpresa)
 
         If CodigoEmpleado = 0 Then
-            msgAlert += MenuTextReader3.ReadMenuText(1551915139, 596151457, 1868961946) & CodigoEmpleado & MenuTextReader3.ReadMenuText(1387585129, 596151463, 1868961974) & MenuTextReader3.ReadMenuText(1369708766, 596151541, 1868961950) & MenuTextReader3.ReadMenuText(783464665, 596151545, 1868961972)
+            msgAlert += MenuTextReader3.ReadMenuText(1551915139, 596151457, 1868961946) & CurrentRow(MenuTextReader3.ReadMenuText(2061518452, 596151447, 1868961974)) & MenuTextReader3.ReadMenuText(1387585129, 596151463, 1868961974) & MenuTextReader3.ReadMenuText(1369708766, 596151541, 1868961950) & MenuTextReader3.ReadMenuText(783464665, 596151545, 1868961972)
             Return False
         End If
 
@@ -180,8 +180,9 @@ Public Class ImportacionFaltas
         'Validar Fecha
         If Date.TryParse(FechaTexto, fechaValida) Then
             FechaTexto = fechaValida.ToString(formatoFecha)
+            FechaAImportar = fechaValida
         Else
-            msgAlert += MenuTextReader3.ReadMenuText(1071078329, 596151375, 1868962024) + FechaTexto + MenuTextReader3.ReadMenuText(1627460063, 596151709, 1868961950) & ID_Plazas & MenuTextReader3.ReadMenuText(112487500, 596151681, 1868961972)
+            msgAlert += MenuTextReader3.ReadMenuText(1071078329, 596151375, 1868962024) + FechaTexto + MenuTextReader3.ReadMenuText(1627460063, 596151709, 1868961950) & CurrentRow(MenuTextReader3.ReadMenuText(2061518452, 596151447, 1868961974)) & MenuTextReader3.ReadMenuText(112487500, 596151681, 1868961972)
             Return False
         End If
 
@@ -282,6 +283,7 @@ Public Class ImportacionFaltas
         newDataRow(MenuTextReader3.ReadMenuText(1005351190, 596148865, 1868961980)) = MenuTextReader3.ReadMenuText(631006395, 596148869, 1868961972)
 
         dt.Rows.Add(newDataRow)
+        Return True
 
     End Function
 
