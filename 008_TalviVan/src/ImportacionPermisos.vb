@@ -49,9 +49,8 @@ Public Class ImportacionPermisos
 
         For Each currentRow As DataRow In Me.dsImportacion.Tables(0).Rows
             successCount += 1
-            If ValidaImportacionDePermisosPorColumna(currentRow) Then
+            If ValidaImportacionDePermisosPorColumna(currentRow) AndAlso GuardarPermiso(currentRow) Then
                 errorCount += 1
-                Call GuardarPermiso(currentRow)
             End If
         Next
 
@@ -104,6 +103,8 @@ Public Class ImportacionPermisos
         Try
             Dim_fechaInicio = dsImportacion.Tables(0).Compute(ResourceStringDecoder92.Decode(1806854950, 2033143164, 2105385550), ResourceStringDecoder92.Decode(1026079210, 2033143164, 2105385580))
             Dim_fechaTermino = dsImportacion.Tables(0).Compute(ResourceStringDecoder92.Decode(1727410741, 2033143130, 2105385586), ResourceStringDecoder92.Decode(1247579620, 2033143130, 2105385580))
+            Dim fechaComprobada As Date = CDate(Dim_fechaInicio)
+            fechaComprobada = CDate(Dim_fechaTermino)
 
             Return True
         Catch ex As Exception
@@ -235,6 +236,7 @@ Public Class ImportacionPermisos
 
             Dim dtRegistrosDeBD As DataTable = EjecutaConsulta(sql, Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan).Tables(0)
             If dtRegistrosDeBD.Rows.Count = 0 Then
+                MensajeErrorPrimario += vbCrLf & "El empleado " & Empleado_Texto & " no tiene horario registrado para el día de inicio del permiso."
                 Return False
             Else
                 Dim rowResultado As DataRow = dtRegistrosDeBD.Rows(dtRegistrosDeBD.Rows.Count - 1)
@@ -269,6 +271,7 @@ Public Class ImportacionPermisos
             End If
         End If
 
+        Return True
     End Function
 
     Private Sub GuardarImportacionDePermisos()
