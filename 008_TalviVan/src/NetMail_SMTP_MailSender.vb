@@ -142,10 +142,14 @@ Public Class NetMail_SMTP_MailSender
 
             Task.Run(
                 Async Function()
+                    RemoveHandler NetMail.SendCompleted, New SendCompletedEventHandler(AddressOf SendCompletedCallback)
                     AddHandler NetMail.SendCompleted, New SendCompletedEventHandler(AddressOf SendCompletedCallback)
                     NetMail.SendAsync(objMessage, displayName)
-                    Await Task.Delay(5000)
+                    Do While Not flag_EnvioTerminado
+                        Await Task.Delay(100)
+                    Loop
                 End Function).Wait()
+            objMessage.Dispose()
 
             If Not es_masivo Then InhabilitarShowWindow()
 
