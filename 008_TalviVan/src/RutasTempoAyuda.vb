@@ -6,7 +6,7 @@ Public Class RutasTempoAyuda
     Public Sub ruta_tempoayuda(ByVal carpeta As String, archivo As String)
 
         Try
-            Dim objNewProcess As New System.Diagnostics.Process
+            Using objNewProcess As New System.Diagnostics.Process
             Dim rutaAbrir As String = "C:\TalviVan\ayuda_tempo\"
 
             If carpeta = "TalviVan" Then
@@ -17,6 +17,7 @@ Public Class RutasTempoAyuda
 
             objNewProcess.StartInfo.FileName = rutaAbrir
             objNewProcess.Start()
+            End Using
         Catch ex As Exception
             MsgBox("Error al mostrar los documentos PDF')." & ex.Message)
         End Try
