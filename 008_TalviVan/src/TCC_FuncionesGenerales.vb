@@ -213,7 +213,7 @@ Public Class TCC_FuncionesGenerales
     Public Function ValidarEmail(ByVal email As String) As Boolean
         If String.IsNullOrWhiteSpace(email) Then Return False
 
-        Return Regex.IsMatch(email, "[\w!#$%&'*+\-/=?\^_`{|}~]+(\.[\w!#$%&'*+\-/=?\^_`{|}~]+)*@((([\-\w]+\.)+[a-zA-Z]{2,4})|(([0-9]{1,3}\.){3}[0-9]{1,3}))")
+        Return Regex.IsMatch(email, "\A[\w!#$%&'*+\-/=?\^_`{|}~]+(\.[\w!#$%&'*+\-/=?\^_`{|}~]+)*@((([\-\w]+\.)+[a-zA-Z]{2,})|(([0-9]{1,3}\.){3}[0-9]{1,3}))\z")
 
     End Function
     Public Class PasswordOptions
