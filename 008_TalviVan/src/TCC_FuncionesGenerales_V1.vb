@@ -124,7 +124,7 @@ Public Class TCC_FuncionesGenerales_V1
     ''' <summary>
     ''' Every character that is not ASCII is dropped, not replaced, because the replacement fallback
     ''' is an empty string. For example "José" becomes "Jos". This runs on the whole URL, including
-    ''' query values such as email or nstc, so a non-ASCII value reaches the server changed.
+    ''' query values such as nstc (email is escaped first), so a non-ASCII value reaches the server changed.
     ''' </summary>
     Public Function StripUnicodeCharactersFromString(inputValue As String) As String
         Return Encoding.ASCII.GetString(Encoding.Convert(Encoding.UTF8, Encoding.GetEncoding(Encoding.ASCII.EncodingName, New EncoderReplacementFallback(String.Empty), New DecoderExceptionFallback()), Encoding.UTF8.GetBytes(inputValue)))
@@ -148,7 +148,7 @@ Public Class TCC_FuncionesGenerales_V1
         ' email replaces any nstc key, so when both are given only email is sent. With neither,
         ' the whole user list is requested.
         If email <> Nothing Then
-            strKey = Constantes.EMAIL_PARA_API & email
+            strKey = Constantes.EMAIL_PARA_API & Uri.EscapeDataString(email)
         End If
 
         Dim url As String = path.urlBase & path.V1_Usuarios & strKey
@@ -321,7 +321,7 @@ Public Class TCC_FuncionesGenerales_V1
 
         Catch ex As Exception
             response_i.Respuesta = 401
-            response_i.Respuesta = 0
+            response_i.Registros = 0
             response_i.Tipo = ex.Message
             Return response_i
         End Try
@@ -538,6 +538,7 @@ Public Class TCC_FuncionesGenerales_V1
             response_i.Respuesta = 400
             response_i.Registros = 1
             response_i.Tipo = Constantes.TIPO_BAD_REQUEST
+            Return response_i
         End If
 
         url = url & "?id=" & id.ToString
@@ -555,7 +556,11 @@ Public Class TCC_FuncionesGenerales_V1
                 Dim strError As New C_HttpErrorViewModel
                 strError = JsonConvert.DeserializeObject(Of C_HttpErrorViewModel)(stringResponse)
 
-                response_i.Respuesta = strError.status
+                If strError IsNot Nothing Then
+                    response_i.Respuesta = strError.status
+                Else
+                    response_i.Respuesta = CInt(response.StatusCode)
+                End If
                 response_i.Registros = 1
                 response_i.Tipo = stringResponse
 
@@ -698,10 +703,9 @@ Public Class TCC_FuncionesGenerales_V1
                         MsgBox(Constantes.MSGBOX_NO_DISPONIBLE_EL_SERVICIO & response.StatusCode, MsgBoxStyle.Exclamation, Constantes.TITULO_APLICACION)
                         Return Nothing
 
-                    ' Returns whatever the last successful call of this instance stored in
-                    ' listaComandos, or Nothing if there was none.
+                    ' Any other status returns Nothing.
                     Case Else
-                        Return listaComandos
+                        Return Nothing
                 End Select
             End If
 
