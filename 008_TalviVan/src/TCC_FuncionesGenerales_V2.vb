@@ -19,7 +19,7 @@ Public Class TCC_FuncionesGenerales_V2
     Private tokenCliente As String
     Private tokenMobil As String
     Private tokenReservado As String
-    Private l_Clientes As IList(Of ClienteDto)
+    Private l_Clientes As IList(Of ClienteDto) = New List(Of ClienteDto)()
     Public l_Terminales As IList(Of CTCTerminales)
     Private l_TCSerieDto As IList(Of TCSerieDto)
 
@@ -267,7 +267,7 @@ Public Class TCC_FuncionesGenerales_V2
         End If
 
         If Not IsNothing(seriesTokenCliente) Then
-            Dim seriesAplicador = "?seriesTokenCliente=" & seriesTokenCliente
+            Dim seriesAplicador = If(idCliente > 0, "&", "?") & "seriesTokenCliente=" & seriesTokenCliente
             uri += seriesAplicador
         End If
 
@@ -349,6 +349,9 @@ Public Class TCC_FuncionesGenerales_V2
         Dim HttpTCSerieDto = New HttpClient()
 
         Dim uri As String = path.url_SadCli & path.V2_TCSeries
+        If clienteId > 0 Then
+            uri = uri & "?clienteId=" & clienteId
+        End If
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
         HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
         response = Await HttpTCSerieDto.GetAsync(urlCodificada)
