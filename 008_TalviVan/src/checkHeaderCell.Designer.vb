@@ -32,6 +32,8 @@ Public Class checkHeaderCell
         Dim str As String = New String(" "c, 6)
         MyBase.Paint(cellGraphics, clipBounds, cellBounds, rowIndex, dataGridViewElementState, str & value.ToString().Trim(), str & formattedValue.ToString().Trim(), errorText, cellStyle, advancedBorderStyle, paintParts)
         CheckBoxRenderer.DrawCheckBox(cellGraphics, New Point(cellBounds.X + 6, 5), If(isChecked, System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal, System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal))
+        checkBoxLocation = New Point(6, 5 - cellBounds.Y)
+        checkBoxSize = CheckBoxRenderer.GetGlyphSize(cellGraphics, System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal)
     End Sub
 
     Protected Overrides Sub OnMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
