@@ -40,7 +40,7 @@ Public Class FrmIntegracionComedor
                         gl_SQL &= "Insert into tempoRegistrosComedor ("
                         gl_SQL &= "IdEmpresaRegistrada, "
                         gl_SQL &= "CodigoEmpleado,"
-                        gl_SQL += "" & dgvIntegrarEmpleados.Item("Codigo", drg.Index).Value
+                        gl_SQL &= ""
                         gl_SQL &= "idHorarioMaestro,"
                         gl_SQL &= "idUsuario,"
                         gl_SQL &= "Fecha"
@@ -233,11 +233,12 @@ Public Class FrmIntegracionComedor
         End If
     End Sub
     Public Sub LanzarFiltro(ByVal pCampoDelFoco As String)
+        Dim FrmFiltroDeEmpleados As FrmFiltraEmpleados = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim fechasfiltradas As String = String.Empty
             My.Application.DoEvents()
-            Dim FrmFiltroDeEmpleados As New FrmFiltraEmpleados
+            FrmFiltroDeEmpleados = New FrmFiltraEmpleados
             FrmFiltroDeEmpleados.strCampoDelFoco = pCampoDelFoco
             FrmFiltroDeEmpleados.strTipoPeriodo = LblTipoPeriodoSeleccionado.Text
             FrmFiltroDeEmpleados.strArea = LblAreaSeleccionada.Text
@@ -287,6 +288,8 @@ Public Class FrmIntegracionComedor
 SAL:        FrmFiltroDeEmpleados.Dispose()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            If FrmFiltroDeEmpleados IsNot Nothing Then FrmFiltroDeEmpleados.Dispose()
+            Me.Cursor = Cursors.Default
             LanzarFormaDeExcepciones(ex, "")
         End Try
     End Sub
