@@ -90,10 +90,10 @@ Module modConfiguracion
                         pDgv.Columns("Empleado").Width = 70
 
                         pDgv.Columns("Fecha").Visible = True
-                        ' Only Empleado's 70 is subtracted, not the 21 of w. On a 500-pixel grid
-                        ' Fecha gets 430, and the three visible columns add up to 521, which is
-                        ' Width + 21.
-                        pDgv.Columns("Fecha").Width = (pDgv.Width - pDgv.Columns("Empleado").Width)
+                        ' Both the 21 of w and Empleado's 70 are subtracted. On a 500-pixel grid
+                        ' Fecha gets 409, and the three visible columns add up to 500, which is
+                        ' Width.
+                        pDgv.Columns("Fecha").Width = (pDgv.Width - pDgv.Columns("w").Width - pDgv.Columns("Empleado").Width)
 
                     ' This layout's key and all its column names come from
                     ' ResourceStringLoaderSix.DecodeString at run time, so they can only be
