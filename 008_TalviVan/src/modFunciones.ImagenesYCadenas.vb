@@ -218,7 +218,9 @@ Partial Module modFunciones
             ' Rewinds the stream so Read starts at the first PNG byte.
             lImagen.Position = 0
         Catch ex As Exception
-            ' Nothing...
+            lImagen.Close()
+            File.Delete(lRuta)
+            Throw
         End Try
         ' Ahora leemos el contenido del archivo
         Dim longArch As Integer = CInt(lImagen.Length)
@@ -226,6 +228,7 @@ Partial Module modFunciones
         Dim imageBytes(longArch - 1) As Byte
         lImagen.Read(imageBytes, 0, longArch)
         lImagen.Close()
+        File.Delete(lRuta)
         ' Ok, hemos hecho el trabajo
         Return imageBytes
     End Function
@@ -277,6 +280,7 @@ Partial Module modFunciones
             g.InterpolationMode = InterpolationMode.HighQualityBilinear
 
             g.DrawImage(pImagen, 0, 0, pAnchura, pAltura)
+            g.Dispose()
 
             RedimensionarImagen = imageResized
         Catch ex As Exception
