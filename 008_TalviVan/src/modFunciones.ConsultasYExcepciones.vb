@@ -17,6 +17,7 @@ Partial Module modFunciones
 
     Private _errorViewer As FrmVisorDeErrores '    FrmVisorDeErrores
     Private _scriptErrorViewer As FrmVisorDeErrores '    FrmVisorDeErrores
+    Private _showWindowFont As Font
 
 #End Region
 
@@ -73,12 +74,18 @@ Partial Module modFunciones
         MyFormShowWindow.Text = pTitulo
         MyFormShowWindow.lblMensaje.BackColor = pColorFondo
         MyFormShowWindow.lblMensaje.ForeColor = pColorLetra
-        Dim oFont As Font = New Font(FontFamily.GenericSansSerif, 8.25, FontStyle.Bold)
+        Dim oFont As Font
         ' Bold is the default, and regular text is used only when pNegrita is False.
         If pNegrita = False Then
             oFont = New Font(FontFamily.GenericSansSerif, 8.25, FontStyle.Regular)
+        Else
+            oFont = New Font(FontFamily.GenericSansSerif, 8.25, FontStyle.Bold)
         End If
         MyFormShowWindow.lblMensaje.Font = oFont
+        If _showWindowFont IsNot Nothing AndAlso _showWindowFont IsNot oFont Then
+            _showWindowFont.Dispose()
+        End If
+        _showWindowFont = oFont
         MyFormShowWindow.lblMensaje.Text = pMensaje
         MyFormShowWindow.Show()
 
