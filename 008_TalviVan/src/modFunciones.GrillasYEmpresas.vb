@@ -151,7 +151,7 @@ Partial Module modFunciones
             lStrSql &= " VALUES "
             lStrSql &= "("
             lStrSql += pRow2("IdEmpresa") & ","
-            lStrSql &= "" & pRow2("IdTipoIdEmpresa").ToString.Replace("NULL", "0") & ","
+            lStrSql &= "" & If(IsDBNull(pRow2("IdTipoIdEmpresa")), "0", pRow2("IdTipoIdEmpresa").ToString.Replace("NULL", "0")) & ","
             lStrSql += "'" & TextoLiteralSql(pRow2("Nombre")) & "',"
             lStrSql += "'" & TextoLiteralSql(pRow2("NombreComercial")) & "',"
             lStrSql += "'" & TextoLiteralSql(pRow2("NumeroExterior")) & "',"
