@@ -47,7 +47,7 @@ Partial Module modFunciones
         Sql += " WHERE IdEmpresaContpaq = " & PerteneceAContpaq
 
         If PerteneceAContpaq = 1 Then
-            Sql += " AND IdEmpresa = '" & TextoLiteralSql(pRow("IdEmpresa"))
+            Sql += " AND IdEmpresa = '" & TextoLiteralSql(pRow("IdEmpresa")) & "'"
         Else
             Sql += " AND IdEmpresa = " & pIdEmpresaRegistrada
         End If
@@ -69,7 +69,7 @@ Partial Module modFunciones
         Dim Sql As String
 
         Sql = "UPDATE  Empresas SET " _
-        & " StimulsoftSDF = @img ," _
+        & " StimulsoftSDF = StimulsoftSDF ," _
         & " IDEmpresaExterno = 'xx" & idEmpresaTempo & "xx' " & Chr(36) _
         & " WHERE IdEmpresa = " & InstanceID & Chr(36) _
         & "  $ " _
@@ -99,7 +99,7 @@ Partial Module modFunciones
                 Dim Sql As String = "Update Empresas Set  LogotipoImagen = @img " & Chr(36) _
                     & "Where IdEmpresa = @IdEmpresa"
 
-                Dim cmd As New SqlCommand(Sql, Conexion) With {.CommandType = CommandType.StoredProcedure}
+                Dim cmd As New SqlCommand(Sql, Conexion) With {.CommandType = CommandType.Text}
 
                 Dim idField As New SqlParameter("@IdEmpresa", pIdEmpresaRegistrada)
 
@@ -257,6 +257,7 @@ Partial Module modFunciones
 
                 _normalSchedulesForm.IniciarForma()
                 _normalSchedulesForm.ShowDialog()
+                _normalSchedulesForm.Close()
             End If
         End If
 
