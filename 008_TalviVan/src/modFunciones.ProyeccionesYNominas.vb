@@ -191,9 +191,9 @@ Partial Module modFunciones
             _affectationQuery = "delete from tbInformacion_Incidencias where idEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada
 
             _affectationQuery += " and Concepto in ('C','Vacaciones','Falta','Incapacidad_Riesgo Trabajo', 'Incapacidad General') "
-            ' The employee filter for the delete reads the payroll company's database, while the
-            ' inserts read sistemas.dbo.
-            _affectationQuery = _affectationQuery & " and idEmpleadoRegistrado in (select idEmpleado_Rotacion from " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.registrBG_vacaciones) "
+            ' The employee filter for the delete reads vacation employees from the payroll company's
+            ' database and leave employees from sistemas.dbo, which the inserts also read.
+            _affectationQuery = _affectationQuery & " and (idEmpleadoRegistrado in (select idEmpleado_Rotacion from " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.registrBG_vacaciones) or idEmpleadoRegistrado in (select idEmpleado_Rotacion from sistemas.dbo.registrBG_Incapacidad)) "
 
             'Actualizar las Vacaciones
             _affectationQuery += " insert into tbInformacion_Incidencias "
@@ -213,7 +213,7 @@ Partial Module modFunciones
             _affectationQuery += " and NumeroIncapacidad in "
             _affectationQuery += " (Select Numero from sistemas.dbo.CatBG_Incapacidad where TipoDeIncapacidad like '%Riesgo%') "
             _affectationQuery += " and idEmpleado_Rotacion in "
-            _affectationQuery += " (select idEmpleadoRegistrado from tbEmpleados_Registrados) "
+            _affectationQuery = _affectationQuery & " (select idEmpleadoRegistrado from tbEmpleados_Registrados where IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & ")  "
             ' Second row per work-risk leave: Fecha and the last column swap, and only when start
             ' and end differ. A one-day leave gives one row, a longer one gives two.
             _affectationQuery += " insert into tbInformacion_Incidencias "
@@ -233,7 +233,7 @@ Partial Module modFunciones
             _affectationQuery += " and NumeroIncapacidad in "
             _affectationQuery += " (Select Numero from sistemas.dbo.CatBG_Incapacidad where TipoDeIncapacidad like '%General%') "
             _affectationQuery += " and idEmpleado_Rotacion in "
-            _affectationQuery += " (select idEmpleadoRegistrado from tbEmpleados_Registrados) "
+            _affectationQuery = _affectationQuery & " (select idEmpleadoRegistrado from tbEmpleados_Registrados where IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & ")  "
             ' Same start/end pairing as the work-risk rows, for general sick leave.
             _affectationQuery += " insert into tbInformacion_Incidencias "
             _affectationQuery += " select idEmpresa, ef_ReglasDeNegocio.Obtener_FechaServidor() as fechoyHora, idEmpleado_Rotacion, idEmpleadoRegistrado,'Incapacidad General',FechaFin as Fecha, idLeftDimesion1, idLeftDimesion2, idLeftDimesion3, Motivo as Comentarios,0 as Cantidad, itembmgo, idTurnoParaPermisos "
@@ -242,7 +242,7 @@ Partial Module modFunciones
             _affectationQuery += " and NumeroIncapacidad in "
             _affectationQuery += " (Select Numero from sistemas.dbo.CatBG_Incapacidad where TipoDeIncapacidad like '%General%') "
             _affectationQuery += " and idEmpleado_Rotacion in "
-            _affectationQuery += " (select idEmpleadoRegistrado from tbEmpleados_Registrados) "
+            _affectationQuery = _affectationQuery & " (select idEmpleadoRegistrado from tbEmpleados_Registrados where IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & ")  "
             ' Third row for multi-day general leave, dated by the period function, with
             ' Valor_Entero fixed at 0.
             _affectationQuery += " insert into tbInformacion_Incidencias "
@@ -252,7 +252,7 @@ Partial Module modFunciones
             _affectationQuery += " and NumeroIncapacidad in "
             _affectationQuery += " (Select Numero from sistemas.dbo.CatBG_Incapacidad where TipoDeIncapacidad like '%General%') "
             _affectationQuery += " and idEmpleado_Rotacion in "
-            _affectationQuery += " (select idEmpleadoRegistrado from tbEmpleados_Registrados) "
+            _affectationQuery = _affectationQuery & " (select idEmpleadoRegistrado from tbEmpleados_Registrados where IdEmpresa =" & gl_Ad.IdEmpresaRegistradaSeleccionada & ")  "
             _affectationQuery += " and FechaInicio <> FechaFin "
 
 
@@ -345,7 +345,7 @@ Partial Module modFunciones
             Dim strSQL As String = String.Empty
             ' Flags the row -1 instead of deleting it, which drops it from
             ' ActualizarIncidencias_DesdeNominas, since that reads only flag 1.
-            Ejecutar_Afectacion("update " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.dbINS_Vacaciones set doDatosBaseTalviVan_bg =-1  where periodo like '%" & If(periodo, "").Replace("'", "''") & "' and empnumemple =" & empleado & " and Fecha ='" & fecha & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", True)
+            Ejecutar_Afectacion("update " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.dbINS_Vacaciones set doDatosBaseTalviVan_bg =-1  where (periodo = '" & If(periodo, "").Replace("'", "''") & "' or periodo like '% " & If(periodo, "").Replace("'", "''") & "') and empnumemple =" & empleado & " and Fecha ='" & fecha.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "", True)
 
 
         Catch ex As Exception
