@@ -100,9 +100,11 @@ Partial Module modFunciones
 
         If dialogo.ShowDialog() = DialogResult.OK Then
             Dim carpetaDestino As String = dialogo.SelectedPath
-            ' The saved name is the last segment of the URL, and a file with the same name in that
-            ' folder is overwritten.
-            Dim nombreArchivo As String = Path.GetFileName(url)
+            ' The saved name is the last non-empty segment of the URL path (or the host when the path
+            ' has none), and a file with the same name in that folder is overwritten.
+            Dim direccion As New Uri(url)
+            Dim nombreArchivo As String = Path.GetFileName(direccion.LocalPath.TrimEnd("/"c))
+            If String.IsNullOrEmpty(nombreArchivo) Then nombreArchivo = direccion.Host
             Dim rutaGuardado As String = Path.Combine(carpetaDestino, nombreArchivo)
 
             ' Descargar el archivo
