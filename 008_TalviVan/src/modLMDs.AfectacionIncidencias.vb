@@ -170,7 +170,7 @@ Partial Module modLMDs
     Public Function Ejecutar_AfectacionAutomatica(ByVal pDataTable As DataTable, ByVal pSelectCommand As String, Optional ByVal pInstancia As String = "", Optional ByVal pBaseDatos As String = "") As Integer
         Ejecutar_AfectacionAutomatica = -999
 
-        If pDataTable.DataSet.HasChanges() = False Then
+        If pDataTable.DataSet.HasChanges() = False OrElse pDataTable.GetChanges() Is Nothing Then
             Ejecutar_AfectacionAutomatica = -1
         Else
             gl_Ad.CadenaConexionSQL = CadenaDeConexion(pInstancia, pBaseDatos)
