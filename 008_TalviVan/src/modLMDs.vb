@@ -23,7 +23,7 @@ Partial Module modLMDs
                 sqlBuilder.UserID = ini_Ad.UserNameInstanciaNominas
                 sqlBuilder.Password = ini_Ad.PasswordInstanciaNominas
                 sqlBuilder.ConnectTimeout = 300
-            Case "Sistema de Evaluación de Proveedores"
+            Case "Sistema de Evaluación de Proveedores".ToUpper
                 sqlBuilder.DataSource = ".\SQLEXPRESS"
                 sqlBuilder.InitialCatalog = pBaseDatos.ToUpper
                 sqlBuilder.IntegratedSecurity = False
