@@ -17,9 +17,11 @@ Module modNube
                 _sURL = "https://www.licencias.example/MS_Tempos_V8/api/Users/VerificarVersion"
             End If
 
-            Dim client = New HttpClient()
-            Dim varRespuesta = client.GetAsync(_sURL).Result
-            varFlag = True
+            Using client = New HttpClient()
+                Using varRespuesta = client.GetAsync(_sURL).Result
+                    varFlag = True
+                End Using
+            End Using
 
         Catch ex As HttpRequestException
             varFlag = False
@@ -53,10 +55,16 @@ Module modNube
                     Dim msg As String = "?Esta escuchando TalviVan?"
                     Dim byteInfo = System.Text.Encoding.ASCII.GetBytes(msg)
                     Dim stream As NetworkStream = clnt.GetStream
+                    stream.ReadTimeout = 5000
                     stream.Write(byteInfo, 0, byteInfo.Length)
                     byteInfo = New Byte(255) {}
                     Dim responseData As String = String.Empty
-                    Dim bytes As Int32 = stream.Read(byteInfo, 0, byteInfo.Length)
+                    Dim bytes As Int32 = 0
+                    Try
+                        bytes = stream.Read(byteInfo, 0, byteInfo.Length)
+                    Catch ex As IO.IOException
+                        ' No answer within the timeout: the port took the connection all the same.
+                    End Try
                     responseData = System.Text.Encoding.ASCII.GetString(byteInfo, 0, bytes)
                     clnt.Close()
                     Return True
@@ -89,13 +97,13 @@ Module modNube
         Dim decPort As Integer
         If desarrollo = True Then
             If dPort.Length > 0 Then
-                decPort = Convert.ToInt16(dPort.Replace(":", ""))
+                decPort = Convert.ToInt32(dPort.Replace(":", ""))
             Else
                 decPort = 0
             End If
         Else
             If Port.Length > 0 Then
-                decPort = Convert.ToInt16(Port.Replace(":", ""))
+                decPort = Convert.ToInt32(Port.Replace(":", ""))
             Else
                 decPort = 0
             End If
