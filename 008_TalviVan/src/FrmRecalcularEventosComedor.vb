@@ -323,9 +323,12 @@ Public Class FrmRecalcularEventosComedor
                     ' The buffer starts empty at the beginning of each batch.
                     If intRegsProcesados_Parciales = 0 Then strValores_a_Insertar = String.Empty
 
-                    ' The filter text built before the loop goes only at the start of the first
-                    ' batch.
-                    If intRegsProcesados_General = 1 Then strValores_a_Insertar = strValores_a_Insertar & strFiltroEventos_y_Campos_a_Modificar
+                    ' The filter text built before the loop goes only once, before the first
+                    ' row that is written.
+                    If strFiltroEventos_y_Campos_a_Modificar <> String.Empty Then
+                        strValores_a_Insertar = strValores_a_Insertar & strFiltroEventos_y_Campos_a_Modificar
+                        strFiltroEventos_y_Campos_a_Modificar = String.Empty
+                    End If
 
                     If dgvAsistencias.Item("CveDeEmp", r.Index).Value <> "" Then
                         strValores_a_Insertar = strValores_a_Insertar & " , "
@@ -396,6 +399,7 @@ Public Class FrmRecalcularEventosComedor
             End If
 
             ClearMemory()
+            blnProyeccionCorrecta = True
             MsgBox("Los Eventos ya han sido recalculados." & vbCrLf & _
                    "Se ha obtenido un total de " & numEventos & strExplicacionDelNumeroDeReg, MsgBoxStyle.Information, "Fin del Proceso de Recalculo")
 
@@ -408,8 +412,7 @@ Public Class FrmRecalcularEventosComedor
 
         End Try
 
-        ' No path sets this flag, so the result is False every time. Outcomes are reported through
-        ' message boxes.
+        ' The flag is True only when the recalculation reached its closing message.
         Return blnProyeccionCorrecta
 
     End Function
