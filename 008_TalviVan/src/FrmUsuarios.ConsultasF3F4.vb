@@ -103,6 +103,7 @@ Partial Public Class FrmUsuarios
 
 
                         If (txtCriterios.Text.ToString.Contains("AND ")) Then
+                            If Not txtCriterios.Text.ToString.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
                             txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, " OR " & filtro.Replace(" LIKE '%", " NOT LIKE '%") & vbNewLine)
                         ElseIf txtCriterios.Text.ToString.Contains("OR ") Then
                             txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, String.Empty)
@@ -223,6 +224,7 @@ Fin:
                         End If
 
                         If (txtCriterioEmpleados.Text.ToString.Contains("AND ")) Then
+                            If Not txtCriterioEmpleados.Text.ToString.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
                             txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
                         ElseIf txtCriterioEmpleados.Text.ToString.Contains("OR ") Then
                             txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, String.Empty)
