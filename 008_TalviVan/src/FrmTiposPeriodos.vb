@@ -307,14 +307,18 @@ Public Class FrmTiposPeriodos
         Dim tipo As String = String.Empty
         ' Task.Run moves the async call off the UI thread, so its Await does not need the UI
         ' thread to resume while Wait blocks it. Any failure surfaces from Wait as an
-        ' AggregateException.
-        Task.Run(Async Function() As Task
-                     tipo = Await FunNorrivo_TiposPeriodo.ObtenerTiposPeriodosInicioAsync(
-                    VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key,
-                   gl_Ad.IdEmpresaRegistradaSeleccionada)
-                 End Function).Wait()
-        MsgBox("Se aumento correctamente", MsgBoxStyle.Information, "Proceso terminado")
-        ObtenerListado()
+        ' AggregateException, which is shown in the error form.
+        Try
+            Task.Run(Async Function() As Task
+                         tipo = Await FunNorrivo_TiposPeriodo.ObtenerTiposPeriodosInicioAsync(
+                        VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key,
+                       gl_Ad.IdEmpresaRegistradaSeleccionada)
+                     End Function).Wait()
+            MsgBox("Se aumento correctamente", MsgBoxStyle.Information, "Proceso terminado")
+            ObtenerListado()
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "")
+        End Try
     End Sub
 End Class
 End Namespace
