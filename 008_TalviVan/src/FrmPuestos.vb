@@ -289,14 +289,18 @@ Public Class FrmPuestos
         Dim _positionsJson As String = String.Empty
 
         ' Blocks until the remote call finishes, so the reload below shows the imported positions.
-        ' A failure comes out of Wait as an AggregateException, and then the success message is
-        ' not shown.
-        Task.Run(Async Function()
-                     _positionsJson = Await FunNorrivo_Puestos.ObtenerPuestosInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
-                 End Function).Wait()
+        ' A failure comes out of Wait as an AggregateException; it is shown in the error form and
+        ' the success message is not shown.
+        Try
+            Task.Run(Async Function()
+                         _positionsJson = Await FunNorrivo_Puestos.ObtenerPuestosInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, CStr(gl_Ad.IdEmpresaRegistradaSeleccionada))
+                     End Function).Wait()
 
-        MsgBox("Puestos extraidos con exito", vbInformation, Me.Text)
-        SELECT_Puestos()
+            MsgBox("Puestos extraidos con exito", vbInformation, Me.Text)
+            SELECT_Puestos()
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "")
+        End Try
 
     End Sub
 
