@@ -288,23 +288,27 @@ Public Class FrmVacacionesIncapacidades
     Private Sub tsbAumentar_Click(sender As Object, e As EventArgs) Handles tsbAumentar.Click
         Dim AbsenceText As String = String.Empty
 
-        ' Vacations are requested only for the selected employee. Disabilities below are requested
-        ' for the whole company in every case.
-        If dgvEmpleados.SelectedRows.Count > 0 Then
-            Dim EmployeeId As String = CStr(dgvEmpleados("IdEmpleado", dgvEmpleados.CurrentRow.Index).Value)
-            ' The call runs through Task.Run and blocks on Wait. The await then does not resume on
-            ' the UI thread that is waiting, which would deadlock. The form stays unresponsive
-            ' until the call ends.
+        Try
+            ' Vacations are requested only for the selected employee. Disabilities below are requested
+            ' for the whole company in every case.
+            If dgvEmpleados.SelectedRows.Count > 0 Then
+                Dim EmployeeId As String = CStr(dgvEmpleados("IdEmpleado", dgvEmpleados.CurrentRow.Index).Value)
+                ' The call runs through Task.Run and blocks on Wait. The await then does not resume on
+                ' the UI thread that is waiting, which would deadlock. The form stays unresponsive
+                ' until the call ends.
+                Task.Run(Async Function()
+                             AbsenceText = Await FunNorrivo_Vacaciones.ObtenerVacacionesInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, gl_Ad.IdEmpresaRegistradaSeleccionada, EmployeeId)
+                         End Function).Wait()
+            End If
             Task.Run(Async Function()
-                         AbsenceText = Await FunNorrivo_Vacaciones.ObtenerVacacionesInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, gl_Ad.IdEmpresaRegistradaSeleccionada, EmployeeId)
+                         AbsenceText = Await FunNorrivo_Incapacidades.ObtenerincapacidadesInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, gl_Ad.IdEmpresaRegistradaSeleccionada)
                      End Function).Wait()
-        End If
-        Task.Run(Async Function()
-                     AbsenceText = Await FunNorrivo_Incapacidades.ObtenerincapacidadesInicioAsync(VariablesDeIniciacion.modVariables.iniMANTExt.tokenAut, VariablesDeIniciacion.modVariables.iniMANTExt.InstanceID, VariablesDeIniciacion.modVariables.iniMANTExt.Base_address, VariablesDeIniciacion.modVariables.iniMANTExt.Primary_key, gl_Ad.IdEmpresaRegistradaSeleccionada)
-                 End Function).Wait()
-        MsgBox("Se completo la consulta", MsgBoxStyle.Information, "Mensaje")
-        ' Reloading shows whatever the external service wrote to the attendance database.
-        FrmVacacionesIncapacidades_Load()
+            MsgBox("Se completo la consulta", MsgBoxStyle.Information, "Mensaje")
+            ' Reloading shows whatever the external service wrote to the attendance database.
+            FrmVacacionesIncapacidades_Load()
+        Catch ex As Exception
+            LanzarFormaDeExcepciones(ex, "")
+        End Try
 
     End Sub
 End Class
