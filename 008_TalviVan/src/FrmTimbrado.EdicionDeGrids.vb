@@ -166,7 +166,7 @@ Partial Public Class FrmTimbrado
     ''' </summary>
     Private Sub FormatIncapacidadesCell(sender As Object, e As DataGridViewCellEventArgs) Handles dgvIncapacidades.CellEndEdit
         If e.ColumnIndex = 2 Then
-            If dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing Then
+            If dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing AndAlso Not IsDBNull(dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) AndAlso dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.Trim <> "" Then
                 dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Convert.ToDouble(dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value).ToString("0.00")
             Else
                 dgvIncapacidades.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
@@ -176,7 +176,7 @@ Partial Public Class FrmTimbrado
 
     Private Sub FormatHorasExtrasCell(sender As Object, e As DataGridViewCellEventArgs) Handles dgvHorasExtras.CellEndEdit
         If e.ColumnIndex = 3 Then
-            If dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing Then
+            If dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing AndAlso Not IsDBNull(dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) AndAlso dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.Trim <> "" Then
                 dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Convert.ToDouble(dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value).ToString("0.00")
             Else
                 dgvHorasExtras.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
