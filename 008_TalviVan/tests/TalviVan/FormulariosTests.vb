@@ -231,4 +231,22 @@ Public Class FormulariosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A leave already listed, its dates held as date and time text as Agregar writes them, stops a
+    ''' new leave that starts inside it with the overlap message.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnaAusenciaQueEmpiezaDentroDeOtraSeRechaza()
+        Using respuestas As New Mensajes, frmAusencias As New TalviVan.FrmVacacionesIncapacidades
+            frmAusencias.dgvVacInc.Columns.Add("Fecha_Inicio", "Fecha_Inicio")
+            frmAusencias.dgvVacInc.Columns.Add("Fecha_Termina", "Fecha_Termina")
+            frmAusencias.dgvVacInc.Rows.Add("2024-03-04 00:00:00", "2024-03-08 00:00:00")
+            frmAusencias.dtpFechaInicio.Value = New Date(2024, 3, 6)
+            frmAusencias.dtpFechaTermina.Value = New Date(2024, 3, 10)
+            Dim oValidar As Reflection.MethodInfo = GetType(TalviVan.FrmVacacionesIncapacidades).GetMethod("ValidarDatos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Xunit.Assert.False(CBool(oValidar.Invoke(frmAusencias, Nothing)))
+            Xunit.Assert.Equal({"Existe al menos 1 registro cuya fecha de inicio supera el rango que desea registrar"}, respuestas.Textos)
+        End Using
+    End Sub
+
 End Class
