@@ -249,4 +249,28 @@ Public Class FormulariosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Opened for the selected employees, the events window lists only them at once, and its button
+    ''' then switches to every employee.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LosEventosDeLosEmpleadosSeleccionadosSeMuestranAlAbrir()
+        Dim dtEmpleados As New DataTable
+        dtEmpleados.Columns.Add("Clave", GetType(Integer))
+        dtEmpleados.Columns.Add("Nombre", GetType(String))
+        dtEmpleados.Columns.Add("Seleccion", GetType(Boolean))
+        dtEmpleados.Rows.Add(1, "ANA", True)
+        dtEmpleados.Rows.Add(2, "BETO", False)
+        Dim dtEventos As New DataTable
+        dtEventos.Columns.Add("Fecha", GetType(Date))
+        dtEventos.Columns.Add("Seleccion", GetType(Boolean))
+        dtEventos.Rows.Add(New Date(2024, 3, 4), True)
+        Using frmEventos As New TalviVan.FrmRecalcularEventos_VerTodosLosEventos
+            frmEventos.IniciarForma(dtEmpleados, dtEventos, "VerEventosEmpleadosSeleccionados")
+            Xunit.Assert.Equal(1, CType(frmEventos.dgvEmpleados.DataSource, DataView).Count)
+            frmEventos.LanzarEmpleadosEventos()
+            Xunit.Assert.Same(dtEmpleados, frmEventos.dgvEmpleados.DataSource)
+        End Using
+    End Sub
+
 End Class
