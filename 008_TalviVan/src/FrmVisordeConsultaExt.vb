@@ -196,7 +196,7 @@ Public Class FrmVisordeConsultaExt
                         str_ValorACriterio = str_ValorACriterio
                     End If
                     If str_Operador = ">=" Then
-                        str_ValorACriterio = str_ValorACriterio.Replace(" LIKE ", " >= ")
+                        str_ValorACriterio = Me.txtCampo.Text & " >= " & Me.txtCriterio.Text.Trim
                     End If
 
                 Case "FECHA"
