@@ -200,7 +200,7 @@ Public Class FrmVisordeConsultaExt
                     End If
 
                 Case "FECHA"
-                    str_ValorACriterio = Me.txtCampo.Text & " = #" & Me.txtCriterio.Text.Trim & "#"
+                    str_ValorACriterio = Me.txtCampo.Text & " = #" & CDate(Me.txtCriterio.Text.Trim).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Case "LOGICO"
                     str_ValorACriterio = Me.txtCampo.Text & " = " & Me.txtCriterio.Text.Trim
                 Case "TEXTO"
