@@ -337,6 +337,7 @@ Public Class FrmVisorDeConsultas
 
             ' >>>>>>>>>>>>>>>> Pegamos la imagen del registro seleccionado En el VISOR DE CONSULTAS en la flotante
             If strColumnaImagen.Length > 0 Then
+                Dim imgAnterior As Image = btnImagenConsulta.BackgroundImage
                 ' A null image shows the placeholder. An open enlarged window is updated with the
                 ' same image.
                 If System.DBNull.Value.Equals(dgvConsulta.Item(strColumnaImagen, dgvConsulta.CurrentRow.Index).Value) = False Then
@@ -347,6 +348,7 @@ Public Class FrmVisorDeConsultas
                 If mFrmImagenAmpliada IsNot Nothing AndAlso mFrmImagenAmpliada.IsHandleCreated Then
                     mFrmImagenAmpliada.pbImagenAmpliada.Image = btnImagenConsulta.BackgroundImage
                 End If
+                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             End If
             ' <<<<<<<<<<<<<<<<< Pegamos la imagen del registro seleccionado En el VISOR DE CONSULTAS en la flotante
         End If
