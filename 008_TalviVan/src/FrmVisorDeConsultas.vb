@@ -270,7 +270,7 @@ Public Class FrmVisorDeConsultas
             EjecutarFiltro("")
             dgvConsulta.Focus()
         End If
-        If e.KeyCode = Keys.Alt And e.KeyCode = Keys.B Then
+        If e.Alt And e.KeyCode = Keys.B Then
             e.Handled = True
         End If
 
