@@ -273,4 +273,40 @@ Public Class FormulariosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The query viewer's incremental filter: a number column compares by value, and a date typed
+    ''' in the user's culture finds that day.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ElVisorDeConsultasFiltraNumerosPorValorYFechasEnLaCulturaDelUsuario()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+            Using frmVisor As New TalviVan.FrmVisorDeConsultas
+                frmVisor.dtConsulta = New DataTable
+                frmVisor.dtConsulta.Columns.Add("Clave", GetType(Integer))
+                frmVisor.dtConsulta.Columns.Add("Alta", GetType(Date))
+                frmVisor.dtConsulta.Rows.Add(5, New Date(2024, 3, 5))
+                frmVisor.dtConsulta.Rows.Add(10, New Date(2024, 5, 3))
+                frmVisor.dtConsulta.Rows.Add(40, New Date(2024, 5, 3))
+                frmVisor.LlenaCombo()
+                Dim filtrar = Function(pCampo As String, pTipo As String, pOperador As String, pCriterio As String) As Integer()
+                                  frmVisor.txtCriterio.Text = String.Empty
+                                  frmVisor.txtCampo.Text = pCampo
+                                  frmVisor.LblTipoDeDatoDelCampo.Text = pTipo
+                                  frmVisor.cmbOperador.SelectedItem = pOperador
+                                  frmVisor.AgregarLineaEnFiltros()
+                                  frmVisor.txtCriterio.Text = pCriterio
+                                  Return frmVisor.dtConsulta.DefaultView.Cast(Of DataRowView).Select(Function(r) CInt(r("Clave"))).ToArray
+                              End Function
+                ' 10 sorts before 5 as text.
+                Xunit.Assert.Equal({5}, filtrar("Clave", "System.Int32", "<", "10"))
+                ' 03/05/2024 is the 3rd of May in this culture.
+                Xunit.Assert.Equal({10, 40}, filtrar("Alta", "System.DateTime", "=", "03/05/2024"))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
 End Class
