@@ -66,4 +66,26 @@ Public Class ZKAdmonTerminalesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The dining-room terminals screen's connection test keeps facial algorithm 7 for a reader of
+    ''' the MB20-VL family.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnLectorFacialDelComedorConservaSuAlgoritmoFacial()
+        Dim reloj As New ZKTerminales.Terminal With {.IP = "127.0.0.1", .Puerto = 4370, .Numero = 8, .Modelo = "MB20-VL", .NumeroSerie = "12345"}
+        ZKTerminales.Terminales.Archivo = Nothing
+        ZKTerminales.Terminales.Lista.Add(reloj)
+        Try
+            Using respuestas As New Mensajes, frmComedor As New TalviVan.FrmZKAdmonTerminalesComedor
+                frmComedor.txtIP.Text = "127.0.0.1"
+                frmComedor.txtPuerto.Text = "4370"
+                frmComedor.txtNumeroDispositivo.Text = "8"
+                Xunit.Assert.True(frmComedor.ProbarConexion("NoEscribeBitacora"))
+                Xunit.Assert.Equal("7", frmComedor.txtAlgoritmoFacial.Text)
+            End Using
+        Finally
+            ZKTerminales.Terminales.Lista.Remove(reloj)
+        End Try
+    End Sub
+
 End Class
