@@ -21,7 +21,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
     Private _registrosView As DataView
     Private _dataSet As DataSet
     Dim _bitacoraText As String = String.Empty
-    Dim _selectedTerminalId As Integer = 0
+    Dim _selectedTerminalId As Long = 0
     Dim _excludedKeys As String = String.Empty
     Private _employeeFilter As FrmAsistencias.FiltroEmpleados = Nothing
     Private _cloudDataSet As DataSet = New DataSet()
