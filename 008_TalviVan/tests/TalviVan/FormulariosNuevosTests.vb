@@ -150,4 +150,67 @@ Public Class FormulariosNuevosTests
         pProyeccion.Rows.Add(drEvento)
     End Sub
 
+    ''' <summary>
+    ''' A finger of the right hand chosen for capture after one of the left stays the only one marked.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ElDedoElegidoParaCapturarQuedaMarcado()
+        Using frmBiometria As New TalviVan.FrmZKRegistrarInformacionBiometrica
+            frmBiometria.Show()
+            frmBiometria.chkManoIzqCaptuar.SelectedIndex = 2
+            frmBiometria.chkManoDerCaptuar.SelectedIndex = 1
+            Xunit.Assert.Equal({1}, frmBiometria.chkManoDerCaptuar.CheckedIndices.Cast(Of Integer).ToArray)
+            Xunit.Assert.Empty(frmBiometria.chkManoIzqCaptuar.CheckedIndices)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The punches a terminal holds for the chosen days, all of the last day included, are extracted;
+    ''' those of the day after are not. The address is a plain key, since each punch's TIPO (the
+    ''' address) is looked up as a number among the terminals.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LasChecadasDeLosDiasElegidosSeExtraenDeLaTerminal()
+        Dim reloj As New ZKTerminales.Terminal With {.IP = "5", .Numero = 1}
+        For Each dChecada As Date In {New Date(2024, 3, 14, 8, 0, 0), New Date(2024, 3, 15, 17, 30, 0), New Date(2024, 3, 16, 8, 0, 0)}
+            reloj.Registros.Add(New ZKTerminales.Registro With {.Id = reloj.Registros.Count + 1, .IdUsuario = "15", .Fecha = dChecada})
+        Next
+        ZKTerminales.Terminales.Archivo = Nothing
+        ZKTerminales.Terminales.Lista.Add(reloj)
+        Dim sLicencia As String = TalviVan.modVariables.ini_Ad.LicTipoLicencia
+        Dim terminales As New DataTable
+        For Each sColumna As String In {"ColKeyModeloTerminal", "ColLabelNombrePc", "ColKeyIpp", "ColValueNumTerminal", "ColVersion"}
+            terminales.Columns.Add(sColumna)
+        Next
+        terminales.Rows.Add("K40", "CASETA", "5", "1", "")
+        Dim claves As New DataTable
+        claves.Columns.Add("KEY_MODELO_TERMINAL", GetType(Integer))
+        claves.Columns.Add("PK_TERMINAL", GetType(Integer))
+        claves.Columns.Add("LABEL_NOMBRE_PC")
+        Try
+            TalviVan.modVariables.ini_Ad.LicTipoLicencia = "11"
+            Using frmExtraccion As New TalviVan.FrmZKExtraccionDeRegistrosDesdeTerminales,
+                  cierre As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                Dim campos As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                With GetType(TalviVan.FrmZKExtraccionDeRegistrosDesdeTerminales)
+                    .GetField("_fechaInicial", campos).SetValue(frmExtraccion, New Date(2024, 3, 14))
+                    .GetField("_endDate", campos).SetValue(frmExtraccion, New Date(2024, 3, 15))
+                    .GetField("_excludedKeys", campos).SetValue(frmExtraccion, ", 5, ")
+                    .GetField("_registrosView", campos).SetValue(frmExtraccion, New DataView(claves))
+                End With
+                frmExtraccion.Show()
+                frmExtraccion.dgvTerminales.DataSource = terminales
+                frmExtraccion.dgvTerminales.Rows(0).Selected = True
+                ' The extraction's log window is closed as it opens.
+                AddHandler cierre.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmZKBitacoraEjecucionTerminales).ToList.ForEach(Sub(f) f.Close())
+                frmExtraccion.ExtraerRegistrosDesdeTerminales()
+                Xunit.Assert.Equal({New Date(2024, 3, 14, 8, 0, 0), New Date(2024, 3, 15, 17, 30, 0)},
+                                   frmExtraccion.dgvRegistros.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CDate(r.Cells("DateTime").Value)).ToArray)
+            End Using
+        Finally
+            ZKTerminales.Terminales.Lista.Remove(reloj)
+            TalviVan.modVariables.ini_Ad.LicTipoLicencia = sLicencia
+        End Try
+    End Sub
+
 End Class
