@@ -204,8 +204,7 @@ Public Class TCC_FuncionesGenerales_V2
             Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
             httpEmpleadosDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
             response = Await httpEmpleadosDto.GetAsync(urlCodificada)
-            ' Statuses not listed here fall through and return whatever l_RegTerminal held from an
-            ' earlier call.
+            ' Statuses not listed here return Nothing.
             Select Case Me.response.StatusCode
 
                 Case HttpStatusCode.OK
@@ -226,7 +225,7 @@ Public Class TCC_FuncionesGenerales_V2
                     MsgBox("Servicio no disponible - Respuesta api: " & response.StatusCode, MsgBoxStyle.Exclamation, "API NPM")
                     Return Nothing
             End Select
-            Return CType(l_RegTerminal, List(Of CTCRegistrosTerminales))
+            Return Nothing
         Catch ex As Exception
             MsgBox(Msg_Excepcion & "en el método GetAsistencias. y el usuario debe ingresar nuevamente al sistema", MsgBoxStyle.Critical, "API NPM")
             Return Nothing

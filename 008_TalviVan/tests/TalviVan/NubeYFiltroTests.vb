@@ -460,4 +460,23 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A refused request (an expired session) returns no punches, not those of the terminal asked
+    ''' before.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LasAsistenciasDeUnaPeticionRechazadaNoSonLasDeLaTerminalAnterior()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """terminales"": [{""Id"": 10, ""ClienteId"": 1}, {""Id"": 11, ""ClienteId"": 1}]," &
+                                    """asistencias"": [{""Id"": 1, ""PIN"": 7, ""FechaRegistro"": ""2024-05-02 08:00:00"", ""IdTerminal"": 10}]}")
+            Dim token As String = IniciarSesion(nube)
+            Dim asistencias As New TalviVan.Funciones_Asistencias
+            Dim lista As IList(Of TalviVan.CTCRegistrosTerminales) = Nothing
+            SinMensajes(Sub() lista = asistencias.ObtenerAsistencias_TalviVan(token, 10, "2024-05-02", "2024-05-02"))
+            Xunit.Assert.Equal(1, lista.Count)
+            SinMensajes(Sub() lista = asistencias.ObtenerAsistencias_TalviVan("caducado", 11, "2024-05-02", "2024-05-02"))
+            Xunit.Assert.Null(lista)
+        End Using
+    End Sub
+
 End Class
