@@ -30,8 +30,8 @@ Module FunNorrivo_Incapacidades
 
         If (Not ListaIncapacidades Is Nothing) Then
 
-            consulta = "DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.Incapacidades WHERE IdEmpresaRegistrada=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ";" &
-            " DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.IncapacidadesPago WHERE IdEmpresaRegistrada=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ";"
+            consulta = "DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.Incapacidades WHERE IdEmpresaRegistrada='" & EscaparSql(idEmpresaRegistrada) & "';" &
+            " DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.IncapacidadesPago WHERE IdEmpresaRegistrada='" & EscaparSql(idEmpresaRegistrada) & "';"
             For Each inc As Model_Incapacidades In ListaIncapacidades
 
                 Dim dt_Inicio As Date = Date.ParseExact(inc.InitialDate, "yyyy-MM-dd", CultureInfo.InvariantCulture)
@@ -70,7 +70,7 @@ Module FunNorrivo_Incapacidades
 
         Else
             Dim consultaIncapacidades As String = ""
-            consultaIncapacidades = "DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.Incapacidades WHERE IdEmpresaRegistrada=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ";"
+            consultaIncapacidades = "DELETE FROM " & ini_Ad.BaseDatosInstanciaTalviVan & ".dbo.Incapacidades WHERE IdEmpresaRegistrada='" & EscaparSql(idEmpresaRegistrada) & "';"
             resultadoDiasPagados = Ejecutar_AfectacionDevuelveString(consultaIncapacidades, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, Name_GetListIncapacidades)
         End If
 
