@@ -24,10 +24,8 @@ Module FunNorrivo_Vacaciones
         If _ListVacaciones IsNot Nothing Then
             Dim Sql As String = "MERGE INTO BD_SISTEMES_CONTROL.FALTAS_INCIDENCIAS AS TARGET"
             Sql = Sql & " USING (SELECT '" & EscaparSql(idEmpleado) & "' AS EMPLEADO) AS SOURCE"
-            ' The incidence row uses the globally selected company, while the vacation rows use
-            ' the idEmpresaRegistrada parameter.
-            Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada &
-                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada & ");"
+            Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & ValorNumericoSql(idEmpresaRegistrada) &
+                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & ValorNumericoSql(idEmpresaRegistrada) & ");"
 
             For Each vac In _ListVacaciones
                 ' Each record appends its own MERGE, so the whole list runs as one batch in a
@@ -57,8 +55,8 @@ Module FunNorrivo_Vacaciones
             ' employee always gets one.
             Dim Sql As String = "MERGE INTO BD_SISTEMES_CONTROL.FALTAS_INCIDENCIAS AS TARGET"
             Sql = Sql & " USING (SELECT '" & EscaparSql(idEmpleado) & "' AS EMPLEADO) AS SOURCE"
-            Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada &
-                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & modVariables.gl_Ad.IdEmpresaRegistradaSeleccionada & ");"
+            Sql = Sql & " ON TARGET.EMPLEADO = SOURCE.EMPLEADO AND TARGET.IDEMPRESA = " & ValorNumericoSql(idEmpresaRegistrada) &
+                " WHEN MATCHED THEN UPDATE SET TARGET.EMPLEADO = SOURCE.EMPLEADO WHEN NOT MATCHED THEN INSERT (EMPLEADO, IDEMPRESA) VALUES ('" & EscaparSql(idEmpleado) & "', " & ValorNumericoSql(idEmpresaRegistrada) & ");"
 
             ResInsertarVacaciones = Ejecutar_AfectacionDevuelveString(Sql, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, Chr(39) & "ConInsertVacacioneInici" & Chr(39))
         End If
