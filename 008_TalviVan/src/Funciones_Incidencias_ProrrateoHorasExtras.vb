@@ -348,6 +348,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
             '--- si existe registro agregarle el tiempo
             If dr.Length > 0 Then
                 blnFechaEncontrada = False
+                blnFechaEncontradaTiempoExtra = False
                 '--- Agregar en la misma fecha
                 For Each drAgregar In dr
                     '--- Buscar si existe alguna incidencia de horas extras
