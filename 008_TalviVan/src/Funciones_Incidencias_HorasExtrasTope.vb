@@ -333,13 +333,14 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
         Dim abortar As Boolean = False
         Dim bandera As Boolean = False
         Dim drIncidencia As DataRow
+        Dim blnDioLaVuelta As Boolean = False
 
         Dim newFecha As Date = ResourceStringDecoder3.DecodeResource(948658673, 1626082287, 1464628029)
         ' This is set to False only when every date in the range is taken.
         fechaIncial = True
         ' The search moves forward from pFecha to the last grid date, then wraps to the first grid
-        ' date and stops on coming back to pFecha. When pFecha is after the last grid date, the
-        ' loop never runs and an empty string is returned and stored.
+        ' date and stops on coming back to or past pFecha's day. When pFecha is after the last
+        ' grid date, the loop never runs and an empty string is returned and stored.
         While dtFechaEvaluar <= dtFin
             '-Evaluamos si ya existe alguna incidencia en base. Si existe no se inserta, de lo contrario si.
             drs = dsInterfazDeIncidenciasTOPE.Tables(3).Select("IDEMPLEADO = " & pIdEmpleadoRegistrado & " AND FECHA = #" & Format(dtFechaEvaluar, "yyyy-MM-dd").ToString & "#")
@@ -376,9 +377,10 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
 
                     If dtFechaEvaluar > dtFin Then
                         dtFechaEvaluar = dtInicio
+                        blnDioLaVuelta = True
                     End If
 
-                    If dtFechaEvaluar = pFecha Then
+                    If blnDioLaVuelta And dtFechaEvaluar >= CDate(pFecha).Date Then
 
                         strFechaValida = newFecha 'Si el ciclo entra aquí es por qué no hay un lugar donde insertar la hora extra.
                         fechaIncial = False
