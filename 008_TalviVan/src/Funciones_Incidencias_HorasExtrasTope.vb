@@ -364,9 +364,10 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
                         End If
 
                         ' This kind of incidence blocks the date only when the hours do not fit
-                        ' and the type is "prima"; otherwise the date is accepted.
+                        ' and the type is "prima"; otherwise the remaining rows are still checked,
+                        ' and without a blocking one the date is accepted.
                         If Not (Not pCabe And pTipoHE = "prima") Then
-                            Exit For
+                            Continue For
                         End If
                         bandera = True 'Esta bandera es para indicar si en esta fecha ya existe profundamente una hora extra soble, triple o parcial
                         Exit For
