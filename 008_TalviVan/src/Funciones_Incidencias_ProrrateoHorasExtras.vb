@@ -460,6 +460,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     pAcumuladoTemp += pDataRow(XorResourceReader.ReadXorResource(1726744397, 851648009, 1772273990))
                     pCantidad = pDataRow(XorResourceReader.ReadXorResource(908656325, 851648017, 1772273990))
                 Else
+                    pAcumuladoTemp += intCantidadDeHorasExtras
                     pCantidad = intCantidadDeHorasExtras
                 End If
                 Return strIncidencia
@@ -474,6 +475,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     pAcumuladoTemp += pDataRow(XorResourceReader.ReadXorResource(618225506, 851648417, 1772273990))
                     pCantidad = pDataRow(XorResourceReader.ReadXorResource(684297076, 851648457, 1772273990))
                 Else
+                    pAcumuladoTemp += intCantidadDeHorasExtras
                     pCantidad = intCantidadDeHorasExtras
                 End If
                 Return strIncidencia
