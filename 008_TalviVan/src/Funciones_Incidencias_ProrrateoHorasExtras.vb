@@ -65,7 +65,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
             intMax0 = drSumatoria
             ' Until a free date is located, the inserts for this employee start from the first
             ' row's date.
-            If drConfiguraciones.Length > 0 Then dtMaxFechaTiempoTriple = Format(CDate(drConfiguraciones(0)("Fecha")), "MM/dd/yyyy")
+            If drConfiguraciones.Length > 0 Then dtMaxFechaTiempoTriple = Format(CDate(drConfiguraciones(0)("Fecha")), "yyyy-MM-dd")
 
             For Each drConfiguracion As DataRow In drConfiguraciones
                 '--- Determinar si se ha llegado al numero de dias de las horas triples si entra a la logica para calcular las horas triples
@@ -176,7 +176,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                 '--- si el espacio de horas sumado es mayor a cero quiere decir que toda la incidencia no cabio en las horas triples
                 intEspacioDeHoras = drSumatoria - intHorasEnFondo
 
-                InsertarIncidenciaGenerada(PIN, drMaximos(0)("IdConcepto"), UbicarHHenFechaDisponible(PIN, Date.ParseExact(CStr(dtMaxFechaTiempoTriple), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture), IIf(intAcumuladorCantidad <= intMax02, True, False), XorResourceReader.ReadXorResource(1532272372, 851641375, 1772274008)), ConvertirMinutosEnHoras(intEspacioDeHoras), strDrConceptoDoble, "", XorResourceReader.ReadXorResource(1325900195, 851641365, 1772274010), XorResourceReader.ReadXorResource(209990844, 851641705, 1772273690) & drMax02 & XorResourceReader.ReadXorResource(585700164, 851641719, 1772273984) & drMax01, 0)
+                InsertarIncidenciaGenerada(PIN, drMaximos(0)("IdConcepto"), UbicarHHenFechaDisponible(PIN, Date.ParseExact(CStr(dtMaxFechaTiempoTriple), "yyyy-MM-dd", System.Globalization.CultureInfo.CurrentCulture), IIf(intAcumuladorCantidad <= intMax02, True, False), XorResourceReader.ReadXorResource(1532272372, 851641375, 1772274008)), ConvertirMinutosEnHoras(intEspacioDeHoras), strDrConceptoDoble, "", XorResourceReader.ReadXorResource(1325900195, 851641365, 1772274010), XorResourceReader.ReadXorResource(209990844, 851641705, 1772273690) & drMax02 & XorResourceReader.ReadXorResource(585700164, 851641719, 1772273984) & drMax01, 0)
             End If
 
             '--- si se manda a este punto se notifica el cambio
@@ -322,8 +322,8 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
     End Function
     ''' <summary>
     ''' This searches forward from pFecha, day by day across the grid's date columns, for a date
-    ''' without a captured HE1 entry. The date comes back as MM/dd/yyyy, the same format the Select
-    ''' filter uses.
+    ''' without a captured HE1 entry. The date comes back as yyyy-MM-dd, which the incidence insert
+    ''' reads without swapping day and month.
     ''' </summary>
     Public Function UbicarHHenFechaDisponible(pIdEmpleadoRegistrado As Integer, pFecha As String, Optional pCabe As Boolean = True, Optional pTipoHE As String = "") As String
         Dim strFecha As String = String.Empty
@@ -382,16 +382,16 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                     ' taken. The fallback is dtcerodoble22, which holds the first DT01 date when one
                     ' was recorded.
                     If blnDioLaVuelta And dtFechaAgregada >= CDate(pFecha).Date Then
-                        strFecha = dtcerodoble22
+                        strFecha = Format(dtcerodoble22, "yyyy-MM-dd")
                         blnExcedentes = False
                         Exit While
                     End If
                 Else
-                    strFecha = Format(dtFechaAgregada, "MM/dd/yyyy")
+                    strFecha = Format(dtFechaAgregada, "yyyy-MM-dd")
                     Exit While
                 End If
             Else
-                strFecha = Format(dtFechaAgregada, "MM/dd/yyyy")
+                strFecha = Format(dtFechaAgregada, "yyyy-MM-dd")
                 Exit While
             End If
         End While
