@@ -41,7 +41,7 @@ Module FunNorrivo_IncidenciasAPI
             Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
             Lista_Incorrectas += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
             Lista_Incorrectas += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
-            vIncidencias = Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
+            If Respuesta.Count > 0 Then vIncidencias = Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             vIncidencias = ""
         Else
             vIncidencias = Ejecutar_AfectacionDevuelveString("SELECT * FROM luz" & idEmpresaRegistrada & ".dbo.BLIncidencias", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
@@ -74,6 +74,7 @@ Module FunNorrivo_IncidenciasAPI
         Else
             Dim Respuesta = JsonConvert.DeserializeObject(Of List(Of Model_Incidencias))(strRespuesta)
             If Respuesta Is Nothing = False Then
+                If Respuesta.Count = 0 Then Return String.Empty
                 Dim Lista_Incorrectas = "MERGE INTO luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias AS base" & strNuevaLinea & "USING (SELECT * FROM (VALUES"
                 For Each item As Model_Incidencias In Respuesta
                     Lista_Incorrectas += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & "," & item.ID & "),"
