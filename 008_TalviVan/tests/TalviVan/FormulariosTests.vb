@@ -309,4 +309,48 @@ Public Class FormulariosTests
         End Try
     End Sub
 
+    ''' <summary>The overtime cap writes minutes as h.mm hours, under Spanish culture too.</summary>
+    <Xunit.Fact>
+    Public Sub ElTopeDeHorasExtrasEscribeLasHorasComoHorasYMinutos()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+            ' 135 minutes are 2 h 15 min, written 2.15.
+            Xunit.Assert.Equal(2.15, New TalviVan.Funciones_Incidencias_HorasExtrasTope().ConvertirMinutosEnHoras(135))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The search for a free day to prorate overtime on ends when every day of the period already
+    ''' holds a captured HE1, also when it starts from a day with its time.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaBusquedaDeUnDiaLibreTerminaConElPeriodoOcupado()
+        Dim dgvDias As New System.Windows.Forms.DataGridView
+        Dim dsIncidencias As New DataSet
+        For i As Integer = 0 To 3
+            dsIncidencias.Tables.Add()
+        Next
+        For Each sColumna As String In {"IdEmpleadoRegistrado", "Fecha", "IdConcepto", "Capturada"}
+            dsIncidencias.Tables(3).Columns.Add(sColumna)
+        Next
+        For iDia As Integer = 6 To 12
+            Dim dDia As New Date(2024, 5, iDia)
+            ' The search reads the date two characters after the line break starts.
+            dgvDias.Columns.Add("Dia" & Environment.NewLine.PadRight(2) & dDia.ToString("yyyy-MM-dd"), "")
+            ' The captured mark the search compares with is hidden and reads empty here.
+            dsIncidencias.Tables(3).Rows.Add(7, dDia.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), "HE1", "")
+        Next
+        Dim prorrateo As New TalviVan.Funciones_Incidencias_ProrrateoHorasExtras With {.dsInterfazDeIncidenciasTOPE = dsIncidencias}
+        GetType(TalviVan.Funciones_Incidencias_ProrrateoHorasExtras).GetField("dgvInterfazIncidencias", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(prorrateo, dgvDias)
+
+        Dim busqueda As Threading.Tasks.Task(Of String) = Threading.Tasks.Task.Run(Function() prorrateo.UbicarHHenFechaDisponible(7, CStr(New Date(2024, 5, 8, 10, 30, 0))))
+        Xunit.Assert.True(busqueda.Wait(10000))
+        ' No day is free: the fallback date comes back.
+        Xunit.Assert.Equal(New Date(2001, 1, 1), CDate(busqueda.Result))
+        dgvDias.Dispose()
+    End Sub
+
 End Class
