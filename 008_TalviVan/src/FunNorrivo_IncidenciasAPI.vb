@@ -35,7 +35,7 @@ Module FunNorrivo_IncidenciasAPI
         If Respuesta Is Nothing = False Then
             Dim Lista_Incorrectas = "MERGE INTO BLIncidencias AS base" & vbNewLine & "USING (SELECT * FROM (VALUES"
             For Each item As Model_Incidencias In Respuesta
-                Lista_Incorrectas += "(" & idEmpresaRegistrada & "," & item.ID & "),"
+                Lista_Incorrectas += "(" & idEmpresaRegistrada & ",'" & Replace(item.ID, "'", "''") & "'),"
             Next
             Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
             Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
@@ -77,7 +77,7 @@ Module FunNorrivo_IncidenciasAPI
                 If Respuesta.Count = 0 Then Return String.Empty
                 Dim Lista_Incorrectas = "MERGE INTO luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias AS base" & strNuevaLinea & "USING (SELECT * FROM (VALUES"
                 For Each item As Model_Incidencias In Respuesta
-                    Lista_Incorrectas += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & "," & item.ID & "),"
+                    Lista_Incorrectas += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ",'" & Replace(item.ID, "'", "''") & "'),"
                 Next
                 Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
                 Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
