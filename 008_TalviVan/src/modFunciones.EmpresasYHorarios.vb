@@ -230,6 +230,7 @@ Partial Module modFunciones
 
         If _backupRestoreForm.IniciarForma() Then
             _backupRestoreForm.ShowDialog()
+            _backupRestoreForm.Close()
         End If
 
     End Sub
