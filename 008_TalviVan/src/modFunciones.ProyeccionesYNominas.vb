@@ -320,9 +320,9 @@ Partial Module modFunciones
         Try
 
             Dim strSQL As String = String.Empty
-            ' The leading wildcard matches by suffix, so "12" matches "SEMANA 12" and also "SEMANA
-            ' 112". Only rows flagged 1 are read.
-            strSQL = "select * from " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.dbINS_Vacaciones where periodo like '%" & If(periodo, "").Replace("'", "''") & "' and doDatosBaseTalviVan_bg = 1"
+            ' The period matches whole, or as the last word, so "12" matches "SEMANA 12" but not
+            ' "SEMANA 112". Only rows flagged 1 are read.
+            strSQL = "select * from " & CitarNombreBaseDatos(pEmpresaNominas) & ".dbo.dbINS_Vacaciones where (periodo = '" & If(periodo, "").Replace("'", "''") & "' or periodo like '% " & If(periodo, "").Replace("'", "''") & "') and doDatosBaseTalviVan_bg = 1"
 
             dvDatos = New DataView(Obtener_dsDeSQL(strSQL, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0), "", "", DataViewRowState.CurrentRows)
 
