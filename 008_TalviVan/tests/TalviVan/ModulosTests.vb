@@ -196,4 +196,24 @@ Public Class ModulosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A port that takes the connection but does not answer the probe counts as open, and the probe
+    ''' does not wait for ever.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnPuertoQueAceptaLaConexionSinResponderEstaDisponible()
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start()
+        Try
+            Dim iPuerto As Integer = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port
+            Dim prueba As Task(Of Boolean) = Task.Run(Function() TalviVan.modNube.Prueba_PuertosComunicacion("https://127.0.0.1", iPuerto))
+            Using cliente As Net.Sockets.TcpClient = oyente.AcceptTcpClient()
+                Xunit.Assert.True(prueba.Wait(30000))
+                Xunit.Assert.True(prueba.Result)
+            End Using
+        Finally
+            oyente.Stop()
+        End Try
+    End Sub
+
 End Class

@@ -460,4 +460,21 @@ Public Class TrabajosBDTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A table with nothing to save gives "no records" while another table of its data set has
+    ''' changes.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnaTablaSinCambiosNoSeGrabaAunqueOtraTablaDelConjuntoLosTenga()
+        Dim ds As New DataSet
+        ds.Tables.Add("DiasInhabiles").Columns.Add("Descripcion")
+        ds.Tables(0).Rows.Add("Navidad")
+        ds.Tables(0).AcceptChanges()
+        ds.Tables.Add("Otra").Columns.Add("Valor")
+        ds.Tables(1).Rows.Add("x")
+        With TalviVan.modVariables.ini_Ad
+            Xunit.Assert.Equal(-1, TalviVan.modLMDs.Ejecutar_AfectacionAutomatica(ds.Tables(0), "SELECT * FROM DiasInhabiles", .NombreDelSistemaChecador, .BaseDatosInstanciaTalviVan))
+        End With
+    End Sub
+
 End Class
