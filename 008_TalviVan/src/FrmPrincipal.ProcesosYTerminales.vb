@@ -389,32 +389,32 @@ Partial Public Class FrmPrincipal
     Public Sub LanzarABC_Terminales()
         My.Application.DoEvents()
         Dim Forma As New FrmZKAdmonTerminales
-        Forma.IniciarForma() : Forma.ShowDialog() : Forma.Close()
+        Forma.IniciarForma() : Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
     Public Sub LanzarABC_Terminales_Nube()
         My.Application.DoEvents()
         Dim Forma As New FrmNubeAdmonTerminales
-        Forma.IniciarForma(ToolTipTextReader2.DecodeToolTipText(133416079, 655941435, 166393012)) : Forma.ShowDialog() : Forma.Close()
+        Forma.IniciarForma(ToolTipTextReader2.DecodeToolTipText(133416079, 655941435, 166393012)) : Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
     Public Sub LanzarABC_Terminales_Nube_Comedor()
         My.Application.DoEvents()
         Dim Forma As New FrmNubeAdmonTerminales
-        Forma.IniciarForma(ToolTipTextReader2.DecodeToolTipText(1547502143, 655941435, 166393018)) : Forma.ShowDialog() : Forma.Close()
+        Forma.IniciarForma(ToolTipTextReader2.DecodeToolTipText(1547502143, 655941435, 166393018)) : Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
     Public Sub LanzarABC_Terminales_Movil()
         My.Application.DoEvents()
         Dim Forma As New FrmVirtualAdmonTerminales
-        Forma.IniciarForma() : Forma.ShowDialog() : Forma.Close()
+        Forma.IniciarForma() : Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
     Public Sub LanzarABC_Terminales_AccesoMovil()
         My.Application.DoEvents()
         Dim Forma As New FrmMovilAccesoMovil
-        Forma.ShowDialog() : Forma.Close()
+        Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
     Public Sub LanzarABC_VisorEvidencias()
         My.Application.DoEvents()
         Dim Forma As New FrmMovilVisorEvidencias
-        Forma.ShowDialog() : Forma.Close()
+        Forma.ShowDialog() : Forma.Close() : Forma.Dispose()
     End Sub
 
     Private Sub ExtractTerminalRecords(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDesdeTerminalesTSMI.Click
@@ -471,6 +471,7 @@ Partial Public Class FrmPrincipal
         ElseIf Forma.intCantidadEmpleadosRegistrados = -1 Then
             MsgBox(ToolTipTextReader2.DecodeToolTipText(920953650, 655941339, 166393030), MsgBoxStyle.Information, ToolTipTextReader2.DecodeToolTipText(1051363080, 655941323, 166392996))
         End If
+        Forma.Dispose()
     End Sub
 #End Region
 
