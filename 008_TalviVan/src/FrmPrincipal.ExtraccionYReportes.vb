@@ -139,6 +139,7 @@ Partial Public Class FrmPrincipal
         Else
             txtCadena = "No hay empleados en la empresa."
             MsgBox(txtCadena, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, My.Resources.CapMensaje)
+            frmSincronia.Dispose()
         End If
 
     End Sub
@@ -177,6 +178,7 @@ Partial Public Class FrmPrincipal
         Else
             txtCadena = "No hay empleados en la empresa."
             MsgBox(txtCadena, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, My.Resources.CapMensaje)
+            frmXtrHuellas.Dispose()
         End If
 
     End Sub
