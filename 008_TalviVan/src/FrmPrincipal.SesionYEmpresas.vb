@@ -281,6 +281,7 @@ Partial Public Class FrmPrincipal
                         Dim frmEmpresaSeleccionada As New FrmEmpresaSeleccionada
                         frmEmpresaSeleccionada.IniciarForma()
                         frmEmpresaSeleccionada.ShowDialog()
+                        frmEmpresaSeleccionada.Dispose()
 
                         Cursor = Cursors.Default
 
@@ -295,6 +296,7 @@ Partial Public Class FrmPrincipal
                         Dim frmEmpresaSeleccionada As New FrmEmpresaSeleccionada
                         frmEmpresaSeleccionada.IniciarForma()
                         frmEmpresaSeleccionada.ShowDialog()
+                        frmEmpresaSeleccionada.Dispose()
 
                         Cursor = Cursors.Default
 
