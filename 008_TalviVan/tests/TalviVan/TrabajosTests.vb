@@ -77,4 +77,24 @@ Public Class TrabajosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A sheet with fewer columns than the import asks for is refused with the format message.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnaHojaConMenosColumnasSeRechazaConElMensajeDeFormato()
+        Dim hoja = Function()
+                       Dim ds As New DataSet
+                       ds.Tables.Add().Columns.Add("APaterno", GetType(Object))
+                       ds.Tables(0).Rows.Add("PEREZ")
+                       Return ds
+                   End Function
+        Using respuestas As New Mensajes
+            Xunit.Assert.Equal(False, (New TalviVan.ImportacionEmpleados With {.dsImportacion = hoja()}).ImportarEmpleados())
+            Xunit.Assert.Equal(False, (New TalviVan.ImportacionEmpleadosAspelNoi With {.dsImportacion = hoja()}).ImportarEmpleados())
+            Xunit.Assert.Equal(False, (New TalviVan.ImportacionFaltas With {.dsImportacion = hoja()}).ImportarFaltas())
+            Xunit.Assert.Equal("False", (New TalviVan.ImportacionPermisos With {.dsImportacion = hoja()}).ImportarPermisos())
+            Xunit.Assert.Equal(4, respuestas.Textos.Count)
+        End Using
+    End Sub
+
 End Class
