@@ -477,4 +477,25 @@ Public Class TrabajosBDTests
         End With
     End Sub
 
+    ''' <summary>
+    ''' A new employee on the employee sheet is neither left unresolved nor refused as an existing key.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnEmpleadoNuevoDeLaHojaNoQuedaSinResolver()
+        Dim hoja As New DataTable
+        For Each columna As String In {"APaterno", "AMaterno", "Nombre", "Nombre2", "ClaveEmpleado", "PerteneceAlHorario", "AfectaComerEnSitio", "HoraDeLlegada", "FaltasPermitidasEnElAnio", "TipoTrabajador", "Observaciones"}
+            hoja.Columns.Add(columna, GetType(Object))
+        Next
+        hoja.Rows.Add("PEREZ", "GARCIA", "JUAN", "", "E-101", "Oficinas", "", "08:00", "3", "", "")
+        Empresa(94)
+        Dim importacion As New TalviVan.ImportacionEmpleados
+        importacion.dsImportacion.Tables.Add(hoja)
+
+        Using respuestas As New Mensajes
+            Dim sBitacora As String = importacion.ImportarEmpleados()
+            Xunit.Assert.DoesNotContain("ya se encuentra", sBitacora)
+            Xunit.Assert.EndsWith("Total empleados sin resolver: 0 De 1", sBitacora)
+        End Using
+    End Sub
+
 End Class
