@@ -109,6 +109,15 @@ Public Class ModulosTests
         Xunit.Assert.False(TalviVan.MailTC_FuncionesGenerales.ValidarConfiguracionCorreo(lCuenta))
     End Sub
 
+    ''' <summary>The SMTP sink's certificate, made by stubs/hosts.sh when missing.</summary>
+    Private Shared Function CertificadoDelBuzon() As String
+        Dim pCertificado As New Diagnostics.ProcessStartInfo("bash", """" & IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ModulosTests).Assembly.Location), "../../../../../../stubs/hosts.sh")) & """ certificado") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(pCertificado)
+            CertificadoDelBuzon = p.StandardOutput.ReadToEnd.Trim
+            p.WaitForExit()
+        End Using
+    End Function
+
     ''' <summary>
     ''' The account is saved from the mail screen into sistema.ini, as Actualizar saves it, and its test
     ''' mail reaches the address typed in FrmTestMail through the SMTP sink (stubs/Correo, with the
@@ -120,12 +129,7 @@ Public Class ModulosTests
         Dim sIni As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(VariablesDeIniciacion.nsInicializacion.csInicializacion).Assembly.Location), "sistema.ini")
         Dim sOriginal As String = IO.File.ReadAllText(sIni)
         Dim sBuzon As String = IO.Path.Combine(IO.Path.GetTempPath(), "tvcorreo-" & Guid.NewGuid.ToString("N"))
-        Dim pCertificado As New Diagnostics.ProcessStartInfo("bash", """" & IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ModulosTests).Assembly.Location), "../../../../../../stubs/hosts.sh")) & """ certificado") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim sCertificado As String
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(pCertificado)
-            sCertificado = p.StandardOutput.ReadToEnd.Trim
-            p.WaitForExit()
-        End Using
+        Dim sCertificado As String = CertificadoDelBuzon()
 
         Try
             Using correo As New Hosts.Correo(sBuzon, New Security.Cryptography.X509Certificates.X509Certificate2(sCertificado, String.Empty)),
@@ -213,6 +217,44 @@ Public Class ModulosTests
             End Using
         Finally
             oyente.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two password mails sent one after the other by the same sender, as the mobile access screen
+    ''' sends them, both reach the SMTP sink and each result is shown once. The result box opens on
+    ''' the thread that completes the send, so it is answered from here on its own thread.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub DosCorreosDeContrasenaDelMismoEnvioAvisanUnaVezCadaUno()
+        Dim sBuzon As String = IO.Path.Combine(IO.Path.GetTempPath(), "tvcorreo-" & Guid.NewGuid.ToString("N"))
+        Dim sCertificado As String = CertificadoDelBuzon()
+        Dim avisos As New HashSet(Of System.Windows.Forms.Form)
+        Dim responder As Threading.TimerCallback =
+            Sub(o)
+                SyncLock avisos
+                    For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+                        If frm.GetType.FullName.StartsWith("System.Windows.Forms.MessageBox") AndAlso avisos.Add(frm) Then
+                            frm.BeginInvoke(New Action(Sub() frm.DialogResult = System.Windows.Forms.DialogResult.OK))
+                        End If
+                    Next
+                End SyncLock
+            End Sub
+
+        Try
+            Using correo As New Hosts.Correo(sBuzon, New Security.Cryptography.X509Certificates.X509Certificate2(sCertificado, String.Empty)),
+                  reloj As New Threading.Timer(responder, Nothing, 50, 50)
+                correo.Iniciar(Hosts.Correo.Puerto)
+                Dim envio As New TalviVan.NetMail_SMTP_MailSender With {.smtp_Class = New TalviVan.ClassSMTPClient With {.SMTP_Server = "127.0.0.1", .SMTP_Port = "2525", .Nombre = "Nomina", .Correo = "nomina@empresa.mx", .Contrasena = "clave"}}
+                envio.Send_CorreoContrasena(101, "ana@empresa.mx", "abc", False)
+                envio.Send_CorreoContrasena(102, "beto@empresa.mx", "def", False)
+                Xunit.Assert.True(envio.flag_EnvioTerminado)
+                Xunit.Assert.Equal(2, IO.Directory.GetFiles(sBuzon).Length)
+                Threading.Thread.Sleep(500)
+                Xunit.Assert.Equal(2, avisos.Count)
+            End Using
+        Finally
+            IO.Directory.Delete(sBuzon, True)
         End Try
     End Sub
 
