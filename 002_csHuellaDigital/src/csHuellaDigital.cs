@@ -39,7 +39,7 @@ namespace csHuellaDigital
 		    // stack open devices.
 		    m_NBioAPI.CloseDevice(m_OpenedDeviceID);		//Close OpenDevice
 		    uint ret = m_NBioAPI.OpenDevice(id);			//Open OpenDevice
-            if (ret == 0)	//NBioAPI.Error.NONE
+            if (ret == NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
 		    {
                 m_OpenedDeviceID = id;
                 return true;
@@ -57,7 +57,7 @@ namespace csHuellaDigital
 
             m_NBioAPI.CloseDevice(m_OpenedDeviceID);		//Close OpenDevice
             uint ret = m_NBioAPI.OpenDevice(id);			//Open OpenDevice
-            if (ret == 0)	//NBioAPI.Error.NONE
+            if (ret == NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
             {
                 m_OpenedDeviceID = id;
                 return id;
@@ -76,7 +76,7 @@ namespace csHuellaDigital
             }
 
 		    ret = m_NBioAPI.CheckFinger(out FingerStatus);
-		    if (ret != 0)
+		    if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
 		    {
                 m_NBioAPI.CloseDevice(255);
                 return "Error en la autodetección, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
@@ -94,7 +94,7 @@ namespace csHuellaDigital
             // Keeps the capture both as a handle (hCapturedFIR, used by the binary verification)
             // and as text (m_textFIR, used by the text verification).
             uint ret = m_NBioAPI.Capture(NITGEN.SDK.NBioBSP.NBioAPI.Type.FIR_PURPOSE.VERIFY, out hCapturedFIR, -1, null, null);
-            if (ret != 0)
+            if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
             {
                 m_NBioAPI.CloseDevice(255);
                 DisplayErrorMsg("Error", ret);
@@ -118,7 +118,7 @@ namespace csHuellaDigital
 
             // m_hNewFIR was set to null by Inicializa just before this call.
             uint ret = m_NBioAPI.Enroll(ref m_hNewFIR, out m_hNewFIR, Payload, -1, null, null);//Enroll the captured FIR
-            if (ret == 0)
+            if (ret == NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
 		    {
 			    m_NBioAPI.GetTextFIRFromHandle(m_hNewFIR, out m_textFIR, true);//save in Text Data
                 m_NBioAPI.CloseDevice(m_OpenedDeviceID);
@@ -177,7 +177,7 @@ namespace csHuellaDigital
                     // pConAutoDeteccion is not "SI" this matches against whatever template the
                     // last capture or text enroll on this instance left there.
                     ret = m_NBioAPI.VerifyMatch(m_textFIR, textFIR, out result, null);
-                    if (ret != 0) //NBioAPI.Error.NONE
+                    if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
                     {
                         m_NBioAPI.CloseDevice(255);
                         DisplayErrorMsg("", ret);
@@ -215,7 +215,7 @@ namespace csHuellaDigital
             Payload.Data = "";
 
             uint ret = m_NBioAPI.Enroll(ref m_hNewFIR, out m_hNewFIR, Payload, -1, null, null);//Enroll the captured FIR
-            if (ret == 0)
+            if (ret == NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
             {
                 m_NBioAPI.GetFIRFromHandle(m_hNewFIR, out m_biFIR);
                 m_NBioAPI.CloseDevice(m_OpenedDeviceID);
@@ -263,7 +263,7 @@ namespace csHuellaDigital
                 //******comparación de huellas
                 textFIR.TextFIR = Convert.ToString(row["TEXTFIR_HAMSTERII"]);
                 ret = m_NBioAPI.VerifyMatch(hCapturedFIR, textFIR, out result, null);
-                if (ret != 0) //NBioAPI.Error.NONE
+                if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
                 {
                     m_NBioAPI.CloseDevice(255);
                     DisplayErrorMsg("", ret);
