@@ -26,7 +26,7 @@ namespace csHuellaDigital
             m_OpenedDeviceID = 0;
             m_hNewFIR = null;
         }
-        private string  DisplayErrorMsg(string msg, uint ret)
+        private string  FormatErrorMsg(string msg, uint ret)
         {
             return msg + ", " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
         }
@@ -97,7 +97,7 @@ namespace csHuellaDigital
             if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
             {
                 m_NBioAPI.CloseDevice(255);
-                DisplayErrorMsg("Error", ret);
+                FormatErrorMsg("Error", ret);
                 return "Error en la captura de la huella, " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
             }
             m_NBioAPI.GetTextFIRFromHandle(hCapturedFIR, out m_textFIR, true);
@@ -129,7 +129,7 @@ namespace csHuellaDigital
 		    else
 		    {
 			    m_NBioAPI.CloseDevice(m_OpenedDeviceID);
-			    DisplayErrorMsg("Error en el proceso: (Enroll)", ret);
+			    FormatErrorMsg("Error en el proceso: (Enroll)", ret);
 			    return "";
 		    }
         }
@@ -180,7 +180,7 @@ namespace csHuellaDigital
                     if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
                     {
                         m_NBioAPI.CloseDevice(255);
-                        DisplayErrorMsg("", ret);
+                        FormatErrorMsg("", ret);
                         return "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
                     }
                     else if (result)
@@ -224,7 +224,7 @@ namespace csHuellaDigital
             else
             {
                 m_NBioAPI.CloseDevice(m_OpenedDeviceID);
-                DisplayErrorMsg("Error en el proceso: (Enroll)", ret);
+                FormatErrorMsg("Error en el proceso: (Enroll)", ret);
                 return null;
             }
         }
@@ -266,7 +266,7 @@ namespace csHuellaDigital
                 if (ret != NITGEN.SDK.NBioBSP.NBioAPI.Error.NONE)
                 {
                     m_NBioAPI.CloseDevice(255);
-                    DisplayErrorMsg("", ret);
+                    FormatErrorMsg("", ret);
                     return "Error en la verificación de la huella entrante: (VerifyMatch), " + NITGEN.SDK.NBioBSP.NBioAPI.Error.GetErrorDescription(ret) + " [" + (ret).ToString() + "]";
                 }
                 if (result)
