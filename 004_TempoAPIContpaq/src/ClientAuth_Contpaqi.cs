@@ -119,9 +119,7 @@ namespace Tempo_API_Contpaq
             }
             catch (Exception ex)
             {
-                string message = ex.Message;
-
-                Console.WriteLine("Error Acquiring Token:{0}" + message);
+                Console.WriteLine("Error Acquiring Token:{0}" + ex.Message);
             }
 
             // The field is returned, so after a failed attempt the caller gets the previous
