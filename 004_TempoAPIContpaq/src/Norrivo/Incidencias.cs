@@ -16,14 +16,14 @@ namespace Tempo_API_Contpaq.Norrivo
             return Peticion.ObtenerAsync(tokenAut, instanceID, baseURL, keySuscription, RECURSO);
         }
 
-        public static Task<string> CrearIncidenciaAsync(string add, string tokenAut, string instanceID, string baseURL, string keySuscription)
+        public static Task<string> CrearIncidenciaAsync(string json, string tokenAut, string instanceID, string baseURL, string keySuscription)
         {
-            return Peticion.EnviarAsync(HttpMethod.Post, Peticion.RutaInstancia(baseURL, instanceID, RECURSO), tokenAut, keySuscription, add);
+            return Peticion.EnviarAsync(HttpMethod.Post, Peticion.RutaInstancia(baseURL, instanceID, RECURSO), tokenAut, keySuscription, json);
         }
 
-        public static Task<string> EliminaIncidenciaAsync(string add, string tokenAut, string instanceID, string baseURL, string keySuscription)
+        public static Task<string> EliminaIncidenciaAsync(string json, string tokenAut, string instanceID, string baseURL, string keySuscription)
         {
-            return Peticion.EnviarAsync(HttpMethod.Delete, Peticion.RutaInstancia(baseURL, instanceID, RECURSO), tokenAut, keySuscription, add);
+            return Peticion.EnviarAsync(HttpMethod.Delete, Peticion.RutaInstancia(baseURL, instanceID, RECURSO), tokenAut, keySuscription, json);
         }
     }
 }
