@@ -12,6 +12,6 @@ namespace TempoMantenimiento
         public const string gc_FormatoFechaATexto = "dd/MMM/yyyy";
 
         /// <summary>Font family of the Code 39 barcode printed on the badge ("*code*").</summary>
-        public const string gc_Fuente_38_Code39HC1P6bd1t_NMsD = "Code 39";
+        public const string gc_FuenteCode39 = "Code 39";
     }
 }
