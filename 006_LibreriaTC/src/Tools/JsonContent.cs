@@ -11,8 +11,8 @@ namespace LibreriaTC.Tools
     class JsonContent : StringContent
     {
         /// <summary>
-        /// Serialization happens once, when the body is built; later changes to obj are not sent.
+        /// Serialization happens once, when the body is built; later changes to contenido are not sent.
         /// </summary>
-        internal JsonContent(object obj) : base(JsonConvert.SerializeObject(obj), Encoding.UTF8, "application/json") { }
+        internal JsonContent(object contenido) : base(JsonConvert.SerializeObject(contenido), Encoding.UTF8, "application/json") { }
     }
 }
