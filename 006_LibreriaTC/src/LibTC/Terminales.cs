@@ -54,9 +54,9 @@ namespace LibreriaTC.LibTC
             // failure is not mistaken for a terminal that was not found.
             HttpResponseMessage _response = await clienteHttp.PostAsync(ruta.Url, new JsonContent(ruta.Contenido));
             _response.EnsureSuccessStatusCode();
-            string tRespuesta = await _response.Content.ReadAsStringAsync();
+            string tJson = await _response.Content.ReadAsStringAsync();
 
-            _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tRespuesta);
+            _respuesta = JsonConvert.DeserializeObject<TCRespuesta>(tJson);
             // Only a success flag of 1 with exactly one record counts as found; zero or
             // several matches fall through and return an empty TCTerminales instead of null.
             if (_respuesta.Respuesta == Constantes.RESPUESTA_OK && _respuesta.Registros == 1)
