@@ -5,8 +5,8 @@ Public Class FrmMovilZona
     Public modelo_UbiGPS As New UbicaGPSDto
     Private funcionesUbicacionGPS As New Funciones_UbicaGPS
 
-    Dim actualizarMaterial As Boolean = False
-    Dim idMaterial As Int16 = 0
+    Dim modoActualizacion As Boolean = False
+    Dim idUbicacion As Int16 = 0
 
     Dim iTipoZona As String = "Autorizada"
     Dim idDetAccMovil As Integer = 0
@@ -33,9 +33,9 @@ Public Class FrmMovilZona
             ' hold a value in that range.
             Me.nudRadio.Value = .Radio
             Me.tbxDescripcion.Text = .DescripcionLarga
-            idMaterial = .Id
+            idUbicacion = .Id
         End With
-        actualizarMaterial = True
+        modoActualizacion = True
     End Sub
 
     Private Function validarCampos() As Boolean
@@ -53,14 +53,14 @@ Public Class FrmMovilZona
 
     Private Sub tsbGuardar_Click(sender As Object, e As EventArgs) Handles tsbGuardar.Click
         If validarCampos() Then
-            If actualizarMaterial = True Then
-                If actualizarUnidadMedida() Then
+            If modoActualizacion = True Then
+                If actualizarUbicacion() Then
                     MessageBox.Show("Ubicacion " + iTipoZona + " actualizada con éxito", "Completado", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Hubo un error al actualizar la ubicacion " + iTipoZona, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Else
-                If registrarUnidadMedida() Then
+                If registrarUbicacion() Then
                     MessageBox.Show("Ubicacion " + iTipoZona + " guardada con éxito", "Completado", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Hubo un error al registrar la ubicacion " + iTipoZona, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -76,7 +76,7 @@ Public Class FrmMovilZona
 
 #Region "Consultas"
 
-    Private Function registrarUnidadMedida() As Boolean
+    Private Function registrarUbicacion() As Boolean
         With modelo_UbiGPS
             ' Id 0 marks a new record.
             .Id = 0
@@ -96,15 +96,15 @@ Public Class FrmMovilZona
             If resultado Is Nothing Then Return False
             modelo_UbiGPS = resultado
         End With
-        idMaterial = modelo_UbiGPS.Id
-        actualizarMaterial = True
+        idUbicacion = modelo_UbiGPS.Id
+        modoActualizacion = True
         Return True
     End Function
 
-    Private Function actualizarUnidadMedida() As Boolean
+    Private Function actualizarUbicacion() As Boolean
         With modelo_UbiGPS
             ' The Id kept from EditarFormulario selects the record to update.
-            .Id = idMaterial
+            .Id = idUbicacion
             .IdDetAccMovil = IIf(iTipoZona = "Autorizada", 0, idDetAccMovil)
             .idTCSerie = Api_Resources.model_TCSerie_Dto.id
             .Nombre = Me.tbxNombreUbicacion.Text
