@@ -119,26 +119,26 @@ Public Class FrmProyeccionDeEventos_Preliminar
     Private Sub FrmDetalleDeProyeccionDeEventos_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F3 AndAlso btnBusquedaCodigoF3.Enabled And btnBusquedaCodigoF3.Visible Then '   F3
-            Dim strResultadoF3F4F5 As Integer
-            strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Número de empleado ", True, "Número de empleado")
-            If strResultadoF3F4F5 <> -999 Then
-                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, strResultadoF3F4F5)
+            Dim intResultadoF3F4F5 As Integer
+            intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Número de empleado ", True, "Número de empleado")
+            If intResultadoF3F4F5 <> -999 Then
+                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, intResultadoF3F4F5)
             End If
         End If
 
         If e.KeyCode = Keys.F4 AndAlso btnBusquedaNombreF4.Enabled And btnBusquedaNombreF4.Visible Then   '   F4
-            Dim strResultadoF3F4F5 As Integer
-            strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Nombre del empleado ", True, "Número de empleado")
-            If strResultadoF3F4F5 <> -999 Then
-                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, strResultadoF3F4F5)
+            Dim intResultadoF3F4F5 As Integer
+            intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Nombre del empleado ", True, "Número de empleado")
+            If intResultadoF3F4F5 <> -999 Then
+                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, intResultadoF3F4F5)
             End If
         End If
 
         If e.KeyCode = Keys.F5 AndAlso btnBusquedaPINF5.Enabled And btnBusquedaPINF5.Visible Then   '   F5
-            Dim strResultadoF3F4F5 As Integer
-            strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Pin del empleado ", True, "Número de empleado")
-            If strResultadoF3F4F5 <> -999 Then
-                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, strResultadoF3F4F5)
+            Dim intResultadoF3F4F5 As Integer
+            intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Pin del empleado ", True, "Número de empleado")
+            If intResultadoF3F4F5 <> -999 Then
+                ModFunciones.EnfocarEmpleadoEnGrid(dgvEmpleadosRegistrados, intResultadoF3F4F5)
             End If
         End If
 
@@ -259,26 +259,26 @@ Public Class FrmProyeccionDeEventos_Preliminar
 #Region "    Accion de Botones"
 
     Private Sub BusquedaCodigoF3_Click(sender As Object, e As EventArgs) Handles btnBusquedaCodigoF3.Click
-        Dim strResultadoF3F4F5 As Integer
-        strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Número de empleado", True, "Número de empleado")
-        If strResultadoF3F4F5 <> -999 Then
-            EnfocarEmpleadoEnGrid(strResultadoF3F4F5)
+        Dim intResultadoF3F4F5 As Integer
+        intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Número de empleado", True, "Número de empleado")
+        If intResultadoF3F4F5 <> -999 Then
+            EnfocarEmpleadoEnGrid(intResultadoF3F4F5)
         End If
     End Sub
 
     Private Sub BusquedaNombreF4_Click(sender As Object, e As EventArgs) Handles btnBusquedaNombreF4.Click
-        Dim strResultadoF3F4F5 As Integer
-        strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Nombre del empleado ", True, "Número de empleado")
-        If strResultadoF3F4F5 <> -999 Then
-            EnfocarEmpleadoEnGrid(strResultadoF3F4F5)
+        Dim intResultadoF3F4F5 As Integer
+        intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Nombre del empleado ", True, "Número de empleado")
+        If intResultadoF3F4F5 <> -999 Then
+            EnfocarEmpleadoEnGrid(intResultadoF3F4F5)
         End If
     End Sub
 
     Private Sub btnBusquedaPINF5_Click(sender As Object, e As EventArgs) Handles btnBusquedaPINF5.Click
-        Dim strResultadoF3F4F5 As Integer
-        strResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Pin del empleado ", True, "Número de empleado")
-        If strResultadoF3F4F5 <> -999 Then
-            EnfocarEmpleadoEnGrid(strResultadoF3F4F5)
+        Dim intResultadoF3F4F5 As Integer
+        intResultadoF3F4F5 = modFunciones.ConsultaF3F4F5(Me, " Pin del empleado ", True, "Número de empleado")
+        If intResultadoF3F4F5 <> -999 Then
+            EnfocarEmpleadoEnGrid(intResultadoF3F4F5)
         End If
     End Sub
 
