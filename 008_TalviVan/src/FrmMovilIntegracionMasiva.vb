@@ -255,11 +255,11 @@ Public Class FrmMovilIntegracionMasiva
         cont_Registr_Actual = 0
         contEnviados = 0
         strMsg_Regs_No_Procesador = String.Empty
-        Dim isTrue As Boolean
+        Dim contrasenaAceptada As Boolean
         Dim contrasenaValida As Boolean
 
         For Each filaEmpleado As DataGridViewRow In dgvIntegrarEmpleados.SelectedRows
-            isTrue = False
+            contrasenaAceptada = False
             pin = filaEmpleado.Cells("IdTC").Value
             nombre = filaEmpleado.Cells("Nombre").Value
             apellidoP = filaEmpleado.Cells("ApellidoPaterno").Value
@@ -270,14 +270,14 @@ Public Class FrmMovilIntegracionMasiva
 
             ' The loop repeats whenever the new password equals the one given to the previous
             ' employee.
-            While Not isTrue
+            While Not contrasenaAceptada
                 contrasenaGenerada = fGen.GenerateRandomPassword
                 contrasenaValida = fGen.ValidarContrasena(contrasenaGenerada) = 0
                 If contrasenaGenerada = ultimaContrsenaGenerada Then
-                    isTrue = False
+                    contrasenaAceptada = False
                 Else
                     If contrasenaValida Then
-                        isTrue = True
+                        contrasenaAceptada = True
                     End If
                 End If
             End While
