@@ -55,7 +55,7 @@ Public Class FrmOpcionesAvanzadas
     End Function
 
     Private Function EnviarEmpleados_AllEmpleadosTerminal() As Boolean
-        Dim cTCPostComandoss As New Funciones_Comandos
+        Dim obj_Funciones_Comandos As New Funciones_Comandos
         Dim Empleados As New FrmNubeSeleccionEmpleadosTC
         Empleados.ShowDialog
         Empleados.Close
@@ -87,7 +87,7 @@ Public Class FrmOpcionesAvanzadas
                 ' employee.
                 comando.cmdContenido = $"Personal,{updateUserJson}"
 
-                cTCPostComandoss.RegistrarComando(api_Resources.jwtoken, comando)
+                obj_Funciones_Comandos.RegistrarComando(api_Resources.jwtoken, comando)
             Next
             Return True
         Else
