@@ -19,7 +19,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
     ''' </summary>
     Private Async Function DeleteAsistenciasNube(fecha_inicio As Date, fecha_final As Date, numeroserie As String) As Task
         Dim oTerminales As New LibreriaTC.LibTC.Terminales
-        Dim restemp As New TCRespuesta
+        Dim respuesta As New TCRespuesta
 
         Dim peticion As New LibreriaTC.Models.TCCloud.TCTerminales
         peticion.Token = _clientToken
@@ -27,7 +27,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
         peticion.Fecha_Inicio = fecha_inicio
         peticion.Fecha_Final = fecha_final
 
-        restemp = Await oTerminales.DeleteAsistencias(peticion)
+        respuesta = Await oTerminales.DeleteAsistencias(peticion)
     End Function
 
     Private Async Function GetTerminales_Cliente() As Task
