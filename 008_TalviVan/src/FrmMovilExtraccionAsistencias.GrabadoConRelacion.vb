@@ -65,7 +65,7 @@ Partial Public Class FrmMovilExtraccionAsistencias
                 Anio_Captura = CDate(dgvRegistros.Item("Fecha", R.Index).Value).Year
 
                 _filteredView.RowFilter = Nothing
-                _filteredView.RowFilter = "UID_Marca='" & Id_Usuario & "'" & " AND  (Date_Sth >= '" & CStr(modZK_Funciones.FechaHaciaANSI(dgvRegistros.Item("Fecha", R.Index).Value)) & "' and Date_Sth <= '" & CStr(modZK_Funciones.FechaHaciaANSI(dgvRegistros.Item("Fecha", R.Index).Value)) & "')"
+                _filteredView.RowFilter = "UID_Marca='" & Id_Usuario & "'" & " AND  (Date_Sth >= '" & modZK_Funciones.FechaHaciaANSI(dgvRegistros.Item("Fecha", R.Index).Value) & "' and Date_Sth <= '" & modZK_Funciones.FechaHaciaANSI(dgvRegistros.Item("Fecha", R.Index).Value) & "')"
 
                 If _filteredView.Count = 0 Then ' Significa que no esta id_user inicial, ni id_user mo final
 
