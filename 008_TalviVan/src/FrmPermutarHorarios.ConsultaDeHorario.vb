@@ -8,7 +8,7 @@ Partial Public Class FrmPermutarHorarios
 
     Dim fecha_ As Date = CDate(row.Cells(ResourceDecoder11.DecryptResource11(2120467863, 1711013731, 1355178398)).Value)
     Dim dw As Object
-    If fecha_.DayOfWeek = 0 Then
+    If fecha_.DayOfWeek = DayOfWeek.Sunday Then
       dw = 7
     Else
       dw = CInt(fecha_.DayOfWeek)
