@@ -424,7 +424,7 @@ Partial Public Class FrmPrincipal
         End If
         Cursor = Cursors.Default
     End Sub
-    Private Sub OnPlaceholderTwoClick(sender As Object, e As EventArgs) Handles TerminalesComedorToolStripMenuItem.Click
+    Private Sub OnDiningTerminalsMenuClick(sender As Object, e As EventArgs) Handles TerminalesComedorToolStripMenuItem.Click
     End Sub
     Private Sub OnRecalculateDiningEventsClick(sender As Object, e As EventArgs) Handles RecalculoDeEventosComedorToolStripMenuItem.Click
         While True

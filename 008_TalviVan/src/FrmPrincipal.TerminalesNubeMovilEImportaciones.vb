@@ -35,7 +35,7 @@ Partial Public Class FrmPrincipal
         Me.Cursor = Cursors.Default
 
     End Sub
-    Private Sub OnPlaceholderClick(sender As System.Object, e As System.EventArgs) Handles ExtraerAsistenciasToolStripMenuItem.Click
+    Private Sub OnDiningExtractionMenuClick(sender As System.Object, e As System.EventArgs) Handles ExtraerAsistenciasToolStripMenuItem.Click
 
     End Sub
     Private Sub RunTerminalesExtraction(sender As System.Object, e As System.EventArgs) Handles tsDesdeTerminales.Click
@@ -99,7 +99,7 @@ Partial Public Class FrmPrincipal
         LanzarABC_Terminales_Movil()
 
     End Sub
-    Private Sub OnBlankClick(sender As System.Object, e As System.EventArgs) Handles TerminalesMovilToolStripMenuItem.Click
+    Private Sub OnMobileTerminalsMenuClick(sender As System.Object, e As System.EventArgs) Handles TerminalesMovilToolStripMenuItem.Click
 
     End Sub
     Private Sub RunAbcTerminalesMobileAccess(sender As System.Object, e As System.EventArgs)
