@@ -218,7 +218,7 @@ Public Class FrmTiposIncidencias
             MsgBox(msg, MsgBoxStyle.Exclamation, "Mantenimiento Tipos de Incidencias")
         End If
     End Function
-    Private Sub TiposIncidencias_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvTiposIncidencias.KeyDown
+    Private Sub dgvTiposIncidencias_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvTiposIncidencias.KeyDown
         If e.Alt And e.Shift Then
             tsbNuevo.Visible = True : tsbEliminar.Visible = True
             txtMnemonico.Visible = True : txtMnemonico.ReadOnly = False : txtMnemonico.Enabled = True

@@ -12,13 +12,13 @@ Public Class FrmZKBitacoraEjecucionTerminales
     ''' Places the window 28 pixels below screen centre, overriding CenterScreen; e.g. work area
     ''' 1040 high, form 360: (1040+28-360+28)/2 = 368, not 340.
     ''' </summary>
-    Private Sub FrmZKB2Formulario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmZKBitacoraEjecucionTerminales_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'Localiza el formulario en el centro de la pantalla
         Me.Top = ((Screen.PrimaryScreen.WorkingArea.Height + 28 - Me.Height + 28) / 2)
         Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
     End Sub
 
-    Private Sub FrmZKB2Formulario_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmZKBitacoraEjecucionTerminales_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.tsbSalir.Visible = False
 
         ' The log must be filled before Show; an empty log closes the window right after it
@@ -31,7 +31,7 @@ Public Class FrmZKBitacoraEjecucionTerminales
     End Sub
 
     'Tecla Escape para salir del formulario
-    Private Sub FrmZKB2Formulario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmZKBitacoraEjecucionTerminales_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Escape reaches the form even while the log box has focus.
         If e.KeyCode = Keys.Escape Then
             Me.Close()

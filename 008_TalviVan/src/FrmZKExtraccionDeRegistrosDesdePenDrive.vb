@@ -22,7 +22,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
         RefrescaDataSet()
         VerificarTerminalesHabilitadas()
     End Sub
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FrmZKExtraccionDeRegistrosDesdePenDrive_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Top = (Screen.PrimaryScreen.WorkingArea.Height + 28 - Height + 28) / 2
         Left = (Screen.PrimaryScreen.WorkingArea.Width - Width) / 2
     End Sub

@@ -44,18 +44,18 @@ Public Class FrmZKExtraccionNoEncontrados
         End If
     End Sub
 
-    Private Sub FrmDispositivos_ZK_AliExt_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FrmZKExtraccionNoEncontrados_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Runs on every resize. The two 28s add 56 before halving. Example: working height 1040
         ' and form height 331 give CInt(382.5) = 382, since CInt rounds halves to even.
         Me.Top = CInt(((Screen.PrimaryScreen.WorkingArea.Height + 28) - Me.Height + 28) / 2)
         Me.Left = CInt((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2)
     End Sub
 
-    Private Sub FrmDispositivos_ZK_AliExt_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FrmZKExtraccionNoEncontrados_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Me.tsbSalir.Visible = False
     End Sub
 
-    Private Sub FrmDispositivos_ZK_AliExt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmZKExtraccionNoEncontrados_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is True, so Escape arrives here even while the grid has focus. It still
         ' closes the form after Shown hides Salir.
         If e.KeyCode = Keys.Escape Then Me.Close()

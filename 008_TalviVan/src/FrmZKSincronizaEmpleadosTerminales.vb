@@ -46,7 +46,7 @@ Public Class FrmZKSincronizaEmpleadosTerminales
 
     End Sub
 
-    Private Sub frmZKRegistraEmpleadoEnTerminalesNew_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmZKSincronizaEmpleadosTerminales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Top = ((Screen.PrimaryScreen.WorkingArea.Height + 28) - Height + 28) / 2
         Left = (Screen.PrimaryScreen.WorkingArea.Width - Width) / 2
 
