@@ -6,7 +6,7 @@ Public Class FrmRecalcularEventos
     ''' </summary>
     Private frmFiltroDePeriodos As FrmFiltraPeriodos
     Private frmRangoFechas As FrmRangoDeFechas
-    Private frmDioryRotat_Copiar As FrmDescansosRotativos_Copiar
+    Private frmSeleccionEmpleados As FrmDescansosRotativos_Copiar
     Private frmVerTodosLosEventos As FrmRecalcularEventos_VerTodosLosEventos
     Dim dts As DataSet
     Dim dtHorarios As DataTable
@@ -492,33 +492,33 @@ Public Class FrmRecalcularEventos
             Me.Cursor = Cursors.WaitCursor
 
             ' Checamos si la forma aún es visible.
-            If frmDioryRotat_Copiar Is Nothing OrElse frmDioryRotat_Copiar.IsDisposed Then
+            If frmSeleccionEmpleados Is Nothing OrElse frmSeleccionEmpleados.IsDisposed Then
                 ' Instanciamos la forma.
-                frmDioryRotat_Copiar = New FrmDescansosRotativos_Copiar
+                frmSeleccionEmpleados = New FrmDescansosRotativos_Copiar
             Else
                 ' La ponemos al frente.
-                frmDioryRotat_Copiar.BringToFront()
+                frmSeleccionEmpleados.BringToFront()
             End If
 
             ' Validamos la existencia de un Handle para no abrir dos veces un formulario.
-            If frmDioryRotat_Copiar.IsHandleCreated = False Then
+            If frmSeleccionEmpleados.IsHandleCreated = False Then
                 ' Revisamos que la forma esté instanciada.
-                If Not frmDioryRotat_Copiar Is Nothing AndAlso Not frmDioryRotat_Copiar.IsDisposed Then
+                If Not frmSeleccionEmpleados Is Nothing AndAlso Not frmSeleccionEmpleados.IsDisposed Then
 
                     ' Cambiamos el titulo al mostrar.
-                    frmDioryRotat_Copiar.Text = "Tmp Ctrl - Seleccionar empleados a recalcular eventos."
+                    frmSeleccionEmpleados.Text = "Tmp Ctrl - Seleccionar empleados a recalcular eventos."
 
                     ' Cambiamos el texto del botón.
-                    frmDioryRotat_Copiar.tsbAplicar.Text = "Recalcular eventos."
+                    frmSeleccionEmpleados.tsbAplicar.Text = "Recalcular eventos."
 
                     ' Inicializamos el formulario.
-                    frmDioryRotat_Copiar.IniciarForma(dts.Tables(2))
+                    frmSeleccionEmpleados.IniciarForma(dts.Tables(2))
 
                     ' Mostramos el formulario de selección de empleados.
-                    frmDioryRotat_Copiar.ShowDialog()
+                    frmSeleccionEmpleados.ShowDialog()
 
                     ' Revisamos si se afectaron registros.
-                    If frmDioryRotat_Copiar.DialogResult = Windows.Forms.DialogResult.OK Then
+                    If frmSeleccionEmpleados.DialogResult = Windows.Forms.DialogResult.OK Then
 
                         ' Reiniciamos el arreglo de empleados.
                         ReDim arrayEmpleados(0)
@@ -526,12 +526,12 @@ Public Class FrmRecalcularEventos
                         Me.Cursor = Cursors.WaitCursor
 
                         ' Establecemos los empleados a buscar (Detalle).
-                        For Each dgvrRowEmpleadoSeleccionado As DataGridViewRow In frmDioryRotat_Copiar.dgvEmpleados.SelectedRows
+                        For Each dgvrRowEmpleadoSeleccionado As DataGridViewRow In frmSeleccionEmpleados.dgvEmpleados.SelectedRows
                             ' Grows the array by one and writes into the new last slot, so real
                             ' ids start at index 1; for example, length 1 becomes 2 and the id
                             ' goes into index 1.
                             ReDim Preserve arrayEmpleados(arrayEmpleados.GetLength(0))
-                            arrayEmpleados(arrayEmpleados.GetLength(0) - 1) = frmDioryRotat_Copiar.dgvEmpleados("NoEmpleado", dgvrRowEmpleadoSeleccionado.Index).Value
+                            arrayEmpleados(arrayEmpleados.GetLength(0) - 1) = frmSeleccionEmpleados.dgvEmpleados("NoEmpleado", dgvrRowEmpleadoSeleccionado.Index).Value
                         Next
 
                         Me.Cursor = Cursors.Default
@@ -545,7 +545,7 @@ Public Class FrmRecalcularEventos
                     End If
 
                     ' Liberamos recursos.
-                    frmDioryRotat_Copiar.Dispose()
+                    frmSeleccionEmpleados.Dispose()
 
                 End If
 

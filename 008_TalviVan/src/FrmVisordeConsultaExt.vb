@@ -399,10 +399,10 @@ Public Class FrmVisordeConsultaExt
                             frmhr.LanzarHorariosRotativos("ROTATIVO", Me.dgvConsulta.CurrentRow.Cells("HorarioRotativoSEM_1").Value, Me.dgvConsulta.CurrentRow.Cells("HorarioRotativoSEM_2").Value)
 
                         Case "ABIERTO"
-                            Dim frmHobie As New FrmHorarioAbierto("ABIERTO", Me.dgvConsulta.CurrentRow.Cells("HorarioAbiertoId").Value)
+                            Dim frmAbierto As New FrmHorarioAbierto("ABIERTO", Me.dgvConsulta.CurrentRow.Cells("HorarioAbiertoId").Value)
 
-                            frmHobie.ShowDialog()
-                            frmHobie.Dispose()
+                            frmAbierto.ShowDialog()
+                            frmAbierto.Dispose()
 
                         Case "POR-HORAS"
                             frmhr.LanzarHorariosPorHoras("POR-HORAS", Me.dgvConsulta.CurrentRow.Cells("HorarioPorHoras").Value)

@@ -6,61 +6,61 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
     Inherits Form
 
     Private Sub OpenPeriodFilter(sender As Object, e As EventArgs) Handles tsmiFechasSegunPeriodo.Click
-        Dim tmpPer As FrmFiltraPeriodos
+        Dim frmFiltroPeriodos As FrmFiltraPeriodos
 
-        tmpPer = New FrmFiltraPeriodos
-        tmpPer.IniciaForma()
-        tmpPer.ShowDialog()
+        frmFiltroPeriodos = New FrmFiltraPeriodos
+        frmFiltroPeriodos.IniciaForma()
+        frmFiltroPeriodos.ShowDialog()
 
-        If tmpPer.DialogResult = Windows.Forms.DialogResult.OK Then
-            _fechaInicial = CDate(tmpPer.strDesde)
-            _endDate = CDate(tmpPer.strHasta)
+        If frmFiltroPeriodos.DialogResult = Windows.Forms.DialogResult.OK Then
+            _fechaInicial = CDate(frmFiltroPeriodos.strDesde)
+            _endDate = CDate(frmFiltroPeriodos.strHasta)
             lblFechaInicial.Text = Format(_fechaInicial, ResourceStringBank.GetDecodedText(764478656, 1694193096, 1081720522))
             lblFechaFinal.Text = Format(_endDate, ResourceStringBank.GetDecodedText(1008366213, 1694193076, 1081720522))
-            _employeeFilter.TipoPeriodo = tmpPer.strTipoPeriodo.ToUpper()
+            _employeeFilter.TipoPeriodo = frmFiltroPeriodos.strTipoPeriodo.ToUpper()
             ApplyEmployeeFilter(True)
             StartExtraction()
         End If
-        tmpPer.Dispose()
+        frmFiltroPeriodos.Dispose()
     End Sub
 
     Private Sub ApplyEmployeeFilter(Optional pPorPeriodo As Boolean = False)
-        Dim tmpEmp As FrmFiltraEmpleados
+        Dim frmFiltroEmpleados As FrmFiltraEmpleados
 
-        tmpEmp = New FrmFiltraEmpleados
-        tmpEmp.strTipoPeriodo = _employeeFilter.TipoPeriodo
-        tmpEmp.strArea = _employeeFilter.Area
-        tmpEmp.strCentroCosto = _employeeFilter.CentroCosto
-        tmpEmp.strDepartamento = _employeeFilter.Departamento
-        tmpEmp.strPuesto = _employeeFilter.Puesto
-        tmpEmp.strTiposDeHorario = _employeeFilter.TipoHorario
-        tmpEmp.strHorario = _employeeFilter.Horario
-        tmpEmp.strTipoEmpleado = _employeeFilter.TipoEmpleado
-        tmpEmp.strEstado = "1"
+        frmFiltroEmpleados = New FrmFiltraEmpleados
+        frmFiltroEmpleados.strTipoPeriodo = _employeeFilter.TipoPeriodo
+        frmFiltroEmpleados.strArea = _employeeFilter.Area
+        frmFiltroEmpleados.strCentroCosto = _employeeFilter.CentroCosto
+        frmFiltroEmpleados.strDepartamento = _employeeFilter.Departamento
+        frmFiltroEmpleados.strPuesto = _employeeFilter.Puesto
+        frmFiltroEmpleados.strTiposDeHorario = _employeeFilter.TipoHorario
+        frmFiltroEmpleados.strHorario = _employeeFilter.Horario
+        frmFiltroEmpleados.strTipoEmpleado = _employeeFilter.TipoEmpleado
+        frmFiltroEmpleados.strEstado = "1"
 
         ' ### CONFIGURA ####
-        tmpEmp.tsbEstado.Enabled = False
+        frmFiltroEmpleados.tsbEstado.Enabled = False
         If pPorPeriodo Then
-            tmpEmp.tsbTipoPeriodo.Enabled = False
+            frmFiltroEmpleados.tsbTipoPeriodo.Enabled = False
         End If
         ' ### CONFIGURA ####
 
-        tmpEmp.IniciarForma()
-        tmpEmp.ShowDialog()
+        frmFiltroEmpleados.IniciarForma()
+        frmFiltroEmpleados.ShowDialog()
 
-        If tmpEmp.DialogResult = Windows.Forms.DialogResult.OK Then
-            _employeeFilter.TipoPeriodo = tmpEmp.strTipoPeriodo
-            _employeeFilter.Area = tmpEmp.strArea
-            _employeeFilter.CentroCosto = tmpEmp.strCentroCosto
-            _employeeFilter.Departamento = tmpEmp.strDepartamento
-            _employeeFilter.Puesto = tmpEmp.strPuesto
-            _employeeFilter.TipoEmpleado = tmpEmp.strTipoEmpleado
-            _employeeFilter.TipoHorario = tmpEmp.strTiposDeHorario
-            _employeeFilter.Horario = tmpEmp.strHorario
+        If frmFiltroEmpleados.DialogResult = Windows.Forms.DialogResult.OK Then
+            _employeeFilter.TipoPeriodo = frmFiltroEmpleados.strTipoPeriodo
+            _employeeFilter.Area = frmFiltroEmpleados.strArea
+            _employeeFilter.CentroCosto = frmFiltroEmpleados.strCentroCosto
+            _employeeFilter.Departamento = frmFiltroEmpleados.strDepartamento
+            _employeeFilter.Puesto = frmFiltroEmpleados.strPuesto
+            _employeeFilter.TipoEmpleado = frmFiltroEmpleados.strTipoEmpleado
+            _employeeFilter.TipoHorario = frmFiltroEmpleados.strTiposDeHorario
+            _employeeFilter.Horario = frmFiltroEmpleados.strHorario
 
             _employeeFilter.Status = "1"
 
-            _employeeFilter.Filtro = tmpEmp.strFiltro.Replace("IncluirTodos", "INCLUIR").Replace("QuitarTodos", "QUITAR").Replace("IncluirFiltrados", "INCLUIRFILTRADOS").Replace("QuitarFiltrados", "QUITARFILTRADOS").Replace("InvertirInclusion", "INVERTIR").Replace(ResourceStringBank.GetDecodedText(578737599, 1694193544, 1081720522), ResourceStringBank.GetDecodedText(982100206, 1694193506, 1081720564))
+            _employeeFilter.Filtro = frmFiltroEmpleados.strFiltro.Replace("IncluirTodos", "INCLUIR").Replace("QuitarTodos", "QUITAR").Replace("IncluirFiltrados", "INCLUIRFILTRADOS").Replace("QuitarFiltrados", "QUITARFILTRADOS").Replace("InvertirInclusion", "INVERTIR").Replace(ResourceStringBank.GetDecodedText(578737599, 1694193544, 1081720522), ResourceStringBank.GetDecodedText(982100206, 1694193506, 1081720564))
 
             _filteredRecords = modLMDs.Obtener_dsDeSQL("EXEC reportesSP " & _employeeFilter.Filtro, "CHECADOR01", "CHECADOR01", "CHECADOR01", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, False).Tables(0)
 
@@ -71,7 +71,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
             Next
 
         End If
-        tmpEmp.Dispose()
+        frmFiltroEmpleados.Dispose()
     End Sub
 
     Public Function CargarTerminales_Nube() As Integer
