@@ -151,13 +151,13 @@ Public Class FrmTiposIncidencias
                 MsgBox("La información fué grabada con éxito.", _
                        MsgBoxStyle.Information, "Mantenimiento Tipos de Incidencias")
                 CargarDatos()
-                active()
+                CancelarOperacion()
             Else
                 MsgBox("No se grabó la información debido a un error en la operación." & vbCr & "Verifique la información y vuelva a intentarlo", MsgBoxStyle.Exclamation, "Mantenimiento Tipos de Incidencias")
             End If
         End If
     End Sub
-    Private Sub active() Handles tsbCancelar.Click
+    Private Sub CancelarOperacion() Handles tsbCancelar.Click
         Operacion = String.Empty
         Modo(True)
         Limpiar(True)
