@@ -87,7 +87,7 @@ Partial Public Class FrmTimbrado
 
         Dim letra3 As New XFont("Arial", 8)
 
-        Dim w1 As New XFont("Arial", 9)
+        Dim letraColumnas As New XFont("Arial", 9)
 
         Dim letra5 As New XFont("Arial", 8)
 
@@ -415,16 +415,16 @@ Partial Public Class FrmTimbrado
         X2texto.DrawString("Sueldo diario", letraLegal, XBrushes.Black, rectanguloEmpleados2, XStringFormats.TopLeft)
 
 
-        X2texto.DrawString("B50:F15", w1, XBrushes.Black, rectanguloEmpleados3, XStringFormats.TopLeft)
-        X2texto.DrawString("Días a", w1, XBrushes.Black, rectanguloEmpleados4, XStringFormats.TopLeft)
-        X2texto.DrawString("Descripcion", w1, XBrushes.Black, rectanguloEmpleados5, XStringFormats.TopLeft)
-        X2texto.DrawString("Hrs Ord.", w1, XBrushes.Black, rectanguloEmpleados6, XStringFormats.TopLeft)
-        X2texto.DrawString("Total", w1, XBrushes.Black, rectanguloEmpleados7, XStringFormats.TopLeft)
-        X2texto.DrawString("Hrs.", w1, XBrushes.Black, rectanguloEmpleados8, XStringFormats.TopLeft)
-        X2texto.DrawString("Días", w1, XBrushes.Black, rectanguloEmpleados9, XStringFormats.TopLeft)
-        X2texto.DrawString("Total Horas", w1, XBrushes.Black, rectanguloEmpleados10, XStringFormats.TopLeft)
-        X2texto.DrawString("Descripcion", w1, XBrushes.Black, rectanguloEmpleados11, XStringFormats.TopLeft)
-        X2texto.DrawString("Monto", w1, XBrushes.Black, rectanguloEmpleados12, XStringFormats.TopLeft)
+        X2texto.DrawString("B50:F15", letraColumnas, XBrushes.Black, rectanguloEmpleados3, XStringFormats.TopLeft)
+        X2texto.DrawString("Días a", letraColumnas, XBrushes.Black, rectanguloEmpleados4, XStringFormats.TopLeft)
+        X2texto.DrawString("Descripcion", letraColumnas, XBrushes.Black, rectanguloEmpleados5, XStringFormats.TopLeft)
+        X2texto.DrawString("Hrs Ord.", letraColumnas, XBrushes.Black, rectanguloEmpleados6, XStringFormats.TopLeft)
+        X2texto.DrawString("Total", letraColumnas, XBrushes.Black, rectanguloEmpleados7, XStringFormats.TopLeft)
+        X2texto.DrawString("Hrs.", letraColumnas, XBrushes.Black, rectanguloEmpleados8, XStringFormats.TopLeft)
+        X2texto.DrawString("Días", letraColumnas, XBrushes.Black, rectanguloEmpleados9, XStringFormats.TopLeft)
+        X2texto.DrawString("Total Horas", letraColumnas, XBrushes.Black, rectanguloEmpleados10, XStringFormats.TopLeft)
+        X2texto.DrawString("Descripcion", letraColumnas, XBrushes.Black, rectanguloEmpleados11, XStringFormats.TopLeft)
+        X2texto.DrawString("Monto", letraColumnas, XBrushes.Black, rectanguloEmpleados12, XStringFormats.TopLeft)
 
         Dim rexpedicion4 As Double = Convert.ToDouble(XMLCadenaOriginal.Root.Attribute("Total").Value)
 
