@@ -96,7 +96,7 @@ Public Class FrmRecalcularEventos
             FiltrarAsistencias_Segun_EmpleadosSeleccionados()
 
         Catch ex As Exception
-            MsgBox("Se ha presentado la siguiente excepción al refrescar la información del módulo." & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace.ToString.Trim)
+            MsgBox("Se ha presentado la siguiente excepción al refrescar la información del módulo." & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace.Trim)
         End Try
     End Sub
 
@@ -473,7 +473,7 @@ Public Class FrmRecalcularEventos
         Catch ex As Exception
             InhabilitarShowWindow()
             Me.Cursor = Cursors.Default
-            MsgBox("" & ex.Message & "" & ex.StackTrace.ToString.Trim)
+            MsgBox("" & ex.Message & "" & ex.StackTrace.Trim)
         End Try
 
         Return blnGeneracionExitosa

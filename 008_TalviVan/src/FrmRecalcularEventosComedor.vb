@@ -112,7 +112,7 @@ Public Class FrmRecalcularEventosComedor
 
 
         Catch ex As Exception
-            MsgBox("Se produjo el error: " & ex.Message & " cuyo origen es " & ex.StackTrace.ToString.Trim)
+            MsgBox("Se produjo el error: " & ex.Message & " cuyo origen es " & ex.StackTrace.Trim)
         End Try
     End Sub
 
@@ -408,7 +408,7 @@ Public Class FrmRecalcularEventosComedor
 
             InhabilitarShowWindow()
             Cursor = Cursors.Default
-            MsgBox("Se produjo el error: " & ex.Message & " cuyo origen es " & ex.StackTrace.ToString.Trim)
+            MsgBox("Se produjo el error: " & ex.Message & " cuyo origen es " & ex.StackTrace.Trim)
 
         End Try
 

@@ -107,7 +107,7 @@ Public Class FrmTiposIncidencias
     Private Sub CambiaLabels(sender As Object, ByVal e As EventArgs) Handles txtMnemonico.TextChanged, txtNombre.TextChanged, txtAlias.TextChanged
         Dim c As Control
         For Each c In Me.Controls
-            If TypeOf (c) Is Label And Mid(c.Name, 4) = Mid(DirectCast(sender, MaskedTextBox).Name.ToString, 4) Then c.Visible = IIf(DirectCast(sender, MaskedTextBox).Text.ToString.Length = 0, True, False)
+            If TypeOf (c) Is Label And Mid(c.Name, 4) = Mid(DirectCast(sender, MaskedTextBox).Name, 4) Then c.Visible = IIf(DirectCast(sender, MaskedTextBox).Text.Length = 0, True, False)
         Next c
     End Sub
     Private Sub tsbNuevo_Click(sender As Object, e As EventArgs) Handles tsbNuevo.Click

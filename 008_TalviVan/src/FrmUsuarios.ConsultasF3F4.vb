@@ -56,12 +56,12 @@ Partial Public Class FrmUsuarios
                 If rbUnicamenteDepartamento.Checked = True Then
                     ' filtro starts with a space, so the duplicate check compares the trimmed
                     ' text, which still matches inside the existing criteria.
-                    If (txtCriterios.Text.ToString.Contains(Trim(filtro))) Then
+                    If (txtCriterios.Text.Contains(Trim(filtro))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
                         ' Include and exclude conditions are not mixed in one list. The list is
                         ' cleared only if the user answers Yes; otherwise nothing is added.
-                        If txtCriterios.Text.ToString.Contains(" NOT LIKE '%") Then
+                        If txtCriterios.Text.Contains(" NOT LIKE '%") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterios.Text = String.Empty
                             Else
@@ -72,11 +72,11 @@ Partial Public Class FrmUsuarios
 
                         ' Once a condition exists, the new one is joined with OR and inserted
                         ' before each line break already in the text.
-                        If (txtCriterios.Text.ToString.Contains("AND ")) Then
-                            If Not txtCriterios.Text.ToString.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
-                            txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
-                        ElseIf txtCriterios.Text.ToString.Contains("OR ") Then
-                            txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, String.Empty)
+                        If (txtCriterios.Text.Contains("AND ")) Then
+                            If Not txtCriterios.Text.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
+                            txtCriterios.Text = txtCriterios.Text.Replace(vbNewLine, " OR " & filtro & vbNewLine)
+                        ElseIf txtCriterios.Text.Contains("OR ") Then
+                            txtCriterios.Text = txtCriterios.Text.Replace(vbNewLine, String.Empty)
                             txtCriterios.Text += vbNewLine & " OR " & filtro & vbNewLine
                         Else
                             ' The first condition is appended as it is, with its leading " AND".
@@ -90,10 +90,10 @@ Partial Public Class FrmUsuarios
                 If rbExceptoDepartamento.Checked = True Then
                     ' The duplicate check applies the same LIKE to NOT LIKE replacement as the
                     ' text that would be appended.
-                    If (txtCriterios.Text.ToString.Contains(Trim(filtro.Replace(" LIKE '%", " NOT LIKE '%")))) Then
+                    If (txtCriterios.Text.Contains(Trim(filtro.Replace(" LIKE '%", " NOT LIKE '%")))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
-                        If txtCriterios.Text.ToString.Contains("Departamento LIKE '%") Then
+                        If txtCriterios.Text.Contains("Departamento LIKE '%") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterios.Text = String.Empty
                             Else
@@ -102,11 +102,11 @@ Partial Public Class FrmUsuarios
                         End If
 
 
-                        If (txtCriterios.Text.ToString.Contains("AND ")) Then
-                            If Not txtCriterios.Text.ToString.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
-                            txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, " OR " & filtro.Replace(" LIKE '%", " NOT LIKE '%") & vbNewLine)
-                        ElseIf txtCriterios.Text.ToString.Contains("OR ") Then
-                            txtCriterios.Text = txtCriterios.Text.ToString.Replace(vbNewLine, String.Empty)
+                        If (txtCriterios.Text.Contains("AND ")) Then
+                            If Not txtCriterios.Text.Contains(vbNewLine) Then txtCriterios.Text += vbNewLine
+                            txtCriterios.Text = txtCriterios.Text.Replace(vbNewLine, " OR " & filtro.Replace(" LIKE '%", " NOT LIKE '%") & vbNewLine)
+                        ElseIf txtCriterios.Text.Contains("OR ") Then
+                            txtCriterios.Text = txtCriterios.Text.Replace(vbNewLine, String.Empty)
                             txtCriterios.Text += vbNewLine & " OR " & filtro.Replace(" LIKE '%", " NOT LIKE '%") & vbNewLine
                         Else
                             txtCriterios.Text += filtro.Replace(" LIKE '%", " NOT LIKE '%")
@@ -181,12 +181,12 @@ Fin:
 
                 If rbIncluirIgual.Checked = True Then
                     filtro = Replace(filtro, " <> ", " = ")
-                    If (txtCriterioEmpleados.Text.ToString.Contains(Trim(filtro))) Then
+                    If (txtCriterioEmpleados.Text.Contains(Trim(filtro))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
                         ' An include condition is never added next to <> conditions unless the
                         ' user first agrees to clear the list.
-                        If txtCriterioEmpleados.Text.ToString.Contains(" <> ") Then
+                        If txtCriterioEmpleados.Text.Contains(" <> ") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterioEmpleados.Text = String.Empty
                             Else
@@ -194,11 +194,11 @@ Fin:
                             End If
                         End If
 
-                        If (txtCriterioEmpleados.Text.ToString.Contains("AND ")) Then
-                            If Not txtCriterioEmpleados.Text.ToString.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
-                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
-                        ElseIf txtCriterioEmpleados.Text.ToString.Contains("OR ") Then
-                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, String.Empty)
+                        If (txtCriterioEmpleados.Text.Contains("AND ")) Then
+                            If Not txtCriterioEmpleados.Text.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
+                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.Replace(vbNewLine, " OR " & filtro & vbNewLine)
+                        ElseIf txtCriterioEmpleados.Text.Contains("OR ") Then
+                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.Replace(vbNewLine, String.Empty)
                             txtCriterioEmpleados.Text += vbNewLine & " OR " & filtro & vbNewLine
                         Else
                             txtCriterioEmpleados.Text += filtro
@@ -210,12 +210,12 @@ Fin:
                     ' Exclusion swaps the operator, so employee 25 becomes " AND IdEmpleado <>
                     ' 25".
                     filtro = Replace(filtro, " = ", " <> ")
-                    If (txtCriterioEmpleados.Text.ToString.Contains(Trim(filtro))) Then
+                    If (txtCriterioEmpleados.Text.Contains(Trim(filtro))) Then
                         MsgBox("Condición ya agregada", MsgBoxStyle.Information, "Atención")
                     Else
                         ' Existing = conditions block an exclusion unless the user agrees to
                         ' clear the list.
-                        If txtCriterioEmpleados.Text.ToString.Contains(" = ") Then
+                        If txtCriterioEmpleados.Text.Contains(" = ") Then
                             If MsgBox("Solución: Se eliminarán los filtros no equivalentes", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Atención") = MsgBoxResult.Yes Then
                                 txtCriterioEmpleados.Text = String.Empty
                             Else
@@ -223,11 +223,11 @@ Fin:
                             End If
                         End If
 
-                        If (txtCriterioEmpleados.Text.ToString.Contains("AND ")) Then
-                            If Not txtCriterioEmpleados.Text.ToString.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
-                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, " OR " & filtro & vbNewLine)
-                        ElseIf txtCriterioEmpleados.Text.ToString.Contains("OR ") Then
-                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.ToString.Replace(vbNewLine, String.Empty)
+                        If (txtCriterioEmpleados.Text.Contains("AND ")) Then
+                            If Not txtCriterioEmpleados.Text.Contains(vbNewLine) Then txtCriterioEmpleados.Text += vbNewLine
+                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.Replace(vbNewLine, " OR " & filtro & vbNewLine)
+                        ElseIf txtCriterioEmpleados.Text.Contains("OR ") Then
+                            txtCriterioEmpleados.Text = txtCriterioEmpleados.Text.Replace(vbNewLine, String.Empty)
                             txtCriterioEmpleados.Text += vbNewLine & " OR " & filtro & vbNewLine
                         Else
                             txtCriterioEmpleados.Text += filtro

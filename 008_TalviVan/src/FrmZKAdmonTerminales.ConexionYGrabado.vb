@@ -412,7 +412,7 @@ Fin_Conexion:
                 End If
 
             Catch ex As Exception
-                sMensaje = sMensaje & vbNewLine & vbNewLine & "Error al eliminar : " & ex.Message & vbNewLine & "Reporte: Se produjo en : " & ex.StackTrace.ToString().Trim() & vbNewLine
+                sMensaje = sMensaje & vbNewLine & vbNewLine & "Error al eliminar : " & ex.Message & vbNewLine & "Reporte: Se produjo en : " & ex.StackTrace.Trim() & vbNewLine
                 GoTo Fin_Eliminacion
             End Try
 

@@ -281,7 +281,7 @@ SalirProbar:
                 bitacora = bitacora & vbNewLine & "No se borró la información porque se produjo la siguiente situación, repórtela a su pesado de ventas:" _
                                         & vbNewLine & vbNewLine _
                                         & ex.Message & vbNewLine _
-                                        & ex.StackTrace.ToString.Trim & vbNewLine
+                                        & ex.StackTrace.Trim & vbNewLine
                 LanzarBitacora(Me, bitacora, "Bitácora")
                 GoTo SalirBorrar
             End Try

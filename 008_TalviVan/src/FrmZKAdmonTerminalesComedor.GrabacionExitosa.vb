@@ -23,7 +23,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
                 Dim NumeroSerieYaExiste As String = ""
                 Dim strSQL_ As String = ""
-                strSQL_ = ResourceStringLoaderFive.DecodeString(520336674, 596862563, 2119349989) & txtNumeroSerie.Text.Trim.ToString.Replace("'", "''") & ResourceStringLoaderFive.DecodeString(647690422, 596862535, 2119349829)
+                strSQL_ = ResourceStringLoaderFive.DecodeString(520336674, 596862563, 2119349989) & txtNumeroSerie.Text.Trim.Replace("'", "''") & ResourceStringLoaderFive.DecodeString(647690422, 596862535, 2119349829)
 
                 Dim ds_ As DataSet = modLMDs.Obtener_dsDeSQL(strSQL_, ResourceStringLoaderFive.DecodeString(1578510732, 596862535, 2119349857), ResourceStringLoaderFive.DecodeString(678496114, 596862535, 2119349857), ResourceStringLoaderFive.DecodeString(1914146499, 596862535, 2119349857), modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
 
@@ -34,7 +34,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
                         NumeroSerieYaExiste = dr.Item(ResourceStringLoaderFive.DecodeString(2052424123, 596862541, 2119349867))
                     Next
 
-                    If NumeroSerieYaExiste.Trim.ToString = txtNumeroSerie.Text.Trim.ToString Then
+                    If NumeroSerieYaExiste.Trim = txtNumeroSerie.Text.Trim Then
                         intX = 20
                     Else
                         intX = 0
@@ -90,7 +90,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
                     Exit Function
                 End If
             Catch ex As Exception
-                msgError = msgError & ResourceStringLoaderFive.DecodeString(364824700, 596863709, 2119349841) & ex.Message & ResourceStringLoaderFive.DecodeString(1983306539, 596863267, 2119349827) & ex.StackTrace.ToString.Trim & ResourceStringLoaderFive.DecodeString(467866198, 596863275, 2119349865)
+                msgError = msgError & ResourceStringLoaderFive.DecodeString(364824700, 596863709, 2119349841) & ex.Message & ResourceStringLoaderFive.DecodeString(1983306539, 596863267, 2119349827) & ex.StackTrace.Trim & ResourceStringLoaderFive.DecodeString(467866198, 596863275, 2119349865)
                 Exit Function
             End Try
             msgError = msgError & ResourceStringLoaderFive.DecodeString(2000124746, 596863257, 2119349875) & Strings.Right(ResourceStringLoaderFive.DecodeString(904253005, 596863235, 2119349863) & lblTerminal.Text, 3) & ResourceStringLoaderFive.DecodeString(1952411648, 596863309, 2119349807)
@@ -106,7 +106,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
 
                 Dim NumeroSerieYaExiste As String = ""
                 Dim strSQL_ As String = ""
-                strSQL_ = ResourceStringLoaderFive.DecodeString(724121776, 596863015, 2119349989) & txtNumeroSerie.Text.Trim.ToString.Replace("'", "''") & ResourceStringLoaderFive.DecodeString(395087634, 596862987, 2119349829)
+                strSQL_ = ResourceStringLoaderFive.DecodeString(724121776, 596863015, 2119349989) & txtNumeroSerie.Text.Trim.Replace("'", "''") & ResourceStringLoaderFive.DecodeString(395087634, 596862987, 2119349829)
 
                 Dim ds_ As DataSet = modLMDs.Obtener_dsDeSQL(strSQL_, ResourceStringLoaderFive.DecodeString(1892623187, 596862987, 2119349857), ResourceStringLoaderFive.DecodeString(957242597, 596862987, 2119349857), ResourceStringLoaderFive.DecodeString(552219803, 596862987, 2119349857), modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
 
@@ -117,7 +117,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
                         NumeroSerieYaExiste = dr.Item(ResourceStringLoaderFive.DecodeString(1375803582, 596863089, 2119349867))
                     Next
 
-                    If NumeroSerieYaExiste.Trim.ToString = txtNumeroSerie.Text.Trim.ToString Then
+                    If NumeroSerieYaExiste.Trim = txtNumeroSerie.Text.Trim Then
                         intX = 20
                     Else
                         intX = 0
@@ -169,7 +169,7 @@ Partial Public Class FrmZKAdmonTerminalesComedor
                     Exit Function
                 End If
             Catch ex As Exception
-                msgError = msgError & ResourceStringLoaderFive.DecodeString(515497855, 596865809, 2119349841) & ex.Message & ResourceStringLoaderFive.DecodeString(405828770, 596865911, 2119349827) & ex.StackTrace.ToString.Trim & ResourceStringLoaderFive.DecodeString(1344441913, 596865919, 2119349865)
+                msgError = msgError & ResourceStringLoaderFive.DecodeString(515497855, 596865809, 2119349841) & ex.Message & ResourceStringLoaderFive.DecodeString(405828770, 596865911, 2119349827) & ex.StackTrace.Trim & ResourceStringLoaderFive.DecodeString(1344441913, 596865919, 2119349865)
                 Exit Function
             End Try
             msgError = msgError & ResourceStringLoaderFive.DecodeString(1739748537, 596865901, 2119349875) & Strings.Right(ResourceStringLoaderFive.DecodeString(1204719179, 596865879, 2119349863) & dgvTerminales(ResourceStringLoaderFive.DecodeString(1601756114, 596865867, 2119349877), dgvTerminales.CurrentRow.Index).Value, 3) & ResourceStringLoaderFive.DecodeString(46134747, 596866047, 2119349813)

@@ -553,7 +553,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                 Proceso_Grabado_y_Generacion_Exitosos = True
             End If
         Catch ex As Exception
-            sLOGErrores += Chr(13) & Chr(13) & "Ocurrió del error de: Proceso_Grabado_y_Generacion_Exitosos" & Chr(13) & Chr(13) & ex.Message & Chr(13) & Chr(13) & ex.StackTrace.ToString.Trim & Chr(13)
+            sLOGErrores += Chr(13) & Chr(13) & "Ocurrió del error de: Proceso_Grabado_y_Generacion_Exitosos" & Chr(13) & Chr(13) & ex.Message & Chr(13) & Chr(13) & ex.StackTrace.Trim & Chr(13)
         End Try
 
         InhabilitarShowWindow()

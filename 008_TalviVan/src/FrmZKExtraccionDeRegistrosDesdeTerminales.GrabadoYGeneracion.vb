@@ -283,7 +283,7 @@ Partial Public Class FrmZKExtraccionDeRegistrosDesdeTerminales
 
         Catch ex As Exception
             sMsgGrabacionsRegistrosFallida = sMsgGrabacionsRegistrosFallida & ResourceStringBank.GetDecodedText(1266892475, 1694185880, 1081720562) & ex.Message &
-                ResourceStringBank.GetDecodedText(126781691, 1694185850, 1081720572) & ex.StackTrace.ToString.Trim &
+                ResourceStringBank.GetDecodedText(126781691, 1694185850, 1081720572) & ex.StackTrace.Trim &
                 ResourceStringBank.GetDecodedText(2126175177, 1694185842, 1081720534)
         End Try
 
