@@ -736,7 +736,7 @@ Public Class FrmVisorDeConsultas
     Private Sub txtCriterio_KeyPressInstruccionDelEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCriterio.KeyPress
         ' Enter is suppressed so the multiline box does not insert a line break, and focus returns
         ' to the grid.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             dgvConsulta.Focus()
             e.Handled = True
         End If
