@@ -70,7 +70,7 @@ Public Class FrmVisorDeErrores
 
         ' The name is the machine name, then year, month and day, a dash, then hour, minute and
         ' second, each zero-padded, with a .txt extension.
-        _ARC_ERR = pPath & "\" & My.Computer.Name.ToString & "" & Format(Now.Year, "0000").ToString & Format(Now.Month, "00").ToString & Format(Now.Day, "00").ToString & "-" & Format(Now.Hour, "00").ToString & Format(Now.Minute, "00").ToString & Format(Now.Second, "00").ToString & ".txt"
+        _ARC_ERR = pPath & "\" & My.Computer.Name & "" & Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "-" & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00") & ".txt"
         ' The append flag is True, so if a file with the same name already exists (two saves
         ' within one second), the text is added to its end rather than replacing it.
         My.Computer.FileSystem.WriteAllText(_ARC_ERR, Me.rtbExcepciones.Text, True)

@@ -200,7 +200,7 @@ Public Class FrmZKExtraccionDeRegistrosDesdePenDrive
                         End Select
 
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(1942813943, 628164368, 12991465)) = fecha
-                        drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(261796185, 628164448, 12991459)) = Mid(DiaDeNumeroHaciaLetraSinAcento(CDate(fecha)), 1, 2).ToString().ToUpper() & EmbeddedTextCache.LookupEmbeddedString(846313476, 628164458, 12991477) & fecha
+                        drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(261796185, 628164448, 12991459)) = Mid(DiaDeNumeroHaciaLetraSinAcento(CDate(fecha)), 1, 2).ToUpper() & EmbeddedTextCache.LookupEmbeddedString(846313476, 628164458, 12991477) & fecha
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(1602935968, 628164420, 12991461)) = EmbeddedTextCache.LookupEmbeddedString(1097827174, 628164420, 12991475)
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(1483956273, 628164256, 12991447)) = var
                         drdatosTarjetaZKTMP(EmbeddedTextCache.LookupEmbeddedString(581256071, 628164238, 12991441)) = gl_modeloTerminal
