@@ -32,8 +32,7 @@ Public Class DataGridViewEnter
 
     Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
         If (e.KeyCode = Keys.Enter) Then
-            Dim KeyCode As Keys = e.KeyData
-            Return ProcessRightKey(KeyCode)
+            Return ProcessRightKey(e.KeyData)
         End If
 
         Return MyBase.ProcessDataGridViewKey(e)
