@@ -14,7 +14,6 @@ Module modHamsterII
     Dim strNEmpleado(0, 0) As String
 
     Public Function VaciarLasHuellasEn_HamsterII(pDV As DataView) As Boolean
-        Dim bl As Boolean = False
         Dim i As Integer = 0
         ' Counts every row of the underlying table, so the view's filter and sort do not apply.
         intNumeroHuellas = pDV.Table.Columns(1).Table.Rows.Count
@@ -43,24 +42,19 @@ Module modHamsterII
             Exit Function
         End Try
 
-        bl = True
-        Return bl
+        Return True
     End Function
 
     Public Function AutoDetecta_HamsterII() As String
-        Dim strAutoDetecta As String = objHuellaDigital.AutoDeteccion
-        Return strAutoDetecta
+        Return objHuellaDigital.AutoDeteccion
     End Function
 
     Public Function BuscaEmpleado_HamsterII(pConAutoDeteccion As Object) As String
-        Dim strBuscarEmpleado As String
-        strBuscarEmpleado = objHuellaDigital.ProcesoDeVerificacionTexto(strNEmpleado, intNumeroHuellas, CStr(pConAutoDeteccion))
-        Return strBuscarEmpleado
+        Return objHuellaDigital.ProcesoDeVerificacionTexto(strNEmpleado, intNumeroHuellas, CStr(pConAutoDeteccion))
     End Function
 
     Public Function EnrollHAMSTERII() As String
-        Dim strEnroll As String = objHuellaDigital.EjecutaENROLL_Texto
-        Return strEnroll
+        Return objHuellaDigital.EjecutaENROLL_Texto
     End Function
 
     Public Function RegistraEmpleado_HamsterII() As String
