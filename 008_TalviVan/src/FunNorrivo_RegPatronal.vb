@@ -19,8 +19,8 @@ Module FunNorrivo_RegPatronal
             Dim _IDNorrivo As String = CStr(Fila(ResourceStringDecoder15.ReadEmbeddedString(1202549038, 1878467726, 1158712288)))
             Dim _Nombre As String = CStr(Fila(ResourceStringDecoder15.ReadEmbeddedString(444730851, 1878467810, 1158712264)))
 
-            For Each fe In mdl
-                If fe.Name = _IDNorrivo Then ExisteID = True
+            For Each modelo In mdl
+                If modelo.Name = _IDNorrivo Then ExisteID = True
             Next
 
             If ExisteID = False Then
@@ -43,15 +43,15 @@ Module FunNorrivo_RegPatronal
         resp = Await Tempo_API_Contpaq.Norrivo.rpat.ObtenerAsync(tokenAut, instanceID, baseURL, keySuscription)
 
         'Validar retorno de registros
-        Dim cls As New Funciones_Norrivo
+        Dim funcionesNorrivo As New Funciones_Norrivo
 
         If resp = String.Empty Or resp = Nothing Then
             MsgBox(TextResourceTable.ReadTableText(1253385079, 750230216, 1600104898), MsgBoxStyle.Exclamation, TextResourceTable.ReadTableText(1690364766, 750230200, 1600104904))
             ListasModelos = Nothing
-        ElseIf cls.Validar_JsonToClass(Of Model_RegPatronal)(resp) = TextResourceTable.ReadTableText(116641550, 750230194, 1600104914) Then 'Verificar retorno de datos
+        ElseIf funcionesNorrivo.Validar_JsonToClass(Of Model_RegPatronal)(resp) = TextResourceTable.ReadTableText(116641550, 750230194, 1600104914) Then 'Verificar retorno de datos
             ListasModelos = JsonConvert.DeserializeObject(Of List(Of Model_RegPatronal))(resp)
         Else 'No existen datos para sincronizar
-            cls.ControlErrores_Respuesta(resp)
+            funcionesNorrivo.ControlErrores_Respuesta(resp)
             ListasModelos = Nothing
         End If
 

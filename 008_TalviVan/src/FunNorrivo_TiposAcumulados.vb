@@ -24,8 +24,8 @@ Module FunNorrivo_TiposAcumulados
             Dim _IDNorrivo As String = CStr(Fila(LabelTextReader.ReadLabelText(135496289, 1407329126, 696720357)))
             Dim _Nombre As String = CStr(Fila(LabelTextReader.ReadLabelText(1854660654, 1407329150, 696720377)))
 
-            For Each fe In mdl
-                If fe.ID = _IDNorrivo Then ExisteID = True
+            For Each modelo In mdl
+                If modelo.ID = _IDNorrivo Then ExisteID = True
             Next
 
             If ExisteID = False Then
@@ -45,7 +45,7 @@ Module FunNorrivo_TiposAcumulados
         Dim Respuesta = String.Empty
         Dim ListasModelos As List(Of Model_TiposAcumulados) = Nothing
 
-        Dim cls As New Funciones_Norrivo
+        Dim funcionesNorrivo As New Funciones_Norrivo
 
         resp = Await Tempo_API_Contpaq.Norrivo.Acumulados.ObtenerAcumuladosAsync(tokenAut, instanceID, baseURL, keySuscription)
 
@@ -53,10 +53,10 @@ Module FunNorrivo_TiposAcumulados
         If resp = String.Empty Or resp = Nothing Then
             MsgBox(TooltipStringDecoder.Decode(2115532387, 1597371720, 214386698), MsgBoxStyle.Exclamation, TooltipStringDecoder.Decode(1350792764, 1597371736, 214386688))
             ListasModelos = Nothing
-        ElseIf cls.Validar_JsonToClass(Of Model_TiposAcumulados)(resp) = TooltipStringDecoder.Decode(1275751062, 1597371814, 214386714) Then 'Verificar retorno de datos
+        ElseIf funcionesNorrivo.Validar_JsonToClass(Of Model_TiposAcumulados)(resp) = TooltipStringDecoder.Decode(1275751062, 1597371814, 214386714) Then 'Verificar retorno de datos
             ListasModelos = JsonConvert.DeserializeObject(Of List(Of Model_TiposAcumulados))(resp)
         Else 'No existen datos para sincronizar
-            cls.ControlErrores_Respuesta(resp)
+            funcionesNorrivo.ControlErrores_Respuesta(resp)
             ListasModelos = Nothing
         End If
 
