@@ -10,17 +10,15 @@ Public Class FunNorrivo_Empresas
         Dim resultadoValidacion As String = ""
 
         Dim listaEmpresas As List(Of Model_Empresas_API)
-        Dim Extractor As String
 
         If respuesta = String.Empty Or respuesta = Nothing Then
             MsgBox(Alert_NoResponse, vbExclamation, Error_Response)
             listaEmpresas = Nothing
             Return Nothing
         End If
-        Extractor = respuesta
         Dim funR As New Funciones_Norrivo
 
-        resultadoValidacion = funR.Validar_JsonToClass(Of Model_Empresas_API)(Extractor)
+        resultadoValidacion = funR.Validar_JsonToClass(Of Model_Empresas_API)(respuesta)
 
         If resultadoValidacion = ValidacionSuccess Then
             listaEmpresas = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of Model_Empresas_API))(respuesta)

@@ -17,9 +17,8 @@ Module FunNorrivo_Incapacidades
             Return Nothing
         End If
 
-        Dim Extractor As String = respuesta
         Dim funR As New Funciones_Norrivo
-        resultadoValidacion = funR.Validar_JsonToClass(Of Model_Incapacidades)(Extractor)
+        resultadoValidacion = funR.Validar_JsonToClass(Of Model_Incapacidades)(respuesta)
 
         If resultadoValidacion = ValidacionSuccess Then
             ListaIncapacidades = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of Model_Incapacidades))(respuesta)
