@@ -33,15 +33,15 @@ Module FunNorrivo_IncidenciasAPI
         Dim vIncidencias As String = String.Empty
         Dim Respuesta = JsonConvert.DeserializeObject(Of List(Of Model_Incidencias))(res.Replace("[[", "[").Replace("]]", "]"))
         If Respuesta Is Nothing = False Then
-            Dim Lista_Incorrectas = "MERGE INTO BLIncidencias AS base" & vbNewLine & "USING (SELECT * FROM (VALUES"
+            Dim strMerge = "MERGE INTO BLIncidencias AS base" & vbNewLine & "USING (SELECT * FROM (VALUES"
             For Each item As Model_Incidencias In Respuesta
-                Lista_Incorrectas += "(" & idEmpresaRegistrada & ",'" & Replace(item.ID, "'", "''") & "'),"
+                strMerge += "(" & idEmpresaRegistrada & ",'" & Replace(item.ID, "'", "''") & "'),"
             Next
-            Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
-            Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
-            Lista_Incorrectas += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
-            Lista_Incorrectas += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
-            If Respuesta.Count > 0 Then vIncidencias = Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
+            strMerge = strMerge.TrimEnd(","c)
+            strMerge += ") AS datos (idEmpresa,ID)) AS norrivo"
+            strMerge += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+            strMerge += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
+            If Respuesta.Count > 0 Then vIncidencias = Ejecutar_AfectacionDevuelveString(strMerge, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             vIncidencias = ""
         Else
             vIncidencias = Ejecutar_AfectacionDevuelveString("SELECT * FROM luz" & idEmpresaRegistrada & ".dbo.BLIncidencias", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
@@ -75,15 +75,15 @@ Module FunNorrivo_IncidenciasAPI
             Dim Respuesta = JsonConvert.DeserializeObject(Of List(Of Model_Incidencias))(strRespuesta)
             If Respuesta Is Nothing = False Then
                 If Respuesta.Count = 0 Then Return String.Empty
-                Dim Lista_Incorrectas = "MERGE INTO luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias AS base" & strNuevaLinea & "USING (SELECT * FROM (VALUES"
+                Dim strMerge = "MERGE INTO luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias AS base" & strNuevaLinea & "USING (SELECT * FROM (VALUES"
                 For Each item As Model_Incidencias In Respuesta
-                    Lista_Incorrectas += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ",'" & Replace(item.ID, "'", "''") & "'),"
+                    strMerge += "(" & gl_Ad.IdEmpresaRegistradaSeleccionada & ",'" & Replace(item.ID, "'", "''") & "'),"
                 Next
-                Lista_Incorrectas = Lista_Incorrectas.TrimEnd(","c)
-                Lista_Incorrectas += ") AS datos (idEmpresa,ID)) AS norrivo"
-                Lista_Incorrectas += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
-                Lista_Incorrectas += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
-                Return Ejecutar_AfectacionDevuelveString(Lista_Incorrectas, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
+                strMerge = strMerge.TrimEnd(","c)
+                strMerge += ") AS datos (idEmpresa,ID)) AS norrivo"
+                strMerge += " ON base.idEmpresa = norrivo.idEmpresa AND base.ID = norrivo.ID"
+                strMerge += " WHEN NOT MATCHED BY TARGET THEN INSERT (idEmpresa,ID) VALUES (norrivo.idEmpresa, norrivo.ID);"
+                Return Ejecutar_AfectacionDevuelveString(strMerge, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             Else
                 Return Ejecutar_AfectacionDevuelveString("SELECT * FROM luz" & gl_Ad.IdEmpresaRegistradaSeleccionada & ".dbo.BLIncidencias", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
             End If
