@@ -8,14 +8,14 @@ Public Class Funciones_Comandos
     Private comandosTerminal As IList(Of CTCTerminalesCMD)
 
 
-    Function RegistrarComandos_BioDataPuntoAPunto(jwtoken As String, nsOrigen As String, nsDestrino As String, bioTipo As Integer, Ids As List(Of Integer), Optional clienteId As Integer = 0) As String
+    Function RegistrarComandos_BioDataPuntoAPunto(jwtoken As String, nsOrigen As String, nsDestino As String, bioTipo As Integer, Ids As List(Of Integer), Optional clienteId As Integer = 0) As String
         Dim resultado As String = String.Empty
 
         ' Running the call on the thread pool keeps its awaits off the caller's synchronization
         ' context, so Wait cannot deadlock a UI or ASP.NET thread. A failure surfaces from Wait as
         ' an AggregateException.
         Task.Run(Async Function()
-                     resultado = Await funcionesGenerales.PostComandos_Api_BioDataPuntoAPunto(jwtoken, nsOrigen, nsDestrino, bioTipo, Ids, clienteId)
+                     resultado = Await funcionesGenerales.PostComandos_Api_BioDataPuntoAPunto(jwtoken, nsOrigen, nsDestino, bioTipo, Ids, clienteId)
                  End Function).Wait()
 
         Return resultado
