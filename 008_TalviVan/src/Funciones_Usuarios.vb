@@ -105,17 +105,17 @@ Public Class Funciones_Usuarios
 
         Dim flg_respuesta As Boolean = False
 
-        Dim flg_result As Integer = 0
+        Dim intResultado As Integer = 0
 
         Task.Run(
         Async Function() As Task
 
-            flg_result = Await Me.funcionesGenerales.AcInUsuario(jwtToken, idUsuario)
+            intResultado = Await Me.funcionesGenerales.AcInUsuario(jwtToken, idUsuario)
 
         End Function).Wait()
 
         ' Only code 1 counts as success; every other code returns False.
-        Select Case flg_result
+        Select Case intResultado
             Case 1
                 flg_respuesta = True
                 Return flg_respuesta
@@ -140,46 +140,46 @@ Public Class Funciones_Usuarios
     ''' </summary>
     Public Function PutUsuario(ByVal jwtToken As String) As Boolean
 
-        Dim flg_respuest As Boolean = Nothing
+        Dim flg_respuesta As Boolean = Nothing
 
-        Dim cls_actualizar2 As New C_TCRespuesta
+        Dim cls_respuesta As New C_TCRespuesta
         Dim intStatusCode As Integer = 0
 
-        cls_actualizar2 = Nothing
+        cls_respuesta = Nothing
 
         Task.Run(
         Async Function() As Task
 
-            cls_actualizar2 = Await Me.funcionesGenerales.PutUsuario(jwtToken, Me.model_Usuario)
+            cls_respuesta = Await Me.funcionesGenerales.PutUsuario(jwtToken, Me.model_Usuario)
 
         End Function).Wait()
 
-        intStatusCode = cls_actualizar2.Respuesta
+        intStatusCode = cls_respuesta.Respuesta
 
 
         ' 204 is the only success status.
         Select Case intStatusCode
 
             Case 204
-                flg_respuest = True
-                Return flg_respuest
+                flg_respuesta = True
+                Return flg_respuesta
             Case 400
-                flg_respuest = False
-                Return flg_respuest
+                flg_respuesta = False
+                Return flg_respuesta
             Case 401
-                flg_respuest = False
-                Return flg_respuest
+                flg_respuesta = False
+                Return flg_respuesta
             Case 404
-                flg_respuest = False
-                Return flg_respuest
+                flg_respuesta = False
+                Return flg_respuesta
             Case 402
             Case 403
 
         End Select
 
-        ' Reached for 402, 403 and unlisted codes; flg_respuest started as Nothing, which for a
+        ' Reached for 402, 403 and unlisted codes; flg_respuesta started as Nothing, which for a
         ' Boolean is False.
-        Return flg_respuest
+        Return flg_respuesta
 
     End Function
 
