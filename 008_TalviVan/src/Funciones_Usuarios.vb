@@ -116,16 +116,16 @@ Public Class Funciones_Usuarios
 
         ' Only code 1 counts as success; every other code returns False.
         Select Case intResultado
-            Case 1
+            Case Constantes.USUARIO_OK
                 flg_respuesta = True
                 Return flg_respuesta
-            Case 2
+            Case Constantes.USUARIO_BAD_REQUEST
                 flg_respuesta = False
                 Return flg_respuesta
-            Case 3
+            Case Constantes.USUARIO_FALTA_TOKEN
                 flg_respuesta = False
                 Return flg_respuesta
-            Case 4
+            Case Constantes.USUARIO_ERROR_SERVIDOR
                 flg_respuesta = False
                 Return flg_respuesta
             Case Else
@@ -160,20 +160,20 @@ Public Class Funciones_Usuarios
         ' 204 is the only success status.
         Select Case intStatusCode
 
-            Case 204
+            Case Net.HttpStatusCode.NoContent
                 flg_respuesta = True
                 Return flg_respuesta
-            Case 400
+            Case Net.HttpStatusCode.BadRequest
                 flg_respuesta = False
                 Return flg_respuesta
-            Case 401
+            Case Net.HttpStatusCode.Unauthorized
                 flg_respuesta = False
                 Return flg_respuesta
-            Case 404
+            Case Net.HttpStatusCode.NotFound
                 flg_respuesta = False
                 Return flg_respuesta
-            Case 402
-            Case 403
+            Case Net.HttpStatusCode.PaymentRequired
+            Case Net.HttpStatusCode.Forbidden
 
         End Select
 

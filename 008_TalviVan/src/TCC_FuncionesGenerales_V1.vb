@@ -163,7 +163,7 @@ Public Class TCC_FuncionesGenerales_V1
         response.EnsureSuccessStatusCode()
 
         Select Case response.StatusCode
-            Case 200
+            Case HttpStatusCode.OK
                 Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync
 
                 listaUsuarios = JsonConvert.DeserializeObject(Of IList(Of C_UsuarioViewModel))(stringResponse.Result.ToString)
@@ -204,7 +204,7 @@ Public Class TCC_FuncionesGenerales_V1
 
             ' Non-2xx statuses throw above and end as USUARIO_ERROR_SERVIDOR. Any 2xx other than
             ' 200 gives USUARIO_BAD_REQUEST.
-            If response.StatusCode = 200 Then
+            If response.StatusCode = HttpStatusCode.OK Then
                 Return Constantes.USUARIO_OK
             Else
                 Return Constantes.USUARIO_BAD_REQUEST
@@ -238,7 +238,7 @@ Public Class TCC_FuncionesGenerales_V1
             response.EnsureSuccessStatusCode()
 
             ' Only 204 counts as success here; a 200 gives USUARIO_BAD_REQUEST.
-            If response.StatusCode = 204 Then
+            If response.StatusCode = HttpStatusCode.NoContent Then
                 Return Constantes.USUARIO_OK
             Else
                 Return Constantes.USUARIO_BAD_REQUEST
@@ -297,20 +297,20 @@ Public Class TCC_FuncionesGenerales_V1
 
             ' Only 204 fills the result. Other 2xx codes return response_i with its default
             ' values.
-            If response.StatusCode = 204 Then
+            If response.StatusCode = HttpStatusCode.NoContent Then
                 response_i.Respuesta = 204
                 response_i.Registros = 1
                 response_i.Tipo = stringResponse
                 Return response_i
             End If
 
-            If response.StatusCode = 401 Then
+            If response.StatusCode = HttpStatusCode.Unauthorized Then
                 response_i.Respuesta = 401
                 response_i.Respuesta = 0
                 response_i.Tipo = response.ReasonPhrase
                 Return response_i
             End If
-            If response.StatusCode = 404 Then
+            If response.StatusCode = HttpStatusCode.NotFound Then
                 response_i.Respuesta = 404
                 response_i.Registros = 0
                 response_i.Tipo = response.ReasonPhrase
@@ -345,7 +345,7 @@ Public Class TCC_FuncionesGenerales_V1
         ' No EnsureSuccessStatusCode here, so every non-200 status returns Nothing instead of
         ' throwing. Network failures still throw.
         Select Case response.StatusCode
-            Case 200
+            Case HttpStatusCode.OK
                 Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync
                 Dim dtDatos As DataTable
                 ' Newtonsoft builds the DataTable columns from the properties and values of the
@@ -385,7 +385,7 @@ Public Class TCC_FuncionesGenerales_V1
         response = Await client.GetAsync(EscUrl)
 
         Select Case response.StatusCode
-            Case 200
+            Case HttpStatusCode.OK
 
                 Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync()
 
@@ -501,7 +501,7 @@ Public Class TCC_FuncionesGenerales_V1
 
         response = Await client.PutAsync(EscUrl, content)
 
-        If response.StatusCode = 204 Then
+        If response.StatusCode = HttpStatusCode.NoContent Then
             Return True
         End If
 
@@ -688,18 +688,18 @@ Public Class TCC_FuncionesGenerales_V1
             Else
 
                 Select Case response.StatusCode
-                    Case 200
+                    Case HttpStatusCode.OK
                         Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync()
 
                         listaComandos = JsonConvert.DeserializeObject(Of IList(Of CTCTerminalesCMD))(stringResponse.Result)
                         Return listaComandos
-                    Case 500
+                    Case HttpStatusCode.InternalServerError
                         MsgBox(Constantes.MSGBOX_ERROR_DE_COMUNICACION & response.StatusCode, MsgBoxStyle.Critical, Constantes.TITULO_APLICACION)
                         Return Nothing
-                    Case 404
+                    Case HttpStatusCode.NotFound
                         MsgBox(Constantes.MSGBOX_ERROR_DE_PARAMETROS & response.StatusCode, MsgBoxStyle.Exclamation, Constantes.TITULO_APLICACION)
                         Return Nothing
-                    Case 503
+                    Case HttpStatusCode.ServiceUnavailable
                         MsgBox(Constantes.MSGBOX_NO_DISPONIBLE_EL_SERVICIO & response.StatusCode, MsgBoxStyle.Exclamation, Constantes.TITULO_APLICACION)
                         Return Nothing
 
