@@ -61,7 +61,7 @@ Public Class TCC_FuncionesGenerales_V1
                     Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync()
 
                     model_AuthUsuario =
-                        JsonConvert.DeserializeObject(Of C_AuthUsuario)(stringResponse.Result.ToString)
+                        JsonConvert.DeserializeObject(Of C_AuthUsuario)(stringResponse.Result)
 
                 End Function
         ).Wait()
@@ -166,7 +166,7 @@ Public Class TCC_FuncionesGenerales_V1
             Case HttpStatusCode.OK
                 Dim stringResponse As Task(Of String) = response.Content.ReadAsStringAsync
 
-                listaUsuarios = JsonConvert.DeserializeObject(Of IList(Of C_UsuarioViewModel))(stringResponse.Result.ToString)
+                listaUsuarios = JsonConvert.DeserializeObject(Of IList(Of C_UsuarioViewModel))(stringResponse.Result)
 
 
                 Return listaUsuarios
@@ -350,7 +350,7 @@ Public Class TCC_FuncionesGenerales_V1
                 Dim dtDatos As DataTable
                 ' Newtonsoft builds the DataTable columns from the properties and values of the
                 ' rows in the JSON array.
-                dtDatos = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DataTable)(stringResponse.Result.ToString)
+                dtDatos = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DataTable)(stringResponse.Result)
                 Return dtDatos
 
             Case Else
@@ -391,7 +391,7 @@ Public Class TCC_FuncionesGenerales_V1
 
                 Dim empleados As IList(Of C_TCEmpleados) =
                     JsonConvert.DeserializeObject(Of IList(Of C_TCEmpleados))(
-                        stringResponse.Result.ToString
+                        stringResponse.Result
                     )
 
                 ' Api_Resources.model_TCSerie_Dto must be set before this call. Employees of other
@@ -440,7 +440,7 @@ Public Class TCC_FuncionesGenerales_V1
 
 
         response.EnsureSuccessStatusCode()
-        Dim idEmp As C_idEmpleado = JsonConvert.DeserializeObject(Of C_idEmpleado)(response.Content.ReadAsStringAsync.Result.ToString)
+        Dim idEmp As C_idEmpleado = JsonConvert.DeserializeObject(Of C_idEmpleado)(response.Content.ReadAsStringAsync.Result)
         Return If(idEmp.Id > 0, idEmp.Id, 0)
 
     End Function
@@ -611,7 +611,7 @@ Public Class TCC_FuncionesGenerales_V1
 
         ' Returns the raw response body on success, or Constantes.ERROR_EN_SERVIDOR for any
         ' non-2xx status.
-        Return If(response.IsSuccessStatusCode, (Await response.Content.ReadAsStringAsync()).ToString(), Constantes.ERROR_EN_SERVIDOR)
+        Return If(response.IsSuccessStatusCode, Await response.Content.ReadAsStringAsync(), Constantes.ERROR_EN_SERVIDOR)
 
 
     End Function

@@ -334,7 +334,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync
-                Dim respuesta As String = responseJason.Result.ToString()
+                Dim respuesta As String = responseJason.Result
                 PrivateDeserializeClientes(respuesta)
                 ' True only means HTTP OK. A reply with IsSuccess False still returns True while
                 ' leaving l_Clientes unchanged.
@@ -358,7 +358,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync
-                Dim respuesta As String = responseJason.Result.ToString()
+                Dim respuesta As String = responseJason.Result
                 PrivateDeserializeTC_Serie(respuesta)
                 ' True on HTTP OK even when IsSuccess is False, in which case l_TCSerieDto is not
                 ' replaced.
@@ -381,7 +381,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync()
-                Dim respuesta As String = responseJason.Result.ToString()
+                Dim respuesta As String = responseJason.Result
 
                 Dim responseDeserialized As C_Respuesta = JsonConvert.DeserializeObject(Of C_Respuesta)(respuesta)
                 Dim listaElementosJson As String
@@ -435,7 +435,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync()
-                Dim respuesta As String = responseJason.Result.ToString()
+                Dim respuesta As String = responseJason.Result
 
                 Dim responseDeserialized As C_Respuesta = JsonConvert.DeserializeObject(Of C_Respuesta)(respuesta)
                 Dim listaElementosJson As String
@@ -471,7 +471,7 @@ Public Class TCC_FuncionesGenerales_V2
 
         modeloDetAccMovilRetornado = New DetAccMovilDto
         If response.IsSuccessStatusCode Then
-            modeloDetAccMovilRetornado = JsonConvert.DeserializeObject(Of DetAccMovilDto)(JsonConvert.DeserializeObject(Of C_Respuesta)(response.Content.ReadAsStringAsync.Result.ToString()).Result.ToString())
+            modeloDetAccMovilRetornado = JsonConvert.DeserializeObject(Of DetAccMovilDto)(JsonConvert.DeserializeObject(Of C_Respuesta)(response.Content.ReadAsStringAsync.Result).Result.ToString())
         End If
         Return modeloDetAccMovilRetornado
     End Function
@@ -557,7 +557,7 @@ Public Class TCC_FuncionesGenerales_V2
 
         Dim modeloUbiGPSRetornado As New UbicaGPSDto
         If response.IsSuccessStatusCode Then
-            modeloUbiGPSRetornado = JsonConvert.DeserializeObject(Of UbicaGPSDto)(JsonConvert.DeserializeObject(Of C_Respuesta)(response.Content.ReadAsStringAsync.Result.ToString()).Result.ToString())
+            modeloUbiGPSRetornado = JsonConvert.DeserializeObject(Of UbicaGPSDto)(JsonConvert.DeserializeObject(Of C_Respuesta)(response.Content.ReadAsStringAsync.Result).Result.ToString())
         End If
 
         Return modeloUbiGPSRetornado
@@ -579,7 +579,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync()
-                Dim respuesta As String = responseJason.Result.ToString()
+                Dim respuesta As String = responseJason.Result
 
                 Dim responseDeserialized As C_Respuesta = JsonConvert.DeserializeObject(Of C_Respuesta)(respuesta)
                 Dim listaElementosJson As String
@@ -649,7 +649,7 @@ Public Class TCC_FuncionesGenerales_V2
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
                 Dim responseJason As Task(Of String) = response.Content.ReadAsStringAsync
-                Dim responseDeserialized As C_Respuesta = JsonConvert.DeserializeObject(Of C_Respuesta)(responseJason.Result.ToString())
+                Dim responseDeserialized As C_Respuesta = JsonConvert.DeserializeObject(Of C_Respuesta)(responseJason.Result)
                 Dim listaElementosJson As String
 
                 If responseDeserialized.IsSuccess = True Then
