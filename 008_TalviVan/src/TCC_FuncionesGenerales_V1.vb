@@ -101,8 +101,7 @@ Public Class TCC_FuncionesGenerales_V1
 
         For Each token As JToken In jsonArray
             Try
-                Dim x As T = token.ToObject(Of T)()
-                objectsList.Add(x)
+                objectsList.Add(token.ToObject(Of T)())
             Catch ex As Exception
                 ' this catch-block handles exceptions thrown when input json is not valid
                 ' and cannot be correctly deserialized 
