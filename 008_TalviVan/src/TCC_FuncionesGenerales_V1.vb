@@ -552,11 +552,11 @@ Public Class TCC_FuncionesGenerales_V1
             ' status from that body, not from the HTTP response.
             If Not response.IsSuccessStatusCode Then
 
-                Dim strError As New C_HttpErrorViewModel
-                strError = JsonConvert.DeserializeObject(Of C_HttpErrorViewModel)(stringResponse)
+                Dim errorDelServidor As New C_HttpErrorViewModel
+                errorDelServidor = JsonConvert.DeserializeObject(Of C_HttpErrorViewModel)(stringResponse)
 
-                If strError IsNot Nothing Then
-                    response_i.Respuesta = strError.status
+                If errorDelServidor IsNot Nothing Then
+                    response_i.Respuesta = errorDelServidor.status
                 Else
                     response_i.Respuesta = CInt(response.StatusCode)
                 End If

@@ -195,15 +195,15 @@ Public Class TCC_FuncionesGenerales_V2
     Public Async Function GetAsistencias(jwtoken As String, idTerminal As Integer, fechaInicio As String, fechaFinal As String) As Task(Of List(Of CTCRegistrosTerminales))
         Try
             'C_EmpleadosDto
-            Dim httpEmpleadosDto = New HttpClient()
+            Dim httpAsistencias = New HttpClient()
 
             ' fechaInicio and fechaFinal become path segments exactly as given, so a date
             ' containing "/" adds extra segments.
             Dim httpRequest = "/v2/asistencias/" & idTerminal & "/" & fechaInicio & "/" & fechaFinal
             Dim uri As String = path.urlBase & path.V2_Asistencias & httpRequest
             Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
-            httpEmpleadosDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-            response = Await httpEmpleadosDto.GetAsync(urlCodificada)
+            httpAsistencias.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+            response = Await httpAsistencias.GetAsync(urlCodificada)
             ' Statuses not listed here return Nothing.
             Select Case Me.response.StatusCode
 
@@ -240,11 +240,11 @@ Public Class TCC_FuncionesGenerales_V2
     ''' Any 2xx counts as deleted. There is no Try, so network errors propagate to the caller.
     ''' </summary>
     Public Async Function DeleteAsistencias(jwtoken As String, idAsistencia As Integer) As Task(Of Boolean)
-        Dim HttpTerminalDto = New HttpClient()
+        Dim HttpAsistencias = New HttpClient()
         Dim uri As String = path.urlBase & path.V2_Asistencias & "/" & idAsistencia
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
-        HttpTerminalDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTerminalDto.DeleteAsync(urlCodificada)
+        HttpAsistencias.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpAsistencias.DeleteAsync(urlCodificada)
         If response.IsSuccessStatusCode Then
             Return True
         Else
@@ -298,7 +298,7 @@ Public Class TCC_FuncionesGenerales_V2
     ''' Only 204 NoContent counts as success. A 200 reply returns False.
     ''' </summary>
     Public Async Function ModificarTerminal(jwtoken As String, ActualizarTerminalViewModel As CActualizarTerminalViewModel) As Task(Of Boolean)
-        Dim HttpTCSerieDto = New HttpClient()
+        Dim HttpTerminalDto = New HttpClient()
 
         Dim uri As String = path.urlBase & path.V2_Terminales & "/" & ActualizarTerminalViewModel.id
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
@@ -306,8 +306,8 @@ Public Class TCC_FuncionesGenerales_V2
         ' URL.
         Dim json As String = JsonConvert.SerializeObject(ActualizarTerminalViewModel)
         Dim stringContent As New StringContent(json, Encoding.UTF8, "application/json")
-        HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTCSerieDto.PutAsync(urlCodificada, stringContent)
+        HttpTerminalDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpTerminalDto.PutAsync(urlCodificada, stringContent)
 
         If Me.response.StatusCode = HttpStatusCode.NoContent Then
             Return True
@@ -370,13 +370,13 @@ Public Class TCC_FuncionesGenerales_V2
 
 #Region "CRUD de Acceso Monitoreo"
     Public Async Function ObtenerAccMovil(jwtoken As String, Optional clienteId As Integer = 0) As Task(Of Boolean)
-        Dim HttpTCSerieDto = New HttpClient()
+        Dim HttpAccMovilDto = New HttpClient()
 
         ' clienteId is always sent, including the default 0.
         Dim uri As String = path.url_SadCli & path.V2_AccMovil & "?clienteId=" & clienteId
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
-        HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTCSerieDto.GetAsync(urlCodificada)
+        HttpAccMovilDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpAccMovilDto.GetAsync(urlCodificada)
 
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
@@ -399,14 +399,14 @@ Public Class TCC_FuncionesGenerales_V2
     Public l_AccMovil As IList(Of AccMovilDto)
 
     Public Async Function ModificarAccMovil(jwtoken As String, dtoAccMovil As AccMovilDto) As Task(Of Boolean)
-        Dim HttpTCSerieDto = New HttpClient()
+        Dim HttpAccMovilDto = New HttpClient()
 
         Dim uri As String = path.url_SadCli & path.V2_AccMovil & "/" & dtoAccMovil.id
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
         Dim json As String = JsonConvert.SerializeObject(dtoAccMovil)
         Dim stringContent As New StringContent(json, Encoding.UTF8, "application/json")
-        HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTCSerieDto.PutAsync(urlCodificada, stringContent)
+        HttpAccMovilDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpAccMovilDto.PutAsync(urlCodificada, stringContent)
         ' Only 200 OK counts as success here. A 204 reply returns False.
         If Me.response.StatusCode = HttpStatusCode.OK Then
             Return True
@@ -420,7 +420,7 @@ Public Class TCC_FuncionesGenerales_V2
 
 #Region "CRUD de Detalle del Acceso Monitoreo"
     Public Async Function ObtenerDetAccMovil(jwtoken As String, Optional accMovilId As Integer = 0, Optional empleadoId As Integer = 0) As Task(Of Boolean)
-        Dim HttpTCSerieDto = New HttpClient()
+        Dim HttpDetAccMovilDto = New HttpClient()
 
         ' accMovilId is always sent, even as 0. empleadoId is added only when greater than 0.
         Dim uri As String = path.url_SadCli & path.V2_DetAccMovil & "?accMovilId=" & accMovilId
@@ -429,8 +429,8 @@ Public Class TCC_FuncionesGenerales_V2
         End If
 
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
-        HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTCSerieDto.GetAsync(urlCodificada)
+        HttpDetAccMovilDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpDetAccMovilDto.GetAsync(urlCodificada)
 
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
@@ -497,12 +497,12 @@ Public Class TCC_FuncionesGenerales_V2
     ''' be a JSON object, or the JObject cast throws.
     ''' </summary>
     Public Async Function ObtenerDetAccMovilEmpleado(jwtoken As String, accMovilId As Integer) As Task(Of Boolean)
-        Dim HttpTCSerieDto = New HttpClient()
+        Dim HttpDetAccMovilDto = New HttpClient()
 
         Dim uri As String = path.url_SadCli & path.V2_DetAccMovil & "/" & accMovilId
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
-        HttpTCSerieDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpTCSerieDto.GetAsync(urlCodificada)
+        HttpDetAccMovilDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpDetAccMovilDto.GetAsync(urlCodificada)
 
         Select Case Me.response.StatusCode
             Case HttpStatusCode.OK
@@ -545,14 +545,14 @@ Public Class TCC_FuncionesGenerales_V2
     ''' server's copy from Result.
     ''' </summary>
     Public Async Function PostUbicaGPS(jwtoken As String, modeloUbiGPS As UbicaGPSDto) As Task(Of UbicaGPSDto)
-        Dim HttpMovilDto = New HttpClient()
+        Dim HttpGPSDto = New HttpClient()
         Dim uri As String = path.url_SadCli & path.V2_UbicaGPS
         Dim urlCodificada As String = StripUnicodeCharactersFromString(uri)
 
         Dim json As String = JsonConvert.SerializeObject(modeloUbiGPS)
         Dim stringContent As StringContent = New StringContent(json, Encoding.UTF8, "application/json")
-        HttpMovilDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
-        response = Await HttpMovilDto.PostAsync(urlCodificada, stringContent)
+        HttpGPSDto.DefaultRequestHeaders.Add("Authorization", "Bearer " + jwtoken)
+        response = Await HttpGPSDto.PostAsync(urlCodificada, stringContent)
         response.EnsureSuccessStatusCode()
 
         Dim modeloUbiGPSRetornado As New UbicaGPSDto
