@@ -78,7 +78,7 @@ Public Class TCC_FuncionesGenerales
         For i = 0 To hash.Length - 1
             hex.Append(hash(i).ToString("x2"))
         Next
-        Return CSharpImpl.__Assign(sComb, hex.ToString)
+        Return hex.ToString
     End Function
 
     Public Shared Function EncriptaClaveSQL(Password As String) As String
@@ -420,14 +420,6 @@ Public Class TCC_FuncionesGenerales
         zona = "UTC+14:00"
         l_zonasHorarias.Add(zona)
     End Sub
-
-    Private Class CSharpImpl
-        <Obsolete("Please refactor calling code to use normal Visual Basic assignment")>
-        Shared Function __Assign(Of T)(ByRef target As T, value As T) As T
-            target = value
-            Return value
-        End Function
-    End Class
 
 End Class
 End Namespace
