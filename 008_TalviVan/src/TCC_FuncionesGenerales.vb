@@ -325,9 +325,7 @@ Public Class TCC_FuncionesGenerales
     End Function
 #End Region
     Public Function ObtenerContrasenaEncriptada(contrasenaEntrada As String) As String
-        Dim contrasena As String = String.Empty
-        contrasena = EncriptaClave(If(contrasenaEntrada, String.Empty))
-        Return Trim(contrasena)
+        Return Trim(EncriptaClave(If(contrasenaEntrada, String.Empty)))
     End Function
     Private bandera As Boolean = False
     Private contador As Integer
