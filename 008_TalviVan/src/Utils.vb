@@ -90,17 +90,17 @@ Public Class urlPaths
         ' already be part of the stored values.
         Dim s1Local As String = My.Settings.S1D + My.Settings.SDPort1
         Dim s1Serv As String = My.Settings.S1 + My.Settings.SPort1
-        Dim Ctrl1 As String
+        Dim urlElegida As String
 
         ' Desarrollo is read on every call, so changing it affects the next URL built. The other
         ' three SetUrl functions follow the same rule.
         If My.Settings.Desarrollo Then
-            Ctrl1 = s1Local
+            urlElegida = s1Local
         Else
-            Ctrl1 = s1Serv
+            urlElegida = s1Serv
         End If
 
-        Return Ctrl1
+        Return urlElegida
 
     End Function
 
@@ -111,15 +111,15 @@ Public Class urlPaths
     Public Function SetUrl_SadCli() As String
         Dim s2Local As String = My.Settings.S2D + My.Settings.SDPort2
         Dim s2Serv As String = My.Settings.S2 + My.Settings.SPort2
-        Dim Ctrl2 As String
+        Dim urlElegida As String
 
         If My.Settings.Desarrollo Then
-            Ctrl2 = s2Local
+            urlElegida = s2Local
         Else
-            Ctrl2 = s2Serv
+            urlElegida = s2Serv
         End If
 
-        Return Ctrl2
+        Return urlElegida
     End Function
 
     ''' <summary>
@@ -129,15 +129,15 @@ Public Class urlPaths
     Public Function SetUrl_SadLic() As String
         Dim s3Local As String = My.Settings.S3D + My.Settings.SDPort3
         Dim s3Serv As String = My.Settings.S3 + My.Settings.SPort3
-        Dim Ctrl3 As String
+        Dim urlElegida As String
 
         If My.Settings.Desarrollo Then
-            Ctrl3 = s3Local
+            urlElegida = s3Local
         Else
-            Ctrl3 = s3Serv
+            urlElegida = s3Serv
         End If
 
-        Return Ctrl3
+        Return urlElegida
 
     End Function
 
@@ -148,15 +148,15 @@ Public Class urlPaths
     Public Function SetUrl_Comandos() As String
         Dim s4Local As String = My.Settings.S4D + My.Settings.SDPort4
         Dim s4Serv As String = My.Settings.S4 + My.Settings.SPort4
-        Dim Ctrl4
+        Dim urlElegida
 
         If My.Settings.Desarrollo Then
-            Ctrl4 = s4Local
+            urlElegida = s4Local
         Else
-            Ctrl4 = s4Serv
+            urlElegida = s4Serv
         End If
 
-        Return Ctrl4
+        Return urlElegida
     End Function
 End Class
 
