@@ -73,7 +73,7 @@ Public Class GoogleMapHelper
 
         map_template.Replace(MARKER_DATA_PLACEHOLDER, mdatapoints)
         '' - write content to the disk
-        Dim map_file As String = App_Path + Convert.ToString("\") + MAP_FILE_NAME
+        Dim map_file As String = App_Path + "\" + MAP_FILE_NAME
         Dim rv As Boolean = False
         Try
             rv = SaveMapContent(map_file, map_template)
@@ -117,7 +117,7 @@ Public Class GoogleMapHelper
             Catch ex As Exception
                 ' A missing resource yields a null stream, which makes StreamReader throw. That
                 ' error is rethrown here with the resource name.
-                Throw New Exception(Convert.ToString("an error has been generated while reading the bytes from the internal file. error details: ") & resourceName & "." & vbNewLine & ex.ToString())
+                Throw New Exception("an error has been generated while reading the bytes from the internal file. error details: " & resourceName & "." & vbNewLine & ex.ToString())
             End Try
         End Using
 
