@@ -13,7 +13,7 @@ Public Class GenerarExcel
 
     Public Sub GenerateExcelFile()
         Try
-        Dim CreateSheetOne As Excel.Worksheet = Me.crearHojaInfo()
+        Me.crearHojaInfo()
 
         Dim sfd As New SaveFileDialog
         sfd.Filter = "Archivo (*.xls)|*.xls|All files (*.*)|*.*"

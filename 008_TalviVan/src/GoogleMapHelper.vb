@@ -22,12 +22,10 @@ Public Class GoogleMapHelper
 
 #Region "Start Map"
     Public Sub loadMap()
-        Dim html_file As Uri
         Dim map_file As String = CreateMapFile()
         ' Nothing means the data was rejected or saving failed, and the message was already shown.
         If map_file Is Nothing Then Return
-        html_file = New Uri(map_file)
-        WV.Source = html_file
+        WV.Source = New Uri(map_file)
     End Sub
 #End Region
 
