@@ -47,7 +47,7 @@ Public Class GoogleMapHelper
         Dim fullName = My.Resources.ResourceManager.BaseName
         ' Resolves the resource base name against the current directory, then strips that name.
         ' For example, C:\App gives "C:/App/TalviVan/img/".
-        Dim Assamlypath As String = Path.GetFullPath(My.Resources.ResourceManager.BaseName).Replace(fullName, "").Replace("\", "/") + "TalviVan/img/"
+        Dim img_path As String = Path.GetFullPath(My.Resources.ResourceManager.BaseName).Replace(fullName, "").Replace("\", "/") + "TalviVan/img/"
         ' - load the template html
         map_template.AppendLine(LoadEmbededPage(TEMPLATE_RES))
         mdatapoints = ""
@@ -61,7 +61,7 @@ Public Class GoogleMapHelper
             ElseIf pos_count = 3 Then
                 mdatapoints &= "{lat:" & Me.POINTDATA(i, 0) & ",lon:" & Me.POINTDATA(i, 1) & ",url: '" & Me.POINTDATA(i, 2) & "'}"
             ElseIf pos_count = 4 Then
-                mdatapoints &= "{lat:" & Me.POINTDATA(i, 0) & ",lon:" & Me.POINTDATA(i, 1) & ",url: '" & Me.POINTDATA(i, 2) & "',img: '" & Assamlypath & Me.POINTDATA(i, 3) & "'}"
+                mdatapoints &= "{lat:" & Me.POINTDATA(i, 0) & ",lon:" & Me.POINTDATA(i, 1) & ",url: '" & Me.POINTDATA(i, 2) & "',img: '" & img_path & Me.POINTDATA(i, 3) & "'}"
             End If
         Next
         If Me.POINTDATA.GetLength(0) > 0 Then
