@@ -32,7 +32,7 @@ Public Class ImportacionEmpleados
 
     Public Function ImportarEmpleados()
 
-        Dim CantidadRegistrosImportados As Integer = 0
+        Dim CantidadRegistrosSinResolver As Integer = 0
         Dim CantidadEncontrada As Integer = 0
 
         If Not ValidarFormatodeColumnasExcel() Then
@@ -48,7 +48,7 @@ Public Class ImportacionEmpleados
                 CantidadEncontrada += 1
                 If Validaciones(rw) = False Then
 
-                    CantidadRegistrosImportados = CantidadRegistrosImportados + 1
+                    CantidadRegistrosSinResolver = CantidadRegistrosSinResolver + 1
 
                     AfectandoRegistrosFallidos(rw)
 
@@ -56,7 +56,7 @@ Public Class ImportacionEmpleados
             Next
 
             MostrarRegistrosFallidos()
-            Return NotaDeExito & Nota & vbCrLf & "Total empleados sin resolver: " & CantidadRegistrosImportados & " De " & CantidadEncontrada.ToString
+            Return NotaDeExito & Nota & vbCrLf & "Total empleados sin resolver: " & CantidadRegistrosSinResolver & " De " & CantidadEncontrada.ToString
 
         End If
 
@@ -151,32 +151,32 @@ Public Class ImportacionEmpleados
         Tabla += "<!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">"
         Tabla += "<html dir=""ltr"" xmlns=""http://www.w3.org/1999/xhtml""><head><meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"" />"
 
-        For Each NewRow As DataRow In RegistrosFallidos.Rows
+        For Each FilaFallida As DataRow In RegistrosFallidos.Rows
 
             Tabla += "<tr></tr>"
             Tabla += "<tr>"
             Tabla += "<td colspan = 9 > </td><td>"
             Tabla += gl_Ad.IdEmpresaRegistradaSeleccionada & "</td><td>"
-            Tabla += AfectandoComplementoEnElSistema(NewRow.Item("PerteneceAlHorario").ToString) & "</td>"
+            Tabla += AfectandoComplementoEnElSistema(FilaFallida.Item("PerteneceAlHorario").ToString) & "</td>"
             Tabla += "</tr><tr>"
 
-            Tabla += "<td colspan = 8>" & NewRow.Item("APaterno") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("AMaterno") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("Nombre") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("Nombre2") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("Nombre") & " " & NewRow.Item("Nombre2") & " " & NewRow.Item("AMaterno") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("APaterno") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("AMaterno") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("Nombre") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("Nombre2") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("Nombre") & " " & FilaFallida.Item("Nombre2") & " " & FilaFallida.Item("AMaterno") & "</td>"
             Tabla += "</tr><tr>"
 
-            Tabla += "<td colspan = 8>" & NewRow.Item("PerteneceAlHorario") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("AfectaComerEnSitio") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("HoraDeLlegada") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("PerteneceAlHorario") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("AfectaComerEnSitio") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("HoraDeLlegada") & "</td>"
             Tabla += "</tr><tr>"
 
-            Tabla += "<td colspan = 8>" & ConvierteHacia_aaaa_mm_dd_HHmmss(NewRow.Item("Observaciones").ToString) & "</td>"
+            Tabla += "<td colspan = 8>" & ConvierteHacia_aaaa_mm_dd_HHmmss(FilaFallida.Item("Observaciones").ToString) & "</td>"
             Tabla += "</tr><tr>"
 
-            Tabla += "<td colspan = 8>" & NewRow.Item("FaltasPermitidasEnElAnio") & "</td>"
-            Tabla += "<td colspan = 8>" & NewRow.Item("TipoTrabajador") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("FaltasPermitidasEnElAnio") & "</td>"
+            Tabla += "<td colspan = 8>" & FilaFallida.Item("TipoTrabajador") & "</td>"
             Tabla += "</tr>"
 
             Tabla += "<tr>"
