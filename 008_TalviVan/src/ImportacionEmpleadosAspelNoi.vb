@@ -175,23 +175,23 @@ Public Class ImportacionEmpleadosAspelNoi
         oDtEmpleadosAImportar.Rows.Add(newRow)
     End Function
     Private Sub InsertarEmpleados()
-        Dim smensajeDetallle As String = String.Empty
-        smensajeDetallle += "BEGIN TRY " & vbNewLine
-        smensajeDetallle += TextResourceReader.GetDecodedText(488789703, 223735711, 1421645852)
-        smensajeDetallle += "DECLARE @IdPuesto AS INT " & vbNewLine
-        smensajeDetallle += "DECLARE @IdAreaAcceso AS INT " & vbNewLine
+        Dim sSentenciaSQL As String = String.Empty
+        sSentenciaSQL += "BEGIN TRY " & vbNewLine
+        sSentenciaSQL += TextResourceReader.GetDecodedText(488789703, 223735711, 1421645852)
+        sSentenciaSQL += "DECLARE @IdPuesto AS INT " & vbNewLine
+        sSentenciaSQL += "DECLARE @IdAreaAcceso AS INT " & vbNewLine
 
         For Each CurrentRow As DataRow In oDtEmpleadosAImportar.Rows
 
 
-            smensajeDetallle += "SELECT @IdAreaAcceso  = idirarea" & _
+            sSentenciaSQL += "SELECT @IdAreaAcceso  = idirarea" & _
                 "  FROM IR_AREAACCESO  WHERE idEmpresa = "
-            smensajeDetallle = smensajeDetallle & gl_Ad.IdEmpresaRegistradaSeleccionada & TextResourceReader.GetDecodedText(842020416, 223735775, 1421645878)
+            sSentenciaSQL = sSentenciaSQL & gl_Ad.IdEmpresaRegistradaSeleccionada & TextResourceReader.GetDecodedText(842020416, 223735775, 1421645878)
 
 
-            smensajeDetallle += ObtenerIdPuesto(CurrentRow(4).ToString) & TextResourceReader.GetDecodedText(1334214988, 223735785, 1421645878)
+            sSentenciaSQL += ObtenerIdPuesto(CurrentRow(4).ToString) & TextResourceReader.GetDecodedText(1334214988, 223735785, 1421645878)
 
-            smensajeDetallle += "INSERT INTO FC_EMPLEADOS( " & vbNewLine &
+            sSentenciaSQL += "INSERT INTO FC_EMPLEADOS( " & vbNewLine &
                                 "IdSeguimientoVinculacion, " & vbNewLine &
                                 "IdDivision," & vbNewLine &
                                 "IdEmpresa," & vbNewLine &
@@ -205,53 +205,53 @@ Public Class ImportacionEmpleadosAspelNoi
                                 "IdPuesto," & vbNewLine &
                                 "IdAreaAcceso," & vbNewLine &
                     "TipoAreaAcceso)" & vbNewLine
-            smensajeDetallle += TextResourceReader.GetDecodedText(964167134, 223735777, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(964167134, 223735777, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(1767797529, 223735557, 1421645870)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(198470840, 223735555, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1531406221, 223735581, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1531406221, 223735581, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(2051148856, 223735569, 1421645886)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(537594810, 223735599, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1703333993, 223735593, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1703333993, 223735593, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(1913996515, 223735631, 1421645868)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(727531875, 223735621, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(2035411534, 223735623, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(2035411534, 223735623, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(1888004541, 223735653, 1421645868)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(1646794548, 223735651, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(2084532228, 223735677, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(2084532228, 223735677, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(652577356, 223735427, 1421645868)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(1231108525, 223735453, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(168610806, 223735459, 1421645868)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(908870422, 223735485, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(1377013884, 223735473, 1421645886)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(940144253, 223735503, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1229915395, 223735533, 1421645868)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1762560451, 223735535, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1229915395, 223735533, 1421645868)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1762560451, 223735535, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(328037380, 223735541, 1421645860)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(1907928645, 223735539, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(250831812, 223735309, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(250831812, 223735309, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(2136988133, 223735317, 1421645866)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(1353576836, 223735315, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1223806328, 223735341, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1223806328, 223735341, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(84877416, 223735329, 1421645886)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(901078067, 223735359, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(437388859, 223735207, 1421645898)
-            smensajeDetallle = smensajeDetallle & TextResourceReader.GetDecodedText(703221213, 223735201, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(437388859, 223735207, 1421645898)
+            sSentenciaSQL = sSentenciaSQL & TextResourceReader.GetDecodedText(703221213, 223735201, 1421645872) &
                                 Replace(ConvierteHacia_aaaa_mm_dd_HHmmss(CurrentRow(TextResourceReader.GetDecodedText(949559004, 223735239, 1421645868)).ToString), "'", "''") &
                                 TextResourceReader.GetDecodedText(1782494739, 223735261, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(330932686, 223735109, 1421645898)
-            smensajeDetallle += TextResourceReader.GetDecodedText(2079991645, 223735111, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(330932686, 223735109, 1421645898)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(2079991645, 223735111, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(435263226, 223735135, 1421645882)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(224347999, 223735125, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(784326769, 223735127, 1421645872) &
+            sSentenciaSQL += TextResourceReader.GetDecodedText(784326769, 223735127, 1421645872) &
                                 Replace(CurrentRow(TextResourceReader.GetDecodedText(1711954643, 223735165, 1421645860)).ToString, "'", "''") &
                                 TextResourceReader.GetDecodedText(1897456995, 223735163, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(2115469401, 223735015, 1421645894)
-            smensajeDetallle += TextResourceReader.GetDecodedText(752094374, 223735037, 1421645876)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1302819822, 223735033, 1421645878)
-            smensajeDetallle += TextResourceReader.GetDecodedText(1548926543, 223734833, 1421645946)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(2115469401, 223735015, 1421645894)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(752094374, 223735037, 1421645876)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1302819822, 223735033, 1421645878)
+            sSentenciaSQL += TextResourceReader.GetDecodedText(1548926543, 223734833, 1421645946)
 
         Next
-        smensajeDetallle += "END TRY" & vbNewLine &
+        sSentenciaSQL += "END TRY" & vbNewLine &
                             "BEGIN CATCH" & vbNewLine &
                             "DECLARE  @ErrorMessage NVARCHAR(4000) = ERROR_MESSAGE()" & vbNewLine &
                             "DECLARE @ErrorLine	int = Error_LINE()" & vbNewLine &
@@ -259,7 +259,7 @@ Public Class ImportacionEmpleadosAspelNoi
                             "RAISERROR (@ErrorMessage , 16 , 1)" & vbNewLine &
                             "END CATCH" & vbNewLine
 
-        If Ejecutar_Afectacion(smensajeDetallle,
+        If Ejecutar_Afectacion(sSentenciaSQL,
                                ini_Ad.NombreDelSistemaChecador,
                                ini_Ad.BaseDatosInstanciaTalviVan, "REPORTE", False) > 0 Then
             MsgBox("El proceso ha concluido de forma satisfactoria", MsgBoxStyle.Information, "Importador De datos")
@@ -271,10 +271,10 @@ Public Class ImportacionEmpleadosAspelNoi
 #End Region
 
 #Region "Fucniones Privadas"
-    Private Function ObtenerIdPuesto(NombreHorario As String)
+    Private Function ObtenerIdPuesto(CodigoPuesto As String)
 
         Dim regHorario As Object = Ejecutar_Afectacion("SELECT IdPuesto FROM FC_PUESTOS WHERE IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & _
-                                                        " AND Codigo = '" & Replace(NombreHorario, "'", "''") & "' COLLATE Modern_Spanish_CS_AS",
+                                                        " AND Codigo = '" & Replace(CodigoPuesto, "'", "''") & "' COLLATE Modern_Spanish_CS_AS",
                                                         ini_Ad.NombreDelSistemaChecador,
                                                         ini_Ad.BaseDatosInstanciaTalviVan,
                                                         "COMPLETO",
