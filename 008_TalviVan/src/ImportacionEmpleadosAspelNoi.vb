@@ -273,13 +273,12 @@ Public Class ImportacionEmpleadosAspelNoi
 #Region "Fucniones Privadas"
     Private Function ObtenerIdPuesto(CodigoPuesto As String)
 
-        Dim regHorario As Object = Ejecutar_Afectacion("SELECT IdPuesto FROM FC_PUESTOS WHERE IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & _
+        Return Ejecutar_Afectacion("SELECT IdPuesto FROM FC_PUESTOS WHERE IdEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & _
                                                         " AND Codigo = '" & Replace(CodigoPuesto, "'", "''") & "' COLLATE Modern_Spanish_CS_AS",
                                                         ini_Ad.NombreDelSistemaChecador,
                                                         ini_Ad.BaseDatosInstanciaTalviVan,
                                                         "COMPLETO",
                                                         True)
-        Return regHorario
     End Function
 #End Region
 
