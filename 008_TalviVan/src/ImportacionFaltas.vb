@@ -46,7 +46,7 @@ Public Class ImportacionFaltas
 
 
         Dim RegistrosAfectados As Integer = 0
-        Dim RegistrosRechazados As Integer = 0
+        Dim RegistrosLeidos As Integer = 0
 
         'Validamos que las columnas existan
         If Not validarColumnas() Then Return False
@@ -65,7 +65,7 @@ Public Class ImportacionFaltas
         For Each CurrentRow As DataRow In dsImportacion.Tables(0).Rows
 
             'Contar todos los registros leídos
-            RegistrosRechazados += 1
+            RegistrosLeidos += 1
 
             'Validar si es de la misma empresa
             If validarEmpleadoEmpresaCompatible(CurrentRow) Then
@@ -77,7 +77,7 @@ Public Class ImportacionFaltas
 
         InsertarFaltas()
 
-        Return msgInfo + msgAlert + MenuTextReader3.ReadMenuText(402463953, 596150739, 1868961950) + CStr(RegistrosAfectados) + MenuTextReader3.ReadMenuText(1297671749, 596150581, 1868962002) + RegistrosRechazados.ToString
+        Return msgInfo + msgAlert + MenuTextReader3.ReadMenuText(402463953, 596150739, 1868961950) + CStr(RegistrosAfectados) + MenuTextReader3.ReadMenuText(1297671749, 596150581, 1868962002) + RegistrosLeidos.ToString
 
     End Function
     Private Function validarColumnas() As Object
