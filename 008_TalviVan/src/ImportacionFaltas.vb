@@ -225,18 +225,18 @@ Public Class ImportacionFaltas
     Private Function obtenerID_Periodo(fecha As String, PIN As Integer) As Integer
 
         ' Analizar la cadena de fecha a un objeto DateTime
-        Dim AnioComp = DateTime.Parse(fecha)
-        Dim FechaFormateada = AnioComp.ToString(MenuTextReader3.ReadMenuText(2051654381, 596148383, 1868961956))
+        Dim FechaLeida = DateTime.Parse(fecha)
+        Dim FechaFormateada = FechaLeida.ToString(MenuTextReader3.ReadMenuText(2051654381, 596148383, 1868961956))
 
         Dim agrupador = obtenerPeriodo(PIN)
-        Dim IDPeriodo = obtenerTipoPeriodo(agrupador)
+        Dim IDTipoPeriodo = obtenerTipoPeriodo(agrupador)
 
         Dim Resultado As Integer
         If gl_Ad.PerteneceAContpaq Then
 
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(637282024, 596148241, 1868961986) + FechaFormateada + MenuTextReader3.ReadMenuText(2121308378, 596148331, 1868961994) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(2013097110, 596148335, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(637282024, 596148241, 1868961986) + FechaFormateada + MenuTextReader3.ReadMenuText(2121308378, 596148331, 1868961994) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(2013097110, 596148335, 1868961972), True)
         Else
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(890663411, 596148501, 1868961846) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(690650793, 596148539, 1868961942) + FechaFormateada + MenuTextReader3.ReadMenuText(1027554419, 596151997, 1868961842) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(808343373, 596151969, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(890663411, 596148501, 1868961846) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(690650793, 596148539, 1868961942) + FechaFormateada + MenuTextReader3.ReadMenuText(1027554419, 596151997, 1868961842) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(808343373, 596151969, 1868961972), True)
         End If
 
         Return Resultado
@@ -331,22 +331,22 @@ Public Class ImportacionFaltas
 
     Private Function encontrarTSTiempo(fecha As String, PIN As Integer) As Integer
 
-        Dim AnioComp = DateTime.Parse(fecha)
-        Dim FechaFormateada = AnioComp.ToString(MenuTextReader3.ReadMenuText(1682667668, 596156349, 1868961956))
+        Dim FechaLeida = DateTime.Parse(fecha)
+        Dim FechaFormateada = FechaLeida.ToString(MenuTextReader3.ReadMenuText(1682667668, 596156349, 1868961956))
 
         Dim agrupador = obtenerPeriodo(PIN)
 
 
-        Dim IDPeriodo = obtenerTipoPeriodo(agrupador)
+        Dim IDTipoPeriodo = obtenerTipoPeriodo(agrupador)
 
         Dim Resultado As Integer
 
 
         If gl_Ad.PerteneceAContpaq Then
 
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(957981801, 596156175, 1868961986) + FechaFormateada + MenuTextReader3.ReadMenuText(1861835225, 596155529, 1868961994) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(1042669858, 596155533, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(957981801, 596156175, 1868961986) + FechaFormateada + MenuTextReader3.ReadMenuText(1861835225, 596155529, 1868961994) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(1042669858, 596155533, 1868961972), True)
         Else
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1259056458, 596155443, 1868961846) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(542108155, 596155483, 1868961944) + FechaFormateada + MenuTextReader3.ReadMenuText(1352967342, 596155869, 1868961842) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(1929984762, 596155841, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1259056458, 596155443, 1868961846) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(542108155, 596155483, 1868961944) + FechaFormateada + MenuTextReader3.ReadMenuText(1352967342, 596155869, 1868961842) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(1929984762, 596155841, 1868961972), True)
         End If
 
         Return Resultado
@@ -355,18 +355,18 @@ Public Class ImportacionFaltas
 
     Private Function obtenerNumeroPeriodo(fecha As String, PIN As Integer) As Integer
 
-        Dim AnioComp = DateTime.Parse(fecha)
-        Dim FechaFormateada = AnioComp.ToString(MenuTextReader3.ReadMenuText(396048096, 596152437, 1868961956))
+        Dim FechaLeida = DateTime.Parse(fecha)
+        Dim FechaFormateada = FechaLeida.ToString(MenuTextReader3.ReadMenuText(396048096, 596152437, 1868961956))
 
         Dim agrupador = obtenerPeriodo(PIN)
-        Dim IDPeriodo = obtenerTipoPeriodo(agrupador)
+        Dim IDTipoPeriodo = obtenerTipoPeriodo(agrupador)
 
         Dim Resultado As Integer
 
         If gl_Ad.PerteneceAContpaq Then
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1763224860, 596152783, 1868961994) + FechaFormateada + MenuTextReader3.ReadMenuText(322226302, 596152649, 1868961994) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(1615472450, 596152653, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1763224860, 596152783, 1868961994) + FechaFormateada + MenuTextReader3.ReadMenuText(322226302, 596152649, 1868961994) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, MenuTextReader3.ReadMenuText(1615472450, 596152653, 1868961972), True)
         Else
-            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(660617346, 596156155, 1868961854) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(1808220825, 596155907, 1868961944) + FechaFormateada + MenuTextReader3.ReadMenuText(959785547, 596156293, 1868961842) + CStr(IDPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(227544102, 596156297, 1868961972), True)
+            Resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(660617346, 596156155, 1868961854) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(1808220825, 596155907, 1868961944) + FechaFormateada + MenuTextReader3.ReadMenuText(959785547, 596156293, 1868961842) + CStr(IDTipoPeriodo), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(227544102, 596156297, 1868961972), True)
         End If
 
         Return Resultado
@@ -411,10 +411,10 @@ Public Class ImportacionFaltas
     Private Function convertirTiempo(fecha As String) As String
 
         ' Create a date object
-        Dim madmonth As DateTime = DateTime.ParseExact(fecha, MenuTextReader3.ReadMenuText(103692293, 596153363, 1868961956), System.Globalization.CultureInfo.InvariantCulture)
+        Dim FechaLeida As DateTime = DateTime.ParseExact(fecha, MenuTextReader3.ReadMenuText(103692293, 596153363, 1868961956), System.Globalization.CultureInfo.InvariantCulture)
 
         ' Format the date using the custom format string
-        Dim formattedDate As String = madmonth.ToString(MenuTextReader3.ReadMenuText(788658635, 596153351, 1868961956))
+        Dim formattedDate As String = FechaLeida.ToString(MenuTextReader3.ReadMenuText(788658635, 596153351, 1868961956))
         Return formattedDate
 
     End Function
