@@ -203,9 +203,7 @@ Public Class ImportacionFaltas
     ''' </summary>
     Private Function obtenerInfoEmpleado(codEmpleado As String, idEmpresa As Integer) As Integer
 
-        Dim resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(659984733, 596152151, 1868961800) + Replace(codEmpleado, "'", "''") + MenuTextReader3.ReadMenuText(1222878740, 596152173, 1868961926) + CStr(idEmpresa), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(147885639, 596151441, 1868961972), True)
-
-        Return resultado
+        Return Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(659984733, 596152151, 1868961800) + Replace(codEmpleado, "'", "''") + MenuTextReader3.ReadMenuText(1222878740, 596152173, 1868961926) + CStr(idEmpresa), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(147885639, 596151441, 1868961972), True)
 
     End Function
 
@@ -214,8 +212,7 @@ Public Class ImportacionFaltas
     ''' </summary>
     Private Function obtenerIDAgrupador(codEmpleado As String, idEmpresa As Integer) As Integer
 
-        Dim resultado = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(324190042, 596151877, 1868961812) + Replace(codEmpleado, "'", "''") + MenuTextReader3.ReadMenuText(1149266746, 596152219, 1868961926) + CStr(idEmpresa), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(844096965, 596152223, 1868961972), True)
-        Return resultado
+        Return Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(324190042, 596151877, 1868961812) + Replace(codEmpleado, "'", "''") + MenuTextReader3.ReadMenuText(1149266746, 596152219, 1868961926) + CStr(idEmpresa), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(844096965, 596152223, 1868961972), True)
 
     End Function
 
@@ -245,9 +242,7 @@ Public Class ImportacionFaltas
 
     Private Function obtenerPeriodo(PIN As Integer) As String
 
-        Dim resultado As String = Ejecutar_AfectacionDevuelveString(MenuTextReader3.ReadMenuText(757872474, 596149095, 1868961832) + CStr(PIN), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(1389233269, 596149099, 1868961972)).Trim
-
-        Return resultado
+        Return Ejecutar_AfectacionDevuelveString(MenuTextReader3.ReadMenuText(757872474, 596149095, 1868961832) + CStr(PIN), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(1389233269, 596149099, 1868961972)).Trim
     End Function
 
     Private Function obtenerTipoPeriodo(TipoPeriodo As String) As Integer
@@ -375,8 +370,7 @@ Public Class ImportacionFaltas
 
     Private Function obtenerValorEmpresa() As Integer
 
-        Dim resultado As Integer = Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1553977409, 596152375, 1868961832) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(514265231, 596152413, 1868961942), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(317665045, 596152385, 1868961972), True)
-        Return resultado
+        Return Ejecutar_Afectacion(MenuTextReader3.ReadMenuText(1553977409, 596152375, 1868961832) + CStr(intIdEmpresa) + MenuTextReader3.ReadMenuText(514265231, 596152413, 1868961942), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, MenuTextReader3.ReadMenuText(317665045, 596152385, 1868961972), True)
 
     End Function
 
@@ -414,8 +408,7 @@ Public Class ImportacionFaltas
         Dim FechaLeida As DateTime = DateTime.ParseExact(fecha, MenuTextReader3.ReadMenuText(103692293, 596153363, 1868961956), System.Globalization.CultureInfo.InvariantCulture)
 
         ' Format the date using the custom format string
-        Dim formattedDate As String = FechaLeida.ToString(MenuTextReader3.ReadMenuText(788658635, 596153351, 1868961956))
-        Return formattedDate
+        Return FechaLeida.ToString(MenuTextReader3.ReadMenuText(788658635, 596153351, 1868961956))
 
     End Function
 

@@ -383,20 +383,17 @@ Public Class ImportacionPermisos
 
     Private Function Obtener_id_Empleado(codEmpleado As String, idEmpresa As Integer) As Integer
 
-        Dim Id As Integer = Ejecutar_Afectacion(ResourceStringDecoder92.Decode(745011937, 2033143584, 2105385664) & codEmpleado & ResourceStringDecoder92.Decode(688923823, 2033143798, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(268854054, 2033143786, 2105385576), True)
-        Return Id
+        Return Ejecutar_Afectacion(ResourceStringDecoder92.Decode(745011937, 2033143584, 2105385664) & codEmpleado & ResourceStringDecoder92.Decode(688923823, 2033143798, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(268854054, 2033143786, 2105385576), True)
 
     End Function
 
     Private Function Obtener_idBloqueo(idEmpleado As String, idEmpresa As Integer) As Integer
-        Dim idBloqueo As Integer = Ejecutar_Afectacion(ResourceStringDecoder92.Decode(1744449153, 2033143306, 2105385666) & idEmpleado & ResourceStringDecoder92.Decode(1257568731, 2033143504, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(1928604187, 2033143508, 2105385576), True)
-        Return idBloqueo
+        Return Ejecutar_Afectacion(ResourceStringDecoder92.Decode(1744449153, 2033143306, 2105385666) & idEmpleado & ResourceStringDecoder92.Decode(1257568731, 2033143504, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(1928604187, 2033143508, 2105385576), True)
 
     End Function
 
     Private Function Obtener_Goce_Empleado(idEmpleado As String, idEmpresa As Integer) As String
-        Dim Goce As String = Ejecutar_AfectacionDevuelveString(ResourceStringDecoder92.Decode(1424636590, 2033140210, 2105385644) & idEmpleado & ResourceStringDecoder92.Decode(749334690, 2033140152, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(55657892, 2033140156, 2105385576))
-        Return Goce
+        Return Ejecutar_AfectacionDevuelveString(ResourceStringDecoder92.Decode(1424636590, 2033140210, 2105385644) & idEmpleado & ResourceStringDecoder92.Decode(749334690, 2033140152, 2105385562) & idEmpresa, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder92.Decode(55657892, 2033140156, 2105385576))
 
     End Function
 

@@ -400,8 +400,7 @@ Public Class TCC_FuncionesGenerales_V1
                     .Where(Function(e) e.serieId = Api_Resources.model_TCSerie_Dto.id) _
                     .ToList()
 
-                Dim dtDatos = toDatatable(empFiltro)
-                Return dtDatos
+                Return toDatatable(empFiltro)
 
             Case Else
                 Return Nothing
