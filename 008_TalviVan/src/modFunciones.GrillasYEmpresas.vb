@@ -39,13 +39,13 @@ Partial Module modFunciones
 
     Public Sub ColorearGRILLA(ByVal pDGV As DataGridView, ByVal pColorImpar As Color, ByVal pColorPar As Color)
 
-        Dim loO As Object
+        Dim loFila As Object
 
-        For Each loO In pDGV.Rows
-            If loO.Index Mod 2 = 0 Then
-                pDGV.Rows(loO.Index).DefaultCellStyle.BackColor = pColorImpar
+        For Each loFila In pDGV.Rows
+            If loFila.Index Mod 2 = 0 Then
+                pDGV.Rows(loFila.Index).DefaultCellStyle.BackColor = pColorImpar
             Else
-                pDGV.Rows(loO.Index).DefaultCellStyle.BackColor = pColorPar
+                pDGV.Rows(loFila.Index).DefaultCellStyle.BackColor = pColorPar
             End If
         Next
 
