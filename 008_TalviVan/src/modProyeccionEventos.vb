@@ -6,7 +6,7 @@ Module modProyeccionEventos
     ''' InsertarProyeccion must not run before it, and concurrent calls with different catalogs
     ''' would overwrite each other's value.
     ''' </summary>
-    Dim opp As DataTable
+    Dim dtCatalogoEventos As DataTable
     ''' <summary>
     ''' Mediante los parametros ingresados verifica si un empleado por horario debe de checar entradas y salidas dentro de alguna tolerancia a un evento
     ''' </summary>
@@ -18,9 +18,9 @@ Module modProyeccionEventos
     Public Function VerificarProyeccion(ByVal pForm As Form, p_Empleados As DataTable, p_Turnos As DataTable, p_Ajustes As DataTable, p_CatalogoEventos As DataTable, Optional strTipoHorario As String = "NORMAL") As DataTable
         ' Only NORMAL, ENTRADA SALIDA and NOCTURNO produce windows; any other strTipoHorario
         ' returns an empty table.
-        opp = p_CatalogoEventos
+        dtCatalogoEventos = p_CatalogoEventos
         Dim dt_ProyeccionDeEventos As New DataTable
-        Dim bit As String = String.Empty
+        Dim detalleBitacora As String = String.Empty
         Try
             dt_ProyeccionDeEventos = modProyeccionEventos.CrearEstructura_tbProyeccionDeEventos
             For Each row_Turno In p_Turnos.Rows
@@ -326,7 +326,7 @@ Module modProyeccionEventos
                 ' end column). Each employee's windows are therefore walked from the latest end to
                 ' the earliest.
                 Dim dv_ProyeccionEventos As New DataView(dt_ProyeccionDeEventos, "", gl_key_idEmpleadoRegistrado & ", " & gl_key_FechaHoraTermina & " Desc", DataViewRowState.CurrentRows)
-                Dim Counter_RDC As Integer = 1
+                Dim idPerfilRotativoActual As Integer = 1
 
                 Dim i_fechaUltimoEvento As DateTime
                 For Each row_Emp In p_Empleados.Rows
@@ -343,11 +343,11 @@ Module modProyeccionEventos
                         ' it changes, the running latest time resets, so overlaps are only
                         ' detected between windows of the same group. NORMAL and ENTRADA SALIDA
                         ' always pass 1; only NOCTURNO passes the turno's
-                        ' PerfilRotativo_idHorarioMaestro. Counter_RDC is not reset between
+                        ' PerfilRotativo_idHorarioMaestro. idPerfilRotativoActual is not reset between
                         ' employees; the per-employee reset above covers that.
-                        If Counter_RDC <> row(gl_key_PerfilRotativo_idHorarioMaestro) Then
+                        If idPerfilRotativoActual <> row(gl_key_PerfilRotativo_idHorarioMaestro) Then
                             i_fechaUltimoEvento = CDate("1990-01-01")
-                            Counter_RDC = row(gl_key_PerfilRotativo_idHorarioMaestro)
+                            idPerfilRotativoActual = row(gl_key_PerfilRotativo_idHorarioMaestro)
                         End If
                         ' Reset for each row, so only this row's own comparisons decide whether it
                         ' is logged.
@@ -377,27 +377,27 @@ Module modProyeccionEventos
                         If byExisteIncidenciaDuplicidad = True Then
                             If row_Evento_AnteriorIdEmpleado <> row_Emp(gl_key_idEmpleadoRegistrado) Then
                                 row_Evento_AnteriorIdEmpleado = row_Emp(gl_key_idEmpleadoRegistrado)
-                                bit += vbNewLine & row_Emp(gl_key_IdDeEmpleado) & ":" & Space(5) & "Posible Duplicidad en eventos" & vbNewLine
+                                detalleBitacora += vbNewLine & row_Emp(gl_key_IdDeEmpleado) & ":" & Space(5) & "Posible Duplicidad en eventos" & vbNewLine
                             End If
                             ' Day names are padded to a fixed 10 characters so the columns line
                             ' up. The _str values are parsed back with CDate, so their format must
                             ' stay readable by CDate in the current culture.
-                            bit += Space(10) & row(gl_key_Evento) & ":" & "  " & Left(row(gl_key_NombreDeDia) & " " & Space(10), 10) & " " & Format(CDate(row(gl_key_FechaHoraInicia_str)), gl_FormatFechaHoraSegundos_yyyy_mm_dd_HH_nn_ss) & "   " & Left(row(gl_key_NombreDeDiaTermina) & " " & Space(10), 10) & " " & Format(CDate(row(gl_key_FechaHoraTermina_str)), gl_FormatFechaHoraSegundos_yyyy_mm_dd_HH_nn_ss) & vbNewLine
+                            detalleBitacora += Space(10) & row(gl_key_Evento) & ":" & "  " & Left(row(gl_key_NombreDeDia) & " " & Space(10), 10) & " " & Format(CDate(row(gl_key_FechaHoraInicia_str)), gl_FormatFechaHoraSegundos_yyyy_mm_dd_HH_nn_ss) & "   " & Left(row(gl_key_NombreDeDiaTermina) & " " & Space(10), 10) & " " & Format(CDate(row(gl_key_FechaHoraTermina_str)), gl_FormatFechaHoraSegundos_yyyy_mm_dd_HH_nn_ss) & vbNewLine
                         End If
 
                     Next
                 Next
 
                 ' The log is shown only when at least one row was flagged.
-                If Len(bit) > 0 Then
-                    Dim bitacora1 As String = "Situación de intervalos;"
-                    bitacora1 &= vbNewLine & "Total de empleados: "
-                    bitacora1 &= New DataView(dt_ProyeccionDeEventos, "", gl_key_idEmpleadoRegistrado & " desc", DataViewRowState.CurrentRows).Count.ToString()
-                    bitacora1 &= vbNewLine & vbNewLine & vbNewLine
-                    bitacora1 &= "Descripción del resultado: "
-                    bitacora1 &= "(Se detectaron empelados con eventos en intervalos no concurrentes, Favor de revisar)"
-                    bitacora1 &= vbNewLine & vbNewLine
-                    modZK_Funciones.LanzarBitacora(pForm, bitacora1 & bit, "Verificador de intervalos de empleados")
+                If Len(detalleBitacora) > 0 Then
+                    Dim encabezadoBitacora As String = "Situación de intervalos;"
+                    encabezadoBitacora &= vbNewLine & "Total de empleados: "
+                    encabezadoBitacora &= New DataView(dt_ProyeccionDeEventos, "", gl_key_idEmpleadoRegistrado & " desc", DataViewRowState.CurrentRows).Count.ToString()
+                    encabezadoBitacora &= vbNewLine & vbNewLine & vbNewLine
+                    encabezadoBitacora &= "Descripción del resultado: "
+                    encabezadoBitacora &= "(Se detectaron empelados con eventos en intervalos no concurrentes, Favor de revisar)"
+                    encabezadoBitacora &= vbNewLine & vbNewLine
+                    modZK_Funciones.LanzarBitacora(pForm, encabezadoBitacora & detalleBitacora, "Verificador de intervalos de empleados")
 
                 End If
             End If
@@ -480,9 +480,9 @@ Module modProyeccionEventos
         ' match, the lowest Id_Evento wins. No match makes Item(0) throw, which
         ' VerificarProyeccion catches before emptying the whole projection.
         If pEvento <> gl_NombreDetipoDeEvento_Proxima Then
-            Dim dT_RRR As New DataView(opp, gl_key_Evento & "='" & pEvento & "'", "Id_Evento", DataViewRowState.CurrentRows)
-            idEvento = dT_RRR.Item(0).Item(gl_key_Id_Evento)
-            descripEvento = dT_RRR.Item(0).Item(gl_key_Descripcion).ToString.Trim
+            Dim dvEvento As New DataView(dtCatalogoEventos, gl_key_Evento & "='" & pEvento & "'", "Id_Evento", DataViewRowState.CurrentRows)
+            idEvento = dvEvento.Item(0).Item(gl_key_Id_Evento)
+            descripEvento = dvEvento.Item(0).Item(gl_key_Descripcion).ToString.Trim
         Else
             ' Proxima is not looked up in the catalog: it gets the fixed id 4 and its own name as
             ' description.
