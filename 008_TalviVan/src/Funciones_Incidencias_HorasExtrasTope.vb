@@ -88,7 +88,7 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
                     AcumuladoTemp = 0
                 End If
 
-                Dim p As String
+                Dim strTipoInsercion As String
 
                 ' Rows with a zero quantity do not count toward the three-row limit.
                 If Me.cantidadHorasextras <> 0 Then
@@ -102,13 +102,13 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
                         ' The limits always come from the first configuration row for this PIN,
                         ' whatever row is being processed. Cantidad and AcumuladoTemp come back
                         ' updated by reference.
-                        p = InsertarEnBase(AcumuladoTemp, drEmpleadoConfig(0), ConvertirHorasEnMinutos(TopeHorasExtrasSemana), Cantidad, HorasExtrasDelColaborador, strIncidenciaExcedentesP, 0, ResourceStringDecoder3.DecodeResource(172724008, 1626080093, 1464628009))
+                        strTipoInsercion = InsertarEnBase(AcumuladoTemp, drEmpleadoConfig(0), ConvertirHorasEnMinutos(TopeHorasExtrasSemana), Cantidad, HorasExtrasDelColaborador, strIncidenciaExcedentesP, 0, ResourceStringDecoder3.DecodeResource(172724008, 1626080093, 1464628009))
                         ' This total is per row; it is reset to zero after every row.
                         AcumuladoTempSemanas = AcumuladoTempSemanas + Cantidad
                         ' UbicarHHenFechaDisponible also stores the chosen date, and the
                         ' complement and remainder below reuse it. This call must run before them
                         ' so they land on the same date.
-                        InsertarIncidenciaGenerada(PIN, CInt(drMaximos(0)("IdIncidenciaHorasSinPrimas")), UbicarHHenFechaDisponible(PIN, CStr(CDate(drEmpleadoConfiguracionRow("Fecha"))), CBool(IIf(AcumuladoTemp <= ConvertirHorasEnMinutos(TopeHorasExtrasSemana), True, False)), ResourceStringDecoder3.DecodeResource(1512833043, 1626080135, 1464628009)), ConvertirMinutosEnHoras(Cantidad), p, ResourceStringDecoder3.DecodeResource(891913798, 1626080137, 1464628011), ResourceStringDecoder3.DecodeResource(1207769678, 1626080141, 1464628013), ResourceStringDecoder3.DecodeResource(956700449, 1626080465, 1464627821) & CStr(TopeHorasExtrasSemana) & ResourceStringDecoder3.DecodeResource(1414814119, 1626080495, 1464628023) & CStr(TopeHorasExtrasDia), 0)
+                        InsertarIncidenciaGenerada(PIN, CInt(drMaximos(0)("IdIncidenciaHorasSinPrimas")), UbicarHHenFechaDisponible(PIN, CStr(CDate(drEmpleadoConfiguracionRow("Fecha"))), CBool(IIf(AcumuladoTemp <= ConvertirHorasEnMinutos(TopeHorasExtrasSemana), True, False)), ResourceStringDecoder3.DecodeResource(1512833043, 1626080135, 1464628009)), ConvertirMinutosEnHoras(Cantidad), strTipoInsercion, ResourceStringDecoder3.DecodeResource(891913798, 1626080137, 1464628011), ResourceStringDecoder3.DecodeResource(1207769678, 1626080141, 1464628013), ResourceStringDecoder3.DecodeResource(956700449, 1626080465, 1464627821) & CStr(TopeHorasExtrasSemana) & ResourceStringDecoder3.DecodeResource(1414814119, 1626080495, 1464628023) & CStr(TopeHorasExtrasDia), 0)
 
                         If AcumuladoTempSemanas < Me.cantidadHorasextras Then
                             If AcumuladoTempSemanas < ConvertirHorasEnMinutos(TopeHorasExtrasSemana) Then
@@ -119,9 +119,9 @@ Partial Public Class Funciones_Incidencias_HorasExtrasTope
                                 AcumuladoTemp = AcumuladoTemp + Cantidad
                                 ' The complement can come back smaller, capped at the row's own
                                 ' quantity, and the running total adds the adjusted value.
-                                p = InsertarEnBaseComplemento(AcumuladoTemp, drEmpleadoConfig(0), ConvertirHorasEnMinutos(TopeHorasExtrasSemana), Cantidad, HorasExtrasDelColaborador, strIncidenciaExcedentesP)
+                                strTipoInsercion = InsertarEnBaseComplemento(AcumuladoTemp, drEmpleadoConfig(0), ConvertirHorasEnMinutos(TopeHorasExtrasSemana), Cantidad, HorasExtrasDelColaborador, strIncidenciaExcedentesP)
                                 AcumuladoTempSemanas = AcumuladoTempSemanas + Cantidad
-                                InsertarIncidenciaGenerada(PIN, CInt(drMaximos(0)("IdIncidenciaHorasSinPrimas")), CStr(ultimaInsercionIncidenciaGenerada), ConvertirMinutosEnHoras(Cantidad), p, ResourceStringDecoder3.DecodeResource(1121967182, 1626080529, 1464628011), ResourceStringDecoder3.DecodeResource(810666598, 1626080533, 1464628013), ResourceStringDecoder3.DecodeResource(1037609514, 1626080857, 1464627821) & CStr(TopeHorasExtrasSemana) & ResourceStringDecoder3.DecodeResource(849985063, 1626080887, 1464628023) & CStr(TopeHorasExtrasDia), 0)
+                                InsertarIncidenciaGenerada(PIN, CInt(drMaximos(0)("IdIncidenciaHorasSinPrimas")), CStr(ultimaInsercionIncidenciaGenerada), ConvertirMinutosEnHoras(Cantidad), strTipoInsercion, ResourceStringDecoder3.DecodeResource(1121967182, 1626080529, 1464628011), ResourceStringDecoder3.DecodeResource(810666598, 1626080533, 1464628013), ResourceStringDecoder3.DecodeResource(1037609514, 1626080857, 1464627821) & CStr(TopeHorasExtrasSemana) & ResourceStringDecoder3.DecodeResource(849985063, 1626080887, 1464628023) & CStr(TopeHorasExtrasDia), 0)
                             End If
 
                             If AcumuladoTempSemanas < Me.cantidadHorasextras Then
