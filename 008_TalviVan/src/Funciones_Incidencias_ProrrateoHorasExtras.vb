@@ -15,7 +15,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
     Dim LblIdPeriodoT As String, LblTipoPeriodoT As String, LblEjercicioT As String, LblNumeroPeriodoT As String, LblPeriodoLargoT As String, intDiasDesfaseDelPeriodoEnInterfaz As Integer
     Dim dtMaxFechaTiempoTriple As Object
     Dim intCantidad As Integer
-    Dim intMax0 As Object
+    Dim intTotalDelPeriodo As Object
 
     ''' <summary>
     ''' The arguments are copied into fields because the helper methods read them from there. Hour
@@ -62,7 +62,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
             ' revisarIncidenciasPorGrupoR reads this field as the period total, so it must be set
             ' before the loop calls that helper. If no HorasExtras rows match PIN, Compute returns
             ' DBNull and the Integer assignment above throws, which ends in the Catch.
-            intMax0 = drSumatoria
+            intTotalDelPeriodo = drSumatoria
             ' Until a free date is located, the inserts for this employee start from the first
             ' row's date.
             If drConfiguraciones.Length > 0 Then dtMaxFechaTiempoTriple = Format(CDate(drConfiguraciones(0)("Fecha")), "yyyy-MM-dd")
@@ -208,7 +208,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
     End Function
     ''' <summary>
     ''' This overload caps each step by the daily maximum, by what remains up to pCantidadTotal and
-    ''' by the period total held in intMax0. It updates pAcumuladoTemp and pCantidad by reference.
+    ''' by the period total held in intTotalDelPeriodo. It updates pAcumuladoTemp and pCantidad by reference.
     ''' Because strIncidencia is never reassigned, it returns only "HE1" or "HE1 Sobre HE1".
     ''' </summary>
     Private Function revisarIncidenciasPorGrupoR(ByRef pAcumuladoTemp As Integer, pDataRow As DataRow, ByVal pMaximoHorasExtrasEnUnDia As Integer, ByRef pCantidad As Integer, pCantidadTotal As Integer, strIncidenciaExcedentes As String, Optional Acumulados As Integer = 0, Optional tipoHE As String = "") As String
@@ -226,18 +226,18 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
         ' throws. And binds tighter than Or, so a zero accumulator enters this band whatever its
         ' bounds are, but the positive-difference test still applies.
         If pDataRow(XorResourceReader.ReadXorResource(602527348, 851644201, 1772273990)) - pDataRow(XorResourceReader.ReadXorResource(1986075698, 851644219, 1772273996)) > 0 And (pAcumuladoTemp >= pDataRow(XorResourceReader.ReadXorResource(828811158, 851644237, 1772273996)) And pAcumuladoTemp <= pDataRow(XorResourceReader.ReadXorResource(1043514369, 851644245, 1772273990)) Or pAcumuladoTemp = 0) Then  '-- Si la cantidad de horas es mayor a cero se procesa la informacion con respecto a los limites de las incidencias para saber qun incidencia puede ser procesada
-            ' Once the slice would pass the period total in intMax0, only the remainder up to that
+            ' Once the slice would pass the period total in intTotalDelPeriodo, only the remainder up to that
             ' total is taken. A total of 600 with 570 accumulated gives 30.
-            If intCantidadDeHorasExtras > intMax0 - pAcumuladoTemp Then
+            If intCantidadDeHorasExtras > intTotalDelPeriodo - pAcumuladoTemp Then
                 ' The "Sobre" marker is returned only when the accumulator sits exactly on this
                 ' row's boundary value. Elsewhere the capped slice is plain "HE1".
                 If pAcumuladoTemp = pDataRow(XorResourceReader.ReadXorResource(1560259518, 851644285, 1772273990)) Then
-                    pCantidad = intMax0 - pAcumuladoTemp
-                    pAcumuladoTemp += intMax0 - pAcumuladoTemp
+                    pCantidad = intTotalDelPeriodo - pAcumuladoTemp
+                    pAcumuladoTemp += intTotalDelPeriodo - pAcumuladoTemp
                     Return strIncidencia & " Sobre " & strIncidencia
                 Else
-                    pCantidad = intMax0 - pAcumuladoTemp
-                    pAcumuladoTemp += intMax0 - pAcumuladoTemp
+                    pCantidad = intTotalDelPeriodo - pAcumuladoTemp
+                    pAcumuladoTemp += intTotalDelPeriodo - pAcumuladoTemp
                     Return strIncidencia
                 End If
             ElseIf pAcumuladoTemp = pDataRow(XorResourceReader.ReadXorResource(1262104603, 851643537, 1772273990)) Then
@@ -261,14 +261,14 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                 Return strIncidencia & " Sobre " & strIncidencia
             End If
         ElseIf pDataRow(XorResourceReader.ReadXorResource(667925423, 851643443, 1772273990)) - pDataRow(XorResourceReader.ReadXorResource(2119645883, 851643461, 1772273996)) > 0 And (pAcumuladoTemp >= pDataRow(XorResourceReader.ReadXorResource(1280542130, 851643479, 1772273996)) And pAcumuladoTemp <= pDataRow(XorResourceReader.ReadXorResource(506775480, 851643519, 1772273990)) Or pAcumuladoTemp = 0) Then
-            If intCantidadDeHorasExtras > intMax0 - pAcumuladoTemp Then
+            If intCantidadDeHorasExtras > intTotalDelPeriodo - pAcumuladoTemp Then
                 If pAcumuladoTemp = pDataRow(XorResourceReader.ReadXorResource(1969297449, 851643783, 1772273990)) Then
-                    pCantidad = intMax0 - pAcumuladoTemp
-                    pAcumuladoTemp += intMax0 - pAcumuladoTemp
+                    pCantidad = intTotalDelPeriodo - pAcumuladoTemp
+                    pAcumuladoTemp += intTotalDelPeriodo - pAcumuladoTemp
                     Return strIncidencia & " Sobre " & strIncidencia
                 Else
-                    pCantidad = intMax0 - pAcumuladoTemp
-                    pAcumuladoTemp += intMax0 - pAcumuladoTemp
+                    pCantidad = intTotalDelPeriodo - pAcumuladoTemp
+                    pAcumuladoTemp += intTotalDelPeriodo - pAcumuladoTemp
                     Return strIncidencia
                 End If
             ElseIf pAcumuladoTemp = pDataRow(XorResourceReader.ReadXorResource(940819616, 851643835, 1772273990)) Then
@@ -292,9 +292,9 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                 Return strIncidencia & " Sobre " & strIncidencia
             End If
         ElseIf pDataRow(XorResourceReader.ReadXorResource(1002807581, 851643741, 1772273990)) - pDataRow(XorResourceReader.ReadXorResource(2102074118, 851643759, 1772273996)) > 0 And (pAcumuladoTemp >= pDataRow(XorResourceReader.ReadXorResource(362802423, 851643761, 1772273996)) And pAcumuladoTemp < pDataRow(XorResourceReader.ReadXorResource(393788114, 851640985, 1772273990)) Or pAcumuladoTemp = 0) Then
-            If intCantidadDeHorasExtras > intMax0 - pAcumuladoTemp Then
-                pCantidad = intMax0 - pAcumuladoTemp
-                pAcumuladoTemp += intMax0 - pAcumuladoTemp
+            If intCantidadDeHorasExtras > intTotalDelPeriodo - pAcumuladoTemp Then
+                pCantidad = intTotalDelPeriodo - pAcumuladoTemp
+                pAcumuladoTemp += intTotalDelPeriodo - pAcumuladoTemp
                 Return strIncidencia & " Sobre " & strIncidencia
             Else
                 If pMaximoHorasExtrasEnUnDia > pDataRow(XorResourceReader.ReadXorResource(95857916, 851640999, 1772273990)) Then
@@ -335,7 +335,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
         Dim dtFechaAgregada As Date = CDate(pFecha)
         Dim dr() As DataRow, drAgregar As DataRow
         Dim blnFechaEncontrada As Boolean = False, blnFechaEncontradaTiempoExtra As Boolean = False
-        Dim dtcerodoble22 As Date = "#1/1/2001#"
+        Dim dtPrimeraFechaDT01 As Date = "#1/1/2001#"
         Dim blnDioLaVuelta As Boolean = False
         ' This stays True unless the search wraps all the way round to pFecha without finding a
         ' free date.
@@ -356,8 +356,8 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                         blnFechaEncontrada = True
                         Exit For
                     ElseIf drAgregar("IdConcepto") = "DT01" And drAgregar("Capturada") = XorResourceReader.ReadXorResource(1042883807, 851644361, 1772274010) Then
-                        If dtcerodoble22 = CDate(XorResourceReader.ReadXorResource(810525083, 851644381, 1772273994)) Then
-                            dtcerodoble22 = dtFechaAgregada
+                        If dtPrimeraFechaDT01 = CDate(XorResourceReader.ReadXorResource(810525083, 851644381, 1772273994)) Then
+                            dtPrimeraFechaDT01 = dtFechaAgregada
                         End If
                         ' A DT01 day is skipped like an HE1 day only when pCabe is False and
                         ' pTipoHE is "DT01". Otherwise the remaining rows are still checked for a
@@ -379,10 +379,10 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                         blnDioLaVuelta = True
                     End If
                     ' Arriving back at or past the starting date after wrapping means every day was
-                    ' taken. The fallback is dtcerodoble22, which holds the first DT01 date when one
+                    ' taken. The fallback is dtPrimeraFechaDT01, which holds the first DT01 date when one
                     ' was recorded.
                     If blnDioLaVuelta And dtFechaAgregada >= CDate(pFecha).Date Then
-                        strFecha = Format(dtcerodoble22, "yyyy-MM-dd")
+                        strFecha = Format(dtPrimeraFechaDT01, "yyyy-MM-dd")
                         blnExcedentes = False
                         Exit While
                     End If
