@@ -23,10 +23,10 @@ Module modConfiguracion
             ' refresh.
             If pSistema = ini_Ad.NombreDelSistemaChecador Then
 
-                ' vAjCol is captured once, before the Select, and serves as the last index for the
+                ' vUltimaColumna is captured once, before the Select, and serves as the last index for the
                 ' hide-all loops. With no columns it is -1 and those loops run zero times. No
                 ' branch adds or removes columns, so it stays equal to ColumnCount - 1 throughout.
-                Dim vAjCol As Integer = pDgv.ColumnCount - 1
+                Dim vUltimaColumna As Integer = pDgv.ColumnCount - 1
 
                 ' The key is upper-cased with String.ToUpper, which uses the current culture, and
                 ' is compared with each Case label in turn. Labels are evaluated top to bottom
@@ -41,7 +41,7 @@ Module modConfiguracion
                         ' Hiding every column first makes the result independent of what binding
                         ' or an earlier call left visible. Only the columns switched on below will
                         ' show, so the Visible = True lines must come after this loop.
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -79,7 +79,7 @@ Module modConfiguracion
 
                     Case "RETRASOS"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -101,7 +101,7 @@ Module modConfiguracion
                     ' the layout at that line and sends the error to the handler.
                     Case ResourceStringLoaderSix.DecodeString(408332789, 1721561248, 2006884055)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -125,7 +125,7 @@ Module modConfiguracion
 
                     Case "ASISTENCIA"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -144,7 +144,7 @@ Module modConfiguracion
                     ' the last column.
                     Case ResourceStringLoaderSix.DecodeString(736541299, 1721561326, 2006884057)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -163,7 +163,7 @@ Module modConfiguracion
 
                     Case "REGISTRO_MANTA"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -184,7 +184,7 @@ Module modConfiguracion
                     ' Three fixed widths, 50 + 100 + 100 = 250, independent of the grid's width.
                     Case ResourceStringLoaderSix.DecodeString(1433278524, 1721561900, 2006884075)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -197,7 +197,7 @@ Module modConfiguracion
 
                     Case "WHSE"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -208,7 +208,7 @@ Module modConfiguracion
 
                     Case "CUDE"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -224,7 +224,7 @@ Module modConfiguracion
                     ' column order, which this branch does not touch.
                     Case ResourceStringLoaderSix.DecodeString(776849128, 1721561972, 2006884085)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -236,7 +236,7 @@ Module modConfiguracion
                     ' Again 55 and 170. The order on screen is left as the grid has it.
                     Case ResourceStringLoaderSix.DecodeString(362118241, 1721561934, 2006884065)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -247,7 +247,7 @@ Module modConfiguracion
 
                     Case "REG"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -263,7 +263,7 @@ Module modConfiguracion
 
                     Case "TRI"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -272,7 +272,7 @@ Module modConfiguracion
 
                     Case "BONO"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -291,7 +291,7 @@ Module modConfiguracion
                     ' 920.
                     Case ResourceStringLoaderSix.DecodeString(1170777325, 1721562012, 2006884075)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -314,7 +314,7 @@ Module modConfiguracion
 
                     Case "MONE"
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -342,7 +342,7 @@ Module modConfiguracion
                     ' The six fixed widths add up to 30 + 70 + 195 + 100 + 195 + 50 = 640.
                     Case ResourceStringLoaderSix.DecodeString(867653406, 1721562050, 2006884075)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -361,7 +361,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(41585623, 1721561654, 2006884047)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -382,7 +382,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(1975318935, 1721561706, 2006884047)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -404,7 +404,7 @@ Module modConfiguracion
                     ' The five fixed widths add up to 60 + 210 + 50 + 350 + 180 = 850.
                     Case ResourceStringLoaderSix.DecodeString(1446275883, 1721561728, 2006884013)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -421,7 +421,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(652777703, 1721561744, 2006884075)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -471,7 +471,7 @@ Module modConfiguracion
                     ' keep whatever width they already had.
                     Case ResourceStringLoaderSix.DecodeString(417929023, 1721561814, 2006884045)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -488,7 +488,7 @@ Module modConfiguracion
                     ' Two fixed widths, 125 + 200 = 325.
                     Case ResourceStringLoaderSix.DecodeString(635501135, 1721564436, 2006884037)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -506,7 +506,7 @@ Module modConfiguracion
                     ' The three fixed widths add up to 650 + 100 + 40 = 790.
                     Case ResourceStringLoaderSix.DecodeString(411596769, 1721564546, 2006884069)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -578,7 +578,7 @@ Module modConfiguracion
                     ' style.
                     Case ResourceStringLoaderSix.DecodeString(1136642572, 1721564190, 2006884027)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -611,7 +611,7 @@ Module modConfiguracion
                     ' Eight columns at 55 each make 440 pixels.
                     Case ResourceStringLoaderSix.DecodeString(612024240, 1721564238, 2006884043)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -634,7 +634,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(1659155295, 1721564302, 2006884027)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -656,7 +656,7 @@ Module modConfiguracion
                     ' 695.
                     Case ResourceStringLoaderSix.DecodeString(1001673682, 1721564378, 2006884023)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -698,7 +698,7 @@ Module modConfiguracion
                     ' The five fixed widths add up to 20 + 82 + 281 + 82 + 41 = 506.
                     Case ResourceStringLoaderSix.DecodeString(97406861, 1721565042, 2006884065)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -715,7 +715,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(1265566175, 1721565004, 2006884065)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -729,7 +729,7 @@ Module modConfiguracion
                     ' The seven widths add up to 41 + 5 × 83 + 42 = 498.
                     Case ResourceStringLoaderSix.DecodeString(619796867, 1721565016, 2006884087)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -751,7 +751,7 @@ Module modConfiguracion
                     ' Three fixed widths, 85 + 91 + 154 = 330.
                     Case ResourceStringLoaderSix.DecodeString(394584445, 1721565104, 2006884067)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -765,7 +765,7 @@ Module modConfiguracion
                     ' Three fixed widths, 370 + 69 + 89 = 528.
                     Case ResourceStringLoaderSix.DecodeString(1746052032, 1721565082, 2006884049)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -781,7 +781,7 @@ Module modConfiguracion
                     ' provides and header clicks have no effect.
                     Case ResourceStringLoaderSix.DecodeString(382250334, 1721565176, 2006884069)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -807,7 +807,7 @@ Module modConfiguracion
                     ' The six fixed widths add up to 20 + 109 + 198 + 52 + 52 + 302 = 733.
                     Case ResourceStringLoaderSix.DecodeString(1870172990, 1721565128, 2006884075)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -826,7 +826,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(2057895511, 1721564710, 2006884069)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -842,7 +842,7 @@ Module modConfiguracion
                     ' The four fixed widths add up to 20 + 150 + 255 + 180 = 605.
                     Case ResourceStringLoaderSix.DecodeString(1608562218, 1721564678, 2006884059)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -857,7 +857,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(182157232, 1721564698, 2006884079)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -872,7 +872,7 @@ Module modConfiguracion
                     ' The four fixed widths add up to 45 + 210 + 45 + 120 = 420.
                     Case ResourceStringLoaderSix.DecodeString(777153603, 1721564750, 2006884047)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -888,7 +888,7 @@ Module modConfiguracion
                     ' Three fixed widths, 45 + 210 + 45 = 300.
                     Case ResourceStringLoaderSix.DecodeString(711656056, 1721564848, 2006884057)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -918,7 +918,7 @@ Module modConfiguracion
                     ' The four widths add up to 52 + 222 + 67 + 188 = 529.
                     Case ResourceStringLoaderSix.DecodeString(184878361, 1721564884, 2006884039)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -935,7 +935,7 @@ Module modConfiguracion
                     ' below.
                     Case ResourceStringLoaderSix.DecodeString(5432108, 1721563418, 2006884029)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -958,7 +958,7 @@ Module modConfiguracion
                     ' The five widths add up to 52 + 52 + 222 + 67 + 188 = 581.
                     Case ResourceStringLoaderSix.DecodeString(1698134941, 1721563482, 2006884027)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -975,7 +975,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(1415768372, 1721563620, 2006884017)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -997,7 +997,7 @@ Module modConfiguracion
                     ' The four widths add up to 52 + 52 + 67 + 188 = 359.
                     Case ResourceStringLoaderSix.DecodeString(154501464, 1721563188, 2006884011)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1012,7 +1012,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(153960015, 1721563214, 2006884001)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1032,7 +1032,7 @@ Module modConfiguracion
                     ' Three widths, 52 + 67 + 188 = 307.
                     Case ResourceStringLoaderSix.DecodeString(1986228038, 1721563294, 2006884011)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1046,7 +1046,7 @@ Module modConfiguracion
                     ' The five widths add up to 52 + 222 + 52 + 222 + 188 = 736.
                     Case ResourceStringLoaderSix.DecodeString(824386794, 1721563350, 2006884035)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1064,7 +1064,7 @@ Module modConfiguracion
                     ' The six widths add up to 45 + 195 + 50 + 140 + 252 + 154 = 836.
                     Case ResourceStringLoaderSix.DecodeString(1001437896, 1721563948, 2006884077)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1084,7 +1084,7 @@ Module modConfiguracion
                     ' These six widths also total 836: 60 + 230 + 140 + 52 + 200 + 154.
                     Case ResourceStringLoaderSix.DecodeString(1754066918, 1721563922, 2006884061)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1104,7 +1104,7 @@ Module modConfiguracion
                     ' These seven widths also come to 836: 45 + 195 + 50 + 140 + 52 + 200 + 154.
                     Case ResourceStringLoaderSix.DecodeString(1740816459, 1721564068, 2006884009)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1127,7 +1127,7 @@ Module modConfiguracion
                     ' they already had.
                     Case ResourceStringLoaderSix.DecodeString(989687250, 1721564056, 2006884047)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1148,7 +1148,7 @@ Module modConfiguracion
                     ' Three fixed widths, 55 + 235 + 42 = 332.
                     Case ResourceStringLoaderSix.DecodeString(2105417478, 1721564154, 2006884057)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1162,7 +1162,7 @@ Module modConfiguracion
                     ' Three fixed widths, 410 + 85 + 85 = 580.
                     Case ResourceStringLoaderSix.DecodeString(1303798927, 1721564110, 2006884079)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1176,7 +1176,7 @@ Module modConfiguracion
                     ' Three fixed widths, 55 + 255 + 55 = 365.
                     Case ResourceStringLoaderSix.DecodeString(460188200, 1721563702, 2006884051)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1189,7 +1189,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(2085528076, 1721563718, 2006884011)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1222,7 +1222,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(238649384, 1721563832, 2006884041)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1241,7 +1241,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(329385839, 1721563882, 2006884041)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1258,7 +1258,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(493005815, 1721563854, 2006884063)
 
-                        For i = 0 To vAjCol
+                        For i = 0 To vUltimaColumna
                             pDgv.Columns(i).Visible = False
                         Next
 
@@ -1271,7 +1271,7 @@ Module modConfiguracion
 
                     Case ResourceStringLoaderSix.DecodeString(1941229834, 1721563866, 2006884087)
 
-                        ' Writing ColumnCount - 1 here gives the same bound as vAjCol, since no
+                        ' Writing ColumnCount - 1 here gives the same bound as vUltimaColumna, since no
                         ' column has been added or removed.
                         For i = 0 To pDgv.ColumnCount - 1
                             pDgv.Columns(i).Visible = False
