@@ -42,12 +42,10 @@ Public Class Funciones_Terminales
             ' Nothing for an Integer is 0, so this branch runs only for a positive type. A type of
             ' 0 or less returns every enrolled terminal of the client.
             If tipoTerminal > Nothing Then
-                Dim myterminales As IList(Of CTCTerminales) = l_terminales.Where(Function(e) e.TipoTerminal = tipoTerminal And e.TokenCliente = tokenCliente And e.Status = statusEnrolar).ToList()
-                Return myterminales
+                Return l_terminales.Where(Function(e) e.TipoTerminal = tipoTerminal And e.TokenCliente = tokenCliente And e.Status = statusEnrolar).ToList()
             End If
 
-            Dim terminales As IList(Of CTCTerminales) = l_terminales.Where(Function(e) e.TokenCliente = tokenCliente And e.Status = statusEnrolar).ToList()
-            Return terminales
+            Return l_terminales.Where(Function(e) e.TokenCliente = tokenCliente And e.Status = statusEnrolar).ToList()
         End If
 
         ' Nothing means the service call failed. A call that succeeds but matches no terminal
@@ -67,12 +65,10 @@ Public Class Funciones_Terminales
         If res_API = True Then
             l_terminales = funcionesGenerales.l_Terminales
             If tipoTerminal > Nothing Then
-                Dim myterminales As IList(Of CTCTerminales) = l_terminales.Where(Function(e) e.TipoTerminal = tipoTerminal And e.Status = statusEnrolar).ToList()
-                Return myterminales
+                Return l_terminales.Where(Function(e) e.TipoTerminal = tipoTerminal And e.Status = statusEnrolar).ToList()
             End If
 
-            Dim terminales As IList(Of CTCTerminales) = l_terminales.Where(Function(e) e.Status = statusEnrolar).ToList()
-            Return terminales
+            Return l_terminales.Where(Function(e) e.Status = statusEnrolar).ToList()
         End If
 
         Return Nothing
