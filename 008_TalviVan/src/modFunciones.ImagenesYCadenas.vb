@@ -22,42 +22,42 @@ Partial Module modFunciones
     ''' </summary>
     Public Sub ReflejarIncidenciasActivasEnLaInterfaz(pDgvInterfaz As DataGridView, pDgvIncidenciasSegunEventos As DataGridView)
         Try
-            Dim lFechaAnterior As String = String.Empty
+            Dim lFechaDeLaFila As String = String.Empty
             Dim lTextoIncidencia As String = String.Empty
-            Dim lFechaGondola As String = String.Empty
+            Dim lFechaAnterior As String = String.Empty
             Dim lFechaIncidencia As Date
 
             'Ahora leeremos todas las incidencias activas que tagga el otro dgv para hacerlas reflejar en la interfaz
             For Each lFilaIncidenciasSegunEventos In pDgvIncidenciasSegunEventos.Rows
 
-                lFechaAnterior = pDgvIncidenciasSegunEventos.Item(cDGV_IncidenciasSegunEventos.Columna_fecha, lFilaIncidenciasSegunEventos.Index).Value
+                lFechaDeLaFila = pDgvIncidenciasSegunEventos.Item(cDGV_IncidenciasSegunEventos.Columna_fecha, lFilaIncidenciasSegunEventos.Index).Value
 
-                If lFechaGondola <> lFechaAnterior Then
+                If lFechaAnterior <> lFechaDeLaFila Then
 
-                    lFechaIncidencia = Convert.ToDateTime(lFechaAnterior)
+                    lFechaIncidencia = Convert.ToDateTime(lFechaDeLaFila)
 
                     ' Clears the day cell once per date, so the entries appended below rebuild its
                     ' text rather than add to what was there before.
-                    pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaAnterior, pDgvInterfaz.CurrentRow.Index).Value = String.Empty
-                    lFechaGondola = lFechaAnterior
+                    pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaDeLaFila, pDgvInterfaz.CurrentRow.Index).Value = String.Empty
+                    lFechaAnterior = lFechaDeLaFila
                 End If
 
                 If pDgvIncidenciasSegunEventos.Item(cDGV_IncidenciasSegunEventos.Columna_tipoIncidencia_Texto, lFilaIncidenciasSegunEventos.Index).Value = cIncidencia_Entrando Then
 
                     lTextoIncidencia = pDgvIncidenciasSegunEventos.Item(cDGV_IncidenciasSegunEventos.Columna_Hora, lFilaIncidenciasSegunEventos.Index).Value
 
-                    lFechaIncidencia = Convert.ToDateTime(lFechaAnterior)
+                    lFechaIncidencia = Convert.ToDateTime(lFechaDeLaFila)
 
-                    If pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaAnterior, pDgvInterfaz.CurrentRow.Index).Value.ToString.Length > 0 Then lTextoIncidencia = "  " & lTextoIncidencia
+                    If pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaDeLaFila, pDgvInterfaz.CurrentRow.Index).Value.ToString.Length > 0 Then lTextoIncidencia = "  " & lTextoIncidencia
 
                     If pDgvIncidenciasSegunEventos.Item(cDGV_IncidenciasSegunEventos.Columna_justificacion, lFilaIncidenciasSegunEventos.Index).Value = cPorJustificar Then
-                        lFechaIncidencia = Convert.ToDateTime(lFechaAnterior)
+                        lFechaIncidencia = Convert.ToDateTime(lFechaDeLaFila)
                         ' Any incident still to be justified sets the whole day cell, not just
                         ' that entry, to 8pt regular sans-serif.
-                        pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaAnterior, pDgvInterfaz.CurrentRow.Index).Style.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)
+                        pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaDeLaFila, pDgvInterfaz.CurrentRow.Index).Style.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)
                     End If
 
-                    With pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaAnterior, pDgvInterfaz.CurrentRow.Index)
+                    With pDgvInterfaz.Item(Format(lFechaIncidencia, "ddd").ToUpper & System.Environment.NewLine & lFechaDeLaFila, pDgvInterfaz.CurrentRow.Index)
                         ' The cell was set to String.Empty when its date first appeared, so +=
                         ' joins strings here.
                         .Value += lTextoIncidencia.Trim
