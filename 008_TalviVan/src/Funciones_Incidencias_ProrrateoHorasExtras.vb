@@ -372,7 +372,7 @@ Partial Public Class Funciones_Incidencias_ProrrateoHorasExtras
                 ' Not binds looser than =, so this reads as "either flag is True", meaning the day
                 ' is taken and the search moves on.
                 If Not blnFechaEncontrada = False Or Not blnFechaEncontradaTiempoExtra = False Then
-                    dtFechaAgregada = DateAdd(DateInterval.Day, 1, CDate(dtFechaAgregada))
+                    dtFechaAgregada = DateAdd(DateInterval.Day, 1, dtFechaAgregada)
                     ' After the last column the search wraps to the first column date.
                     If dtFechaAgregada > dtFechaFin Then
                         dtFechaAgregada = dtFechaInicial
