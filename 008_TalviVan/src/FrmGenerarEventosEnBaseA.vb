@@ -27,7 +27,7 @@ Public Class FrmGenerarEventosEnBaseA
 
     Private Sub FrmCommon_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         'Cuando se presiona la tecla Esc cerrar el formulario
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             e.Handled = True
             Me.Close()
         End If
@@ -47,7 +47,7 @@ Public Class FrmGenerarEventosEnBaseA
     Private Sub Common_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _
     rbRegistro.KeyDown, rbActual.KeyDown
         'Cuando se presione enter pasar al botón Generar
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             btnGrabar.Focus()
         End If
     End Sub

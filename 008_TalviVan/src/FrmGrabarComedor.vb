@@ -157,7 +157,7 @@ Public Class FrmGrabarComedor
     ''' as it was.
     ''' </summary>
     Private Sub dgvBuscarHorarios_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvBuscarHorarios.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Descripcion = Convert.ToString(dgvBuscarHorarios.CurrentRow.Cells(1).Value)
             HoraInicial = Convert.ToString(dgvBuscarHorarios.CurrentRow.Cells(2).Value)

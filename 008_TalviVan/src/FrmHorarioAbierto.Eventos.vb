@@ -263,7 +263,7 @@ Partial Public Class FrmHorarioAbierto
     Private Sub FilterDigitKeys(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         ' A key is suppressed unless it appears in _allowedKeyChars or is backspace (char 8). If
         ' the list is empty, only backspace gets through.
-        e.Handled = Not (Me._allowedKeyChars.IndexOf(e.KeyChar) > -1) AndAlso Not e.KeyChar = Convert.ToChar(8)
+        e.Handled = Not (Me._allowedKeyChars.IndexOf(e.KeyChar) > -1) AndAlso Not e.KeyChar = ControlChars.Back
     End Sub
 
     Private Sub LoadNextId(ByVal modo As String)

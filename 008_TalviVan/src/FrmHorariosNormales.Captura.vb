@@ -94,7 +94,7 @@ SaltaConProcesos:
 	End Sub
 
 	Private Sub FilterKeyPressInput(sender As Object, e As KeyPressEventArgs) Handles txtHorario.KeyPress, cmbDiaEntradaTurno.KeyPress, dtpSalidaTurno.KeyPress, cmbAplicaComida.KeyPress, dtpSalidaComida.KeyPress, dtpEntradaComida.KeyPress, cmbDiaSalidaTurno.KeyPress, cmbDiaSalidaComida.KeyPress, cmbDiaEntradaComida.KeyPress, dtpEntradaTurno.KeyPress, cmbTipoTurno.KeyPress, cmbTipoPeriodo.KeyPress
-		If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+		If e.KeyChar = ControlChars.Cr Then
 			e.Handled = True
 			' Enter on that control jumps straight to cmbAplicaTurno. Other controls move to the
 			' next tab stop.
@@ -273,7 +273,7 @@ SaltaConProcesos:
 	''' </summary>
 	Private Sub OnCaptureKeyPress(sender As Object, e As KeyPressEventArgs) Handles cmbAplicaTurno.KeyPress
 		While True
-			If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+			If e.KeyChar = ControlChars.Cr Then
 				If CapturaValida() Then
 					CalcularHoras()
 					IntegrarFilaEnTablaTemporal()
