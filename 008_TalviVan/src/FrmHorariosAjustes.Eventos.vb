@@ -140,50 +140,50 @@ Partial Public Class FrmHorariosAjustes
 
 
   Private Sub btnVideo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("No hay tutoriales de video para este formulario.", 64, "TalviVan")
+    MsgBox("No hay tutoriales de video para este formulario.", MsgBoxStyle.Information, "TalviVan")
   End Sub
 
   Private Sub btnTempoDigital_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("Beneficios de la versión Tempo Digital", 64, "TalviVan")
+    MsgBox("Beneficios de la versión Tempo Digital", MsgBoxStyle.Information, "TalviVan")
   End Sub
 
   Private Sub BarraDeUsuario_UsuarioRegistrado(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("Bienvenido nuevamente, este software es seguro.", 64, "TalviVan")
+    MsgBox("Bienvenido nuevamente, este software es seguro.", MsgBoxStyle.Information, "TalviVan")
   End Sub
 
   Private Sub General_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("ACCESO A MOSTRAR ARCHIVOS (PDF) DE REQUERIMIENTOS TÉCNICOS", 64, "TalviVan")
+    MsgBox("ACCESO A MOSTRAR ARCHIVOS (PDF) DE REQUERIMIENTOS TÉCNICOS", MsgBoxStyle.Information, "TalviVan")
 
 
   End Sub
 
   Private Sub btnNuevoEmpleado_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("Este formulario es de modificación de datos existentes en la Base de Datos.", 64, "TalviVan")
+    MsgBox("Este formulario es de modificación de datos existentes en la Base de Datos.", MsgBoxStyle.Information, "TalviVan")
   End Sub
 
   Private Sub btnGrabar_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-    MsgBox("Al presionar el botón grabar verá un mensaje de confirmación, esto significa que ha generado un registro en la Base de Datos", 64, "TalviVan")
+    MsgBox("Al presionar el botón grabar verá un mensaje de confirmación, esto significa que ha generado un registro en la Base de Datos", MsgBoxStyle.Information, "TalviVan")
 
 
   End Sub
 
   Private Sub btnGrabarEnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-    MsgBox("Ha considerado que la generación de información en Excel solo aprovechará el diseño si hay espacio disponible en el papel de impresión. ¿Ha revisado la proporción de imagen y texto?", 64, "TalviVan")
+    MsgBox("Ha considerado que la generación de información en Excel solo aprovechará el diseño si hay espacio disponible en el papel de impresión. ¿Ha revisado la proporción de imagen y texto?", MsgBoxStyle.Information, "TalviVan")
   End Sub
 
   Private Sub BarraDeUsuario_CerrarSesion(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox("Cerrar Sesión", 64, "TalviVan")
+    MsgBox("Cerrar Sesión", MsgBoxStyle.Information, "TalviVan")
   End Sub
   Private Sub ConfiguraciónDeLicenciasToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-    MsgBox("Función Configuración de Licencias.", 64, "TalviVan")
+    MsgBox("Función Configuración de Licencias.", MsgBoxStyle.Information, "TalviVan")
 
   End Sub
 
   Private Sub MostrarInformacion_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-    MsgBox(ResourceTextDecoder3.FetchEmbeddedText(47025377, 1578625380, 1293714875), 64, ResourceTextDecoder3.FetchEmbeddedText(1904888774, 1578625208, 1293714753))
+    MsgBox(ResourceTextDecoder3.FetchEmbeddedText(47025377, 1578625380, 1293714875), MsgBoxStyle.Information, ResourceTextDecoder3.FetchEmbeddedText(1904888774, 1578625208, 1293714753))
   End Sub
 
   Private Sub btnAyuda_Click(ByVal sender As Object, ByVal e As System.EventArgs)
