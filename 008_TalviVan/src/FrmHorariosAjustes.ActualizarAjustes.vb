@@ -3,7 +3,6 @@ Partial Public Class FrmHorariosAjustes
     Inherits System.Windows.Forms.Form
 
     Public Function ACTUALIZAR_Ajustes_TurnosSeleccionados(ByVal p_arTurnos As Array, ByVal pIdEmpleadoRegistrado As Integer) As String
-        Dim strFin As String = String.Empty
         Dim strSentenciaUPDATEAjustes As String = String.Empty
         Dim strAplicarDDDT As String = String.Empty
         Dim strAplicarPD As String = String.Empty
@@ -366,9 +365,7 @@ Partial Public Class FrmHorariosAjustes
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(321544369, 1578532372, 1293714761)
         strSentenciaUPDATEAjustes += ResourceTextDecoder3.FetchEmbeddedText(35376374, 1578532408, 1293714801)
 
-        strFin = strSentenciaUPDATEAjustes
-
-        Return strFin
+        Return strSentenciaUPDATEAjustes
     End Function
 
     Private Shared Function TextoNumericoSQL(ByVal pTexto As String) As String
