@@ -26,7 +26,7 @@ Partial Public Class FrmHorariosMaestro
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringKeeper.GetDecodedText(388242735, 1921253737, 225288642)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(2083517012, 1921253747, 225288668)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(587926981, 1921253749, 225288644) & CStr(_copiedScheduleName).Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1614413123, 1921253703, 225288660)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(587926981, 1921253749, 225288644) & _copiedScheduleName.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1614413123, 1921253703, 225288660)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(1814012905, 1921254063, 225288670)
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & _rotatingScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(772984944, 1921254121, 225288700)).ToString & ResourceStringKeeper.GetDecodedText(566597467, 1921254125, 225288642)
@@ -94,7 +94,7 @@ Partial Public Class FrmHorariosMaestro
 
         _copiedScheduleName = dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1655296842, 1921255601, 225288648), dgvHorariosMaestro.CurrentRow.Index).Value
 
-        Dim parametros As String = CStr(_copiedScheduleName).Replace("'", "''") & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
+        Dim parametros As String = _copiedScheduleName.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
 
         Dim CantidadDeFilasAfectadas As Integer = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1335757830, 1921255449, 225288522) & parametros & ResourceStringKeeper.GetDecodedText(1542722169, 1921255537, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(812077999, 1921255541, 225288642), True)
 
@@ -165,7 +165,7 @@ Partial Public Class FrmHorariosMaestro
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringKeeper.GetDecodedText(1874677582, 1921258519, 225288642)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(350930588, 1921258609, 225288668)
-                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(346939003, 1921258611, 225288644) & CStr(_copiedScheduleName).Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1137718659, 1921258565, 225288660)
+                cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(346939003, 1921258611, 225288644) & _copiedScheduleName.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(1137718659, 1921258565, 225288660)
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & ResourceStringKeeper.GetDecodedText(809170389, 1921258925, 225288670)
 
                 cadenaValoresPorInsertar = cadenaValoresPorInsertar & _hourlyScheduleData(indiceDataRows)(ResourceStringKeeper.GetDecodedText(2060220427, 1921258903, 225288700)).ToString & ResourceStringKeeper.GetDecodedText(1220293990, 1921258987, 225288642)

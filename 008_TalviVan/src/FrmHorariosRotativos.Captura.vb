@@ -125,7 +125,7 @@ Partial Public Class FrmHorariosRotativos
     Public Function INSERT_HorarioRotativo() As String
         strUltimoScript = "DECLARE @IdHorarioMaestro INT;" & vbNewLine &
                           "INSERT INTO HorariosMaestros (Status, IdEmpresaRegistrada, Horario, FechaHoraCreacion, IdEnrolado, UltimoUsuario, TipoHorarioDinamico) " &
-                          "VALUES (1, " & CInt(gl_Ad.IdEmpresaRegistradaSeleccionada) & ", '" & txtHorario.Text.Trim.ToUpper.Replace("'", "''") & "', GETDATE(), " & gl_Ad.idUsuario & ", 'SIP', 'Rotativo');" & vbNewLine &
+                          "VALUES (1, " & gl_Ad.IdEmpresaRegistradaSeleccionada & ", '" & txtHorario.Text.Trim.ToUpper.Replace("'", "''") & "', GETDATE(), " & gl_Ad.idUsuario & ", 'SIP', 'Rotativo');" & vbNewLine &
                           "SET @IdHorarioMaestro = SCOPE_IDENTITY();" & vbNewLine &
                           DetalleDelHorario() &
                           "SELECT @IdHorarioMaestro;"
@@ -137,7 +137,7 @@ Partial Public Class FrmHorariosRotativos
     ''' the grid and returns its id as its only result.
     ''' </summary>
     Public Function UPDATE_HorarioRotativo() As String
-        strUltimoScript = "DECLARE @IdHorarioMaestro INT = " & CInt(intIdHorarioMaestro) & ";" & vbNewLine &
+        strUltimoScript = "DECLARE @IdHorarioMaestro INT = " & intIdHorarioMaestro & ";" & vbNewLine &
                           "UPDATE HorariosMaestros SET Horario = '" & txtHorario.Text.Trim.ToUpper.Replace("'", "''") & "', UltimoUsuario = 'SIP', IdEnrolado = " & gl_Ad.idUsuario &
                           " WHERE IdHorarioMaestro = @IdHorarioMaestro;" & vbNewLine &
                           "DELETE FROM HorariosDetalle WHERE IdHorarioMaestro = @IdHorarioMaestro;" & vbNewLine &
