@@ -14,39 +14,39 @@ Partial Public Class FrmHorariosNormales
         ' rather than holding the previous company's rows.
         _horarioView = Nothing
 
-        Dim lsgf As String = ResourceStringDecoder52.Decode(1056385682, 458387151, 1887239523)
-        Dim lssSQL As String = String.Empty
+        Dim strFiltro As String = ResourceStringDecoder52.Decode(1056385682, 458387151, 1887239523)
+        Dim strConsulta As String = String.Empty
         ' The batch is assembled as fixed text followed by one SELECT_Extraccion result, repeated.
         ' Each fixed piece joins the statement before it to the one after it, so keep every
         ' extraction paired with its piece.
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1619836492, 458386955, 1887239625)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1956802492, 458386801, 1887239423)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1101387597, 458386771, 1887239659), ResourceStringDecoder52.Decode(1688350813, 458386599, 1887239617) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1377908277, 458386687, 1887239629) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1899587065, 458386687, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(78834391, 458386657, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(2029692348, 458386627, 1887239659), ResourceStringDecoder52.Decode(2085337493, 458386479, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1788333005, 458386557, 1887239623) & intIdHorarioMaestro & ResourceStringDecoder52.Decode(1225165337, 458386497, 1887239633), ResourceStringDecoder52.Decode(106278532, 458386497, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(2001182735, 458386507, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(20852966, 458386331, 1887239621), ResourceStringDecoder52.Decode(1201105776, 458386331, 1887239669), ResourceStringDecoder52.Decode(290932186, 458386331, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(816315994, 458386333, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(441105354, 458386209, 1887239569), ResourceStringDecoder52.Decode(1200374104, 458386189, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1852622489, 458386269, 1887239621) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(343514908, 458386269, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1437823450, 458386247, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(484917827, 458386081, 1887239659), ResourceStringDecoder52.Decode(849213899, 458386061, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1112613856, 458386141, 1887239621) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1387318647, 458386141, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1454863590, 458386119, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1722495791, 458385941, 1887239623), ResourceStringDecoder52.Decode(232880052, 458386047, 1887239635) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(633919371, 458386047, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(2002548746, 458386017, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1482331400, 458385847, 1887239623), ResourceStringDecoder52.Decode(1573911433, 458385907, 1887239625) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1756461743, 458385907, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1156980148, 458385909, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(105136493, 458385859, 1887239647), lsgf, ResourceStringDecoder52.Decode(1221586790, 458385779, 1887239589), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1106206640, 458385781, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(8518951, 458385599, 1887239603), intIdHorarioMaestro & ResourceStringDecoder52.Decode(272386933, 458385599, 1887239669), ResourceStringDecoder52.Decode(2012286748, 458385599, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(237334408, 458385569, 1887239667)
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(640576928, 458385539, 1887239659), ResourceStringDecoder52.Decode(214819331, 458385539, 1887239669), ResourceStringDecoder52.Decode(937360967, 458385659, 1887239661), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1824431990, 458385661, 1887239667)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1619836492, 458386955, 1887239625)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1956802492, 458386801, 1887239423)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(1101387597, 458386771, 1887239659), ResourceStringDecoder52.Decode(1688350813, 458386599, 1887239617) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1377908277, 458386687, 1887239629) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1899587065, 458386687, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(78834391, 458386657, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(2029692348, 458386627, 1887239659), ResourceStringDecoder52.Decode(2085337493, 458386479, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1788333005, 458386557, 1887239623) & intIdHorarioMaestro & ResourceStringDecoder52.Decode(1225165337, 458386497, 1887239633), ResourceStringDecoder52.Decode(106278532, 458386497, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(2001182735, 458386507, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(20852966, 458386331, 1887239621), ResourceStringDecoder52.Decode(1201105776, 458386331, 1887239669), ResourceStringDecoder52.Decode(290932186, 458386331, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(816315994, 458386333, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(441105354, 458386209, 1887239569), ResourceStringDecoder52.Decode(1200374104, 458386189, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1852622489, 458386269, 1887239621) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(343514908, 458386269, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1437823450, 458386247, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(484917827, 458386081, 1887239659), ResourceStringDecoder52.Decode(849213899, 458386061, 1887239641) & gl_Ad.IdEmpresaRegistradaSeleccionada & ResourceStringDecoder52.Decode(1112613856, 458386141, 1887239621) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1387318647, 458386141, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1454863590, 458386119, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(1722495791, 458385941, 1887239623), ResourceStringDecoder52.Decode(232880052, 458386047, 1887239635) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(633919371, 458386047, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(2002548746, 458386017, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(1482331400, 458385847, 1887239623), ResourceStringDecoder52.Decode(1573911433, 458385907, 1887239625) & intIdHorarioMaestro, ResourceStringDecoder52.Decode(1756461743, 458385907, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1156980148, 458385909, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(105136493, 458385859, 1887239647), strFiltro, ResourceStringDecoder52.Decode(1221586790, 458385779, 1887239589), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1106206640, 458385781, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(8518951, 458385599, 1887239603), intIdHorarioMaestro & ResourceStringDecoder52.Decode(272386933, 458385599, 1887239669), ResourceStringDecoder52.Decode(2012286748, 458385599, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(237334408, 458385569, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(640576928, 458385539, 1887239659), ResourceStringDecoder52.Decode(214819331, 458385539, 1887239669), ResourceStringDecoder52.Decode(937360967, 458385659, 1887239661), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1824431990, 458385661, 1887239667)
         ' This statement depends on the machine's local date at the moment of the call and on
         ' _idHorarioMaestroAnterior. _idHorarioMaestroAnterior is 0 until something assigns it.
-        lssSQL = lssSQL & SELECT_Extraccion(ResourceStringDecoder52.Decode(1739405440, 458385625, 1887239657), ResourceStringDecoder52.Decode(1945475912, 458385525, 1887239593) & Format(Today.Date, ResourceStringDecoder52.Decode(968148925, 458385509, 1887239653)) & ResourceStringDecoder52.Decode(928185159, 458389417, 1887239601) & _idHorarioMaestroAnterior & ResourceStringDecoder52.Decode(561887536, 458389449, 1887239573), ResourceStringDecoder52.Decode(1135787948, 458389449, 1887239669), ini_Ad.NombreDelSistemaChecador)
-        lssSQL = lssSQL & ResourceStringDecoder52.Decode(1685903280, 458389299, 1887239667)
+        strConsulta = strConsulta & SELECT_Extraccion(ResourceStringDecoder52.Decode(1739405440, 458385625, 1887239657), ResourceStringDecoder52.Decode(1945475912, 458385525, 1887239593) & Format(Today.Date, ResourceStringDecoder52.Decode(968148925, 458385509, 1887239653)) & ResourceStringDecoder52.Decode(928185159, 458389417, 1887239601) & _idHorarioMaestroAnterior & ResourceStringDecoder52.Decode(561887536, 458389449, 1887239573), ResourceStringDecoder52.Decode(1135787948, 458389449, 1887239669), ini_Ad.NombreDelSistemaChecador)
+        strConsulta = strConsulta & ResourceStringDecoder52.Decode(1685903280, 458389299, 1887239667)
 
-        CatalogTables = Obtener_dsDeSQL(lssSQL, ResourceStringDecoder52.Decode(615138347, 458389299, 1887239669), ResourceStringDecoder52.Decode(1914204293, 458389299, 1887239669), ResourceStringDecoder52.Decode(269674685, 458389299, 1887239669), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        CatalogTables = Obtener_dsDeSQL(strConsulta, ResourceStringDecoder52.Decode(615138347, 458389299, 1887239669), ResourceStringDecoder52.Decode(1914204293, 458389299, 1887239669), ResourceStringDecoder52.Decode(269674685, 458389299, 1887239669), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         ' The table indexes follow the order of the SELECT_Extraccion calls above. Tables(0), (2),
         ' (3) and (4) are read here and Tables(1) is not, so adding, removing or reordering a
