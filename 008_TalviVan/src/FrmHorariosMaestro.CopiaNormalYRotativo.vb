@@ -91,12 +91,12 @@ Reintentar:
 Reintentar:
         _copiedScheduleName = CStr(dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1996169058, 1921284447, 225288648), dgvHorariosMaestro.CurrentRow.Index).Value)
 
-        Dim strAccion As String = _copiedScheduleName.Replace("'", "''") + ResourceStringKeeper.GetDecodedText(877040791, 1921284779, 225288650)
+        Dim strNombreCopia As String = _copiedScheduleName.Replace("'", "''") + ResourceStringKeeper.GetDecodedText(877040791, 1921284779, 225288650)
         Dim intFilasAfectadas As Integer = 0
-        intFilasAfectadas = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1902341374, 1921284647, 225288522) & strAccion & ResourceStringKeeper.GetDecodedText(1204424733, 1921284639, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(155761721, 1921284627, 225288642), True)
+        intFilasAfectadas = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1902341374, 1921284647, 225288522) & strNombreCopia & ResourceStringKeeper.GetDecodedText(1204424733, 1921284639, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(155761721, 1921284627, 225288642), True)
 
         If intFilasAfectadas > 0 Then
-            strAccion += intFilasAfectadas.ToString
+            strNombreCopia += intFilasAfectadas.ToString
         End If
 
         Dim strCodigoHorario = String.Empty _
@@ -111,7 +111,7 @@ Reintentar:
                              & gl_Ad.IdEmpresaRegistradaSeleccionada.ToString() _
                              & ResourceStringKeeper.GetDecodedText(21344493, 1921285217, 225288644) _
                              & ResourceStringKeeper.GetDecodedText(2146751151, 1921285221, 225288642) _
-                             & strAccion _
+                             & strNombreCopia _
                              & ResourceStringKeeper.GetDecodedText(1420732269, 1921285241, 225288642) _
                              & ResourceStringKeeper.GetDecodedText(430112532, 1921285185, 225288670) _
                              & _rotatingScheduleData.Item(0).Item(ResourceStringKeeper.GetDecodedText(855998076, 1921285539, 225288676)).ToString _

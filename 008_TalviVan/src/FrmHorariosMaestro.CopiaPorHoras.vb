@@ -94,12 +94,12 @@ Partial Public Class FrmHorariosMaestro
 
         _copiedScheduleName = dgvHorariosMaestro.Item(ResourceStringKeeper.GetDecodedText(1655296842, 1921255601, 225288648), dgvHorariosMaestro.CurrentRow.Index).Value
 
-        Dim parametros As String = _copiedScheduleName.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
+        Dim nombreCopia As String = _copiedScheduleName.Replace("'", "''") & ResourceStringKeeper.GetDecodedText(779363096, 1921255565, 225288650)
 
-        Dim CantidadDeFilasAfectadas As Integer = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1335757830, 1921255449, 225288522) & parametros & ResourceStringKeeper.GetDecodedText(1542722169, 1921255537, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(812077999, 1921255541, 225288642), True)
+        Dim CantidadDeFilasAfectadas As Integer = Ejecutar_Afectacion(ResourceStringKeeper.GetDecodedText(1335757830, 1921255449, 225288522) & nombreCopia & ResourceStringKeeper.GetDecodedText(1542722169, 1921255537, 225288686), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringKeeper.GetDecodedText(812077999, 1921255541, 225288642), True)
 
         If CantidadDeFilasAfectadas > 0 Then
-            parametros &= CantidadDeFilasAfectadas.ToString()
+            nombreCopia &= CantidadDeFilasAfectadas.ToString()
         End If
 
         Dim CustomQuery As String = String.Empty
@@ -113,7 +113,7 @@ Partial Public Class FrmHorariosMaestro
         CustomQuery &= ResourceStringKeeper.GetDecodedText(162725285, 1921256049, 225288642)
         CustomQuery &= ResourceStringKeeper.GetDecodedText(1224137350, 1921256001, 225288662)
         CustomQuery &= gl_Ad.IdEmpresaRegistradaSeleccionada.ToString() & ResourceStringKeeper.GetDecodedText(1602673160, 1921256003, 225288644)
-        CustomQuery &= ResourceStringKeeper.GetDecodedText(556578714, 1921256007, 225288642) & parametros & ResourceStringKeeper.GetDecodedText(362856493, 1921256027, 225288642)
+        CustomQuery &= ResourceStringKeeper.GetDecodedText(556578714, 1921256007, 225288642) & nombreCopia & ResourceStringKeeper.GetDecodedText(362856493, 1921256027, 225288642)
         CustomQuery &= ResourceStringKeeper.GetDecodedText(1066325901, 1921256357, 225288668)
         CustomQuery &= ResourceStringKeeper.GetDecodedText(2108597017, 1921256381, 225288654)
         CustomQuery &= ResourceStringKeeper.GetDecodedText(1587995464, 1921256371, 225288640)
