@@ -100,19 +100,19 @@ Partial Public Class FrmHorariosRotativos
 
     ''' <summary>
     ''' Checks before a save: a schedule name and at least one day. A failure shows why, focuses
-    ''' the field and sets _activeFilterIndex to 1, which makes the save stop.
+    ''' the field and sets _validationFailed to 1, which makes the save stop.
     ''' </summary>
     Public Function DatosValidos() As Boolean
         If txtHorario.Text.Trim.Length = 0 Then
             MsgBox("Es necesario indicar el nombre del horario.", MsgBoxStyle.Information, "AVISO")
             txtHorario.Focus()
-            _activeFilterIndex = 1
+            _validationFailed = 1
             Return False
         End If
         If _localDataTable.Select("", "", DataViewRowState.CurrentRows).Length = 0 Then
             MsgBox("Es necesario capturar al menos un día del horario.", MsgBoxStyle.Information, "AVISO")
             cmbDiaEntradaTurno.Focus()
-            _activeFilterIndex = 1
+            _validationFailed = 1
             Return False
         End If
         Return True

@@ -108,10 +108,10 @@ Partial Public Class FrmHorariosRotativos
                 _hasUnsavedChanges = True
                 RelacionarTablaConDGV()
                 DatosValidos() ' Realiza validaciones de existencia
-                ' A value of 1 after validation stops the save. The filter is reset, data is
+                ' A value of 1 after validation stops the save. The flag is reset, data is
                 ' reloaded from the server and the method exits before any insert or update.
-                If _activeFilterIndex = 1 Then
-                    _activeFilterIndex = 0
+                If _validationFailed = 1 Then
+                    _validationFailed = 0
                     _hasUnsavedChanges = False
                     Me._canNavigate = True
                     intIdHorarioMaestro = intIdHorarioMaestro
@@ -126,7 +126,7 @@ Partial Public Class FrmHorariosRotativos
             _hasUnsavedChanges = False
 
             Dim intIDHorarioMaestroNuevo As Integer = -1
-            Dim intExisteCedEve As Boolean = True
+            Dim blnExisteCedEve As Boolean = True
             Dim intNumRow As Integer = Me.dgvHorariosRotativos.RowCount
 
             Try
@@ -143,8 +143,8 @@ Partial Public Class FrmHorariosRotativos
                 If intIDHorarioMaestroNuevo > 0 Then
                     If Me.strModo = "Actualizar" And _assignmentsView.Count > 0 Then
                         ' Events are projected only when updating a schedule that has assignments.
-                        ' Otherwise intExisteCedEve stays True.
-                        intExisteCedEve = Generar_ProyeccionDeEventos(-1, Me.intIdHorarioMaestro, intIDHorarioMaestroNuevo, "Rotativo")
+                        ' Otherwise blnExisteCedEve stays True.
+                        blnExisteCedEve = Generar_ProyeccionDeEventos(-1, Me.intIdHorarioMaestro, intIDHorarioMaestroNuevo, "Rotativo")
                     End If
 
 
@@ -182,7 +182,7 @@ Partial Public Class FrmHorariosRotativos
                     Cursor = Cursors.Default
                     ' The dialog appears when projection succeeded or when there were no
                     ' assignments to project.
-                    If intExisteCedEve = True Or (intExisteCedEve = False And _assignmentsView.Count = 0) Then
+                    If blnExisteCedEve = True Or (blnExisteCedEve = False And _assignmentsView.Count = 0) Then
                         ' Moving the trackbar to 2 and back to 1 makes it raise ValueChanged even
                         ' if it already sat at 1.
                         bHorarioSeleccionado.Value = 2

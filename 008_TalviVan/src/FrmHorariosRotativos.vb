@@ -99,7 +99,7 @@ Partial Public Class FrmHorariosRotativos
     Private _canNavigate As Boolean = True
     Private _previousMasterScheduleId As Integer = -1
     Public strModo As String = String.Empty
-    Private _activeFilterIndex As Integer = 0
+    Private _validationFailed As Integer = 0
 
     Private _scheduleDataSet As DataSet
     Private _detailDataSet As DataSet
