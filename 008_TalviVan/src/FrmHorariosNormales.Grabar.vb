@@ -94,8 +94,8 @@ Partial Public Class FrmHorariosNormales
                             Dim intDia As Integer = 1
                             Dim strHoraDeRegistro As String = String.Empty
                             Dim strHorasNormales As String = String.Empty
-                            Dim lngEntradaHorario As Integer = 0
-                            Dim blnSalidaHorario As Integer = 0
+                            Dim intEntradaHorario As Integer = 0
+                            Dim intSalidaHorario As Integer = 0
                             Dim intIdEmpleado As Integer
                             Dim strClaveHorario As String
                             Dim dtFechaAsistencia, dtHoy As Date
@@ -134,7 +134,7 @@ Partial Public Class FrmHorariosNormales
                                     ' The command is cleared after each execution so the next row
                                     ' does not append to it.
                                     strComandoDeActualizacion = String.Empty
-                                    ' lngEntradaHorario and blnSalidaHorario are declared outside
+                                    ' intEntradaHorario and intSalidaHorario are declared outside
                                     ' the row loop. When this query returns no row they keep the
                                     ' previous row's values, starting from 0 and 0.
                                     For Each drr As DataRow In Obtener_dsDeSQL("select top 1 A.Dia,A.ClaveHorario from Asistencias A     " _
@@ -142,14 +142,14 @@ Partial Public Class FrmHorariosNormales
                                                                   & "where IdAsistencia<" & CStr(lngResultado) & "       order by IdAsistencia Desc",
                                                                    "", "", "",
                                                                    ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
-                                        lngEntradaHorario = CInt(drr.Item(0))
-                                        blnSalidaHorario = CInt(drr.Item(1))
+                                        intEntradaHorario = CInt(drr.Item(0))
+                                        intSalidaHorario = CInt(drr.Item(1))
                                     Next
 
                                     ' And binds tighter than Or, so this reads (1 and 2) or (0 and
                                     ' 0). Any other pair skips the exit time recalculation for
                                     ' this row.
-                                    If lngEntradaHorario = 1 And blnSalidaHorario = 2 Or lngEntradaHorario = 0 And blnSalidaHorario = 0 Then
+                                    If intEntradaHorario = 1 And intSalidaHorario = 2 Or intEntradaHorario = 0 And intSalidaHorario = 0 Then
 
                                         For Each drr As DataRow In Obtener_dsDeSQL("Select top 1 HoraRegistro from Checadas " _
                                                                       & "where day(HoraRegistro)=day('" & Mid(Format(dtFechaAsistencia, cFormatoDeFechaCorta), 1, 8) & "')      order by HoraRegistro Asc",
@@ -169,7 +169,7 @@ Partial Public Class FrmHorariosNormales
 
                                         'Entrada Normal Del Nuevo Horario
                                         dtFechaAsistencia = CDate(CStr(dtFechaOriginal.Date) & " " & strHoraEntrada)
-                                        If lngEntradaHorario = 1 And blnSalidaHorario = 2 Then
+                                        If intEntradaHorario = 1 And intSalidaHorario = 2 Then
 
                                             For Each drr As DataRow In Obtener_dsDeSQL("Select HoraRegistro from Checadas " _
                                                                   & "where day(HoraRegistro)=day('" & Mid(Format(dtFechaAsistencia, cFormatoDeFechaCorta), 1, 8) & "')      order by HoraRegistro Asc",
