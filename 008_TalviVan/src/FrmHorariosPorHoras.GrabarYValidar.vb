@@ -69,9 +69,9 @@ Partial Public Class FrmHorariosPorHoras
                         ' 0.
                         If blnProyeccionGenerada Or (Not blnProyeccionGenerada And _configuracionView.Count = 0) Then
                             If MsgBox(strMsgYesNo, intIconoMsg, "Validación") = MsgBoxResult.Yes Then
-                                Dim objTmp As New FrmRecalcularEventos
-                                objTmp.IniciarForma()
-                                objTmp.ShowDialog()
+                                Dim frmRecalculoDeEventos As New FrmRecalcularEventos
+                                frmRecalculoDeEventos.IniciarForma()
+                                frmRecalculoDeEventos.ShowDialog()
                             End If
                         ElseIf _configuracionView.Count > 0 Then 'Error en la generación de la proyección de eventos debido a que no se actualizaron registros en Programación de turnos
                             MsgBox("Error al aplicar el formato de horario especial. ¿Ha actualizado la programación de turnos con este mismo ID? Contacte con soporte técnico.", MsgBoxStyle.Exclamation, "Detección de error")
