@@ -95,7 +95,7 @@ Public Class FrmGafete
         Return String.Format("*{0}*", code)
     End Function
 
-    Private Sub tsmImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImprimir.Click
+    Private Sub tsbImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImprimir.Click
         Try
             PrintDialog1.Document = PrintDocument1
 
@@ -122,7 +122,7 @@ Public Class FrmGafete
         e.Graphics.DrawString(Me.lblEmpresa_Nombre.Text, New Font(Me.lblEmpresa_Nombre.Font.Name, Me.lblEmpresa_Nombre.Font.Size, Me.lblEmpresa_Nombre.Font.Style), System.Drawing.Brushes.Black, Me.lblEmpresa_Nombre.Location.X, Me.lblEmpresa_Nombre.Location.Y)
 
         ' New Bitmap throws on a Nothing image. The exception leaves Print() and is caught in
-        ' tsmImprimir_Click.
+        ' tsbImprimir_Click.
         e.Graphics.DrawImage(New Bitmap(Me.pbEmpresa.Image), Me.pbEmpresa.Location.X, Me.pbEmpresa.Location.Y, Me.pbEmpresa.Width, Me.pbEmpresa.Height)
 
         e.Graphics.DrawImage(New Bitmap(Me.pbEmpleado.Image), Me.pbEmpleado.Location.X, Me.pbEmpleado.Location.Y, Me.pbEmpleado.Width, Me.pbEmpleado.Height)
@@ -162,15 +162,15 @@ Public Class FrmGafete
     Private Sub tsbAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAyuda.Click
     End Sub
 
-    Private Sub tsmSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
+    Private Sub tsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
         Me.Close()
     End Sub
 
-    Private Sub tsmSalir_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tsbSalir.MouseMove
+    Private Sub tsbSalir_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tsbSalir.MouseMove
         tsbSalir.Image = My.Resources.door_open
     End Sub
 
-    Private Sub tsmSalir_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.MouseLeave
+    Private Sub tsbSalir_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.MouseLeave
         tsbSalir.Image = My.Resources.door
     End Sub
 
