@@ -74,9 +74,9 @@ Public Class FrmHuellasCaptura
         Return respuesta
     End Function
     ''' <summary>
-    ''' Wired to the toolbar button. btnHuellaPredeterminada starts disabled.
+    ''' btnHuellaPredeterminada starts disabled, so captures start from this toolbar button.
     ''' </summary>
-    Private Sub btnHuellaPredeterminada_Click(sender As System.Object, e As System.EventArgs) Handles tsbCapturarHuellas.Click
+    Private Sub tsbCapturarHuellas_Click(sender As System.Object, e As System.EventArgs) Handles tsbCapturarHuellas.Click
         ' Reset first so an earlier capture's result never survives a failed attempt.
         blnExitoEnEnroll = False
         strTextFIR_HAMSTERII = String.Empty
@@ -110,7 +110,7 @@ Public Class FrmHuellasCaptura
         Me.Close()
     End Sub
 
-    Private Sub FrmListarEmpleados_ZK_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmHuellasCaptura_Load(sender As System.Object, e As System.EventArgs)
     End Sub
     Private Sub tsbAyuda_Click(sender As System.Object, e As System.EventArgs) Handles tsbAyuda.Click
     End Sub
