@@ -135,7 +135,7 @@ Public Class FrmHorarioAbierto_HEAvanzado
         Me.Close()
     End Sub
 
-    Private Sub ITEMPO_09_Configurar_Horas_Extras_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmHorarioAbierto_HEAvanzado_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             Me.Close()
