@@ -234,7 +234,7 @@ Partial Public Class FrmHorariosAjustes
     End If
   End Sub
 
-  Private Sub MonthCalendar1_DateChanged(sender As Object, e As DateRangeEventArgs)
+  Private Sub mcSeleccionarSemana_DateChanged(sender As Object, e As DateRangeEventArgs)
     SelectWeekRange(Date.Today, Date.Today)
     dameSemanaProyectada()
   End Sub
