@@ -134,8 +134,8 @@ Partial Public Class FrmHorarioAbierto
         End Select
 
         ' Toolbar items follow the same flag, so in read-only mode none of them can be used.
-        For Each dec As ToolStripItem In Me.tsMenu.Items
-            dec.Enabled = hab
+        For Each item As ToolStripItem In Me.tsMenu.Items
+            item.Enabled = hab
         Next
         Me.txtNombre.Enabled = hab
 
