@@ -11,7 +11,7 @@ Partial Public Class FrmHorariosMaestro
 
         ' The id is kept until Shown, when the grid has rows and EnfocarEnIdHorarioMaestro can
         ' move to it.
-        _currentIndex = pIdHorarioMaestro
+        _scheduleIdToFocus = pIdHorarioMaestro
         RefrescaDataSet()
         ColorearGRILLA(dgvHorariosMaestro, System.Drawing.Color.White, System.Drawing.Color.Lavender)
         ClearMemory()
@@ -38,9 +38,9 @@ Partial Public Class FrmHorariosMaestro
         tsbSalir.Visible = False
 
         If dgvHorariosMaestro.RowCount > 0 Then
-            ' _currentIndex holds a schedule id (default 1 from IniciarForma). -1 selects the
+            ' _scheduleIdToFocus holds a schedule id (default 1 from IniciarForma). -1 selects the
             ' first row instead of looking an id up.
-            If _currentIndex <> -1 Then EnfocarEnIdHorarioMaestro(_currentIndex) Else dgvHorariosMaestro.CurrentCell = dgvHorariosMaestro(HorariosMaestrosColumnas.IdHorarioMaestro, 0)
+            If _scheduleIdToFocus <> -1 Then EnfocarEnIdHorarioMaestro(_scheduleIdToFocus) Else dgvHorariosMaestro.CurrentCell = dgvHorariosMaestro(HorariosMaestrosColumnas.IdHorarioMaestro, 0)
 
             ColorearGRILLA(dgvHorariosMaestro, System.Drawing.Color.White, System.Drawing.Color.Lavender)
         End If

@@ -18,7 +18,7 @@ Partial Public Class FrmHorariosMaestro
     Dim _horariosView As DataView
     Dim _turnosView As DataView
     Dim _dataSet As DataSet
-    Dim _currentIndex As Integer
+    Dim _scheduleIdToFocus As Integer
     Dim _normalScheduleView As DataView
     Dim _rotatingScheduleData As DataView
     Dim _hourlyScheduleData As DataView
