@@ -115,34 +115,34 @@ Partial Public Class FrmHorariosPorHoras
     End Sub
 
     Public Sub IntegrarFilaEnTablaTemporal()
-        Dim iCat As DataRow
+        Dim fila As DataRow
         '-------------------------------------------------------------------
-        iCat = _scheduleTable.NewRow
+        fila = _scheduleTable.NewRow
         ' New rows carry a fixed -1 instead of an id_tm_horarios_por_hora value, which keeps them
         ' apart from rows loaded from the view.
-        iCat.Item("intId") = -1                                            '“ intId“,
-        iCat.Item("fggID_Empresa") = gl_Ad.IdEmpresaRegistradaSeleccionada '“ fggID_Empresa”,
+        fila.Item("intId") = -1                                            '“ intId“,
+        fila.Item("fggID_Empresa") = gl_Ad.IdEmpresaRegistradaSeleccionada '“ fggID_Empresa”,
         ' Captured rows all get "000", while loaded rows are numbered from "001".
-        iCat.Item("Renglón") = Format(0, "000")                            '“ Renglón”,
-        iCat.Item("id_Horario_Maestro") = intIdHorarioMaestro              '“ id_Horario_Maestro“,
-        iCat.Item("Horario") = txtHorario.Text.Trim.ToUpper                '“ Horario”,
-        iCat.Item("dueDate") = ""                                          '“ dueDate”,
+        fila.Item("Renglón") = Format(0, "000")                            '“ Renglón”,
+        fila.Item("id_Horario_Maestro") = intIdHorarioMaestro              '“ id_Horario_Maestro“,
+        fila.Item("Horario") = txtHorario.Text.Trim.ToUpper                '“ Horario”,
+        fila.Item("dueDate") = ""                                          '“ dueDate”,
         ' DiaEntrada comes from the combo text, but DiaEntradaNumero comes from the picker date.
         ' The two are set independently and need not describe the same day.
-        iCat.Item("DiaEntrada") = Obtener_DiaNumericoIniciaLunes(cmbDiaEntradaTurno.Text) '“ DíaEntrada”,
-        iCat.Item("DiaEntradaNumero") = dtpEntradaTurno.Value.Day          '“ DíaEntradaNumero”,
-        iCat.Item("DiaEntradaLetra") = cmbDiaEntradaTurno.Text             '“ DíaEntradaLetra”,
-        iCat.Item("HorarioEntrada") = Format(dtpEntradaTurno.Value, "dd-MMM-yyyy HH:mm") '“ HorarioEntrada”,
-        iCat.Item("DiaSalida") = Obtener_DiaNumericoIniciaLunes(cmbDiaSalidaTurno.Text) '“ DíaSalida”,
-        iCat.Item("DiaSalidaNumero") = dtpSalidaTurno.Value.Day            '“ DíaSalidaNumero”,
-        iCat.Item("DiaSalidaLetra") = cmbDiaSalidaTurno.Text               '“ DíaSalidaLetra”,
-        iCat.Item("HorarioSalida") = Format(dtpSalidaTurno.Value, "dd-MMM-yyyy HH:mm") '“ HorarioSalida”,
-        iCat.Item("reference") = txtReferencia.Text.Trim.ToUpper           '“ reference”,
-        iCat.Item("HorasLaboralesDelDia") = txtHorasLaboralesDelDia.Text   '“ HorasLaboralesDelDia”,
-        iCat.Item("ApplicaTurno") = cmbAplicaTurno.Text                    '“ AplicaTurno”,
-        iCat.Item("Estado") = "AD"                                         '“ Estado”
+        fila.Item("DiaEntrada") = Obtener_DiaNumericoIniciaLunes(cmbDiaEntradaTurno.Text) '“ DíaEntrada”,
+        fila.Item("DiaEntradaNumero") = dtpEntradaTurno.Value.Day          '“ DíaEntradaNumero”,
+        fila.Item("DiaEntradaLetra") = cmbDiaEntradaTurno.Text             '“ DíaEntradaLetra”,
+        fila.Item("HorarioEntrada") = Format(dtpEntradaTurno.Value, "dd-MMM-yyyy HH:mm") '“ HorarioEntrada”,
+        fila.Item("DiaSalida") = Obtener_DiaNumericoIniciaLunes(cmbDiaSalidaTurno.Text) '“ DíaSalida”,
+        fila.Item("DiaSalidaNumero") = dtpSalidaTurno.Value.Day            '“ DíaSalidaNumero”,
+        fila.Item("DiaSalidaLetra") = cmbDiaSalidaTurno.Text               '“ DíaSalidaLetra”,
+        fila.Item("HorarioSalida") = Format(dtpSalidaTurno.Value, "dd-MMM-yyyy HH:mm") '“ HorarioSalida”,
+        fila.Item("reference") = txtReferencia.Text.Trim.ToUpper           '“ reference”,
+        fila.Item("HorasLaboralesDelDia") = txtHorasLaboralesDelDia.Text   '“ HorasLaboralesDelDia”,
+        fila.Item("ApplicaTurno") = cmbAplicaTurno.Text                    '“ AplicaTurno”,
+        fila.Item("Estado") = "AD"                                         '“ Estado”
         '-------------------------------------------------------------------
-        _scheduleTable.Rows.Add(iCat)                                      'Envía fila
+        _scheduleTable.Rows.Add(fila)                                      'Envía fila
         ' The row is added first so the capture step and the grid rebind both see it.
         Call PoblarTablaTemporalCapturada()
         Call RelacionarTablaConDGV()
