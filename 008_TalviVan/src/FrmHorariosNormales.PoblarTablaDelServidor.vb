@@ -61,8 +61,8 @@ Partial Public Class FrmHorariosNormales
                 fila.Item(ResourceStringDecoder52.Decode(999033568, 458379473, 1887239661)) = String.Empty
             End If
 
-            ' This test reads the column just written into fila, not the view, so the block at
-            ' 52-55 must run first. If that flag matched neither value, the column keeps the new
+            ' This test reads the column just written into fila, not the view, so the block above
+            ' must run first. If that flag matched neither value, the column keeps the new
             ' row's default and this branch decides on that.
             If fila.Item(ResourceStringDecoder52.Decode(740646899, 458379465, 1887239661)) = ResourceStringDecoder52.Decode(2011897800, 458379469, 1887239665) Then
                 fila.Item(ResourceStringDecoder52.Decode(2044082593, 458379383, 1887239603)) = _horarioView.Item(elem).Item(ResourceStringDecoder52.Decode(56022008, 458383289, 1887239603))
