@@ -66,7 +66,7 @@ Public Class FrmImportarExcel
         Dim importarMovs As New ImportacionEmpleadosAspelNoi With {.dsImportacion = dsImportacion}
         LanzarBitacora(Me, importarMovs.ImportarEmpleados, "Importacion de Empleados")
     End Sub
-    Private Sub FrmImportarExcel_Click(sender As Object, e As EventArgs) Handles Button_Buscar.Click
+    Private Sub FrmImportarExcel_Buscar(sender As Object, e As EventArgs) Handles Button_Buscar.Click
         Button_Buscar_Click()
     End Sub
 
@@ -86,7 +86,7 @@ Public Class FrmImportarExcel
         End If
     End Sub
 
-    Private Sub FrmImportarExcel_SubProceso(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmImportarExcel_Load(sender As Object, e As EventArgs) Handles Me.Load
         Label_Busqueda.Text += Space(1) & importacionTipo
     End Sub
 End Class
