@@ -2,7 +2,7 @@ Namespace TalviVan
 Public Class FrmInactivacionMasivaDeEmpleados
    Dim Senial As String
    Dim dvEmpleados As DataView
-   Dim DataSet As DataSet
+   Dim dsNominas As DataSet
    Dim Dt_ModelosHuella As DataTable
    Dim CantidadEmpleadosLicencia As Integer
    Public intCantidadInactivaciones As Integer
@@ -41,8 +41,8 @@ Public Class FrmInactivacionMasivaDeEmpleados
 
    Public Sub RefrescaDataSet_Nominas()
       'Se hace llamada a los datos de SQL
-      DataSet = Nothing
-      DataSet = Obtener_dsDeSQL("SELECT * FROM Empleados ", "Empleados", "Empleados", "Al Obtener los Datos de la Tabla Empleados", ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, True)
+      dsNominas = Nothing
+      dsNominas = Obtener_dsDeSQL("SELECT * FROM Empleados ", "Empleados", "Empleados", "Al Obtener los Datos de la Tabla Empleados", ini_Ad.NombreDelSistemaDeNominas, gl_Ad.BaseDeDatosSeleccionada, True)
    End Sub
 
    Private Sub TsbSeleccionarTodos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbSeleccionarTodos.Click
