@@ -254,8 +254,7 @@ Public Class FrmInactivacionMasivaDeEmpleados
       'restar numero empleados de etam movil
       modelo_AccMovil.noEmpleados = modelo_AccMovil.noEmpleados - 1
 
-      Dim respBol = objAccMovil.ActualizarAccMovil(Api_Resources.jwtoken, modelo_AccMovil)
-      Return respBol
+      Return objAccMovil.ActualizarAccMovil(Api_Resources.jwtoken, modelo_AccMovil)
    End Function
    '' funcion para Activar Inactivar empleados
    Public Function ActivarInactivar_Modificar_Empleado_AccMovil(modelo_Empleado) As Boolean
