@@ -45,7 +45,7 @@ Public Class FrmImportaciones
 
         Me.openFile.Dispose()
 
-        Me.txtRutaArchivo.Text = Me.openFile.FileName.Trim.ToString
+        Me.txtRutaArchivo.Text = Me.openFile.FileName.Trim
 
         Return result
     End Function

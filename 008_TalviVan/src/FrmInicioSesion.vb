@@ -82,7 +82,7 @@ Public Class FrmInicioSesion
     Private Sub FrmInicioSesion_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         With Me
             If My.Settings.UltimoUsuario.Trim.Length > 0 Then
-                Me.txtNombreUsuario.Text = My.Settings.UltimoUsuario.ToString
+                Me.txtNombreUsuario.Text = My.Settings.UltimoUsuario
             Else
                 Me.txtNombreUsuario.Text = "ADMIN"
             End If
