@@ -96,7 +96,7 @@ Public Class FrmInicioSesion
     End Sub
 
     Private Sub txtPasswordUsuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPasswordUsuario.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Ejecutar()
         End If
@@ -152,7 +152,7 @@ Public Class FrmInicioSesion
     End Sub
 
     Private Sub txtNombreUsuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNombreUsuario.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If

@@ -173,7 +173,7 @@ Partial Public Class FrmIntegracionEmpleados
     End Sub
 
     Private Sub SuprimeEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If (e.KeyChar = ChrW(13)) Then
+        If (e.KeyChar = ControlChars.Cr) Then
             e.Handled = True
         End If
     End Sub
