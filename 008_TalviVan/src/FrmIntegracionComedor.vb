@@ -236,7 +236,7 @@ Public Class FrmIntegracionComedor
         Dim FrmFiltroDeEmpleados As FrmFiltraEmpleados = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim fechasfiltradas As String = String.Empty
+            Dim filtroEmpleados As String = String.Empty
             My.Application.DoEvents()
             FrmFiltroDeEmpleados = New FrmFiltraEmpleados
             FrmFiltroDeEmpleados.strCampoDelFoco = pCampoDelFoco
@@ -264,12 +264,12 @@ Public Class FrmIntegracionComedor
             LblEstadoSeleccionado.Text = FrmFiltroDeEmpleados.strEstado
 
             If FrmFiltroDeEmpleados.strFiltro = "Todos" Then
-                fechasfiltradas = String.Empty
+                filtroEmpleados = String.Empty
                 dv_Grilla.RowFilter = ""
             Else
                 If FrmFiltroDeEmpleados.strFiltro.Length > 0 Then
-                    fechasfiltradas = FrmFiltroDeEmpleados.strFiltro
-                    dv_Grilla.RowFilter = fechasfiltradas
+                    filtroEmpleados = FrmFiltroDeEmpleados.strFiltro
+                    dv_Grilla.RowFilter = filtroEmpleados
                 Else
                     GoTo sal
                 End If
@@ -341,7 +341,7 @@ SAL:        FrmFiltroDeEmpleados.Dispose()
     End Sub
     Public Sub EnfocarEmpleadoEnGrid(ByVal pIdEmpleadoRegistrado As Integer)
         If dgvIntegrarEmpleados.RowCount > 0 Then
-            Dim linDatoNoEncontrado As Boolean = False
+            Dim linDatoEncontrado As Boolean = False
             Dim linIdMasGrande As Integer = -1
             Dim linRenglonConIndexMasGrande As Integer = -1
             For linRenglon = 0 To dgvIntegrarEmpleados.RowCount - 1
@@ -352,7 +352,7 @@ SAL:        FrmFiltroDeEmpleados.Dispose()
                     End If
                 Else
                     If dgvIntegrarEmpleados.Item("Codigo", linRenglon).Value = pIdEmpleadoRegistrado Then
-                        linDatoNoEncontrado = True
+                        linDatoEncontrado = True
                         dgvIntegrarEmpleados.CurrentCell = Me.dgvIntegrarEmpleados.Item("Nombre", linRenglon)
                         Exit For
                     End If
@@ -361,7 +361,7 @@ SAL:        FrmFiltroDeEmpleados.Dispose()
             If pIdEmpleadoRegistrado = 99999 Then
                 dgvIntegrarEmpleados.CurrentCell = Me.dgvIntegrarEmpleados.Item("Nombre", linRenglonConIndexMasGrande)
             Else
-                If linDatoNoEncontrado = False Then
+                If linDatoEncontrado = False Then
                     dgvIntegrarEmpleados.CurrentCell = Me.dgvIntegrarEmpleados.Item("Nombre", 0)
                 End If
             End If
@@ -437,7 +437,7 @@ SAL:        FrmFiltroDeEmpleados.Dispose()
         ayuda.ruta_tempoayuda("Registros_Comedor1", "Registros_Comedor1")
     End Sub
 
-    Private Sub FrmIntegracionComedor_FormClosing1(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmIntegracionComedor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         vaciarDgv()
         ClearMemory()
     End Sub
