@@ -401,9 +401,7 @@ SAL:        FrmFiltroDeEmpleados.Dispose()
     End Sub
     'busqueda
     Function Filtro(busqueda As String) As DataSet
-        Dim ds_Busqueda As New DataSet
-        ds_Busqueda = Obtener_dsDeSQL(" Select * From ModuloDeHorariosMaestros Where IDEMPRESA = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Descripcion = '" & busqueda.Replace("'", "''") & "' Order by Descripcion", "Maestro", "Detalle", "DetalleDia", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
-        Return ds_Busqueda
+        Return Obtener_dsDeSQL(" Select * From ModuloDeHorariosMaestros Where IDEMPRESA = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND Descripcion = '" & busqueda.Replace("'", "''") & "' Order by Descripcion", "Maestro", "Detalle", "DetalleDia", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
     End Function
 
     Private Sub dgvHorariosRegistrados_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvHorariosRegistrados.CellContentDoubleClick
