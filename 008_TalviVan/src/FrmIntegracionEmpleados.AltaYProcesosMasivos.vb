@@ -122,8 +122,8 @@ Partial Public Class FrmIntegracionEmpleados
                     ApplyFilterStateToControls()
 
                     ' True here unlocks the fields for typing the new employee; see the note on
-                    ' SetEmployeeFieldsReadOnly.
-                    SetEmployeeFieldsReadOnly(True)
+                    ' SetEmployeeFieldsEditable.
+                    SetEmployeeFieldsEditable(True)
 
                     UpdateMobileAccess(True)
 
@@ -265,11 +265,11 @@ Partial Public Class FrmIntegracionEmpleados
     End Sub
 
     ''' <summary>
-    ''' Despite the name, True makes the fields editable: ReadOnly is set to Not pModo, so True
+    ''' True makes the fields editable: ReadOnly is set to Not pModo, so True
     ''' unlocks the text boxes and photo buttons and False locks them. The grid is shown only when
     ''' pModo is False.
     ''' </summary>
-    Private Sub SetEmployeeFieldsReadOnly(ByVal pModo As Boolean)
+    Private Sub SetEmployeeFieldsEditable(ByVal pModo As Boolean)
 
         ' This hides the grid and shows the label. The lines below must come after it to set the
         ' visibility that matches pModo.
@@ -509,7 +509,7 @@ Partial Public Class FrmIntegracionEmpleados
 
                 Else
 
-                    SetEmployeeFieldsReadOnly(True)
+                    SetEmployeeFieldsEditable(True)
 
                     ApplyFilterStateToControls()
 

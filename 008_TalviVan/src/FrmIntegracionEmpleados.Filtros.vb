@@ -125,7 +125,7 @@ Partial Public Class FrmIntegracionEmpleados
 
                 RefrescaDataSet()
 
-                SetEmployeeFieldsReadOnly(False)
+                SetEmployeeFieldsEditable(False)
                 EstadoFrm(False)
                 txtStatusEmpleadoMnemonico.Text = String.Empty
 

@@ -28,7 +28,7 @@ Partial Public Class FrmIntegracionEmpleados
             ' versalarios must run before the visibility block below because it is the only place
             ' that sets _muestraSalarios.
             versalarios()
-            SetEmployeeFieldsReadOnly(False)
+            SetEmployeeFieldsEditable(False)
 
             ' Salary labels and boxes are shown only when versalarios found at least one row for
             ' the current user; otherwise they are hidden.
