@@ -287,7 +287,7 @@ Partial Public Class FrmIntegracionEmpleados
 
             ' Only text boxes whose name contains "cmb" are also disabled in edit mode. Combo
             ' boxes are not TextBox and are skipped.
-            If TypeOf ctrl Is TextBox And ctrl.Name.ToString.Contains("cmb") Then CType(ctrl, TextBox).Enabled = Not pModo
+            If TypeOf ctrl Is TextBox And ctrl.Name.Contains("cmb") Then CType(ctrl, TextBox).Enabled = Not pModo
 
         Next
 
@@ -295,7 +295,7 @@ Partial Public Class FrmIntegracionEmpleados
 
             If TypeOf ctrl Is TextBox Then CType(ctrl, TextBox).ReadOnly = Not pModo
 
-            If TypeOf ctrl Is TextBox And ctrl.Name.ToString.Contains("cmb") Then CType(ctrl, TextBox).Enabled = Not pModo
+            If TypeOf ctrl Is TextBox And ctrl.Name.Contains("cmb") Then CType(ctrl, TextBox).Enabled = Not pModo
 
         Next
 
