@@ -7,7 +7,7 @@ Namespace TalviVan
         Public Function GrabacionExitosa(ByVal Accion As String) As Boolean
             Dim Estado As Boolean = False
             Dim IdEmpresaRegistrada As Integer
-            Dim dsHorarios As DataSet
+            Dim dsNombreEmpresa As DataSet
 
             ' Sets the shared connection string that the save below opens.
             gl_Ad.CadenaConexionSQL = CadenaDeConexion(ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
@@ -41,10 +41,10 @@ Namespace TalviVan
                     ' zero in either skips every check below.
                     If (IdEmpresa >= 1 And Limite >= 1) Then
 
-                        dsHorarios = Obtener_dsDeSQL("SELECT ISNULL(NombreDeLaEmpresa,'') AS NombreDeLaEmpresa FROM EmpresasRegistradasXInstancia WHERE IdEmpresaRegistrada=" & IdEmpresaRegistrada & "", "Con", "Con", "Con", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+                        dsNombreEmpresa = Obtener_dsDeSQL("SELECT ISNULL(NombreDeLaEmpresa,'') AS NombreDeLaEmpresa FROM EmpresasRegistradasXInstancia WHERE IdEmpresaRegistrada=" & IdEmpresaRegistrada & "", "Con", "Con", "Con", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
-                        If dsHorarios.Tables(0).Rows.Count > 0 Then
-                            For Each dr As DataRow In dsHorarios.Tables(0).Rows
+                        If dsNombreEmpresa.Tables(0).Rows.Count > 0 Then
+                            For Each dr As DataRow In dsNombreEmpresa.Tables(0).Rows
                                 vNombreEmpresa = dr("NombreDeLaEmpresa")
                             Next
 
