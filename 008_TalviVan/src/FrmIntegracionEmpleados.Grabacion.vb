@@ -18,10 +18,10 @@ Namespace TalviVan
 
             Dim vEmpleadoRehabilitado As String = String.Empty
 
-            If Accion.Trim.ToString = "Nuevo empleado" Then
+            If Accion.Trim = "Nuevo empleado" Then
                 ' Keeps only the digits 0 to 9 from the typed employee id, so "A-0123" becomes
                 ' "0123" before it goes into the lookup text.
-                Dim vIdEmpleadoFiltrado As String = New String(txtIdEmpleado.Text.ToString().Where(Function(c) c >= "0"c AndAlso c <= "9"c).ToArray())
+                Dim vIdEmpleadoFiltrado As String = New String(txtIdEmpleado.Text.Where(Function(c) c >= "0"c AndAlso c <= "9"c).ToArray())
                 dsEmpresa = Obtener_dsDeSQL("SELECT IdEmpresaRegistrada,Idempresa,EmpleadoNoRegistrado,Limite FROM EmpresasRegistradasXInstancia WHERE IdEmpresaRegistrada=" & vIdEmpleadoFiltrado & " GROUP BY IdEmpresaRegistrada,IdEmpresa,EmpleadoNoRegistrado,Limite", "Con", "Con", "Con", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
                 Dim IdEmpresa As Integer = 0
@@ -56,14 +56,14 @@ Namespace TalviVan
                                 ' The flag is compared as text, so a bit column must convert to
                                 ' exactly "True" to count as reinstated. Anything else is reported
                                 ' as deactivated.
-                                If vEmpleadoRehabilitado.Trim.ToString = "True" Then
-                                    MsgBox("Empleado " & txtNombreLargo.Text.ToString & " Actualmente está rehabilitado" & vbCrLf & "en la empresa: " & vNombreEmpresa.ToString & ".", MsgBoxStyle.Exclamation, "Aviso")
+                                If vEmpleadoRehabilitado.Trim = "True" Then
+                                    MsgBox("Empleado " & txtNombreLargo.Text & " Actualmente está rehabilitado" & vbCrLf & "en la empresa: " & vNombreEmpresa & ".", MsgBoxStyle.Exclamation, "Aviso")
                                     ' Exit Function returns False because the function's own
                                     ' return value is never set on this path. Callers must treat
                                     ' that as "not saved".
                                     Exit Function
                                 Else
-                                    MsgBox("El empelado " & txtNombreLargo.Text.ToString & " Actualmente está dado de baja" & vbCrLf & "en la empresa: " & vNombreEmpresa.ToString & ".", MsgBoxStyle.Exclamation, "Aviso")
+                                    MsgBox("El empelado " & txtNombreLargo.Text & " Actualmente está dado de baja" & vbCrLf & "en la empresa: " & vNombreEmpresa & ".", MsgBoxStyle.Exclamation, "Aviso")
                                     Exit Function
                                 End If
                             End If
@@ -118,7 +118,7 @@ Namespace TalviVan
 
                     '---Termina Datos personales del empleado---
 
-                    cmdComando.Parameters.Add(New SqlParameter("@SalarioTabulado", IIf(IsNumeric(txtSueldoDiario.Text.ToString), txtSueldoDiario.Text, 0))) 'Esta propiedad del empleado pertenece a CONTPAQ y solo es de consulta
+                    cmdComando.Parameters.Add(New SqlParameter("@SalarioTabulado", IIf(IsNumeric(txtSueldoDiario.Text), txtSueldoDiario.Text, 0))) 'Esta propiedad del empleado pertenece a CONTPAQ y solo es de consulta
                     ' Sent as DBNull when there is no photo. @ExisteFoto tells the procedure which
                     ' case applies.
                     Dim pFotoEmpleado As New SqlParameter("@FotoEmpleado", SqlDbType.Image)
@@ -150,8 +150,8 @@ Namespace TalviVan
                     cmdComando.Parameters.Add(New SqlParameter("@EstadoCivil", IIf(gl_Ad.PerteneceAContpaq, txtEstadoCivil1.Text, cmbEstadoCivil1.Text))) 'Esta propiedad del empleado pertenece a CONTPAQ y solo es de consulta
                     ' Strips the mask's spaces, dashes and parentheses, so "(55) 1234-5678"
                     ' becomes "5512345678".
-                    cmdComando.Parameters.Add(New SqlParameter("@Telefono", mtxtTelefono.Text.ToString.Replace(" ", "").Replace("-", "").Replace("(", "").Replace(")", "")))
-                    cmdComando.Parameters.Add(New SqlParameter("@Celular", mtxtCelular.Text.ToString.Replace(" ", "").Replace("-", "").Replace("(", "").Replace(")", "")))
+                    cmdComando.Parameters.Add(New SqlParameter("@Telefono", mtxtTelefono.Text.Replace(" ", "").Replace("-", "").Replace("(", "").Replace(")", "")))
+                    cmdComando.Parameters.Add(New SqlParameter("@Celular", mtxtCelular.Text.Replace(" ", "").Replace("-", "").Replace("(", "").Replace(")", "")))
                     cmdComando.Parameters.Add(New SqlParameter("@NombreDelPadre", txtNombrePadre.Text))
                     cmdComando.Parameters.Add(New SqlParameter("@NombreDeLaMadre", txtNombreMadre.Text))
                     cmdComando.Parameters.Add(New SqlParameter("@IMSS", TextBox_CorreoElectronico.Text))
@@ -159,7 +159,7 @@ Namespace TalviVan
                     cmdComando.Parameters.Add(New SqlParameter("@Sucursal", cmbArea1.Text)) 'Aqui se va Area como cliente
                     cmdComando.Parameters.Add(New SqlParameter("@Afore", cmbCentroCostos1.Text)) 'Aqui se va Departamento como proyecto
                     cmdComando.Parameters.Add(New SqlParameter("@AvecesEsRegistroPatronal", txtRegistroPatronal.Text)) 'Aqui se va NSS ext como Registro Patronal
-                    cmdComando.Parameters.Add(New SqlParameter("@SalarioIntegrado", IIf(IsNumeric(txtSueldoIntegrado.Text.ToString), txtSueldoIntegrado.Text, 0)))
+                    cmdComando.Parameters.Add(New SqlParameter("@SalarioIntegrado", IIf(IsNumeric(txtSueldoIntegrado.Text), txtSueldoIntegrado.Text, 0)))
                     cmdComando.Parameters.Add(New SqlParameter("@ZonaSalarial", IIf(gl_Ad.PerteneceAContpaq, txtZonaSalarial1.Text, cmbZonaSalarial1.Text))) 'Esta propiedad del empleado pertenece a CONTPAQ y solo se utiliza para el filtro de empleados
                     cmdComando.Parameters.Add(New SqlParameter("@PeriodoDePago", "No disponible"))
                     cmdComando.Parameters.Add(New SqlParameter("@Reloj", "No disponible"))
