@@ -36,7 +36,7 @@ Partial Public Class FrmIntegracionEmpleados
     ''' Same flow as the spreadsheet import, but both forms get OperationType.EmpleadoNOI so format
     ''' and import agree on the source.
     ''' </summary>
-    Private Sub OpenExcelImportAlt(sender As Object, e As EventArgs) Handles DesdeAspelNOIToolStripMenuItem.Click
+    Private Sub OpenAspelNoiImport(sender As Object, e As EventArgs) Handles DesdeAspelNOIToolStripMenuItem.Click
         Dim FrmImportarEx As New FrmImportarExcel
         FrmImportarEx.importacionTipo = OperationType.EmpleadoNOI
         Dim FrmFormatoExcel As New FrmFormatoImportacionExcel
@@ -61,11 +61,11 @@ Partial Public Class FrmIntegracionEmpleados
     ''' zero rows means no.
     ''' </summary>
     Public Function ValidarHorarioComedor(Pin As Integer) As String
-        Dim SQL As DataSet = modLMDs.Obtener_dsDeSQL("SELECT * FROM EmpleadosHorariosComidas
+        Dim dsHorariosComedor As DataSet = modLMDs.Obtener_dsDeSQL("SELECT * FROM EmpleadosHorariosComidas
 WHERE EmpleadosHorariosComidas.Pin= " & CStr(Pin), "Empleados", "Empleados", ResourceStringLibrary.GetDecodedText(618405488, 757895888, 1511038853),
                                                     modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
 
-        If SQL.Tables(0).Rows.Count > 0 Then
+        If dsHorariosComedor.Tables(0).Rows.Count > 0 Then
             Return "SI TIENE HORARIO DE COMEDOR TEMPORAL"
         Else
             Return "NO TIENE DEFINIDO UN HORARIO COMEDOR"
