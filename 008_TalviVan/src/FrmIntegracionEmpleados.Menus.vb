@@ -24,7 +24,7 @@ Partial Public Class FrmIntegracionEmpleados
                     Me.Cursor = Cursors.WaitCursor
                     Dim sTextoGral As String = ini_Ad.NombreDelSistemaChecador & " y " & ini_Ad.NombreDelSistemaDeNominas & " no comparten los siguientes empleados:" & vbNewLine & vbNewLine
                     Dim sEmpleadosNoDisponibles As String = String.Empty
-                    Dim tGrab As Boolean = False
+                    Dim seGraboAlguno As Boolean = False
                     For registo = 0 To dgvEmpleadosSegunFiltro.RowCount - 1
                         ' Only rows of the session's company are processed. Rows of other
                         ' companies are neither refreshed nor marked.
@@ -32,7 +32,7 @@ Partial Public Class FrmIntegracionEmpleados
                             If DesplegarEmpleadoDeNominas(dgvEmpleadosSegunFiltro.Item(col_contpaqidempleado.Index, registo).Value, dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value, True) Then
                                 ObtenerDatosEmpleadoPropiaDeTalviVan(dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value)
                                 result = ActivarInactivar_Modificar_Empleado_code()
-                                If GrabacionExitosa(result.ToString) Then tGrab = True
+                                If GrabacionExitosa(result.ToString) Then seGraboAlguno = True
                             Else
                                 ' Rows already flagged "A" are skipped, so they are neither
                                 ' updated again nor listed again in the warning.
@@ -48,7 +48,7 @@ Partial Public Class FrmIntegracionEmpleados
 
                     ' The grid is reloaded only when something was saved or flagged; otherwise the
                     ' current view is kept.
-                    If tGrab Or sEmpleadosNoDisponibles.Length > 0 Then
+                    If seGraboAlguno Or sEmpleadosNoDisponibles.Length > 0 Then
                         RefrescaDataSet()
                         EnfocarEmpleadoEnGrid(dgvEmpleadosSegunFiltro, idSeleccionado)
                         LoadSelectedEmployee()
@@ -57,7 +57,7 @@ Partial Public Class FrmIntegracionEmpleados
                     End If
 
                     Me.Cursor = Cursors.Default
-                    If tGrab Then MsgBox("El/Los empleados fueron actualizados exitosamente", MsgBoxStyle.Information, "Aviso")
+                    If seGraboAlguno Then MsgBox("El/Los empleados fueron actualizados exitosamente", MsgBoxStyle.Information, "Aviso")
                     If sEmpleadosNoDisponibles.Length > 0 Then MsgBox(sTextoGral & sEmpleadosNoDisponibles, MsgBoxStyle.Information, "Aviso")
                 End If
             Else
