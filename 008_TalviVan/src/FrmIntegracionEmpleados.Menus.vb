@@ -32,7 +32,7 @@ Partial Public Class FrmIntegracionEmpleados
                             If DesplegarEmpleadoDeNominas(dgvEmpleadosSegunFiltro.Item(col_contpaqidempleado.Index, registo).Value, dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value, True) Then
                                 ObtenerDatosEmpleadoPropiaDeTalviVan(dgvEmpleadosSegunFiltro.Item(col_idempleado.Index, registo).Value)
                                 result = ActivarInactivar_Modificar_Empleado_code()
-                                If GrabacionExitosa(result.ToString) Then seGraboAlguno = True
+                                If GrabacionExitosa(result) Then seGraboAlguno = True
                             Else
                                 ' Rows already flagged "A" are skipped, so they are neither
                                 ' updated again nor listed again in the warning.
