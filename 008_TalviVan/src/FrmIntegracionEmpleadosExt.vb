@@ -17,7 +17,7 @@ Public Class FrmIntegracionEmpleadosExt
     ''' Despite its name, this holds the licence slots still free (licence total minus licensed
     ''' employees), not a count of selected rows.
     ''' </summary>
-    Private cantidadEmpleadosSeleccionados As Integer
+    Private cantidadLicenciasDisponibles As Integer
     Private cantidadEmpleadosAgregados_ As Integer
 
     'Cargar Combo Horarios
@@ -131,8 +131,8 @@ Public Class FrmIntegracionEmpleadosExt
         If cmbHorarioEmpleado.SelectedIndex = -1 Then
             MsgBox("Seleccione un horario a aplicar a los empleados a integrar", MsgBoxStyle.Information, "Seleccionar Horario")
             Exit Sub
-        ElseIf dgvIntegrarEmpleados.SelectedRows.Count > cantidadEmpleadosSeleccionados Then
-            MsgBox("Sólo puede dar de alta a " & cantidadEmpleadosSeleccionados.ToString _
+        ElseIf dgvIntegrarEmpleados.SelectedRows.Count > cantidadLicenciasDisponibles Then
+            MsgBox("Sólo puede dar de alta a " & cantidadLicenciasDisponibles.ToString _
                    & " empleados pues cuenta con más licencias disponibles. " & vbCrLf & vbCrLf _
                    & "Eliminé los empleados que desea agregar para poder integrarlos.", MsgBoxStyle.Information, "Límite de empleados permitido")
             Exit Sub
@@ -369,8 +369,8 @@ Result:
         'Conocer la cantidad de empleados Operativos máximos (según licencia)
         tsslNumeroDeRegistros.Text = CStr(dgvIntegrarEmpleados.RowCount)
 
-        cantidadEmpleadosSeleccionados = CInt(modVariables.ini_Ad.LicNoUsuarios) - cantidadEmpLicenciados_
-        LblCantidadEmpleadosLicencia.Text = cantidadEmpleadosSeleccionados.ToString
+        cantidadLicenciasDisponibles = CInt(modVariables.ini_Ad.LicNoUsuarios) - cantidadEmpLicenciados_
+        LblCantidadEmpleadosLicencia.Text = cantidadLicenciasDisponibles.ToString
 
         ' Integrar stays disabled when no slots are free or the grid is empty.
         If (CInt(LblCantidadEmpleadosLicencia.Text) = 0) Or (CInt(tsslNumeroDeRegistros.Text) = 0) Then
@@ -388,7 +388,7 @@ Result:
     End Sub
 
 
-    Private Sub btSeleccionarTodos_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
+    Private Sub btActualizarListado_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
 
         Dim EMpleadosLicenciadosTalviVan As String = String.Empty
 
