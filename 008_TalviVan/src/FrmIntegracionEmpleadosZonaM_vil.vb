@@ -4,7 +4,7 @@ Namespace TalviVan
 ''' grid holds those with it on. Saving writes UbiGPS only for employees whose side has changed.
 ''' </summary>
 Public Class FrmIntegracionEmpleadosZonaMóvil
-    Dim v_numEmpleadosON As Object, v_empresaidON As Object, dtsZonaMovil As DataSet, v_empleadoID As Integer
+    Dim v_idCliente As Object, v_idSerie As Object, dtsZonaMovil As DataSet, v_empleadoID As Integer
     Dim funcEmpleado As New Funciones_Empleados
     Dim funcDetAccMovil As New Funciones_DetAccMovil
     Dim funcAccMovil As New Funciones_AccMovil
@@ -20,12 +20,12 @@ Public Class FrmIntegracionEmpleadosZonaMóvil
     Private Sub CargaDatos()
         Dim dtEmpWEB As DataTable, dtUbiNUBE As DataTable
         Dim objEmp As DataRow, objDet As DetAccMovilDto, objAcc As AccMovilDto
-        dtEmpWEB = funcEmpleado.ObtenerEmpleados(Api_Resources.jwtoken, v_numEmpleadosON, v_empleadoID)
+        dtEmpWEB = funcEmpleado.ObtenerEmpleados(Api_Resources.jwtoken, v_idCliente, v_empleadoID)
         ' Clone copies the schema without rows, so both grids share the same columns and ImportRow
         ' between them keeps every field.
         If dtEmpWEB IsNot Nothing Then dtUbiNUBE = dtEmpWEB.Clone
 
-        objAcc = funcAccMovil.ObtenerAccMovil_TalviVan(Api_Resources.jwtoken, CInt(v_numEmpleadosON), CInt(v_empresaidON))
+        objAcc = funcAccMovil.ObtenerAccMovil_TalviVan(Api_Resources.jwtoken, CInt(v_idCliente), CInt(v_idSerie))
         ' Kept for saving. Every detail record sent by Grabar carries this mobile access id.
         v_ideAccMovil = objAcc.id
 
