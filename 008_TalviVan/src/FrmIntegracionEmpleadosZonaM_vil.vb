@@ -13,7 +13,7 @@ Public Class FrmIntegracionEmpleadosZonaMóvil
     Dim v_DatosEmpWEBtemp As DataTable
     Dim v_DatosDet As DetAccMovilDto
 
-    Private Sub FrmExportacionEmpleadosZonaMóvil_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmIntegracionEmpleadosZonaMóvil_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call CargaDatos()
     End Sub
 
