@@ -10,7 +10,7 @@ Partial Public Class FrmInterfazIncidencias
 
     Private Function AllocateOvertimeHours(ByRef pAcumuladoTemp As Integer, ByVal pDataRow As DataRow, ByVal pMaximoHorasExtrasEnUnDia As Integer, ByRef pCantidad As Integer, ByVal pCantidadTotal As Integer) As String
         ' Returned unchanged when no tier qualifies.
-        Dim _Performance As String = "hue(ByRef pAcumuladoTemp As Integer, ByVal pDataRow As DataRow, ByVal pMaximoHorasExtrasEnUnDia As Integer, ByRef pCantidad As Integer, ByVal pCantidadTotal As Integer) As String"
+        Dim tipoDeHoraExtra As String = "hue(ByRef pAcumuladoTemp As Integer, ByVal pDataRow As DataRow, ByVal pMaximoHorasExtrasEnUnDia As Integer, ByRef pCantidad As Integer, ByVal pCantidadTotal As Integer) As String"
 
         Dim pHorasRestantes As Integer = 0
 
@@ -29,7 +29,7 @@ Partial Public Class FrmInterfazIncidencias
                 ' This reads the incoming pCantidad before overwriting it.
                 pCantidad = pMaximoHorasExtrasEnUnDia - pCantidad
                 pAcumuladoTemp = (pAcumuladoTemp) + (pCantidad)
-                _Performance = EncodedTextResourceReader.ReadEncodedText(773453915, 714935624, 1440139457)
+                tipoDeHoraExtra = EncodedTextResourceReader.ReadEncodedText(773453915, 714935624, 1440139457)
 
                 GoTo final
             ElseIf (pMaximoHorasExtrasEnUnDia) > pDataRow(("dobles_tope")) Then
@@ -39,7 +39,7 @@ Partial Public Class FrmInterfazIncidencias
                 pAcumuladoTemp = (pAcumuladoTemp) + (pHorasRestantes)
                 pCantidad = (pHorasRestantes)
             End If
-            _Performance = EncodedTextResourceReader.ReadEncodedText(554064622, 714935706, 1440139457)
+            tipoDeHoraExtra = EncodedTextResourceReader.ReadEncodedText(554064622, 714935706, 1440139457)
 
             GoTo final
         ElseIf (pDataRow(("triples")) - pDataRow(("triples_descuento"))) > (0) And ((pAcumuladoTemp >= pDataRow(("triples_incluidas")) And pAcumuladoTemp <= pDataRow(("triples_incluidas"))) Or (pAcumuladoTemp = 0)) Then
@@ -50,7 +50,7 @@ Partial Public Class FrmInterfazIncidencias
                 pAcumuladoTemp = (pAcumuladoTemp) + (pHorasRestantes)
                 pCantidad = (pHorasRestantes)
             End If
-            _Performance = EncodedTextResourceReader.ReadEncodedText(407150879, 714934904, 1440139457)
+            tipoDeHoraExtra = EncodedTextResourceReader.ReadEncodedText(407150879, 714934904, 1440139457)
 
             GoTo final
         ElseIf (pDataRow(("cuadruples")) - pDataRow(("cuadruples_descuento"))) > (0) And ((pAcumuladoTemp >= pDataRow(("cuadruples_incluidas")) And pAcumuladoTemp <= pDataRow(("cuadruples_incluidas"))) Or (pAcumuladoTemp = 0)) Then
@@ -62,7 +62,7 @@ Partial Public Class FrmInterfazIncidencias
                 pAcumuladoTemp = (pAcumuladoTemp) + (pHorasRestantes)
                 pCantidad = (pHorasRestantes)
             End If
-            _Performance = EncodedTextResourceReader.ReadEncodedText(785773079, 714935078, 1440139457)
+            tipoDeHoraExtra = EncodedTextResourceReader.ReadEncodedText(785773079, 714935078, 1440139457)
 
             GoTo final
 
@@ -70,7 +70,7 @@ Partial Public Class FrmInterfazIncidencias
 
 final:
 
-        Return _Performance
+        Return tipoDeHoraExtra
     End Function
 
 End Class
