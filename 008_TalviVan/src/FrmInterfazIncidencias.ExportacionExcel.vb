@@ -276,7 +276,7 @@ Partial Public Class FrmInterfazIncidencias
     End Sub
 
     Private Function FormatExportLine(formato As String, linea As String, row As DataGridViewRow) As String
-        Dim prueba As String = "NC"
+        Dim prefijo As String = "NC"
         Dim Posicion1 As Integer = 1
         Dim Posicion2 As Integer = 2
         Dim Posicion8 As Integer = 9
@@ -285,7 +285,7 @@ Partial Public Class FrmInterfazIncidencias
         If (formato = "Plazods") Then
             ' Puts "NC" in columns 1-2 and the employee code in columns 9-15. For example, ""
             ' becomes "NC", then "NC" padded to 8 characters, then the code.
-            linea = linea.PadRight(Posicion1 - 1) + prueba.PadRight(Posicion2)
+            linea = linea.PadRight(Posicion1 - 1) + prefijo.PadRight(Posicion2)
             linea = linea.PadRight(Posicion8 - 1) + row.Cells(0).Value.ToString.PadRight(Posicion10)
             ' Every line of this format is padded to 103 characters.
             linea = linea.PadRight(103, " ")
@@ -298,7 +298,7 @@ Partial Public Class FrmInterfazIncidencias
                          pIncidencia As String,
                          pColumna As Integer
                         ) As String
-        Dim Prueba As String = "NC"
+        Dim Prefijo As String = "NC"
         Dim Tipo As String = "Q"
         Dim Posicion1 As Integer = 1
         Dim Posicion2 As Integer = 2
@@ -311,13 +311,13 @@ Partial Public Class FrmInterfazIncidencias
         Dim Posicion6 As Integer = 3
         Dim Posicion7 As Integer = 30
         Dim LongitudTipo As Integer = 1
-        Dim Prueba2 As String = GetEmployeeIncidenceValue(row.Cells(0).Value, Split(row.DataGridView.Columns(pColumna).Name.ToString, "-")(1), pIncidencia)
+        Dim TipoJornada As String = GetEmployeeIncidenceValue(row.Cells(0).Value, Split(row.DataGridView.Columns(pColumna).Name.ToString, "-")(1), pIncidencia)
         Dim Posicion8 As Integer = 50
         Dim Posicion9 As Integer = 33
-        Dim Prueba3 As String = GetIncidencePart("Numero", pIncidencia.Trim)
+        Dim NumeroIncidencia As String = GetIncidencePart("Numero", pIncidencia.Trim)
         Dim Posicion10 As Integer = 84
         Dim Posicion11 As Integer = 15
-        Dim Prueba4 As String = Split(row.DataGridView.Columns(pColumna).Name.ToString, "-")(1) + " 00:00:00"
+        Dim FechaIncidencia As String = Split(row.DataGridView.Columns(pColumna).Name.ToString, "-")(1) + " 00:00:00"
         Dim Posicion12 As Integer = 100
         Dim Posicion13 As Integer = 15
         Dim Posicion14 As Integer = 116
@@ -327,15 +327,15 @@ Partial Public Class FrmInterfazIncidencias
             ' Fixed-width layout with 1-based columns: each PadRight(PosicionN - 1) moves the next
             ' field to column PosicionN. PadRight never truncates, so a field longer than its
             ' width pushes every later field right.
-            linea = linea.PadRight(Posicion1 - 1) + Prueba.PadRight(Posicion2)
+            linea = linea.PadRight(Posicion1 - 1) + Prefijo.PadRight(Posicion2)
             linea = linea.PadRight(Posicion3 - 1) + LblTipoPeriodo.Text.Trim.PadRight(Posicion4)
             linea = linea.PadRight(Posicion5 - 1) + Numero.ToString.Trim.PadLeft(Posicion6)
             linea = linea.PadRight(Posicion7 - 1) + Tipo.PadRight(LongitudTipo)
             ' Padding to 33 and then taking Substring(0, 33) makes this field exactly 33
             ' characters (columns 50-82), whatever the lookup returns.
-            linea = linea.PadRight(Posicion8 - 1) + EliminarAcentos(Prueba2.PadRight(Posicion9).Substring(0, 33))
-            linea = linea.PadRight(Posicion10 - 1) + Prueba3.PadLeft(Posicion11)
-            linea = linea.PadRight(Posicion12 - 1) + Prueba4.PadRight(Posicion13)
+            linea = linea.PadRight(Posicion8 - 1) + EliminarAcentos(TipoJornada.PadRight(Posicion9).Substring(0, 33))
+            linea = linea.PadRight(Posicion10 - 1) + NumeroIncidencia.PadLeft(Posicion11)
+            linea = linea.PadRight(Posicion12 - 1) + FechaIncidencia.PadRight(Posicion13)
             linea = linea.PadRight(Posicion14 - 1) + LblEjercicio.Text.Trim.PadRight(Posicion15)
             ' Every line of this format is padded to 147 characters.
             linea = linea.PadRight(147, " ")
