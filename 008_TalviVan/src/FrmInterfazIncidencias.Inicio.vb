@@ -215,8 +215,8 @@ Partial Public Class FrmInterfazIncidencias
         _periodFilterForm.ShowDialog(Me)
 
         ' Runs whenever the dialog returns a different period than the one last loaded, even if it
-        ' was cancelled. _intValue4 only changes on OK with an id above zero.
-        If _periodFilterForm.intIdPeriodo <> _intValue4 Then
+        ' was cancelled. _loadedPeriodId only changes on OK with an id above zero.
+        If _periodFilterForm.intIdPeriodo <> _loadedPeriodId Then
             LanzarFiltro(mc_strNPeriodos)
         End If
 
@@ -227,7 +227,7 @@ Partial Public Class FrmInterfazIncidencias
 
             If _periodFilterForm.intIdPeriodo > 0 Then
                 Me.Cursor = Cursors.WaitCursor
-                _intValue4 = _periodFilterForm.intIdPeriodo
+                _loadedPeriodId = _periodFilterForm.intIdPeriodo
                 Me.LblIdPeriodo.Text = _periodFilterForm.intIdPeriodo
                 Me.LblTipoPeriodo.Text = _periodFilterForm.strTipoPeriodo.ToUpper
                 Me.LblEjercicio.Text = _periodFilterForm.intEjercicio
@@ -267,7 +267,7 @@ Partial Public Class FrmInterfazIncidencias
 
                 If gl_Ad.PerteneceAContpaq = True Then
                     ObtenerIncidenciasDeTalviVanHistoricos()
-                    _intValue23 = _talviVanHistoricIncidencesView.Table.Rows.Count
+                    _historicIncidenceCount = _talviVanHistoricIncidencesView.Table.Rows.Count
                     ObtenerIncidenciasDeNominasActuales()
                     ' If there is no current payroll view, _incidentCount keeps the value from the
                     ' previous period.
@@ -301,7 +301,7 @@ Partial Public Class FrmInterfazIncidencias
             ' Controls stay disabled while the tables are cleared and refilled; they are enabled
             ' again only on the branch that finds data.
             HabilitarControles(False)
-            _stringValue17 = pModo
+            _recalculationMode = pModo
             LimpiarBarraDeEstado()
             _checkerEventsTable.Rows.Clear()
             RefrescaDataset()

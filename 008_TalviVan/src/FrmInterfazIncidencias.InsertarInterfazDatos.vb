@@ -55,13 +55,13 @@ Partial Public Class FrmInterfazIncidencias
             Dim hours6 = CInt(aryHoraUltimoChequeo(0))
             Dim Minutes6 = CInt(aryHoraUltimoChequeo(1))
             Dim HrMUC As Integer = hours6 * 60 + Minutes6
-            ' _objectValue1 and _objectValue2 must convert to dates. Only their hour and minute
+            ' _shiftEntryTime and _shiftExitTime must convert to dates. Only their hour and minute
             ' are used.
-            Dim aryHoraEntrada = Format(CDate(_objectValue1), EncodedTextResourceReader.ReadEncodedText(868630615, 714953764, 1440139479)).Split(New Char() {":"c})
+            Dim aryHoraEntrada = Format(CDate(_shiftEntryTime), EncodedTextResourceReader.ReadEncodedText(868630615, 714953764, 1440139479)).Split(New Char() {":"c})
             Dim hours2 = CInt(aryHoraEntrada(0))
             Dim Minutes2 = CInt(aryHoraEntrada(1))
             Dim HrHETurno As Integer = hours2 * 60 + Minutes2
-            Dim aryHoraSalida = Format(CDate(_objectValue2), EncodedTextResourceReader.ReadEncodedText(1034918110, 714953780, 1440139479)).Split(New Char() {":"c})
+            Dim aryHoraSalida = Format(CDate(_shiftExitTime), EncodedTextResourceReader.ReadEncodedText(1034918110, 714953780, 1440139479)).Split(New Char() {":"c})
             Dim hours4 = CInt(aryHoraSalida(0))
             Dim Minutes4 = CInt(aryHoraSalida(1))
             Dim HrHSTurno As Integer = hours4 * 60 + Minutes4
@@ -80,7 +80,7 @@ Partial Public Class FrmInterfazIncidencias
 
             ' DayOfWeek runs from Sunday = 0 to Saturday = 6. A shift starting Saturday with a
             ' last check on Sunday is zeroed here, but Monday into Tuesday is not.
-            If CDate(pHoraUltimoChequeo).DayOfWeek < CDate(_objectValue1).DayOfWeek Then
+            If CDate(pHoraUltimoChequeo).DayOfWeek < CDate(_shiftEntryTime).DayOfWeek Then
                 MinAsisti = 0
             End If
 

@@ -107,7 +107,7 @@ Partial Public Class FrmInterfazIncidencias
     Private _applyOvertimeRanges As Boolean
     Private _stringValue6 As String
     Private _stringValue7 As String
-    Private _intValue4 As Integer
+    Private _loadedPeriodId As Integer
     Private _cellEditingEnabled As Boolean
     Private _canInsertDeleteIncidences As Boolean
     Private _intValue5 As Integer
@@ -141,17 +141,17 @@ Partial Public Class FrmInterfazIncidencias
     Private _calculatedMismatches As Integer
     Private _manualMismatches As Integer
     Private _incidentCount As Integer
-    Private _intValue23 As Integer
+    Private _historicIncidenceCount As Integer
     Private _focusState As Integer
     Private _incidencesToSendTable As DataTable
-    Private _stringValue17 As String
+    Private _recalculationMode As String
     Private _applyInNorrivo As Boolean
     ''' <summary>
     ''' Fields typed Object accept a value of any type with no compile-time check on assignment. A
     ''' wrong type shows up only when the value is converted or used at run time.
     ''' </summary>
-    Private _objectValue1 As Object
-    Private _objectValue2 As Object
+    Private _shiftEntryTime As Object
+    Private _shiftExitTime As Object
     Private _minutesRoundingStep As Object
     ''' <summary>
     ''' Like the other reference fields, this helper starts as Nothing, so it has to be assigned
