@@ -15,7 +15,7 @@ Public Class FrmCambioHorarioAutomatizado_usoExcelImage
         InitializeComponent()
     End Sub
 
-    Private Sub btnDescargarExcel(sender As Object, e As EventArgs) Handles ButtonContinuar.Click
+    Private Sub ButtonContinuar_Click(sender As Object, e As EventArgs) Handles ButtonContinuar.Click
         ' Setting DialogResult closes a modal dialog and returns OK.
         DialogResult = DialogResult.OK
     End Sub

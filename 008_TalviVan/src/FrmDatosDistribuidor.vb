@@ -2,12 +2,12 @@ Imports System.Windows.Forms
 Namespace TalviVan
 Public Class FrmDatosDistribuidor
 
-    Private Sub FrmImportaExcel_MouseMove(sender As Object, e As EventArgs)
+    Private Sub FrmDatosDistribuidor_MouseMove(sender As Object, e As EventArgs)
         Me.Top = CInt((Screen.PrimaryScreen.WorkingArea.Height + 27 - Me.Height + 27) / 2)
         Me.Left = CInt((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2)
     End Sub
 
-    Private Sub FrmImportaExcel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDatosDistribuidor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Hidden on load, so the Salir handlers below run only if the button is shown again.
         tsbSalir.Visible = False
         ' Replaces the designer's default text with the saved value.

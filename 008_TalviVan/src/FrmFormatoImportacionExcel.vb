@@ -1,10 +1,10 @@
 Namespace TalviVan
 Public Class FrmFormatoImportacionExcel
     Public importacionTipo As String
-    Private Sub RegresaBoton(sender As Object, e As EventArgs) Handles ButtonContinuar.Click
+    Private Sub ButtonContinuar_Click(sender As Object, e As EventArgs) Handles ButtonContinuar.Click
         ButtonContinuar.DialogResult = DialogResult.OK
     End Sub
-    Private Sub GenerarExcel(sender As Object, e As EventArgs) Handles ButtonGenerarLayOut.Click
+    Private Sub ButtonGenerarLayOut_Click(sender As Object, e As EventArgs) Handles ButtonGenerarLayOut.Click
 
         Dim GeneraExcel As New GenerarExcel
         With GeneraExcel

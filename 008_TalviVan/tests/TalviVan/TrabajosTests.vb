@@ -42,7 +42,7 @@ Public Class TrabajosTests
                   frmFormato As New TalviVan.FrmFormatoImportacionExcel With {.importacionTipo = "Importación de cambios de asistencia"}
                 ' The button's own handler: the form cannot be shown here, because its Load reads the
                 ' layout picture from the hidden resources and Mono then leaves it hidden.
-                GetType(TalviVan.FrmFormatoImportacionExcel).GetMethod("GenerarExcel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                GetType(TalviVan.FrmFormatoImportacionExcel).GetMethod("ButtonGenerarLayOut_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                     Invoke(frmFormato, {frmFormato.ButtonGenerarLayOut, EventArgs.Empty})
                 Xunit.Assert.Equal({"Archivo generado en " & sArchivo}, respuestas.Textos.ToArray)
             End Using
