@@ -124,7 +124,7 @@ Partial Public Class FrmEmpresaSeleccionada
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label28 As System.Windows.Forms.Label
 
-    Private _tempoDataView As DataView
+    Private _selectedCompanyView As DataView
     Private _dataSet1 As DataSet
     Private _dataSet2 As DataSet
     Private _dataSet3 As DataSet
@@ -132,12 +132,12 @@ Partial Public Class FrmEmpresaSeleccionada
     Private _dataSet5 As DataSet
     Private _dataSet6 As DataSet
 
-    Private _isLoading As Boolean
-    Private _selectedIndex As Integer
+    Private _idChangeAllowed As Boolean
+    Private _shownOffsetDays As Integer
     Private _customLogoLoaded As Boolean
     Private _isEditing As Boolean
-    Private _selectedCompanyId As String
-    Private _previousCompanyId As String
+    Private _certificateBase64 As String
+    Private _keyFileBase64 As String
     Private _companiesView As DataView
 
 End Class

@@ -22,17 +22,17 @@ Partial Public Class FrmEmpresaSeleccionada
                     Dim subCadenaPosterior2 = subCadenaPosterior.Substring(subCadenaPosterior.IndexOf("/") + 1)
                     Dim subCadenaPosterior3 = subCadenaPosterior2.Substring(subCadenaPosterior2.IndexOf(" ") + 1, 13)
 
-                    Dim getCurp As String = _tempoDataView(0)(0) + _tempoDataView(0)(7)
-                    getCurp = getCurp.Trim.Replace("-", String.Empty)
+                    Dim rfcEmpresa As String = _selectedCompanyView(0)(0) + _selectedCompanyView(0)(7)
+                    rfcEmpresa = rfcEmpresa.Trim.Replace("-", String.Empty)
 
-                    If subCadenaPosterior3.Trim.Equals(getCurp) Then
+                    If subCadenaPosterior3.Trim.Equals(rfcEmpresa) Then
 
                         'conseguir numero de certificado en hexadecimal
                         modVariables.gl_Ad.NumeroDeCertificado = FormatSerialNumber(x509.GetRawCertData())
-                        _selectedCompanyId = Convert.ToBase64String(x509.GetRawCertData())
-                        _previousCompanyId = SignString(txtKey.Text, txtContrasena.Text)
-                        Ejecutar_Afectacion("EXEC setSerieCertificadoKeyPass '" & _selectedCompanyId &
-                                                                                            "', '" & Replace(_previousCompanyId, "'", "''") _
+                        _certificateBase64 = Convert.ToBase64String(x509.GetRawCertData())
+                        _keyFileBase64 = SignString(txtKey.Text, txtContrasena.Text)
+                        Ejecutar_Afectacion("EXEC setSerieCertificadoKeyPass '" & _certificateBase64 &
+                                                                                            "', '" & Replace(_keyFileBase64, "'", "''") _
                                                                                             & "', '" & Replace(txtContrasena.Text, "'", "''") _
                                                                                             & "', " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
                                                                                             ini_Ad.NombreDelSistemaChecador,
@@ -140,12 +140,12 @@ Partial Public Class FrmEmpresaSeleccionada
             End If
 
 
-            If _selectedIndex <> CDbl(txtDiasDesfaseDelPeriodoEnInterfaz.Text) Then
+            If _shownOffsetDays <> CDbl(txtDiasDesfaseDelPeriodoEnInterfaz.Text) Then
 
                 'actualizar IdEmpresa e IdDias de desfase
                 Ejecutar_Afectacion("EXEC setCambiosEmpresasIDDiasDesface " & IdDiasdeDesfase &
-                                    ",'" & _selectedCompanyId &
-                                    "','" & Replace(_previousCompanyId, "'", "''") &
+                                    ",'" & _certificateBase64 &
+                                    "','" & Replace(_keyFileBase64, "'", "''") &
                                     "', " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
                                                     ini_Ad.NombreDelSistemaChecador,
                                                     ini_Ad.BaseDatosInstanciaTalviVan,
@@ -188,8 +188,8 @@ Partial Public Class FrmEmpresaSeleccionada
 
     Private Sub LoadLogo()
         pbLogotipo.Image = Nothing
-        If Not DBNull.Value.Equals(_tempoDataView(0)(14)) Then
-            Dim dtLogoEmpresa As DataTable = _tempoDataView.ToTable()
+        If Not DBNull.Value.Equals(_selectedCompanyView(0)(14)) Then
+            Dim dtLogoEmpresa As DataTable = _selectedCompanyView.ToTable()
             pbLogotipo.Image = ExtraeImagen(dtLogoEmpresa, 14)
         End If
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class FrmEmpresaSeleccionada
         'Si se modificaron los ID's, "esta bandera" ayudara a verificar si se puede o no actualizar las BDs
         Dim respuestaValidacion As String = "False"
 
-        If _isLoading = True Then
+        If _idChangeAllowed = True Then
 
             If txtIdAnteriorNominas.Text.ToString.Trim = String.Empty And
               TxtNominaInactivado.Text.ToString.Trim = String.Empty Then
@@ -269,7 +269,7 @@ Partial Public Class FrmEmpresaSeleccionada
         'sacar los ids a actualizar
         If FrmPrincipal.tsslNombreUsuario.Text = "*TSS*" Then
 
-            _isLoading = True
+            _idChangeAllowed = True
             HabilitarIDs(True)
             cbremplazaTempo.Focus()
             txtIdAnteriorTalviVan.SelectAll()

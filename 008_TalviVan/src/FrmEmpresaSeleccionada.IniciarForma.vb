@@ -19,9 +19,9 @@ Partial Public Class FrmEmpresaSeleccionada
         Dim parametros As New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@IdEmpresa", gl_Ad.IdEmpresaRegistradaSeleccionada)}
         Dim ds As DataSet = EjecutaConsulta(ConsultaEmpresaSeleccionada, parametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
         If ds.Tables.Count = 0 OrElse ds.Tables(0).Rows.Count = 0 Then Exit Sub
-        _tempoDataView = New DataView(ds.Tables(0))
+        _selectedCompanyView = New DataView(ds.Tables(0))
 
-        Dim fila As DataRowView = _tempoDataView(0)
+        Dim fila As DataRowView = _selectedCompanyView(0)
         txtIdEmpresaTalviVan.Text = fila("IdEmpresa").ToString
         txtIdEmpresaNominas.Text = fila("IdEmpresaContpaq").ToString
         txtNombreEmpresa.Text = fila("Nombre").ToString
@@ -31,8 +31,8 @@ Partial Public Class FrmEmpresaSeleccionada
         txtCodigoPostal.Text = fila("CodigoPostal").ToString
         txtTelefono1.Text = fila("Telefono1").ToString
 
-        _selectedIndex = gl_Ad.DiasDesfaseDelPeriodoEnInterfaz
-        txtDiasDesfaseDelPeriodoEnInterfaz.Text = CStr(_selectedIndex)
+        _shownOffsetDays = gl_Ad.DiasDesfaseDelPeriodoEnInterfaz
+        txtDiasDesfaseDelPeriodoEnInterfaz.Text = CStr(_shownOffsetDays)
 
         Dim empresas As DataSet = EjecutaConsulta("SELECT IdEmpresa, Nombre FROM Empresas ORDER BY IdEmpresa", Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
         If empresas.Tables.Count > 0 Then
