@@ -373,12 +373,10 @@ Partial Public Class FrmEmpresaSeleccionada
         Return NumeroCerHex
     End Function
     Public Function SignString(ByVal pKeyFile As String, ByVal pPassword As String) As String
-        Dim flllKeyFile As String
-        flllKeyFile = pKeyFile
-        If Not File.Exists(flllKeyFile) Then
+        If Not File.Exists(pKeyFile) Then
             SignString = "Archivo no encontrado " + pKeyFile
         Else
-            SignString = Convert.ToBase64String(ReadFileBytes(flllKeyFile))
+            SignString = Convert.ToBase64String(ReadFileBytes(pKeyFile))
         End If
 
     End Function

@@ -16,7 +16,6 @@ Partial Public Class FrmEmpresaSeleccionada
         Dim OFD As New OpenFileDialog
         ' Only the extension is filtered here; the file content is not checked.
         OFD.Filter = "JPG (*.jpg)|*.jpg"
-        Dim s As String = OFD.Filter
         OFD.Title = "Búsqueda de imágen en formato JPG."
         ' Cancelling the dialog leaves the logo and the flag as they were.
         If (OFD.ShowDialog() = DialogResult.OK) Then
