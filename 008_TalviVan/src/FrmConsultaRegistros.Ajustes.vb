@@ -117,7 +117,7 @@ Partial Public Class FrmConsultaRegistros
         TableNineView = New DataView(AdjustmentsDataSet.Tables(9), TempoTextLoader.LoadTempoText(828863152, 29688859, 2074946056), "Empleado", DataViewRowState.CurrentRows)
         TableTenView = New DataView(AdjustmentsDataSet.Tables(10), TempoTextLoader.LoadTempoText(1367431278, 29688859, 2074946056), "Empleado", DataViewRowState.CurrentRows)
 
-        ' This needs RotativeScheduleTable to be filled already, because it reads that table's
+        ' This needs ServerTable to be filled already, because it reads that table's
         ' first row.
         DesplegarFormularioPorIdEmpleadoRegistradoNormal()
 
@@ -152,7 +152,7 @@ Partial Public Class FrmConsultaRegistros
     End Sub
 
     ''' <summary>
-    ''' Expects row 0 of SelectedRowView, row 0 of RotativeScheduleTable with an Empleado_id column,
+    ''' Expects row 0 of SelectedRowView, row 0 of ServerTable with an Empleado_id column,
     ''' and AdjustmentsDataSet tables 0, 1, 2, 9 and 10.
     ''' </summary>
     Public Sub DesplegarFormularioPorIdEmpleadoRegistradoNormal()
@@ -163,13 +163,13 @@ Partial Public Class FrmConsultaRegistros
             nIdEmpleado = System.Convert.ToInt32(SelectedRowView(0)("nIdEmpleado_NomRe").ToString())
             ' Empleado_id is joined in without quotes, so its text must read as a number for the
             ' row filter to parse.
-            Dim dvTabla0 As DataView = New DataView(AdjustmentsDataSet.Tables(0), "Empleado_id = " & RotativeScheduleTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
-            Dim dvTabla1 As DataView = New DataView(AdjustmentsDataSet.Tables(1), "Empleado_id = " & RotativeScheduleTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
-            Dim dvTabla2 As DataView = New DataView(AdjustmentsDataSet.Tables(2), "Empleado_id = " & RotativeScheduleTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
-            Dim dvTabla10 As DataView = New DataView(AdjustmentsDataSet.Tables(10), "Empleado_id = " & RotativeScheduleTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
+            Dim dvTabla0 As DataView = New DataView(AdjustmentsDataSet.Tables(0), "Empleado_id = " & ServerTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
+            Dim dvTabla1 As DataView = New DataView(AdjustmentsDataSet.Tables(1), "Empleado_id = " & ServerTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
+            Dim dvTabla2 As DataView = New DataView(AdjustmentsDataSet.Tables(2), "Empleado_id = " & ServerTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
+            Dim dvTabla10 As DataView = New DataView(AdjustmentsDataSet.Tables(10), "Empleado_id = " & ServerTable.Rows(0)("Empleado_id") & " AND idEmpleado_Resumen = " & nIdEmpleado, "", DataViewRowState.CurrentRows)
             ' Same conditions as the lines above written in the other order; AND makes the result
             ' identical.
-            Dim dvTabla9 As DataView = New DataView(AdjustmentsDataSet.Tables(9), " idEmpleado_Resumen = " & nIdEmpleado & " AND Empleado_id = " & RotativeScheduleTable.Rows(0)("Empleado_id"), "", DataViewRowState.CurrentRows)
+            Dim dvTabla9 As DataView = New DataView(AdjustmentsDataSet.Tables(9), " idEmpleado_Resumen = " & nIdEmpleado & " AND Empleado_id = " & ServerTable.Rows(0)("Empleado_id"), "", DataViewRowState.CurrentRows)
 
             Exit While
         End While
@@ -179,48 +179,48 @@ Partial Public Class FrmConsultaRegistros
 
 
     ''' <summary>
-    ''' Rebuilds the column layout of RotativeScheduleTable from scratch. The table must already
+    ''' Rebuilds the column layout of ServerTable from scratch. The table must already
     ''' exist, since it is never created here.
     ''' </summary>
     Public Sub CrearEstructuraDataTableRotativo()
         While 1 = 1
             ' Clearing first lets this run more than once, because adding a column whose name
             ' already exists throws DuplicateNameException.
-            RotativeScheduleTable.Columns.Clear()
-            RotativeScheduleTable.Columns.Add(New DataColumn("FICHA", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cx_id", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cx_uuid", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("idEmpleado_id", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cx_ref", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_string", GetType(String)))
+            ServerTable.Columns.Clear()
+            ServerTable.Columns.Add(New DataColumn("FICHA", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cx_id", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cx_uuid", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("idEmpleado_id", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cx_ref", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("cdx_string", GetType(String)))
             ' Typed as Integer, not Date, so values stored here must already be whole numbers.
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_FechaInicial", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_FechaFinal", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_HoraInicial", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_HoraFinal", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_id", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_VAC_Becerro", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("cdx_Vct_Costo", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("CAP_CANCELADO", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("cdx_FechaInicial", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cdx_FechaFinal", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cdx_HoraInicial", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("cdx_HoraFinal", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("cdx_id", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cdx_VAC_Becerro", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("cdx_Vct_Costo", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("CAP_CANCELADO", GetType(String)))
             ' Column names taken from TempoTextLoader.LoadTempoText must not match any other name
             ' in this list, or Add throws.
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1466271861, 29702075, 2074946064), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("ordenamiento3", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("c_hx", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("ordenamiento2", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("ordenamiento", GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("ordenamiento4", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn("ordenamiento5", GetType(Integer)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(191744061, 29700577, 2074946106), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1097363517, 29700551, 2074946094), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1992064430, 29700531, 2074946084), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1968350727, 29700715, 2074946080), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(598434793, 29700721, 2074946078), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1999365423, 29700685, 2074946052), GetType(String)))
-            RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(905308536, 29700649, 2074946068), GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1466271861, 29702075, 2074946064), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("ordenamiento3", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("c_hx", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("ordenamiento2", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("ordenamiento", GetType(String)))
+            ServerTable.Columns.Add(New DataColumn("ordenamiento4", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn("ordenamiento5", GetType(Integer)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(191744061, 29700577, 2074946106), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1097363517, 29700551, 2074946094), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1992064430, 29700531, 2074946084), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1968350727, 29700715, 2074946080), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(598434793, 29700721, 2074946078), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1999365423, 29700685, 2074946052), GetType(String)))
+            ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(905308536, 29700649, 2074946068), GetType(Integer)))
             ' Leaves the table with no rows, so it must be filled before
             ' DesplegarFormularioPorIdEmpleadoRegistradoNormal reads Rows(0).
-            RotativeScheduleTable.Rows.Clear()
+            ServerTable.Rows.Clear()
             Exit While
         End While
 

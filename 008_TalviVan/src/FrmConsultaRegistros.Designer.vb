@@ -85,6 +85,6 @@ Partial Class FrmConsultaRegistros
     Private TableThreeView As DataView
     Private _recordsDataSet As DataSet
     Private _recordsTable As DataTable
-    Private RotativeScheduleTable As DataTable
+    Private ServerTable As DataTable
 End Class
 End Namespace

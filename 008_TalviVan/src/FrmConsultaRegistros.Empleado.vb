@@ -105,43 +105,43 @@ Partial Public Class FrmConsultaRegistros
     ''' <summary>
     ''' Rebuilds the schedule table's 27 columns (positions 0 to 26) and empties it. Code that reads
     ''' these columns by position relies on this order, so add, remove or reorder only at the end
-    ''' and keep the index comments in step. RotativeScheduleTable must already exist before this is
+    ''' and keep the index comments in step. ServerTable must already exist before this is
     ''' called.
     ''' </summary>
     Public Sub CrearEstructuraDataTableNormal()
-        RotativeScheduleTable.Columns.Clear()
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(698184958, 29690513, 2074946088), GetType(Integer))) ' 0
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(647229252, 29690743, 2074946094), GetType(Integer))) '1
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1465225157, 29690717, 2074946078), GetType(String))) '2
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(2054200046, 29690685, 2074946088), GetType(Integer))) '3
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(610892071, 29690631, 2074946066), GetType(String))) '4
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1555078232, 29690875, 2074946092), GetType(String))) '5
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1342488727, 29690789, 2074946098), GetType(Integer))) '6
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1214965682, 29693049, 2074946124), GetType(Integer))) '7
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(80613232, 29693009, 2074946080), GetType(String))) '8
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(324989266, 29692983, 2074946094), GetType(String))) '9
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(131931827, 29693183, 2074946096), GetType(Integer))) '10
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(130825920, 29693105, 2074946122), GetType(Integer))) '11
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(670669641, 29693079, 2074946094), GetType(String))) '12
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1101974913, 29693259, 2074946092), GetType(String))) '13
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1665193427, 29693267, 2074946064), GetType(String))) '14
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(392159892, 29693417, 2074946126), GetType(Integer))) '15
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(724429610, 29693369, 2074946136), GetType(Integer))) '16
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(427806411, 29693549, 2074946108), GetType(String))) '17
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(800653805, 29693509, 2074946080), GetType(String))) '18
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(620876878, 29693465, 2074946124), GetType(Integer))) '19
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1064972131, 29693655, 2074946118), GetType(Integer))) '20
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(784007283, 29693593, 2074946106), GetType(String))) '21
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1981391578, 29693823, 2074946094), GetType(String))) '22
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1031807681, 29693739, 2074946084), GetType(String))) '23
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1754350734, 29693699, 2074946080), GetType(String))) '24
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1596151303, 29693929, 2074946078), GetType(String))) '25
-        RotativeScheduleTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(241461058, 29693925, 2074946052), GetType(String))) '26
+        ServerTable.Columns.Clear()
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(698184958, 29690513, 2074946088), GetType(Integer))) ' 0
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(647229252, 29690743, 2074946094), GetType(Integer))) '1
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1465225157, 29690717, 2074946078), GetType(String))) '2
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(2054200046, 29690685, 2074946088), GetType(Integer))) '3
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(610892071, 29690631, 2074946066), GetType(String))) '4
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1555078232, 29690875, 2074946092), GetType(String))) '5
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1342488727, 29690789, 2074946098), GetType(Integer))) '6
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1214965682, 29693049, 2074946124), GetType(Integer))) '7
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(80613232, 29693009, 2074946080), GetType(String))) '8
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(324989266, 29692983, 2074946094), GetType(String))) '9
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(131931827, 29693183, 2074946096), GetType(Integer))) '10
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(130825920, 29693105, 2074946122), GetType(Integer))) '11
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(670669641, 29693079, 2074946094), GetType(String))) '12
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1101974913, 29693259, 2074946092), GetType(String))) '13
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1665193427, 29693267, 2074946064), GetType(String))) '14
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(392159892, 29693417, 2074946126), GetType(Integer))) '15
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(724429610, 29693369, 2074946136), GetType(Integer))) '16
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(427806411, 29693549, 2074946108), GetType(String))) '17
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(800653805, 29693509, 2074946080), GetType(String))) '18
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(620876878, 29693465, 2074946124), GetType(Integer))) '19
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1064972131, 29693655, 2074946118), GetType(Integer))) '20
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(784007283, 29693593, 2074946106), GetType(String))) '21
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1981391578, 29693823, 2074946094), GetType(String))) '22
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1031807681, 29693739, 2074946084), GetType(String))) '23
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1754350734, 29693699, 2074946080), GetType(String))) '24
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(1596151303, 29693929, 2074946078), GetType(String))) '25
+        ServerTable.Columns.Add(New DataColumn(TempoTextLoader.LoadTempoText(241461058, 29693925, 2074946052), GetType(String))) '26
 
 
         ' Rows are cleared after the columns are rebuilt, so the table starts empty under the new
         ' column layout.
-        RotativeScheduleTable.Rows.Clear()
+        ServerTable.Rows.Clear()
     End Sub
 
     ''' <summary>

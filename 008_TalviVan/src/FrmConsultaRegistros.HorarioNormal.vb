@@ -19,9 +19,9 @@ Partial Public Class FrmConsultaRegistros
         Dim i As Integer
         Dim dr As DataRow
         ' Clearing first means repeated calls replace the rows instead of appending duplicates.
-        RotativeScheduleTable.Rows.Clear()
+        ServerTable.Rows.Clear()
         For i = 0 To _normalScheduleView.Count - 1
-            dr = RotativeScheduleTable.NewRow
+            dr = ServerTable.NewRow
             dr("⌷ic") = _normalScheduleView.Item(i)("intIdMaquina")
             dr("⌶ic") = _normalScheduleView.Item(i)("strIdEmpleado")
             ' Order is the 1-based position in the view, so the third row shows "3".
@@ -80,11 +80,11 @@ Partial Public Class FrmConsultaRegistros
             dr("Colaboradores") = _normalScheduleView.Item(i)("Colaboradores")
 
 
-            RotativeScheduleTable.Rows.Add(dr)
+            ServerTable.Rows.Add(dr)
         Next
         ' Marks the loaded rows as Unchanged, so they don't count as additions in later change
         ' tracking.
-        RotativeScheduleTable.AcceptChanges()
+        ServerTable.AcceptChanges()
     End Sub
 
 

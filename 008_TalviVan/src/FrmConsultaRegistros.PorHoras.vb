@@ -85,18 +85,18 @@ Partial Public Class FrmConsultaRegistros
     End Sub
 
     ''' <summary>
-    ''' Rebuilds RotativeScheduleTable from scratch on every call; an empty view leaves it empty.
+    ''' Rebuilds ServerTable from scratch on every call; an empty view leaves it empty.
     ''' </summary>
     Public Sub PoblarTablaDelServidorPorHoras()
 
-        RotativeScheduleTable.Rows.Clear()
+        ServerTable.Rows.Clear()
         Dim a_FilaInsertar As DataRow
 
         ' The Int16 counter caps the view at 32767 rows; a larger count makes the bound conversion
         ' throw OverflowException before the first pass.
         For i As Int16 = 0 To _hourlyScheduleView.Count - 1
 
-            a_FilaInsertar = RotativeScheduleTable.NewRow
+            a_FilaInsertar = ServerTable.NewRow
             a_FilaInsertar("IdEmpleado") = _hourlyScheduleView(i)("IdEmpleado")
             a_FilaInsertar("IdTolerancia") = _hourlyScheduleView(i)("IdTolerancia")
 
@@ -129,13 +129,13 @@ Partial Public Class FrmConsultaRegistros
             a_FilaInsertar("Horas_DiasEsperados") = _hourlyScheduleView(i)("Horas_DiasEsperados").ToString.Trim
             a_FilaInsertar("Horas_DiasEsperados_pTurnos") = _hourlyScheduleView(i)("Horas_DiasEsperados_pTurnos").ToString.Trim
 
-            RotativeScheduleTable.Rows.Add(a_FilaInsertar)
+            ServerTable.Rows.Add(a_FilaInsertar)
 
         Next
 
         ' Marks the added rows Unchanged, so GetChanges or a row-state filter sees no pending
         ' inserts afterwards.
-        RotativeScheduleTable.AcceptChanges()
+        ServerTable.AcceptChanges()
 
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class FrmConsultaRegistros
 		Try
 			Text = "Registros (Que no son un cálculo)"
 
-			RotativeScheduleTable = New DataTable()
+			ServerTable = New DataTable()
 			' Both pickers start on today, so the initial range is a single day.
 			dtpFechaFinal.Value = Date.Today
 			dtpFechaInicial.Value = Date.Today
