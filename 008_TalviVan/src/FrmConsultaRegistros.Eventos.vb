@@ -63,11 +63,11 @@ Partial Public Class FrmConsultaRegistros
         dgvRegistros.DataSource = _recordsTable
     End Sub
 
-    Private Sub OnFirstNoOp(sender As Object, e As EventArgs) Handles lblPuesto.Click
+    Private Sub lblPuesto_Click(sender As Object, e As EventArgs) Handles lblPuesto.Click
 
     End Sub
 
-    Private Sub OnSecondNoOp(sender As Object, e As EventArgs) Handles txtPuesto.TextChanged
+    Private Sub txtPuesto_TextChanged(sender As Object, e As EventArgs) Handles txtPuesto.TextChanged
 
     End Sub
 
@@ -135,7 +135,7 @@ Partial Public Class FrmConsultaRegistros
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OnThirdNoOp(sender As Object, e As EventArgs) Handles lblDescansoAbierto.Click
+    Private Sub lblDescansoAbierto_Click(sender As Object, e As EventArgs) Handles lblDescansoAbierto.Click
 
     End Sub
 

@@ -223,8 +223,8 @@ Partial Public Class FrmConsultaRegistros
     ''' </summary>
     Private Sub SetDayDuration(pDia As String, pDuracion As Integer)
         ' Integer division truncates toward zero, so -75 gives -1 hour and -15 minutes.
-        Dim pHoras As Integer = pDuracion \ 60
-        Dim pMinutos As Integer = pDuracion - (pHoras * 60)
+        Dim horas As Integer = pDuracion \ 60
+        Dim minutos As Integer = pDuracion - (horas * 60)
 
     End Sub
 
