@@ -68,12 +68,12 @@ Public Class FrmDescargaVersion
     Private Sub _Downloader_FileDownloadComplete() Handles _Downloader.FileDownloadComplete
         pbDescarga.Value = pbDescarga.Maximum
         Cursor = Cursors.Default
-        Dim tlocError = String.Empty
+        Dim recordatorio = String.Empty
         ' Only a non-web source gets the reminder to copy the file to the server.
         If Not tbLinkDescarga.Text.Contains("http") Then
-            tlocError = vbNewLine + vbNewLine + "Recuerda colocar el archivo descargado en el servidor para que todos los equipos puedan actualizarse."
+            recordatorio = vbNewLine + vbNewLine + "Recuerda colocar el archivo descargado en el servidor para que todos los equipos puedan actualizarse."
         End If
-        MsgBox("Se ha descargado correctamente la versión." & tlocError, MsgBoxStyle.Information, "Éxito")
+        MsgBox("Se ha descargado correctamente la versión." & recordatorio, MsgBoxStyle.Information, "Éxito")
         Me.Close()
     End Sub
     Private Sub _Downloader_FileDownloadFailed(ByVal ex As Exception) Handles _Downloader.FileDownloadFailed
