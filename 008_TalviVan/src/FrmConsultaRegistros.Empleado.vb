@@ -63,12 +63,12 @@ Partial Public Class FrmConsultaRegistros
         Dim strQuery As String
         Try
             If pIdEmpleadoRegistrado = -1 Then
-                Dim IdPrimerVendedorDeLaTablageneral As Integer
+                Dim IdPrimerEmpleadoDeLaTablaGeneral As Integer
                 ' This reads the underlying table's first row in load order, not the first row of
                 ' _employeesView, so the view's filter and sort do not apply. An empty table throws
                 ' here and lands in the Catch.
-                IdPrimerVendedorDeLaTablageneral = CInt(_employeesView.Table.Rows(0)(TempoTextLoader.LoadTempoText(335120478, 29693917, 2074946080)))
-                strQuery = TempoTextLoader.LoadTempoText(728483730, 29693835, 2074946086) & IdPrimerVendedorDeLaTablageneral
+                IdPrimerEmpleadoDeLaTablaGeneral = CInt(_employeesView.Table.Rows(0)(TempoTextLoader.LoadTempoText(335120478, 29693917, 2074946080)))
+                strQuery = TempoTextLoader.LoadTempoText(728483730, 29693835, 2074946086) & IdPrimerEmpleadoDeLaTablaGeneral
 
             Else
                 strQuery = TempoTextLoader.LoadTempoText(919296469, 29692025, 2074946086) & pIdEmpleadoRegistrado

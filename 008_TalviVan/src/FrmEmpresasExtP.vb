@@ -69,14 +69,14 @@ Public Class FrmEmpresasExtP
 
     End Sub
     Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
-        Dim ClsP As New FunNorrivo_Empresas
-        Dim SR As String = String.Empty
+        Dim funEmpresas As New FunNorrivo_Empresas
+        Dim respuesta As String = String.Empty
 
         ' Running inside Task.Run keeps the Await off the UI context, so blocking with Wait here
         ' cannot deadlock. The form stays frozen until the call ends, and a failure surfaces as an
         ' AggregateException before the message is shown.
         Task.Run(Async Function()
-                     SR = Await ClsP.ObtenerEmpresas(iniMANTExt.tokenAut, iniMANTExt.Base_address, iniMANTExt.Primary_key)
+                     respuesta = Await funEmpresas.ObtenerEmpresas(iniMANTExt.tokenAut, iniMANTExt.Base_address, iniMANTExt.Primary_key)
                  End Function).Wait()
 
         MsgBox("Listo, empresas actualizadas.", MsgBoxStyle.Information)

@@ -124,7 +124,7 @@ Public Class FrmEnvioinformaciónbiometrica
 
         dgvComandos.Rows.Clear()
         CTCTerminalesCMDTC = Funciones_ComandosTC.ObtenerComandos(Api_Resources.jwtoken, IdCliente, idTerminal, "Sincronizar ZK Time")
-        Dim Fucionmensaje As String
+        Dim MensajeDeEstado As String
         Dim Procesados As Integer = 0
         Dim ProcesadosCorrectamente As Integer = 0
         Dim ProcesadosIncorrectamente As Integer = 0
@@ -134,25 +134,25 @@ Public Class FrmEnvioinformaciónbiometrica
             TotalCMDSend = CTCTerminalesCMDTC.Count
             lblComandosTotateles.Text = TotalCMDSend
             For Each rowTerminalesCMD As CTCTerminalesCMD In CTCTerminalesCMDTC
-                Dim A = rowTerminalesCMD.comando & " - " & rowTerminalesCMD.subcomando & " - " & rowTerminalesCMD.tipoTabla
+                Dim DescripcionComando = rowTerminalesCMD.comando & " - " & rowTerminalesCMD.subcomando & " - " & rowTerminalesCMD.tipoTabla
                 ' Each command falls in one of four states. A return of 0 means success. No return
                 ' and no transmission time means pending. No return but a transmission time means
                 ' undefined. Any other return is an error.
                 If rowTerminalesCMD.cmdReturn = 0 Then
-                    Fucionmensaje = "Procesado Correctamente"
+                    MensajeDeEstado = "Procesado Correctamente"
                     Procesados += 1
                     ProcesadosCorrectamente += 1
                 Else
                     If rowTerminalesCMD.cmdReturn Is Nothing Then
                         If rowTerminalesCMD.cmdTransTimes Is Nothing Then
-                            Fucionmensaje = "Pendiente por Procesar"
+                            MensajeDeEstado = "Pendiente por Procesar"
                             ProcesadosIncorrectamente += 1
                         Else
-                            Fucionmensaje = "No definido"
+                            MensajeDeEstado = "No definido"
                             ProcesadosIncorrectamente += 1
                         End If
                     Else
-                        Fucionmensaje = "Error Retorno: " & rowTerminalesCMD.cmdReturn
+                        MensajeDeEstado = "Error Retorno: " & rowTerminalesCMD.cmdReturn
                         ' Errors count as processed for re-enabling Procesar but are shown among
                         ' the pending total.
                         Procesados += 1
@@ -160,8 +160,8 @@ Public Class FrmEnvioinformaciónbiometrica
                     End If
 
                 End If
-                Dim RowA = dgvComandos.Rows.Add(A, rowTerminalesCMD.cmdCommitTimes, rowTerminalesCMD.cmdTransTimes, rowTerminalesCMD.cmdOverTime, Fucionmensaje)
-                Dim CurrentRow As DataGridViewRow = dgvComandos.Rows(RowA)
+                Dim IndiceFila = dgvComandos.Rows.Add(DescripcionComando, rowTerminalesCMD.cmdCommitTimes, rowTerminalesCMD.cmdTransTimes, rowTerminalesCMD.cmdOverTime, MensajeDeEstado)
+                Dim CurrentRow As DataGridViewRow = dgvComandos.Rows(IndiceFila)
                 ' The labels are rewritten on every pass, so after the loop they hold the final
                 ' totals.
                 lblComandosProcesados.Text = ProcesadosCorrectamente
@@ -170,7 +170,7 @@ Public Class FrmEnvioinformaciónbiometrica
                 ' rows are sky blue.
                 If rowTerminalesCMD.cmdReturn IsNot Nothing Then
                     Call CambiarColor(CurrentRow, rowTerminalesCMD.cmdReturn)
-                ElseIf Fucionmensaje = "Pendiente por Procesar" Then
+                ElseIf MensajeDeEstado = "Pendiente por Procesar" Then
                     CurrentRow.DefaultCellStyle.BackColor = Color.LightGray
                 Else
                     CurrentRow.DefaultCellStyle.BackColor = Color.LightSkyBlue
