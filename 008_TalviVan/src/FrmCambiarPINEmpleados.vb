@@ -318,28 +318,28 @@ Public Class FrmCambiarPINEmpleados
         Dim strHuellaUno As String = ""
         Dim strMensajeBitacora As String = ""
 
-        Dim intAfectarX As Integer = 0
+        Dim intSinCambio As Integer = 0
 
-        ' Only selected rows are handled. intAfectarX counts and logs the rows left as they were,
+        ' Only selected rows are handled. intSinCambio counts and logs the rows left as they were,
         ' either with no numeric PIN or with a device number already equal to the PIN. Rows that
         ' get updated are neither counted nor listed.
-        For Each xRowX As DataGridViewRow In dgvEmpleadosTodos.SelectedRows
+        For Each fila As DataGridViewRow In dgvEmpleadosTodos.SelectedRows
 
-            Dim strPinEnTempo As String = xRowX.Cells("PIN").Value
-            Dim strPinEnHuella As Integer = Convert.ToInt32(xRowX.Cells("NumUsrDispositivo").Value)
+            Dim strPinEnTempo As String = fila.Cells("PIN").Value
+            Dim intPinEnHuella As Integer = Convert.ToInt32(fila.Cells("NumUsrDispositivo").Value)
 
             If Not IsNumeric(strPinEnTempo) Then
-                intAfectarX += 1
-                strMensajeBitacora += " " & xRowX.Cells("Codigo").Value & " - " & "" & "" & xRowX.Cells("Nombre").Value & " sin PIN"
+                intSinCambio += 1
+                strMensajeBitacora += " " & fila.Cells("Codigo").Value & " - " & "" & "" & fila.Cells("Nombre").Value & " sin PIN"
                 strMensajeBitacora &= ", "
             Else
                 Dim intPinEnTempo As Integer = strPinEnTempo
-                If intPinEnTempo = strPinEnHuella Then
-                    intAfectarX += 1
-                    strMensajeBitacora += " " & xRowX.Cells("Codigo").Value & " - " & "" & "" & xRowX.Cells("Nombre").Value & " con PIN TalviVan"
+                If intPinEnTempo = intPinEnHuella Then
+                    intSinCambio += 1
+                    strMensajeBitacora += " " & fila.Cells("Codigo").Value & " - " & "" & "" & fila.Cells("Nombre").Value & " con PIN TalviVan"
                     strMensajeBitacora &= ", "
                 Else
-                    xRowX.Cells("NumUsrDispositivo").Value = intPinEnTempo.ToString
+                    fila.Cells("NumUsrDispositivo").Value = intPinEnTempo.ToString
                 End If
             End If
 
@@ -347,9 +347,9 @@ Public Class FrmCambiarPINEmpleados
         ' This re-runs the duplicate check so row colors match the new values.
         dgvEmpleadosTodos_Seleccion()
 
-        If intAfectarX > 0 Then
+        If intSinCambio > 0 Then
             ' The log entry is written only when at least one row was left unchanged.
-            strHuellaUno = "," & intAfectarX & " COLABORADOR(ES) SELECCIONAD(O/S) , "
+            strHuellaUno = "," & intSinCambio & " COLABORADOR(ES) SELECCIONAD(O/S) , "
             LanzarBitacora(Me, strHuellaUno & strMensajeBitacora, "Se cambio PIN de empleados en HUELLAS PIN TalviVan")
         End If
 

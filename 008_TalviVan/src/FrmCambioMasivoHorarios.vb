@@ -207,8 +207,8 @@ Public Class FrmCambioMasivoHorarios
     End Sub
 
     Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
-        Dim XX As New RutasTempoAyuda
-        XX.ruta_tempoayuda("Introduccion_y_caracteristicas_del_sistema.htm", "Al_ingresar_al_sistema.htm")
+        Dim rutasAyuda As New RutasTempoAyuda
+        rutasAyuda.ruta_tempoayuda("Introduccion_y_caracteristicas_del_sistema.htm", "Al_ingresar_al_sistema.htm")
     End Sub
 
     Private Sub tsbSalir_Click(sender As Object, e As EventArgs) Handles tsbSalir.Click

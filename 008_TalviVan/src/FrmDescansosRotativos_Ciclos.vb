@@ -172,7 +172,7 @@ Public Class FrmDescansosRotativos_Ciclos
     End Sub
     Public Function DescansosValidos() As Boolean
 
-        Dim pdatoBoolenao As Boolean = False
+        Dim sonValidos As Boolean = False
         Dim TotaldeDiasMarcados As Int64 = 0
 
         For n As Integer = 0 To 4
@@ -198,10 +198,10 @@ Public Class FrmDescansosRotativos_Ciclos
             MsgBox("Debe de marcar el DOMINGO del cuarto ciclo.", vbInformation, "ERROR DE INFORMACION")
 
         Else
-            pdatoBoolenao = True
+            sonValidos = True
         End If
 
-        Return pdatoBoolenao
+        Return sonValidos
 
     End Function
     ''' <summary>
@@ -214,19 +214,19 @@ Public Class FrmDescansosRotativos_Ciclos
     Public Sub Generar_Ciclo()
 
         Dim dFecha As DateTime
-        Dim datoOK As Boolean = False
+        Dim primerDiaUbicado As Boolean = False
 
         dFecha = dFechaDesde
 
         For a As Int32 = 0 To 4
             If CLng(pLunesSabado(a)) > 0 Then
                 For y As Int32 = 1 To 7
-                    If Not datoOK Then
+                    If Not primerDiaUbicado Then
                         ' Only on the first day is y moved to the start date's weekday, so the
                         ' first week is entered mid-pattern. Every later week starts at position
                         ' 1.
                         y = ObtenerDiaDeLaSemanaNumerico_DesdeDateTime(dFecha)
-                        datoOK = True
+                        primerDiaUbicado = True
                     End If
 
                     ' Position y in the 7-character pattern follows the grid column order L, M,
