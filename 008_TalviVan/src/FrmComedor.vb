@@ -280,7 +280,7 @@ Public Class FrmComedor
             MsgBox("La hora fin del horario no puede ser menor a la hora inicial." & vbCrLf & "Verifique y vuelva a intentar.", MsgBoxStyle.Exclamation, "!Error en horario!")
             Exit Sub
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim verifdiasiguiente As String = "0"
             Dim vericontahora As String = Format(dtpHoraInicial.Value, "HH:mm")
             Dim verirealhora As String = Format(dtpHoraFinal.Value, "HH:mm")

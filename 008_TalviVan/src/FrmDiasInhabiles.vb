@@ -346,7 +346,7 @@ Public Class FrmDiasInhabiles
     ''' processed further.
     ''' </summary>
     Private Sub dtpDiaInhabil_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSeConmemora.KeyPress, dtpDiaAplicacion.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If
@@ -365,7 +365,7 @@ Public Class FrmDiasInhabiles
 
     End Sub
     Private Sub cmbAplica_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cmbAplica.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             If CapturaValida() Then
                 IntegrarFilaEnTablaTemporal()
                 LimpiarCaptura()

@@ -259,7 +259,7 @@ Partial Public Class FrmEmpresaSeleccionada
 
 
     Private Sub SuppressEnterKey(sender As Object, e As KeyPressEventArgs)
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
         End If
     End Sub
