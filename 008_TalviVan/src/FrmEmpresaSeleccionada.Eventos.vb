@@ -34,7 +34,7 @@ Partial Public Class FrmEmpresaSeleccionada
                         Ejecutar_Afectacion("EXEC setSerieCertificadoKeyPass '" & _certificateBase64 &
                                                                                             "', '" & Replace(_keyFileBase64, "'", "''") _
                                                                                             & "', '" & Replace(txtContrasena.Text, "'", "''") _
-                                                                                            & "', " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
+                                                                                            & "', " & CInt(txtIdEmpresaTalviVan.Text.Trim()),
                                                                                             ini_Ad.NombreDelSistemaChecador,
                                                                                             ini_Ad.BaseDatosInstanciaTalviVan, "MODIFICACION", True)
                         mensaje = "Certificado Registrado correctamente|"
@@ -60,7 +60,7 @@ Partial Public Class FrmEmpresaSeleccionada
                     Ejecutar_Afectacion("EXEC setEmpresaContrato '" & Replace(txtNoContrato.Text, "'", "''") _
                                                     & "','" & Replace(txtUsuarioContrato.Text, "'", "''") _
                                                     & "','" & Replace(txtPasswordContrato.Text, "'", "''") _
-                                                    & "', " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
+                                                    & "', " & CInt(txtIdEmpresaTalviVan.Text.Trim()),
                                                     ini_Ad.NombreDelSistemaChecador,
                                                     ini_Ad.BaseDatosInstanciaTalviVan, "MODIFICACION", True)
                 End If
@@ -91,35 +91,35 @@ Partial Public Class FrmEmpresaSeleccionada
                 Dim IdTempo As String
                 Dim IdNominas As String
 
-                If txtTempoInactivado.Text.ToString.Trim = String.Empty Then
-                    IdTempo = txtIdAnteriorTalviVan.Text.ToString.Trim
+                If txtTempoInactivado.Text.Trim = String.Empty Then
+                    IdTempo = txtIdAnteriorTalviVan.Text.Trim
                 Else
-                    IdTempo = txtTempoInactivado.Text.ToString.Trim
+                    IdTempo = txtTempoInactivado.Text.Trim
                 End If
-                If TxtNominaInactivado.Text.ToString.Trim = String.Empty Then
-                    IdNominas = txtIdAnteriorNominas.Text.ToString.Trim
+                If TxtNominaInactivado.Text.Trim = String.Empty Then
+                    IdNominas = txtIdAnteriorNominas.Text.Trim
                 Else
-                    IdNominas = TxtNominaInactivado.Text.ToString.Trim
+                    IdNominas = TxtNominaInactivado.Text.Trim
                 End If
 
                 Dim idaActualizar As Integer = Ejecutar_Afectacion("Exec setIdActualizar " & CInt(txtIdEmpresaNominas.Text) &
-                                                   "," & CInt(IdNominas.ToString.Trim) &
-                                                   "," & CInt(IdTempo.ToString.Trim) &
-                                                   "," & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim),
+                                                   "," & CInt(IdNominas.Trim) &
+                                                   "," & CInt(IdTempo.Trim) &
+                                                   "," & CInt(txtIdEmpresaTalviVan.Text.Trim),
                                                    ini_Ad.NombreDelSistemaChecador,
                                                    ini_Ad.BaseDatosInstanciaTalviVan, "MODIFICACION", True)
 
                 If idaActualizar > 0 Then
 
                     esActualizacionValida = True
-                    If txtIdAnteriorNominas.Text.ToString.Trim = String.Empty Then
+                    If txtIdAnteriorNominas.Text.Trim = String.Empty Then
                         gl_Ad.IdEmpresaSeleccionada = TxtNominaInactivado.Text
                     Else
 
                         gl_Ad.IdEmpresaSeleccionada = txtIdAnteriorNominas.Text
                     End If
 
-                    mensaje = "Empresa " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim) & " actualizada a: " & idaActualizar & " en BDs de Nominas y TalviVan, Por IDs inactivos.|"
+                    mensaje = "Empresa " & CInt(txtIdEmpresaTalviVan.Text.Trim) & " actualizada a: " & idaActualizar & " en BDs de Nominas y TalviVan, Por IDs inactivos.|"
                 Else
 
                     mensaje = "No es posible realizar la actualizacion de IDs en BDs de Nominas y TalviVan.|"
@@ -146,7 +146,7 @@ Partial Public Class FrmEmpresaSeleccionada
                 Ejecutar_Afectacion("EXEC setCambiosEmpresasIDDiasDesface " & IdDiasdeDesfase &
                                     ",'" & _certificateBase64 &
                                     "','" & Replace(_keyFileBase64, "'", "''") &
-                                    "', " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
+                                    "', " & CInt(txtIdEmpresaTalviVan.Text.Trim()),
                                                     ini_Ad.NombreDelSistemaChecador,
                                                     ini_Ad.BaseDatosInstanciaTalviVan,
                                                     "MODIFICACION", True)
@@ -201,16 +201,16 @@ Partial Public Class FrmEmpresaSeleccionada
 
         If _idChangeAllowed = True Then
 
-            If txtIdAnteriorNominas.Text.ToString.Trim = String.Empty And
-              TxtNominaInactivado.Text.ToString.Trim = String.Empty Then
+            If txtIdAnteriorNominas.Text.Trim = String.Empty And
+              TxtNominaInactivado.Text.Trim = String.Empty Then
                 'Si los nuevos ID's estan vacios, no se puede aprobar la actualizacion
 
                 respuestaValidacion = "Sin registros en Nuevo ID"
 
             Else
 
-                If txtIdAnteriorTalviVan.Text.ToString.Trim = String.Empty And
-                    txtTempoInactivado.Text.ToString.Trim = String.Empty Then
+                If txtIdAnteriorTalviVan.Text.Trim = String.Empty And
+                    txtTempoInactivado.Text.Trim = String.Empty Then
                     'Si el ID traido "anterior" esta vacio, no se puede aprobar la actualizacion
                     respuestaValidacion = "No existe ID válido registrado " & vbCrLf &
                                            "para realizar cambio en BD TalviVan."
@@ -220,16 +220,16 @@ Partial Public Class FrmEmpresaSeleccionada
                     'Conseguir el ID anterior de Tempo y Nominas instanciadas
                     Dim idAnteriorTempo, idAnteriorNominas As Integer
 
-                    If txtIdAnteriorTalviVan.Text.ToString.Trim = String.Empty Then
-                        idAnteriorTempo = CInt(txtTempoInactivado.Text.ToString.Trim)
+                    If txtIdAnteriorTalviVan.Text.Trim = String.Empty Then
+                        idAnteriorTempo = CInt(txtTempoInactivado.Text.Trim)
                     Else
-                        idAnteriorTempo = CInt(txtIdAnteriorTalviVan.Text.ToString.Trim)
+                        idAnteriorTempo = CInt(txtIdAnteriorTalviVan.Text.Trim)
                     End If
 
-                    If txtIdAnteriorNominas.Text.ToString.Trim = String.Empty Then
-                        idAnteriorNominas = CInt(TxtNominaInactivado.Text.ToString.Trim)
+                    If txtIdAnteriorNominas.Text.Trim = String.Empty Then
+                        idAnteriorNominas = CInt(TxtNominaInactivado.Text.Trim)
                     Else
-                        idAnteriorNominas = CInt(txtIdAnteriorNominas.Text.ToString.Trim)
+                        idAnteriorNominas = CInt(txtIdAnteriorNominas.Text.Trim)
                     End If
 
                     'Verificar que los ID's NO coinciden
@@ -354,7 +354,7 @@ Partial Public Class FrmEmpresaSeleccionada
     Private Sub RevokeCompanyCertificate(sender As Object, e As EventArgs)
         Try
             If MsgBox("Se eliminará el registro del certificado de " & modVariables.gl_Ad.NombreEmpresaSeleccionada & ", ¿Desea continuar?", vbYesNo + vbCritical + vbQuestion, "Eliminar") = vbYes Then
-                Ejecutar_Afectacion("EXEC setLimpiarCertificado " & CInt(txtIdEmpresaTalviVan.Text.ToString.Trim()),
+                Ejecutar_Afectacion("EXEC setLimpiarCertificado " & CInt(txtIdEmpresaTalviVan.Text.Trim()),
                                                     ini_Ad.NombreDelSistemaChecador,
                                                     ini_Ad.BaseDatosInstanciaTalviVan, "MODIFICACION", True)
                 MsgBox("El certificado se desvinculó correctamente.", vbExclamation, "Advertencia")
