@@ -56,9 +56,9 @@ Public Class FrmBackupRestoreSQL
 
 
     ''' <summary>
-    ''' Despite its name, this is also bound to Load. The exit button is hidden in every mode.
+    ''' Also bound to Load: focuses the box the mode starts on. The exit button is hidden in every mode.
     ''' </summary>
-    Private Sub Forma_Activated() Handles Me.Load
+    Private Sub EnfocarSegunModo() Handles Me.Load
         tsbSalir.Visible = False
         If Strings.Left(Text.ToUpper, 9) = "RESTAURAR" Then
             txtNombreDelArchivo.Focus()
@@ -204,7 +204,7 @@ Public Class FrmBackupRestoreSQL
         End Try
     End Sub
 
-    Private Sub Forma_KeyPress(sender As Object, e As KeyEventArgs) Handles cmbCopiasDeSeguridad.KeyDown
+    Private Sub cmbCopiasDeSeguridad_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbCopiasDeSeguridad.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send(ResourceStringPool.GetDecodedText(1383885317, 619172452, 569265871))
         End If
@@ -224,7 +224,7 @@ Public Class FrmBackupRestoreSQL
         End If
     End Sub
 
-    Private Sub cmbagregk_RolesAsg_GotFocus(sender As Object, e As EventArgs) Handles cmbCopiasDeSeguridad.GotFocus
+    Private Sub cmbCopiasDeSeguridad_GotFocus(sender As Object, e As EventArgs) Handles cmbCopiasDeSeguridad.GotFocus
         If Strings.Left(Text.ToUpper, 10) = "DESDEHACIA" Then
             tsslMensajes.Text = "Seleccione la copia de contra-guardia a restaurar"
         End If
@@ -267,7 +267,7 @@ Public Class FrmBackupRestoreSQL
     ''' <summary>
     ''' Opens the help page for the current mode. Any other caption does nothing.
     ''' </summary>
-    Private Sub tsbAgregar_Ayuda(sender As Object, e As EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
         If InStr(Text.ToUpper, "RESTAURAR") > 0 Then
             Dim Carpeta As New RutasTempoAyuda
             Carpeta.ruta_tempoayuda("Restaurar", "Copias y respaldos.htm")
@@ -285,7 +285,7 @@ Public Class FrmBackupRestoreSQL
     ''' Handles MouseMove, so the open-door image is set on every move over the button. MouseLeave
     ''' puts the closed one back.
     ''' </summary>
-    Private Sub tsbSalir_MouseHover(sender As Object, e As MouseEventArgs) Handles tsbSalir.MouseMove
+    Private Sub tsbSalir_MouseMove(sender As Object, e As MouseEventArgs) Handles tsbSalir.MouseMove
         tsbSalir.Image = My.Resources.door_open
     End Sub
 
@@ -294,7 +294,7 @@ Public Class FrmBackupRestoreSQL
     End Sub
 
 
-    Private Sub lblFormato_Click(sender As Object, e As EventArgs) Handles LblTipoCopiaDeSeguridad.Click
+    Private Sub LblTipoCopiaDeSeguridad_Click(sender As Object, e As EventArgs) Handles LblTipoCopiaDeSeguridad.Click
 
     End Sub
 End Class

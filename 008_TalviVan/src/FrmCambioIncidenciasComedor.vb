@@ -12,7 +12,7 @@ Public Class FrmCambioIncidenciasComedor
     ''' </summary>
     Private empleadosPorID As List(Of String) = New List(Of String)
 
-    Private Sub FrmComedorCambioHorario_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmCambioIncidenciasComedor_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         CargarHorarios()
     End Sub
 
