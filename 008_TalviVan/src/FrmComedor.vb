@@ -171,7 +171,7 @@ Public Class FrmComedor
     ''' <summary>
     ''' Reloading drops any rows added to the grid but not yet saved.
     ''' </summary>
-    Private Sub tsbNuevo_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         txtDescripcion.Clear()
         txtCosto.Clear()
         txtDescripcion.Focus()
@@ -295,7 +295,7 @@ Public Class FrmComedor
         e.Handled = True
     End Sub
 
-    Private Sub tlsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
         Dim mostrarayuda As New RutasTempoAyuda()
         mostrarayuda.ruta_tempoayuda("TOOLBAR HORARIOS COMEDOR", "Menu Procesos/Horarios comedor")
     End Sub
@@ -330,7 +330,7 @@ Public Class FrmComedor
         e.Handled = True
     End Sub
 
-    Private Sub tlbajustes_Click(sender As Object, e As EventArgs) Handles tlsbAjustes.Click
+    Private Sub tlsbAjustes_Click(sender As Object, e As EventArgs) Handles tlsbAjustes.Click
         ' Column 6 and the id in column 4 go to the adjustments form, which opens modally.
         Dim ajustediasig As Boolean = dgvHorasComedor.CurrentRow.Cells(6).Value
         Dim rowindex As Integer = dgvHorasComedor.CurrentRow.Cells(4).Value

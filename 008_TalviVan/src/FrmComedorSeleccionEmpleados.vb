@@ -67,7 +67,7 @@ Public Class FrmComedorSeleccionEmpleados
     End Sub
 
 
-    Private Sub tlsb_Todos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlsb_Procesar.Click
+    Private Sub tlsb_Procesar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlsb_Procesar.Click
         ' Clone copies only the columns, so each confirm starts from an empty table. With no rows
         ' selected the caller gets an empty table, while closing through Salir never assigns it.
         dsSeleccionado = dsEmpleados.Tables(0).Clone       ' Para copiarme todas las reglas gramaticales

@@ -70,7 +70,7 @@ Public Class FrmCredencial
         Return String.Format("*{0}*", code)
     End Function
 
-    Private Sub btnImprimir_Click(sender As System.Object, e As System.EventArgs) Handles tsbImprimir.Click
+    Private Sub tsbImprimir_Click(sender As System.Object, e As System.EventArgs) Handles tsbImprimir.Click
         Try
             PrintDialog1.Document = PrintDocument1
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -108,18 +108,18 @@ Public Class FrmCredencial
         e.Graphics.DrawString(lblFecha_Vencimiento.Text, New Font(lblFecha_Vencimiento.Font.Name, lblFecha_Vencimiento.Font.Size, lblFecha_Vencimiento.Font.Style), Brushes.Black, lblFecha_Vencimiento.Location.X, lblFecha_Vencimiento.Location.Y)
     End Sub
 
-    Private Sub btnAyuda_Click(sender As System.Object, e As System.EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(sender As System.Object, e As System.EventArgs) Handles tsbAyuda.Click
     End Sub
 
-    Private Sub btnSalir_Click(sender As System.Object, e As System.EventArgs) Handles tsbSalir.Click
+    Private Sub tsbSalir_Click(sender As System.Object, e As System.EventArgs) Handles tsbSalir.Click
         Me.Close()
     End Sub
 
-    Private Sub btnSalir_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tsbSalir.MouseMove
+    Private Sub tsbSalir_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tsbSalir.MouseMove
         tsbSalir.Image = My.Resources.door_open
     End Sub
 
-    Private Sub btnSalir_MouseLeave(sender As Object, e As System.EventArgs) Handles tsbSalir.MouseLeave
+    Private Sub tsbSalir_MouseLeave(sender As Object, e As System.EventArgs) Handles tsbSalir.MouseLeave
         tsbSalir.Image = My.Resources.door
     End Sub
 End Class

@@ -276,7 +276,7 @@ Public Class FrmDescansosRotativos_Ciclos
 
 #Region "Fechas de generación"
 
-    Private Sub ActualizacionFechas_Click(sender As Object, e As EventArgs) Handles tsbRangosFecha.Click
+    Private Sub tsbRangosFecha_Click(sender As Object, e As EventArgs) Handles tsbRangosFecha.Click
         LanzarRangoDeFechas()
     End Sub
     Public Sub LanzarRangoDeFechas()

@@ -345,7 +345,7 @@ Public Class FrmDiasInhabiles
     ''' Enter behaves like Tab in the capture fields. Marking the key as handled stops it from being
     ''' processed further.
     ''' </summary>
-    Private Sub dtpDiaInhabil_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSeConmemora.KeyPress, dtpDiaAplicacion.KeyPress
+    Private Sub txtSeConmemora_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSeConmemora.KeyPress, dtpDiaAplicacion.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")

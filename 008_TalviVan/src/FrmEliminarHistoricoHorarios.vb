@@ -115,13 +115,13 @@ Public Class FrmEliminarHistoricoHorarios
         Me.Cursor = Cursors.Default
     End Function
 
-    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbUna.CheckedChanged
+    Private Sub rbUna_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbUna.CheckedChanged
         If Len(rbUna.AccessibleDescription) = 0 Then
             ProyectarCantidades()
         End If
     End Sub
 
-    Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTodas.CheckedChanged
+    Private Sub rbTodas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTodas.CheckedChanged
         If Len(rbTodas.AccessibleDescription) = 0 Then
             ProyectarCantidades()
         End If

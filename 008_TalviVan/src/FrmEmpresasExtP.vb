@@ -11,11 +11,11 @@ Public Class FrmEmpresasExtP
     ''' <summary>
     ''' Closes without a selection, so the caller sees SeSelecciono False.
     ''' </summary>
-    Private Sub tsbCancelar_Click(sender As Object, e As EventArgs) Handles tsbSeleccionar.Click
+    Private Sub tsbSeleccionar_Click(sender As Object, e As EventArgs) Handles tsbSeleccionar.Click
         Me.Close()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles tsbConfig.Click
+    Private Sub tsbConfig_Click(sender As Object, e As EventArgs) Handles tsbConfig.Click
 
         Dim f As New FrmMantenimientoExt
         f.IniciaForma(ini_Ad)
@@ -68,7 +68,7 @@ Public Class FrmEmpresasExtP
         iniMANTExt.Clave_Norrivo = csFuncionesGenerales.Desencripta(dtIni.Rows(0)("ClavePer").ToString.Trim)
 
     End Sub
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Dim funEmpresas As New FunNorrivo_Empresas
         Dim respuesta As String = String.Empty
 
@@ -169,7 +169,7 @@ Public Class FrmEmpresasExtP
         End If
     End Sub
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
+    Private Sub tsbAyuda_Click(sender As Object, e As EventArgs) Handles tsbAyuda.Click
         Dim rutaTempoAyuda As New RutasTempoAyuda
 
         rutaTempoAyuda.ruta_tempoayuda("gestion-del-personal/empresas-personio/integracion-de-empresa-personio-con-talvivan/", "mantenimientos-talvivan/")
