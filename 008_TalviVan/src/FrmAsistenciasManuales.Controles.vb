@@ -165,8 +165,7 @@ Partial Public Class FrmAsistenciasManuales
     ''' Baja='0'. The result of Ejecutar_Afectacion is returned unchanged.
     ''' </summary>
     Private Function ExecuteEmployeeAffectation() As Integer
-        Dim ra As Integer = Ejecutar_Afectacion("Update Nom_Empleados set Excluir_Ausentismos=0 where NumEmpCO IN ( " + gl_Ad.IdEmpresaRegistradaSeleccionada.ToString + " ) and Nullificar='NO' AND Baja ='0'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "Excluir_Ausentismos", True)
-        Return ra
+        Return Ejecutar_Afectacion("Update Nom_Empleados set Excluir_Ausentismos=0 where NumEmpCO IN ( " + gl_Ad.IdEmpresaRegistradaSeleccionada.ToString + " ) and Nullificar='NO' AND Baja ='0'", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "Excluir_Ausentismos", True)
     End Function
 
     ''' <summary>

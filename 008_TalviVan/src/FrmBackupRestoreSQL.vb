@@ -236,9 +236,7 @@ Public Class FrmBackupRestoreSQL
     ''' after the year padded to two digits, so 9:05:03 becomes "090503".
     ''' </summary>
     Public Function ObtenerSiguienteCopiaDeSeguridad() As String
-        Dim respuesta As String = String.Empty
-        respuesta = ini_Ad.BaseDatosInstanciaTalviVan & "_" & Date.Now.Year & Format(Date.Now.Month, "00") & Format(Date.Now.Day, "00") & "_" & Format(Date.Now.Hour, "00") & Format(Date.Now.Minute, "00") & Format(Date.Now.Second, "00") & ".bak"
-        Return respuesta
+        Return ini_Ad.BaseDatosInstanciaTalviVan & "_" & Date.Now.Year & Format(Date.Now.Month, "00") & Format(Date.Now.Day, "00") & "_" & Format(Date.Now.Hour, "00") & Format(Date.Now.Minute, "00") & Format(Date.Now.Second, "00") & ".bak"
     End Function
 
     Public Sub ObtenerListadoCopiasDeSeguridad()

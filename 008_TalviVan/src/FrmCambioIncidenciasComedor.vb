@@ -115,9 +115,7 @@ Public Class FrmCambioIncidenciasComedor
     Private Function actualizaEmpleadoAcambio(row As DataRow, idHorario As Integer) As Integer
         Dim cad As String = SELECT_Extraccion("EempleadoACambio", "WHERE IndiceEmpresa = " & gl_Ad.IdEmpresaRegistradaSeleccionada & " AND IdEmpleado = " & row("IdEmpleado") & " AND IdHorario = " & idHorario, "", ini_Ad.NombreDelSistemaChecador)
 
-        Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
-
-        Return rowAfectados
+        Return Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
     End Function
 
     Private Function actualizaEmpleados(idMAC As Integer) As Integer

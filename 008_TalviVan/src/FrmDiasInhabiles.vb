@@ -300,7 +300,6 @@ Public Class FrmDiasInhabiles
     Public Function AFECTAR_DiasInhabiles() As String
 
 
-        Dim strCMD As String = String.Empty
         Dim strSQL As String = String.Empty
 
 
@@ -327,9 +326,7 @@ Public Class FrmDiasInhabiles
                 ")" & vbCrLf
         Next
 
-        strCMD = strSQL
-
-        Return strCMD
+        Return strSQL
 
     End Function
 
