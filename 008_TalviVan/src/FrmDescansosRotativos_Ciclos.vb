@@ -6,7 +6,7 @@ Public Class FrmDescansosRotativos_Ciclos
     Dim dFechaHasta As DateTime
     Dim pLunesSabado(4) As String
     Public dtFechas As DataTable
-    Dim _pIdEmpleadoRegistrado As Integer
+    Dim _idEmpleadoRegistrado As Integer
 
 #Region "Rutinas generales"
 
@@ -17,7 +17,7 @@ Public Class FrmDescansosRotativos_Ciclos
                             ByVal pIdEmpleadoRegistrado As Integer,
                             ByVal pFechaServidor As String)
         dtFechas = pDT
-        _pIdEmpleadoRegistrado = pIdEmpleadoRegistrado
+        _idEmpleadoRegistrado = pIdEmpleadoRegistrado
         ' Both ends start at the server date. Apply rejects a same-day range, so the user has to
         ' pick a range first.
         EstablecerFechas(pFechaServidor, pFechaServidor)
@@ -251,14 +251,14 @@ Public Class FrmDescansosRotativos_Ciclos
         ' A date already present for this employee, among rows that are not deleted, is skipped,
         ' so running the dialog again adds no duplicates. The sort order has no effect on the
         ' count.
-        Dim DtConsulta As DataView = New DataView(dtFechas, "IdEmpleado = " + CStr(_pIdEmpleadoRegistrado) + " and CalendarioFormat = '" +
+        Dim DtConsulta As DataView = New DataView(dtFechas, "IdEmpleado = " + CStr(_idEmpleadoRegistrado) + " and CalendarioFormat = '" +
                                                 Format(pFechaDescanso.Day, "00").ToString + "/" + Format(pFechaDescanso.Month, "00").ToString + "/" + Format(pFechaDescanso.Year, "0000").ToString + "' ",
                                                 "FechaCalendarOrdenIngresado DESC", DataViewRowState.CurrentRows)
 
         If DtConsulta.Count = 0 Then 'Si arroja = 0 es por que no encontro ningun registro con ese dato
 
             Dim drnewrow As DataRow = dtFechas.NewRow
-            drnewrow("IdEmpleado") = _pIdEmpleadoRegistrado
+            drnewrow("IdEmpleado") = _idEmpleadoRegistrado
             drnewrow("CalendarioFormat") = Format(pFechaDescanso.Day, "00").ToString + "/" + Format(pFechaDescanso.Month, "00").ToString + "/" + Format(pFechaDescanso.Year, "0000").ToString
             ' A yyyyMMdd text sorts in calendar order, unlike the dd/MM/yyyy key above.
             drnewrow("FechaCalendarOrdenIngresado") = Format(pFechaDescanso.Year, "0000").ToString + Format(pFechaDescanso.Month, "00").ToString + Format(pFechaDescanso.Day, "00").ToString

@@ -19,7 +19,7 @@ Public Class FrmEnvioInformaciónBiometrica2
 
     Private diccionarioSucursales As Dictionary(Of String, String)
     Private pkempleado As Object
-    Private uid As Object
+    Private empleadosNube As Object
     Private resp_general As Object
 
     '''''''''''''''''''''Módulos'''''''''''''''''''''''
@@ -100,11 +100,11 @@ Public Class FrmEnvioInformaciónBiometrica2
 
     Private Sub CargarEmpleadosNUBE()
         Dim FuncionEmpleados As New Funciones_Empleados
-        uid = FuncionEmpleados.ObtenerEmpleados(Api_Resources.jwtoken, pkempleado, 0)
+        empleadosNube = FuncionEmpleados.ObtenerEmpleados(Api_Resources.jwtoken, pkempleado, 0)
         ' CallByName resolves the member at run time, so a rename on the returned type only fails
         ' when this line runs.
-        uid = CallByName(uid, ResourceStringTableFourteen.DecodeText(314704508, 568197625, 2143522273), CallType.Get, ResourceStringTableFourteen.DecodeText(114749356, 568197589, 2143522289) & ClaveSucursal & ResourceStringTableFourteen.DecodeText(1392298097, 568197591, 2143522287))
-        For Each fila As DataRow In uid
+        empleadosNube = CallByName(empleadosNube, ResourceStringTableFourteen.DecodeText(314704508, 568197625, 2143522273), CallType.Get, ResourceStringTableFourteen.DecodeText(114749356, 568197589, 2143522289) & ClaveSucursal & ResourceStringTableFourteen.DecodeText(1392298097, 568197591, 2143522287))
+        For Each fila As DataRow In empleadosNube
             dgvEmpleadosNUBE.Rows.Add(fila("Nombre").ToString(), fila("uid").ToString())
         Next
         btnSeleccionarTodos.Enabled = True
