@@ -109,17 +109,17 @@ Partial Public Class FrmAsistencias
         Dim evento As String = BuildStatusReport(ResourceStringDecoder5.DecodeResource(1449287297, 1095415445, 1254668316))
         If (_selectedIds.Length > 0) Then
             If MessageBox.Show(ResourceStringDecoder5.DecodeResource(4767118, 1095415531, 1254668390), ResourceStringDecoder5.DecodeResource(1837967186, 1095415323, 1254668296), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Dim i As Object
+                Dim affected As Object
                 If evento.Length > 0 Then
                     EjecutaAfectacion(evento, Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder5.DecodeResource(1180064415, 1095415303, 1254668316))
                 End If
                 If _attendanceMode = ResourceStringDecoder5.DecodeResource(1265344980, 1095415349, 1254668310) Then
-                    i = EjecutaAfectacion(SeleccionaQuery(ResourceStringDecoder5.DecodeResource(1038406740, 1095415373, 1254668320)).Replace(ResourceStringDecoder5.DecodeResource(965448382, 1095415397, 1254668288), _selectedIds), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder5.DecodeResource(1765278, 1095415393, 1254668316))
+                    affected = EjecutaAfectacion(SeleccionaQuery(ResourceStringDecoder5.DecodeResource(1038406740, 1095415373, 1254668320)).Replace(ResourceStringDecoder5.DecodeResource(965448382, 1095415397, 1254668288), _selectedIds), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder5.DecodeResource(1765278, 1095415393, 1254668316))
                 Else
-                    i = EjecutaAfectacion(SeleccionaQuery(ResourceStringDecoder5.DecodeResource(1359056172, 1095415179, 1254668338)).Replace(ResourceStringDecoder5.DecodeResource(1666770471, 1095415203, 1254668288), _selectedIds), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder5.DecodeResource(88549655, 1095415215, 1254668316))
+                    affected = EjecutaAfectacion(SeleccionaQuery(ResourceStringDecoder5.DecodeResource(1359056172, 1095415179, 1254668338)).Replace(ResourceStringDecoder5.DecodeResource(1666770471, 1095415203, 1254668288), _selectedIds), Nothing, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, ResourceStringDecoder5.DecodeResource(88549655, 1095415215, 1254668316))
                 End If
-                If (i > 0) Then
-                    MessageBox.Show(ResourceStringDecoder5.DecodeResource(626636321, 1095415091, 1254668404) & i & ResourceStringDecoder5.DecodeResource(1351399537, 1095415125, 1254668290), ResourceStringDecoder5.DecodeResource(617746871, 1095415109, 1254668296), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If (affected > 0) Then
+                    MessageBox.Show(ResourceStringDecoder5.DecodeResource(626636321, 1095415091, 1254668404) & affected & ResourceStringDecoder5.DecodeResource(1351399537, 1095415125, 1254668290), ResourceStringDecoder5.DecodeResource(617746871, 1095415109, 1254668296), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show(ResourceStringDecoder5.DecodeResource(418465011, 1095414941, 1254668320), ResourceStringDecoder5.DecodeResource(1516419404, 1095414925, 1254668296), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
@@ -163,18 +163,18 @@ Partial Public Class FrmAsistencias
         Return Afectacion
     End Function
     Private Function BuildSelectedIds() As String
-        Dim Afectacion As String = String.Empty
+        Dim Ids As String = String.Empty
         For Each ctl As Control In gbAsistencias.Controls
             If TypeOf ctl Is DataGridView Then
                 For Each row As DataGridViewRow In CType(ctl, DataGridView).Rows
                     If row.Cells(ResourceStringDecoder5.DecodeResource(1148821711, 1095416805, 1254668298)).Value.ToString = ResourceStringDecoder5.DecodeResource(689230080, 1095416813, 1254668304) Then
-                        Afectacion += ResourceStringDecoder5.DecodeResource(1756782688, 1095416809, 1254668316) & row.Cells(ResourceStringDecoder5.DecodeResource(864967845, 1095416629, 1254668348)).Value
+                        Ids += ResourceStringDecoder5.DecodeResource(1756782688, 1095416809, 1254668316) & row.Cells(ResourceStringDecoder5.DecodeResource(864967845, 1095416629, 1254668348)).Value
                     End If
                 Next
             End If
         Next
-        Afectacion = Mid(Afectacion, 3)
-        Return Afectacion
+        Ids = Mid(Ids, 3)
+        Return Ids
     End Function
     Private Sub UpdateToolbarState(sender As DataGridView, e As DataGridViewCellEventArgs)
         ' sirve para ver cual switch de menu es visible cuando se checa o no
