@@ -15,7 +15,7 @@ Public Class FrmCambioHorarioAutomatizado
 
     Private Sub Button_Buscar_Click(sender As Object, e As EventArgs) Handles Button_Buscar.Click
 
-        Call RutUsuarios_Eventos()
+        Call RutSeleccionaArchivoExcel()
 
     End Sub
 
@@ -25,7 +25,7 @@ Public Class FrmCambioHorarioAutomatizado
 
     End Sub
 
-    Private Sub RutUsuarios_Eventos()
+    Private Sub RutSeleccionaArchivoExcel()
 
         Using dialogoArchivo As New OpenFileDialog() With {.Filter = "Excel Workbook|*.xlsx"}
             If dialogoArchivo.ShowDialog() = DialogResult.OK Then
