@@ -58,7 +58,7 @@ Partial Public Class FrmAjustesComedor
                                     ' NombreDelHorario equals the "Nombre del horario" cell of an
                                     ' existing grid row. Times and grace period are not compared.
                                     If CStr(rowgrid.Cells("Nombre del horario").Value = rowtabla("NombreDelHorario")) Then
-                                        cadena += rowtabla("NombreDelHorario") & " no se registro. El horario de comida ya existe" & Chr(13)
+                                        cadena += rowtabla("NombreDelHorario") & " no se registro. El horario de comida ya existe" & vbCr
                                         _saveForm.Seleccionados.Rows.Remove(rowtabla)
                                     End If
                                 Next

@@ -88,7 +88,7 @@ Public Class FrmBackupRestoreSQL
             ElseIf InStr(Text.ToUpper, "DESDEHACIA") > 0 Then
                 If cmbCopiasDeSeguridad.Items.Count <> 0 Then
                     Dim opcion As MsgBoxResult
-                    opcion = MsgBox("Restaurar la copia de seguridad" + Chr(13), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Es necesaria su confirmaci茅n")
+                    opcion = MsgBox("Restaurar la copia de seguridad" + vbCr, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Es necesaria su confirmaci茅n")
                     If opcion = MsgBoxResult.Yes Then
                         ' The current data is saved first through the "Hacia" step, before the
                         ' chosen backup replaces it.

@@ -43,8 +43,8 @@ Public Class FrmDescansosRotativos_Dias
 
         Dim strSQLQuery As String = String.Empty
 
-        strSQLQuery &= "USE " & Chr(13)
-        strSQLQuery &= "• " & Chr(13)
+        strSQLQuery &= "USE " & vbCr
+        strSQLQuery &= "• " & vbCr
         strSQLQuery &= SELECT_Extraccion( _
                     "SE_EmpleadosQueSeVanARegistrar", _
                     "@CriterioASeguir= ,@Filtro= " & pIdEmpleado & ",@IdEmpresaRegistradaSeleccionada= " & modVariables.gl_Ad.QueryEmpleados, _

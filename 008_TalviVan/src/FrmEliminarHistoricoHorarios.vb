@@ -62,16 +62,16 @@ Public Class FrmEliminarHistoricoHorarios
             Mensaje = "¿Está seguro de eliminar la totalidad de los horarios?"
         End If
         ' The backup is only offered. Answering No still goes on to the final confirmation.
-        If MsgBox("En aras de la integridad de datos, favor de tomar un respaldo de datos de la instancia de trabajo." & Chr(13) & _
-                  "Está a punto de ejecutar una acción de borrado de registros, se sugiere que presente este evento cuando" & Chr(13) & _
-                  "los responsables de la operación del sistema se encuentren disponibles, ya que será necesario  volver" & Chr(13) & _
-                  "a capturar algunos de los registros borrados." & Chr(13) & "¿Desea hacer una copia de seguridad de la base de datos?", _
+        If MsgBox("En aras de la integridad de datos, favor de tomar un respaldo de datos de la instancia de trabajo." & vbCr & _
+                  "Está a punto de ejecutar una acción de borrado de registros, se sugiere que presente este evento cuando" & vbCr & _
+                  "los responsables de la operación del sistema se encuentren disponibles, ya que será necesario  volver" & vbCr & _
+                  "a capturar algunos de los registros borrados." & vbCr & "¿Desea hacer una copia de seguridad de la base de datos?", _
                   MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Requerimiento de seguridad") = MsgBoxResult.Yes Then
             EjecutaRespaldarRestaurar(Me, "Respaldar")
         End If
 
         ' DefaultButton2 makes No the default, so pressing Enter cancels the deletion.
-        If MsgBox(Mensaje & Chr(13) & "La siguiente acción NO podrá ser revertida, asegúrese de estar solo, que todos los sistemas están cerrados, que su POS no está operando, ya que necesita sacarlos del sistema y si el sistema se aguanta es posible que tenga que modificar componentes del mismo poniendo en riesgo la integridad de datos.", _
+        If MsgBox(Mensaje & vbCr & "La siguiente acción NO podrá ser revertida, asegúrese de estar solo, que todos los sistemas están cerrados, que su POS no está operando, ya que necesita sacarlos del sistema y si el sistema se aguanta es posible que tenga que modificar componentes del mismo poniendo en riesgo la integridad de datos.", _
                MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Requerimiento") = MsgBoxResult.Yes Then
             ' The counts are reloaded only after a successful delete.
             If EliminarHorariosHistoricos() Then
