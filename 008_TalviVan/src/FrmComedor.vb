@@ -286,7 +286,7 @@ Public Class FrmComedor
             Dim verirealhora As String = Format(dtpHoraFinal.Value, "HH:mm")
             If chkDiaSiguiente.Checked = True Then verifdiasiguiente = "1"
             ' New rows carry "0" in the id column and leave column 6 empty.
-            dgvHorasComedor.Rows.Add(txtDescripcion.Text.Trim.ToString, txtCosto.Text.Trim.ToString, vericontahora, verirealhora, "0", verifdiasiguiente)
+            dgvHorasComedor.Rows.Add(txtDescripcion.Text.Trim, txtCosto.Text.Trim, vericontahora, verirealhora, "0", verifdiasiguiente)
             txtDescripcion.Clear()
             txtCosto.Clear()
             txtDescripcion.Focus()

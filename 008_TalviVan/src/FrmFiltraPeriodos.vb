@@ -266,7 +266,7 @@ Public Class FrmFiltraPeriodos
             If ObtenerIdPeriodo() Then
                 strTemp = "Idperiodo: " & intIdPeriodo & "  ("
             End If
-            tsslPeriodo.Text = Mid(tvwInterfaz.SelectedNode.Text, 1, 2).ToString.Trim & strTemp
+            tsslPeriodo.Text = Mid(tvwInterfaz.SelectedNode.Text, 1, 2).Trim & strTemp
         End If
     End Sub
     Private Sub tsbSeleccionar_Click(sender As Object, e As EventArgs) Handles tsbSeleccionar.Click
