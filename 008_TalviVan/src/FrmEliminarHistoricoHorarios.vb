@@ -11,7 +11,7 @@ Public Class FrmEliminarHistoricoHorarios
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmEliminarHistoricoHorarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Centres the form vertically and then moves it 27 px down. For example, a 1040 px working
         ' area and a 480 px form give (1040 + 27 - 480 + 27) / 2 = 307 instead of 280.
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height + 27 - Me.Height + 27) / 2
