@@ -49,16 +49,16 @@ Module FunNorrivo_IncidenciasAPI
         Return vIncidencias
     End Function
 
-    Public Async Function EliminarIncidencias(add As String, tokenAut As String, instanceID As String, baseURL As String, keySuscription As String, idEmpresaRegistrada As String) As Task(Of String)
+    Public Async Function EliminarIncidencias(json As String, tokenAut As String, instanceID As String, baseURL As String, keySuscription As String, idEmpresaRegistrada As String) As Task(Of String)
 
-        Dim res As String = Await Tempo_API_Contpaq.Norrivo.Incidencias.EliminaIncidenciaAsync(add, tokenAut, instanceID, baseURL, keySuscription)
+        Dim res As String = Await Tempo_API_Contpaq.Norrivo.Incidencias.EliminaIncidenciaAsync(json, tokenAut, instanceID, baseURL, keySuscription)
         UltimaRespuesta = res
         Return res
     End Function
 
-    Public Async Function CrearIncidenciaAsync(add As String, tokenAut As String, instanceID As String, baseURL As String, keySuscription As String, idEmpresaRegistrada As String) As Task(Of String)
+    Public Async Function CrearIncidenciaAsync(json As String, tokenAut As String, instanceID As String, baseURL As String, keySuscription As String, idEmpresaRegistrada As String) As Task(Of String)
 
-        Dim res As String = Await Tempo_API_Contpaq.Norrivo.Incidencias.CrearIncidenciaAsync(add, tokenAut, instanceID, baseURL, keySuscription)
+        Dim res As String = Await Tempo_API_Contpaq.Norrivo.Incidencias.CrearIncidenciaAsync(json, tokenAut, instanceID, baseURL, keySuscription)
         CrearLog(res)
         UltimaRespuesta = res
         Return res
