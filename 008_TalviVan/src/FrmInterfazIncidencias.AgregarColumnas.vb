@@ -218,7 +218,7 @@ Partial Public Class FrmInterfazIncidencias
 
         ' The accumulators are reset so the next call starts fresh. _logMessage is built with &=,
         ' so without this reset each log would carry the previous one.
-        _intValue9 = 0
+        _examinedPairCount = 0
         _boolFlag7 = False
         _extraNote = EncodedTextResourceReader.ReadEncodedText(1033174379, 714883624, 1440139463)
         _logMessage = EncodedTextResourceReader.ReadEncodedText(1446013953, 714883624, 1440139463)

@@ -59,7 +59,7 @@ Partial Public Class FrmInterfazIncidencias
 
                     Dim ent = Format(CDate(pTurnos(i)("AESC_HORA_ENTRADA")), "yyyy-MM-dd HH:mm")
                     Dim snt = Format(CDate(pTurnos(i)("AESC_HORA_SALIDA")), "yyyy-MM-dd HH:mm")
-                    If RegRes.ENT = String.Empty Or ent = RegRes.SNT_Anterior Then _intValue13 += DateDiff(DateInterval.Minute, CDate(ent), CDate(snt))
+                    If RegRes.ENT = String.Empty Or ent = RegRes.SNT_Anterior Then _consecutiveShiftMinutes += DateDiff(DateInterval.Minute, CDate(ent), CDate(snt))
 
                     If RegRes.ENT = String.Empty And RegRes.SNT = String.Empty Then
                         RegRes.ENT = Format(CDate(pTurnos(i)("AESC_HORA_ENTRADA")), "yyyy-MM-dd HH:mm")

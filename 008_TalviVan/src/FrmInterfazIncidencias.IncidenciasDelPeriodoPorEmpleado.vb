@@ -241,13 +241,13 @@ Partial Public Class FrmInterfazIncidencias
 
             ' The flag is per day. Within the scan, only unvalidated rows that come after a
             ' validated one in table order are marked NO EXISTE, so row order matters.
-            Me._boolFlag9 = False
+            Me._validatedRowFound = False
             If Me._deletePeriodBeforeAdding = False And gl_Ad.PerteneceANorrivo = 0 Then 'Dias que no Existen en la Interfaz
                 For Each r2 As DataRow In Me._incidenceData.Tables(3).Rows
                     If r2.Item("idEmpleado") = Me.dgvInterfaz.Item("IdEmpleado", pFila).Value And r2.Item("TipoRegistro") = "DatosNomina" And r2.Item("Fecha") = Format(f, "yyyy/MM/dd") Then
                         If r2.Item("ValidarYVerIncidencia") = 1 Then
-                            Me._boolFlag9 = True
-                        ElseIf r2.Item("ValidarYVerIncidencia") = 0 And Me._boolFlag9 = True Then
+                            Me._validatedRowFound = True
+                        ElseIf r2.Item("ValidarYVerIncidencia") = 0 And Me._validatedRowFound = True Then
                             r2.Item("idSistemaAjeno") = "NO EXISTE"
                             r2.Item("Errores & Warnings") += "No existe en la Interfaz"
                         End If
@@ -259,7 +259,7 @@ Partial Public Class FrmInterfazIncidencias
                                 r2.Item("Tipo") = 1
                                 r2.Item("idSistemaAjeno") = "NO EXISTE"
                                 r2.Item("Errores & Warnings") += "No existe en la Interfaz"
-                                Me._boolFlag9 = True
+                                Me._validatedRowFound = True
                             End If
                         End If
                     End If
@@ -324,8 +324,8 @@ Partial Public Class FrmInterfazIncidencias
                                     End If
                                 End If
 
-                                ' _intValue9 counts every row pair examined, matched or not.
-                                Me._intValue9 += 1
+                                ' _examinedPairCount counts every row pair examined, matched or not.
+                                Me._examinedPairCount += 1
                             Next
                         Next
                     End If

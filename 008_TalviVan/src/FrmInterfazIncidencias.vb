@@ -121,7 +121,7 @@ Partial Public Class FrmInterfazIncidencias
     Private _extraNote As String
     Private _boolFlag7 As Boolean
     Private _stringValue12 As String
-    Private _intValue9 As Integer
+    Private _examinedPairCount As Integer
     Private _intValue10 As Integer
     Private _logDetail As String
     Private _incidentSummary As String
@@ -129,9 +129,9 @@ Partial Public Class FrmInterfazIncidencias
     Private _currentEmployeeId As String
     Private _accumulatedWorkedMinutes As Integer
     Private _accumulatedDelayMinutes As Integer
-    Private _intValue13 As Integer
+    Private _consecutiveShiftMinutes As Integer
     Private _deletePeriodBeforeAdding As Boolean
-    Private _boolFlag9 As Boolean
+    Private _validatedRowFound As Boolean
     Private _talviVanIncidenceCount As Integer
     Private _interfaceIncidenceCount As Integer
     Private _payrollIncidenceCount As Integer
