@@ -27,8 +27,8 @@ Partial Module modLMDs
                 sqlBuilder.DataSource = ".\SQLEXPRESS"
                 sqlBuilder.InitialCatalog = pBaseDatos.ToUpper
                 sqlBuilder.IntegratedSecurity = False
-                sqlBuilder.UserID = "sa"
-                sqlBuilder.Password = "#Tempo2005"
+                sqlBuilder.UserID = My.Settings.UsuarioEvaluacionProveedores
+                sqlBuilder.Password = My.Settings.PasswordEvaluacionProveedores
                 sqlBuilder.ConnectTimeout = 300
         End Select
 
