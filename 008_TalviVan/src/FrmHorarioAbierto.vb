@@ -11,8 +11,8 @@ Partial Public Class FrmHorarioAbierto
     ''' </summary>
     Dim _mode As String
     ''' <summary>
-    ''' Key used by LoadSchedule and sent on save. After each save it is replaced by the procedure's
-    ''' result, including a non-positive result when the save fails.
+    ''' Key used by LoadSchedule and sent on save. A successful save replaces it with the
+    ''' procedure's result; a failed save leaves it as it was.
     ''' </summary>
     Dim _currentId As Integer
     ''' <summary>
@@ -175,8 +175,8 @@ Partial Public Class FrmHorarioAbierto
     End Sub
 
     ''' <summary>
-    ''' Nothing is sent unless ValidateInput passes. The procedure's first returned cell becomes the
-    ''' new _currentId, and only a value greater than 0 is reported as success.
+    ''' Nothing is sent unless ValidateInput passes. Only a first returned cell greater than 0 is
+    ''' reported as success, and only then does it become the new _currentId.
     ''' </summary>
     Private Sub SaveSchedule(sender As Object, e As EventArgs)
 
@@ -219,9 +219,10 @@ Partial Public Class FrmHorarioAbierto
             ' is sent as 0.
             parametros.Add(New SqlParameter(StringDecoder06.Decode(1496157738, 1506077061, 1350318403), Me.cmbDiaCorte.SelectedIndex + 1))
             parametros.Add(New SqlParameter(StringDecoder06.Decode(1332313476, 1506077067, 1350318431), StringDecoder06.Decode(230229435, 1506077111, 1350318421)))
-            Me._currentId = EjecutaStoredProcedureDevuelvePrimerCelda(StringDecoder06.Decode(718202179, 1506077019, 1350318461), parametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
+            Dim resultado As Integer = EjecutaStoredProcedureDevuelvePrimerCelda(StringDecoder06.Decode(718202179, 1506077019, 1350318461), parametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan)
 
-            If Me._currentId > 0 Then
+            If resultado > 0 Then
+                Me._currentId = resultado
                 MessageBox.Show(StringDecoder06.Decode(1608386036, 1506076931, 1350318361), StringDecoder06.Decode(1228085237, 1506076979, 1350318401), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show(StringDecoder06.Decode(2110993016, 1506076869, 1350318459), StringDecoder06.Decode(1005042183, 1506076917, 1350318401), MessageBoxButtons.OK, MessageBoxIcon.Information)
