@@ -307,6 +307,29 @@ Public Class TrabajosBDTests
     End Sub
 
     ''' <summary>
+    ''' An open schedule loaded for editing whose save fails keeps its id, so saving it again
+    ''' updates that schedule instead of adding a new one.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnHorarioAbiertoQueNoSeGuardaConservaSuId()
+        Dim campos As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim idHorario As Reflection.FieldInfo = GetType(TalviVan.FrmHorarioAbierto).GetField("_currentId", campos)
+        Using respuestas As New Mensajes, visor As New System.Windows.Forms.Timer With {.Interval = 50},
+              frmAbierto As New TalviVan.FrmHorarioAbierto("Modificacion", -1)
+            ' The procedure is not in the test database, so the save fails; the error viewer is
+            ' closed so the test ends.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            ' Schedule 7 as its edit window holds it once loaded.
+            idHorario.SetValue(frmAbierto, 7)
+            frmAbierto.txtNombre.Text = "GUARDIAS"
+            GetType(TalviVan.FrmHorarioAbierto).GetMethod("SaveSchedule", campos).Invoke(frmAbierto, {frmAbierto, EventArgs.Empty})
+            Xunit.Assert.Equal(1, respuestas.Textos.Count)
+            Xunit.Assert.Equal(7, CInt(idHorario.GetValue(frmAbierto)))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The fingerprint extraction lists the administered clocks and the company's employees that
     ''' have a PIN; a clock without a valid enabling code is not enabled for it.
     ''' </summary>
