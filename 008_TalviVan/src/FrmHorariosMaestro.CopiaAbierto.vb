@@ -40,7 +40,8 @@ Partial Public Class FrmHorariosMaestro
             nombreCopia = nombreCopia & Err.ToString
         End If
         parametros.Add(New SqlParameter("@idEmpresaRegistrada", gl_Ad.IdEmpresaRegistradaSeleccionada))
-        parametros.Add(New SqlParameter("@idHorarioMaestro", resultado))
+        ' The copy is a new schedule, so it goes with -1, the id a new open schedule is saved with.
+        parametros.Add(New SqlParameter("@idHorarioMaestro", -1))
         parametros.Add(New SqlParameter("@NombreCalculoHorario", nombreCopia))
         ' Every column is sent as text. A DBNull column becomes an empty string rather than a
         ' database null.
