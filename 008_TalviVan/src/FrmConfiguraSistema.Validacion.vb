@@ -175,15 +175,16 @@ Partial Public Class FrmConfiguraSistema
     End Function
 
     ''' <summary>
-    ''' The key filter applies only when the sender's Name, upper-cased, matches one of the listed
-    ''' names. Keys sent to any other sender pass through unchanged. sender is Object, so Name is
-    ''' resolved at run time.
+    ''' The key filter applies to the form's text boxes, all of which take whole numbers, and to
+    ''' any sender whose Name, upper-cased, matches one of the listed names. Keys sent to any other
+    ''' sender pass through unchanged. sender is Object, so Name is resolved at run time.
     ''' </summary>
     Private Sub HandleNumericKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Select Case e.KeyChar
         End Select
         ' Backspace is exempt, so digits can still be deleted.
-        If (sender.Name.ToString.ToUpper = "TALVIVAN.IPTEXTBOX_INPUT_MASK" _
+        If (TypeOf sender Is System.Windows.Forms.TextBox _
+           Or sender.Name.ToString.ToUpper = "TALVIVAN.IPTEXTBOX_INPUT_MASK" _
            Or sender.Name.ToString.ToUpper = "TALVIVAN.IPTEXTBOX_CONSTANT_TEXT" _
            Or sender.Name.ToString.ToUpper = "TALVIVAN.IPTEXTBOX_CUSTOMDIVIDER_TEXT" _
            Or sender.Name.ToString.ToUpper = "TALVIVAN.IPTEXTBOX_POINTANDTIME_TEXT" _
