@@ -323,6 +323,28 @@ Public Class FormulariosTests
     End Sub
 
     ''' <summary>
+    ''' The general settings' key filter keeps letters out of their minute boxes, which the
+    ''' checks and the save read as whole numbers; digits and backspace still reach the box.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LasCajasDeMinutosDeLaConfiguracionSoloAceptanDigitos()
+        Using frmConfiguracion As New TalviVan.FrmConfiguraSistema
+            Dim tipo As Type = GetType(TalviVan.FrmConfiguraSistema)
+            ' The form's controls, as its designer code builds them.
+            tipo.GetMethod("InitializeControls", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmConfiguracion, Nothing)
+            Dim filtro As Reflection.MethodInfo = tipo.GetMethod("HandleNumericKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim retenida = Function(pTecla As Char) As Boolean
+                               Dim tecla As New System.Windows.Forms.KeyPressEventArgs(pTecla)
+                               filtro.Invoke(frmConfiguracion, {frmConfiguracion.txtMinsAnterioresHoraTurnoEntrada, tecla})
+                               Return tecla.Handled
+                           End Function
+            Xunit.Assert.True(retenida("a"c))
+            Xunit.Assert.False(retenida("5"c))
+            Xunit.Assert.False(retenida(ControlChars.Back))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The search for a free day to prorate overtime on ends when every day of the period already
     ''' holds a captured HE1, also when it starts from a day with its time.
     ''' </summary>
