@@ -53,7 +53,7 @@ Partial Public Class FrmAjustesComedor
                         _affectationCommand += "USING "
                         _affectationCommand += "( "
                         _affectationCommand += "VALUES "
-                        _affectationCommand += "(" & pensionadosAlmuerzo
+                        _affectationCommand += "(" & _selectedEmployeeId
                         _affectationCommand += ") ) AS s (NUMEMP) "
                         _affectationCommand += "ON t.NUMEMP = s.NUMEMP "
                         _affectationCommand += "WHEN MATCHED Then "
@@ -116,7 +116,7 @@ Partial Public Class FrmAjustesComedor
                     _affectationCommand += "USING "
                     _affectationCommand += "( "
                     _affectationCommand += "VALUES "
-                    _affectationCommand += "(" & pensionadosAlmuerzo
+                    _affectationCommand += "(" & _selectedEmployeeId
                     _affectationCommand += ") ) AS s (NUMEMP) "
                     _affectationCommand += "ON t.NUMEMP = s.NUMEMP "
                     _affectationCommand += "WHEN MATCHED Then "
