@@ -27,6 +27,7 @@ Partial Public Class FrmAjustesComedor
                 DatasetListaAsistencia = Obtener_dsDeSQL(_affectationCommand, "Usuarios", "Usuarios", "Usuarios",
                                              ini_Ad.NombreDelSistemaChecador,
                                              ini_Ad.BaseDatosInstanciaTalviVan, True)
+                _affectationCommand = String.Empty
                 ' This MERGE has only a WHEN MATCHED clause, so it never inserts a row. This
                 ' branch also writes no audit row.
                 If DatasetListaAsistencia.Tables(0).Rows.Count = 0 Then
@@ -105,6 +106,7 @@ Partial Public Class FrmAjustesComedor
             DatasetListaAsistencia = Obtener_dsDeSQL(_affectationCommand, "Usuarios", "Usuarios", "Usuarios",
                                              ini_Ad.NombreDelSistemaChecador,
                                              ini_Ad.BaseDatosInstanciaTalviVan, True)
+            _affectationCommand = String.Empty
             ' With no Usuarios row, nothing runs here, so res keeps the value from the selection
             ' loop. That is 0 if no statement ran at all.
             If DatasetListaAsistencia.Tables(0).Rows.Count = 0 Then
