@@ -26,7 +26,7 @@ Partial Public Class FrmAjustesComedor
                 Else
                     If contador2 = 0 Then
 
-                        _affectationCommand += "EXEC Sel_Ajustes_ComedorSchedule_One " & _selectedEmployeeId & ""
+                        _affectationCommand = "EXEC Sel_Ajustes_ComedorSchedule_One " & _selectedEmployeeId & ""
                         Id_Empleados_Schedule2 = modLMDs.Obtener_dsDeSQL(_affectationCommand, EmbeddedStringDecoder2.FetchResourceText(887263880, 41483552, 1053194146), EmbeddedStringDecoder2.FetchResourceText(549817808, 41483552, 1053194146), EmbeddedStringDecoder2.FetchResourceText(718696584, 41483552, 1053194146), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
                         _affectationCommand = String.Empty
 
@@ -157,7 +157,7 @@ Partial Public Class FrmAjustesComedor
             ElseIf dgvHorariosComedor.Rows.Count = 0 And _registeredEmployeeCount = 1 Then
                 For Each drvSeleccion As DataGridViewRow In Me.dgvEmpleadosRegistrados.SelectedRows
                     _selectedEmployeeId = drvSeleccion.Cells("Llave").Value    'Id Empleado
-                    _affectationCommand += EmbeddedStringDecoder2.FetchResourceText(1926291735, 41471628, 1053194106) & _selectedEmployeeId & EmbeddedStringDecoder2.FetchResourceText(2024745412, 41471664, 1053194118)
+                    _affectationCommand = EmbeddedStringDecoder2.FetchResourceText(1926291735, 41471628, 1053194106) & _selectedEmployeeId & EmbeddedStringDecoder2.FetchResourceText(2024745412, 41471664, 1053194118)
                     Id_Empleados_Schedule2 = modLMDs.Obtener_dsDeSQL(_affectationCommand, EmbeddedStringDecoder2.FetchResourceText(768045517, 41471664, 1053194146), EmbeddedStringDecoder2.FetchResourceText(1908127732, 41471664, 1053194146), EmbeddedStringDecoder2.FetchResourceText(275506334, 41471664, 1053194146), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
                     _affectationCommand = String.Empty
 
