@@ -138,22 +138,26 @@ Public Class FrmCambioIncidenciasComedor
         Dim rowAfectados As Integer = Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True)
 
         If rowAfectados > 0 Then
-            cad = "update EmpleadoCambio set Departamento = 0, "
+            cad = "update EmpleadoCambio set Departamento = 0"
             If cbxCCG.Checked Then
-                cad &= "IdHorarioCCG = " & IdHorario & ", "
+                cad &= ", IdHorarioCCG = " & IdHorario
             End If
             If cbxCCC.Checked Then
-                cad &= "IdHorarioCCC = " & IdHorario & ", "
+                cad &= ", IdHorarioCCC = " & IdHorario
             End If
             If cbxCCP.Checked Then
-                cad &= "IdHorarioCCP = " & IdHorario & ", "
+                cad &= ", IdHorarioCCP = " & IdHorario
             End If
 
-            cad &= " where IdEmpleadoACambio = dbo.IdEmpleadoACambio;"
+            cad &= " where IdEmpleadoACambio IN (SELECT IdEmpleadoACambio FROM EmpleadoACambio WHERE IndiceEmpresa = @IndiceEmpresa AND Pin = @Pin AND IdHorario = @IdHorario AND IdUsuario = @IdUsuario AND FHA = @FHA);"
+            Dim lParametros As New List(Of SqlClient.SqlParameter) From {
+                New SqlClient.SqlParameter("@IndiceEmpresa", gl_Ad.IdEmpresaRegistradaSeleccionada), New SqlClient.SqlParameter("@Pin", Pin),
+                New SqlClient.SqlParameter("@IdHorario", IdHorario), New SqlClient.SqlParameter("@IdUsuario", gl_Ad.idUsuario),
+                New SqlClient.SqlParameter("@FHA", Date.Today.ToString("yyyyMMdd"))}
 
             ' The +1 makes the call count as a success even when this update touches no rows. For
             ' example, 0 rows affected returns 1.
-            Return Ejecutar_Afectacion(cad, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio", True) + 1
+            Return EjecutaAfectacion(cad, lParametros, ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, "EmpleadoACambio") + 1
         Else
             Return 0
         End If
