@@ -1,6 +1,7 @@
 Namespace TalviVan
 Public Class FrmGrabarSegunNivel
     Dim mIdTurnoBusqueda As Integer
+    Dim mReiniciarAlActivar As Boolean
 
     'Este procedimiento apoyará que la forma se pueda utilizar para grabar según nivel
     'y para actualizar la información en base al turno que se seleccione.
@@ -9,6 +10,7 @@ Public Class FrmGrabarSegunNivel
 
         'Alimento una variable con el número de turno que se buscará
         mIdTurnoBusqueda = pIdTurno
+        mReiniciarAlActivar = True
 
         'Muestro el nombre del empleado de la pantalla de bases de datos.
         Me.lblEmpleado.Text = pEmpleado
@@ -29,10 +31,13 @@ Public Class FrmGrabarSegunNivel
     End Sub
 
     ''' <summary>
-    ''' Activated fires each time the dialog regains focus, so the title and the "current employee"
-    ''' choice are reset every time, not just on first show.
+    ''' Activated fires each time the dialog regains focus, but the title, the "current employee"
+    ''' choice and the current shift are reset only on the first one after IniciarForma, so coming
+    ''' back to the dialog keeps what the user chose.
     ''' </summary>
     Private Sub FrmGrabarSegunNivel_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If Not mReiniciarAlActivar Then Exit Sub
+        mReiniciarAlActivar = False
         Me.Text = "Grabar según Nivel de Tiempo Extra"
         Me.rbEmpleadoActual.Checked = True
         Call ConfiguraDgv(ini_Ad.NombreDelSistemaChecador, dgvSeleccionarTurnos, "DIAS_INHABILES")
