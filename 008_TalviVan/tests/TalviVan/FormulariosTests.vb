@@ -191,6 +191,60 @@ Public Class FormulariosTests
     End Sub
 
     ''' <summary>
+    ''' The save-by-level dialog keeps the user's choice of all employees and of every shift when
+    ''' the user goes to another window and comes back before pressing Grabar; opened again, it
+    ''' starts on the current employee.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub GrabarSegunNivelConservaLaEleccionAlVolverALaVentana()
+        Dim dtTurnos As New DataTable
+        dtTurnos.Columns.Add("Fecha", GetType(Date))
+        dtTurnos.Columns.Add("Dia Descanso", GetType(Date))
+        dtTurnos.Columns.Add("IdTurno", GetType(Integer))
+        dtTurnos.Columns.Add("IndVarWorTurno", GetType(Integer))
+        For iTurno As Integer = 1 To 3
+            dtTurnos.Rows.Add(New Date(2024, 3, 3 + iTurno), New Date(2024, 3, 3 + iTurno), iTurno, 10 + iTurno)
+        Next
+        ' The window system raises Activated each time the dialog gets the focus; with no window
+        ' manager under Xvfb it does not, so the test raises it where Windows would.
+        Dim alActivar As Reflection.MethodInfo = GetType(System.Windows.Forms.Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using frmNivel As New TalviVan.FrmGrabarSegunNivel, reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+            ' The dialog is modal, as its caller shows it: the user chooses all employees and
+            ' every shift, goes to another window, comes back and presses Grabar.
+            Dim iPaso As Integer = 0
+            Dim bActualAlAbrir As Boolean = False
+            AddHandler reloj.Tick, Sub()
+                                       If Not frmNivel.Visible Then Return
+                                       iPaso += 1
+                                       Select Case iPaso
+                                           Case 1
+                                               alActivar.Invoke(frmNivel, {EventArgs.Empty})
+                                               bActualAlAbrir = frmNivel.rbEmpleadoActual.Checked
+                                               frmNivel.rbTodosLosEmpleados.Checked = True
+                                               frmNivel.Button_SeleccionarTodo.PerformClick()
+                                           Case 2
+                                               alActivar.Invoke(frmNivel, {EventArgs.Empty})
+                                           Case 3
+                                               reloj.Stop()
+                                               frmNivel.btnGrabar.PerformClick()
+                                       End Select
+                                   End Sub
+            frmNivel.IniciarForma(dtTurnos, 2, "LÓPEZ, ANA")
+            reloj.Start()
+            Xunit.Assert.Equal(System.Windows.Forms.DialogResult.OK, frmNivel.ShowDialog())
+
+            Xunit.Assert.True(bActualAlAbrir)
+            Xunit.Assert.True(frmNivel.rbTodosLosEmpleados.Checked)
+            Xunit.Assert.Equal(3, frmNivel.dgvSeleccionarTurnos.SelectedRows.Count)
+
+            ' The caller reuses the dialog: opened again, it starts on the current employee.
+            frmNivel.IniciarForma(dtTurnos, 2, "LÓPEZ, ANA")
+            alActivar.Invoke(frmNivel, {EventArgs.Empty})
+            Xunit.Assert.True(frmNivel.rbEmpleadoActual.Checked)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Saving an edited by-hours schedule again under its own name is no duplicate; the name of
     ''' another schedule still is.
     ''' </summary>
