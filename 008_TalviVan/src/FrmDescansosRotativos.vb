@@ -49,7 +49,7 @@ Public Class FrmDescansosRotativos
         strQuery_Empleados += SELECT_Extraccion("NombreGrupoEmpleado,ID,Nombre, AP, AM", "Empleados Where " & modVariables.gl_Ad.QueryEmpleados, "Empleados", modVariables.ini_Ad.NombreDelSistemaChecador)
         strQuery_Empleados += "Order By ID " & vbNewLine
         strQuery_Empleados += "SELECT cur_IdUsuario FROM Usuarios" & vbNewLine
-        strQuery_Empleados += " Where cur_IdUsuarioASP=NULL" & vbNewLine
+        strQuery_Empleados += " Where cur_IdUsuarioASP IS NULL" & vbNewLine
         strQuery_Empleados += "SELECT RelojFecha FROM FechasDeAcceso Where PermisosCOL5 like '1%'" & vbNewLine
 
         ds_cliente = Obtener_dsDeSQL(strQuery_Empleados, "Empleados", "Empleados", "FechasDeAcceso", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
