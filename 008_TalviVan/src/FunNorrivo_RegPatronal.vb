@@ -2,6 +2,9 @@ Imports Newtonsoft.Json
 
 Namespace TalviVan
 Module FunNorrivo_RegPatronal
+    Private Function TextoSQL(valor As String) As String
+        Return Replace(valor, "'", "''")
+    End Function
 
     Private Sub Nueva_EditarMDLocal(ByVal mdl As List(Of Model_RegPatronal), ByVal idEmpresa As String)
         'Variables Necesarias para la actualización a MD Local
@@ -11,7 +14,7 @@ Module FunNorrivo_RegPatronal
 
         'Obtención de todos los registros actuales ID en MD Local
         Dim dsm As DataSet
-        dsm = Obtener_dsDeSQL(ResourceStringDecoder15.ReadEmbeddedString(664784321, 1878467924, 1158712218), ResourceStringDecoder15.ReadEmbeddedString(1860841753, 1878467924, 1158712300), ResourceStringDecoder15.ReadEmbeddedString(1100057433, 1878467762, 1158712310) & idEmpresa, ResourceStringDecoder15.ReadEmbeddedString(714148557, 1878467762, 1158712300), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        dsm = Obtener_dsDeSQL(ResourceStringDecoder15.ReadEmbeddedString(664784321, 1878467924, 1158712218), ResourceStringDecoder15.ReadEmbeddedString(1860841753, 1878467924, 1158712300), ResourceStringDecoder15.ReadEmbeddedString(1100057433, 1878467762, 1158712310) & TextoSQL(idEmpresa), ResourceStringDecoder15.ReadEmbeddedString(714148557, 1878467762, 1158712300), ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         'Validación De todos los registros a MD Local
         For Each Fila As DataRow In dsm.Tables(0).Rows
@@ -26,7 +29,7 @@ Module FunNorrivo_RegPatronal
             If ExisteID = False Then
                 strSQL += ResourceStringDecoder15.ReadEmbeddedString(730531651, 1878467788, 1158712306)
                 strSQL += ResourceStringDecoder15.ReadEmbeddedString(1970998285, 1878467644, 1158712284)
-                strSQL += ResourceStringDecoder15.ReadEmbeddedString(662975730, 1878467706, 1158712278) & _Nombre & ResourceStringDecoder15.ReadEmbeddedString(539032756, 1878467672, 1158712270) & idEmpresa & ResourceStringDecoder15.ReadEmbeddedString(664109913, 1878467664, 1158712292)
+                strSQL += ResourceStringDecoder15.ReadEmbeddedString(662975730, 1878467706, 1158712278) & TextoSQL(_Nombre) & ResourceStringDecoder15.ReadEmbeddedString(539032756, 1878467672, 1158712270) & TextoSQL(idEmpresa) & ResourceStringDecoder15.ReadEmbeddedString(664109913, 1878467664, 1158712292)
             End If
         Next
 
@@ -62,16 +65,16 @@ Module FunNorrivo_RegPatronal
             'Delete Update e insert según sea el caso
             Dim Sql = TextResourceTable.ReadTableText(871275542, 750230110, 1600104844)
             For Each Registro As Model_RegPatronal In ListasModelos
-                Sql &= TextResourceTable.ReadTableText(322095230, 750230994, 1600104788) & idEmpresaRegistrada & TextResourceTable.ReadTableText(242331254, 750230960, 1600104902) & Registro.Name & TextResourceTable.ReadTableText(57575182, 750230946, 1600104906)
+                Sql &= TextResourceTable.ReadTableText(322095230, 750230994, 1600104788) & TextoSQL(idEmpresaRegistrada) & TextResourceTable.ReadTableText(242331254, 750230960, 1600104902) & TextoSQL(Registro.Name) & TextResourceTable.ReadTableText(57575182, 750230946, 1600104906)
                 Sql &= TextResourceTable.ReadTableText(1235806283, 750230696, 1600104750)
                 Sql &= TextResourceTable.ReadTableText(697987406, 750230694, 1600104926)
-                Sql &= TextResourceTable.ReadTableText(1250635114, 750230688, 1600104922) & Registro.InstanceID & TextResourceTable.ReadTableText(570937579, 750230686, 1600104926) & Registro.Name & TextResourceTable.ReadTableText(170815044, 750230676, 1600104926) & Registro.RiskClass & TextResourceTable.ReadTableText(2079003170, 750230668, 1600104912) & Registro.RiskClassFraction & TextResourceTable.ReadTableText(1217669841, 750230666, 1600104926) & idEmpresaRegistrada
+                Sql &= TextResourceTable.ReadTableText(1250635114, 750230688, 1600104922) & TextoSQL(Registro.InstanceID) & TextResourceTable.ReadTableText(570937579, 750230686, 1600104926) & TextoSQL(Registro.Name) & TextResourceTable.ReadTableText(170815044, 750230676, 1600104926) & TextoSQL(Registro.RiskClass) & TextResourceTable.ReadTableText(2079003170, 750230668, 1600104912) & TextoSQL(Registro.RiskClassFraction) & TextResourceTable.ReadTableText(1217669841, 750230666, 1600104926) & TextoSQL(idEmpresaRegistrada)
                 Sql &= TextResourceTable.ReadTableText(13634500, 750230658, 1600104912)
                 Sql &= TextResourceTable.ReadTableText(1568864146, 750230620, 1600104954)
-                Sql &= TextResourceTable.ReadTableText(1925810170, 750231492, 1600104768) & Registro.Name & TextResourceTable.ReadTableText(1185474928, 750231490, 1600104926)
+                Sql &= TextResourceTable.ReadTableText(1925810170, 750231492, 1600104768) & TextoSQL(Registro.Name) & TextResourceTable.ReadTableText(1185474928, 750231490, 1600104926)
 
                 Sql &= TextResourceTable.ReadTableText(1561104538, 750231324, 1600104826)
-                Sql &= TextResourceTable.ReadTableText(286487073, 750231222, 1600104882) & Registro.Name & TextResourceTable.ReadTableText(1402172195, 750231186, 1600104956) & Registro.RiskClass & TextResourceTable.ReadTableText(2099720155, 750231134, 1600104940) & Registro.RiskClassFraction & TextResourceTable.ReadTableText(684910055, 750231058, 1600104852)
+                Sql &= TextResourceTable.ReadTableText(286487073, 750231222, 1600104882) & TextoSQL(Registro.Name) & TextResourceTable.ReadTableText(1402172195, 750231186, 1600104956) & TextoSQL(Registro.RiskClass) & TextResourceTable.ReadTableText(2099720155, 750231134, 1600104940) & TextoSQL(Registro.RiskClassFraction) & TextResourceTable.ReadTableText(684910055, 750231058, 1600104852)
                 Sql &= TextResourceTable.ReadTableText(1314975263, 750231046, 1600104916)
 
             Next
