@@ -84,7 +84,7 @@ Public Class TCC_FuncionesGenerales
     Public Shared Function EncriptaClaveSQL(Password As String) As String
         If Password IsNot Nothing Then
             'Clave para el cifrado (puede ser cualquier cosa, solo pedir al usuario que la escriba y guardarla en una variable de memoria)
-            Dim clv As String = "qT3np1Dr0cBu"
+            Dim clv As String = My.Settings.ClaveCifradoSQL
 
             'Obtenemos un array de bytes a partir de las cadenas
             Dim bytesAEncriptar As Byte() = Encoding.UTF8.GetBytes(Password)
@@ -105,7 +105,7 @@ Public Class TCC_FuncionesGenerales
     Public Shared Function Decrypt(Password As String) As String
         If Password IsNot Nothing Then
             'La clave para el cifrado deberia ser la misma que la usada para encriptar
-            Dim clv As String = "qT3np1Dr0cBu"
+            Dim clv As String = My.Settings.ClaveCifradoSQL
 
             'Obtenemos un array de bytes a partir de la cadena cifrada y de la clave
             Dim bytesEncriptados As Byte() = Convert.FromBase64String(Password)
