@@ -3,10 +3,6 @@ Imports Tempo_API_Contpaq
 
 Namespace TalviVan
 Module FunNorrivo_Empleados
-    Private Function TextoSQL(valor As String) As String
-        Return Replace(valor, "'", "''")
-    End Function
-
     Private Sub Afectar_EmpleadosNoExistentes(ByVal mdl As List(Of Model_Empleados), ByVal idEmpresa As String)
         Dim Afecta_Empleados As String = String.Empty
 

@@ -2,10 +2,6 @@ Imports Newtonsoft.Json
 
 Namespace TalviVan
 Module FunNorrivo_RegPatronal
-    Private Function TextoSQL(valor As String) As String
-        Return Replace(valor, "'", "''")
-    End Function
-
     Private Sub Nueva_EditarMDLocal(ByVal mdl As List(Of Model_RegPatronal), ByVal idEmpresa As String)
         'Variables Necesarias para la actualización a MD Local
         Dim strSQL = String.Empty

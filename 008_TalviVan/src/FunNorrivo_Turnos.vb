@@ -3,7 +3,7 @@ Imports Tempo_API_Contpaq.Norrivo
 
 Namespace TalviVan
 Module FunNorrivo_Turnos
-    Private Function TextoSQL(valor As String) As String
+    Friend Function TextoSQL(valor As String) As String
         Return Replace(valor, "'", "''")
     End Function
 
