@@ -90,9 +90,9 @@ Partial Public Class FrmHorariosRotativos
         ' loading.
         _localDataTable.AcceptChanges()
 
-        ' filaNueva holds the last row added, so this shows the final day's id. With an empty view filaNueva
-        ' stays Nothing and this line throws.
-        lblID.Text = filaNueva.Item("IdHorarioDetalle").ToString
+        ' filaNueva holds the last row added, so this shows the final day's id. With an empty view
+        ' no row was added and the label keeps its text.
+        If filaNueva IsNot Nothing Then lblID.Text = filaNueva.Item("IdHorarioDetalle").ToString
 
         RelacionarTablaConDGV()
         CalcularSumaHorasLaborales()
