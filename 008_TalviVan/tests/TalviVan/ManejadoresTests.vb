@@ -62,6 +62,19 @@ Public Class ManejadoresTests
     End Sub
 
     ''' <summary>
+    ''' A rotating schedule with no days on the server still binds the grid, empty.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnHorarioRotativoSinDiasSeMuestraVacio()
+        Using frmRotativos As New TalviVan.FrmHorariosRotativos
+            GetType(TalviVan.FrmHorariosRotativos).GetField("_ctrlHorariosData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                SetValue(frmRotativos, New DataView(New DataTable))
+            frmRotativos.PoblarTablaDelServidor()
+            Xunit.Assert.Equal(0, CType(frmRotativos.dgvHorariosRotativos.DataSource, DataView).Count)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Leaving Monday's second-break start copies it to the rest of the week, Sunday included.
     ''' </summary>
     <Xunit.Fact>
