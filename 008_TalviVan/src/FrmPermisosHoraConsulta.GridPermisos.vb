@@ -16,14 +16,14 @@ Partial Public Class FrmPermisosHoraConsulta
 
         'Validar por horario
         Dim sql As String = "Select * From Horarios" & vbNewLine & "Where CodigoGrupo = " & pEmpleado("CodigoGrupo") & vbNewLine &
-                                "and ('" & pInicia & "' >= HoraIniciaTurno and '" & pTermina & "' <= HoraTerminaTurno)" & vbNewLine &
-                                "and ('" & pInicia & "' >= HoraEntradaComer and '" & pTermina & "' <= HoraSalidaComer)" & vbNewLine &
-                                "and '" & pInicia & "' < HoraEntradaComer" & vbNewLine &
-                                "and '" & pTermina & "' > HoraSalidaComer" & vbNewLine &
-                                "and '" & pInicia & "' < HoraIniciaTurno" & vbNewLine &
-                                "and '" & pInicia & "' >= HoraTerminaTurno" & vbNewLine &
-                                "and '" & pTermina & "' <= HoraIniciaTurno" & vbNewLine &
-                                "and '" & pTermina & "' > HoraTerminaTurno"
+                                "and (('" & pInicia & "' >= HoraIniciaTurno and '" & pTermina & "' <= HoraTerminaTurno)" & vbNewLine &
+                                "or ('" & pInicia & "' >= HoraEntradaComer and '" & pTermina & "' <= HoraSalidaComer)" & vbNewLine &
+                                "or ('" & pInicia & "' < HoraEntradaComer" & vbNewLine &
+                                "and '" & pTermina & "' > HoraSalidaComer)" & vbNewLine &
+                                "or ('" & pInicia & "' < HoraIniciaTurno" & vbNewLine &
+                                "and '" & pInicia & "' >= HoraTerminaTurno)" & vbNewLine &
+                                "or ('" & pTermina & "' <= HoraIniciaTurno" & vbNewLine &
+                                "and '" & pTermina & "' > HoraTerminaTurno))"
 
         Dim dvConsultaValidador As New DataView(Obtener_dsDeSQL(sql, "Grupo", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0), "", "", DataViewRowState.CurrentRows)
 
@@ -55,14 +55,14 @@ Partial Public Class FrmPermisosHoraConsulta
 
         'Validar por horario
         Dim sql As String = "Select * From Horarios" & vbNewLine & "Where CodigoGrupo = " & pEmpleado("CodigoGrupo") & vbNewLine &
-                                "and ('" & pInicia & "' >= HoraIniciaTurno and '" & pTermina & "' <= HoraTerminaTurno)" & vbNewLine &
-                                "and ('" & pInicia & "' >= HoraEntradaComer and '" & pTermina & "' <= HoraSalidaComer)" & vbNewLine &
-                                "and '" & pInicia & "' < HoraEntradaComer" & vbNewLine &
-                                "and '" & pTermina & "' > HoraSalidaComer" & vbNewLine &
-                                "and '" & pInicia & "' < HoraIniciaTurno" & vbNewLine &
-                                "and '" & pInicia & "' >= HoraTerminaTurno" & vbNewLine &
-                                "and '" & pTermina & "' <= HoraIniciaTurno" & vbNewLine &
-                                "and '" & pTermina & "' > HoraTerminaTurno"
+                                "and (('" & pInicia & "' >= HoraIniciaTurno and '" & pTermina & "' <= HoraTerminaTurno)" & vbNewLine &
+                                "or ('" & pInicia & "' >= HoraEntradaComer and '" & pTermina & "' <= HoraSalidaComer)" & vbNewLine &
+                                "or ('" & pInicia & "' < HoraEntradaComer" & vbNewLine &
+                                "and '" & pTermina & "' > HoraSalidaComer)" & vbNewLine &
+                                "or ('" & pInicia & "' < HoraIniciaTurno" & vbNewLine &
+                                "and '" & pInicia & "' >= HoraTerminaTurno)" & vbNewLine &
+                                "or ('" & pTermina & "' <= HoraIniciaTurno" & vbNewLine &
+                                "and '" & pTermina & "' > HoraTerminaTurno))"
 
         Dim dvConsultaValidador As New DataView(Obtener_dsDeSQL(sql, "Grupo", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0), "", "", DataViewRowState.CurrentRows)
 
