@@ -102,16 +102,17 @@ Partial Public Class FrmHorariosNormales
                             Dim dtHoraDeRegistro, dtHoraSalidaHorario, dtHoraIniciaHorario As Date
 
                             Dim strLunesDeLaSemana As String = String.Empty
-                            For Each dr As DataRow In Obtener_dsDeSQL("select top " & CStr(_idHorarioMaestroAnterior) & " A.IdEmpleado,left(convert(varchar,A.HoraFecha,103),10) HoraFecha,A.Modo,            " _
+                            For Each dr As DataRow In EjecutaConsulta("select A.IdEmpleado,left(convert(varchar,A.HoraFecha,103),10) HoraFecha,A.Modo,            " _
                                                                                & "             Convert(datetime,convert(varchar,C.LunesDeLaSemana,103)  ,103 ) LunesDeLaSemana    " _
                                                                                & "from            Asistencias A     " _
                                                                                & "left join       Horarios B on A.IdHorarioMaestro=B.IdHorarioMaestro        " _
                                                                                & "left join       SemanasLaborales C on  A.IdCalendario=C.IdCalendario        " _
                                                                                & "                        and convert(datetime,convert(varchar,C.LunesDeLaSemana,103)  ,103 )<=A.HoraFecha            " _
                                                                                & "left join       VariosPatrones E on C.IdPatron = E.IdVariosPatrones        " _
+                                                                               & "where   A.IdHorarioMaestro=@IdHorarioMaestro        " _
                                                                                & "order   by     A.HoraFecha desc,C.LunesDeLaSemana desc, A.IDAsistencia desc             ",
-                                                                                "", "", "",
-                                                                                ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True).Tables(0).Rows
+                                                                                New List(Of SqlParameter) From {New SqlParameter("@IdHorarioMaestro", _idHorarioMaestroAnterior)},
+                                                                                ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan).Tables(0).Rows
                                 intIdEmpleado = CInt(dr.Item(0))
                                 strClaveHorario = CStr(dr.Item(2))
                                 dtFechaAsistencia = CDate(dr.Item(1))
