@@ -276,6 +276,7 @@ Partial Public Class FrmIntegracionEmpleados
             }
 
             AddHandler tlsMenu.Click, AddressOf Me.TransfiereADispositivo
+            Me.tsbAcciones.DropDownItems.Add(tlsMenu)
 
         Next
 
