@@ -354,6 +354,20 @@ Public Class NubeYFiltroTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub CadaDispositivoDeLaIntegracionDeEmpleadosQuedaEnElMenuDeAcciones()
+        ' The devices as IniciaForma hands them in (table 9 of the screen's hidden query).
+        Dim dispositivos As New DataTable
+        dispositivos.Columns.Add("IdDispositivo", GetType(Integer))
+        dispositivos.Columns.Add("Nombre", GetType(String))
+        dispositivos.Rows.Add(3, "RELOJ ENTRADA")
+        Using frm As New TalviVan.FrmIntegracionEmpleados
+            GetType(TalviVan.FrmIntegracionEmpleados).GetMethod("CreaMenuDispositivos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {dispositivos})
+            Dim opcion As System.Windows.Forms.ToolStripItem = frm.tsbAcciones.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem).Single(Function(i) i.Text = "RELOJ ENTRADA")
+            Xunit.Assert.Equal(3, opcion.Tag)
+        End Using
+    End Sub
+
+    <Xunit.Fact>
     Public Sub UnEmpleadoRegistradoEnLaNubeQuedaEnLaListaDelClienteYSeModifica()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]}")
