@@ -75,7 +75,7 @@ Partial Class FrmMovilEvidenciaSeleccionada
         '
         Me.Label_Longitud.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Longitud.AutoSize = True
-        Me.Label_Longitud.Location = New System.Drawing.Point(914, 265)
+        Me.Label_Longitud.Location = New System.Drawing.Point(914, 298)
         Me.Label_Longitud.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label_Longitud.Name = "Label_Longitud"
         Me.Label_Longitud.Size = New System.Drawing.Size(68, 17)
@@ -86,7 +86,7 @@ Partial Class FrmMovilEvidenciaSeleccionada
         '
         Me.Label_Latitud.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Latitud.AutoSize = True
-        Me.Label_Latitud.Location = New System.Drawing.Point(914, 298)
+        Me.Label_Latitud.Location = New System.Drawing.Point(914, 265)
         Me.Label_Latitud.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label_Latitud.Name = "Label_Latitud"
         Me.Label_Latitud.Size = New System.Drawing.Size(81, 17)
