@@ -56,7 +56,7 @@ Public Class FrmMovilIntegracionMasiva
     Private tablaEmpleados_MovilTC As DataTable
     Private tablaUsuariosMovil_TC As DataTable
     Private filtroInactivos As Integer
-    Private filtroActivos As Integer
+    Private filtroActivos As Integer = 1
     Private model_AccMovil_Dto As AccMovilDto
     Private model_DetAccMovil_Dto As New DetAccMovilDto
     Private dtDetAccMovil As DataTable
