@@ -393,6 +393,29 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    <Xunit.Fact>
+    Public Sub LaIntegracionMovilMasivaTraeLosEmpleadosConAccesoMovilYTodosLosDelCliente()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}], ""usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101, ""AccesoMovil"": true}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 102, ""AccesoMovil"": false}]}"),
+              visor As New System.Windows.Forms.Timer With {.Interval = 50}, frm As New TalviVan.FrmMovilIntegracionMasiva
+            ' The screen's own employee list is a named query in no file: its error viewer is closed.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            Try
+                frm.IniciarForma("tok-1", "NS-1", IniciarSesionDeSerie(nube), 1, 7, False, New List(Of TalviVan.Funciones_Terminales.ListaTerminales))
+                frm.RefrescaDataSet()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Dim registros As DataSet = GetType(TalviVan.FrmMovilIntegracionMasiva).GetField("registros_TCNUBE", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+            Dim pines = Function(pTabla As String) registros.Tables(pTabla).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("pin"))).ToArray
+            ' Those with mobile access, whose rows the grid hides, and all of the client's.
+            Xunit.Assert.Equal({101}, pines("TablaTCNUBE"))
+            Xunit.Assert.Equal({101, 102}, pines("TablaTCNub"))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The employees chosen in FrmNubeSeleccionEmpleadosTC for a cloud terminal are those of the selected
     ''' rows, looked up by IdEmpleado (FrmNubeSeleccionEmpleadosTC mend).
