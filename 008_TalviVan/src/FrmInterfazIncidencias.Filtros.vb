@@ -237,7 +237,7 @@ Partial Public Class FrmInterfazIncidencias
         ' has rows.
         If dgvIncidenciasSegunEventos.AccessibleDescription = "" AndAlso (dgvIncidenciasSegunEventos.Enabled And dgvIncidenciasSegunEventos.RowCount > 0) Then
             dgvIncidenciasSegunEventos.Focus()
-            tsslMensaje.Text = "" & ObtenerDiaAlfabetico(CStr(dgvIncidenciasSegunEventos.Item("", dgvIncidenciasSegunEventos.CurrentRow.Index).Value))
+            tsslMensaje.Text = "" & ObtenerDiaAlfabetico(CStr(dgvIncidenciasSegunEventos.Item("Dia", dgvIncidenciasSegunEventos.CurrentRow.Index).Value))
         End If
     End Sub
 
