@@ -39,6 +39,25 @@ Public Class FormulariosTests
         End Try
     End Sub
 
+    ''' <summary>Entering a row of the day's incidences names that row's day in the status bar.</summary>
+    <Xunit.Fact>
+    Public Sub AlEntrarEnUnaIncidenciaLaBarraNombraSuDia()
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Using frm As New TalviVan.FrmInterfazIncidencias
+                ' Entering the row also fills the status label from these columns.
+                For Each sColumna As String In {"Dia", "DIASTRABAJADOS", "INCIDENCIAFALTOAJUSTADO", "INCIDENCIAFALTOINJUACTUALIZADO", "INCIDENCIALATENAJUSTADO", "INCIDENCIARETARDOSACTUALIZADO", "INCAPACIDAD"}
+                    frm.dgvIncidenciasSegunEventos.Columns.Add(sColumna, sColumna)
+                Next
+                frm.dgvIncidenciasSegunEventos.Rows.Add("05/03/2024", "0", False, False, False, False, False)
+                frm.dgvIncidenciasSegunEventos.CurrentCell = frm.dgvIncidenciasSegunEventos(0, 0)
+                Xunit.Assert.EndsWith("MARTES DEL05/03/2024", frm.tsslMensaje.Text)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Overtime spread over tiers: a day without its own allowance takes nothing left over from
     ''' the day before.
