@@ -121,8 +121,9 @@ Partial Public Class FrmInterfazIncidencias
 
                 strSentenciaSQL &= SELECT_Extraccion("E.IdEmpleado, E.Codigo ", "edu_Empleados E ", "INNER JOIN ", ini_Ad.NombreDelSistemaChecador)
                 strSentenciaSQL &= ", "
-                strSentenciaSQL &= SELECT_Extraccion("REN.IdDepartamento, REN.* ", "edu_DepartamentosPorEmpleado REN " & gl_Ad.IdEmpresaRegistradaSeleccionada, "ON ", ini_Ad.NombreDelSistemaChecador)
+                strSentenciaSQL &= SELECT_Extraccion("REN.IdDepartamento, REN.* ", "edu_DepartamentosPorEmpleado REN ", "ON ", ini_Ad.NombreDelSistemaChecador)
 
+                strSentenciaSQL &= "E.IdEmpleado = REN.IdEmpleado "
                 strSentenciaSQL &= "LEFT OUTER JOIN "
                 strSentenciaSQL &= SELECT_Extraccion("TBEID.RazonSocial, TBEID.* ", ".[dbo].edu_Empresas TBEID " & gl_Ad.IdEmpresaRegistradaSeleccionada, "ON ", ini_Ad.NombreDelSistemaChecador)
             End If
