@@ -121,7 +121,7 @@ Partial Public Class FrmInterfazIncidencias
                 InterfazFinal = InterfazFinal + Exportacion
 
                 For i = 0 To dgvInterfaz.Columns.Count - 1
-                    If i >= 8 And dgvInterfaz(i, row.Index).Value.ToString.Length > 0 Then
+                    If i >= 8 AndAlso dgvInterfaz(i, row.Index).Value.ToString.Length > 0 Then
 
                         Dim Incidencias As String() = dgvInterfaz(i, row.Index).Value.ToString.Split(","c)
                         For Each Incidencia In Incidencias
