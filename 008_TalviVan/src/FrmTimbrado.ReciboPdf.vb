@@ -467,10 +467,10 @@ Partial Public Class FrmTimbrado
 
         Dim expedicion4 As String
 
-        expedicion4 = String.Format("{0:n2}", rexpedicion4)
+        expedicion4 = String.Format("{0:f2}", rexpedicion4)
 
-        ' An n2 string always ends in a separator and two decimals, so subtracting 3 leaves the
-        ' integer part, group separators included. Example: "305.20" gives 3.
+        ' An f2 string always ends in a separator and two decimals, so subtracting 3 leaves the
+        ' integer part, which has no group separators. Example: "305.20" gives 3.
         Dim expedicionlenth As Integer = expedicion4.Length - 3
         Dim xc0 As Integer = -1
         Dim xc1 As Integer = -1
