@@ -84,7 +84,7 @@ Public Class FrmMovilAccesoMovil
     Private dt_EmpleadosRegistrados As DataTable
 
     Private m_filtroRegistrados As Integer
-    Private m_filtroIntegrados As Integer
+    Private m_filtroIntegrados As Integer = 1
     Private m_idSerie As Integer
 
     ''' <summary>
