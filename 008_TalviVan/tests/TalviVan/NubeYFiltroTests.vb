@@ -114,6 +114,28 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    <Xunit.Fact>
+    Public Sub LaPantallaDeAccesoMovilTraeLosEmpleadosConAccesoMovil()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}], ""usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
+                                    """accMoviles"": [{""Id"": 4, ""IdCliente"": 1, ""SerieId"": 7, ""Total"": 25, ""Asignados"": 18}], ""empleados"": [{""Id"": 1, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 101, ""AccesoMovil"": true}, {""Id"": 2, ""IdCliente"": 1, ""SerieId"": 7, ""Pin"": 102, ""AccesoMovil"": false}]}"),
+              visor As New System.Windows.Forms.Timer With {.Interval = 50}, frm As New TalviVan.FrmMovilAccesoMovil
+            ' The screen's own queries are named in no file: its error viewer is closed.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            IniciarSesionDeSerie(nube)
+            Try
+                frm.ObtenerDatosCliente()
+                frm.Actualizar_AccesosDisponibles_Api()
+                frm.RefrescaDataSet()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Dim integrados As DataTable = GetType(TalviVan.FrmMovilAccesoMovil).GetField("dt_EmpleadosIntegrados", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+            Xunit.Assert.Equal({101}, integrados.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("pin"))).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The session as the cloud sign-in leaves it (token, client and series), taken down by the caller.
     ''' </summary>
