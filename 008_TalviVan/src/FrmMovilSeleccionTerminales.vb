@@ -19,13 +19,13 @@ Public Class FrmMovilSeleccionTerminales
 
     Private Banderita As String
 
-    Dim ds_API As DataSet
+    Dim ds_API As New DataSet
     Private ds_Sql As DataSet
     Private tabla_seleccionada As Integer
 
-    Private dt As Data.DataTable
+    Private dt As New Data.DataTable
 
-    Dim funcionesTerminales As Funciones_Terminales
+    Dim funcionesTerminales As New Funciones_Terminales
 
     Public Sub IniciarForma(ByVal tokenCliente As String, ByVal numeroSerie_TC As String)
         _tokenCliente = tokenCliente
