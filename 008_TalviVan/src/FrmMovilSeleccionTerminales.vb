@@ -75,9 +75,9 @@ Public Class FrmMovilSeleccionTerminales
         Dim select_Validar As String
         select_Validar = String.Empty
 
-        select_Validar += SELECT_Extraccion("*", "Terminales_Checadores", "Terminales_Checadores", ini_Ad.NombreDelSistemaChecador)
+        select_Validar += SELECT_Extraccion(tabla_o_vista:="Terminales_Checadores", campos:="*", nombresDeSistema:=ini_Ad.NombreDelSistemaChecador)
 
-        ds_Sql = Obtener_dsDeSQL(select_Validar, "Terminales_Checadores", "Terminales", "Terminales_Checadores", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+        ds_Sql = Obtener_dsDeSQL(select_Validar, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         Cursor = Cursors.Default
 
