@@ -38,10 +38,10 @@ Public Class FrmMovilSeleccionTerminales
         ' closes.
         If DataGridView_Terminales_Inactivas.CurrentRow IsNot Nothing Then
             ' These column names must match the columns of the bound cloud table.
-            numero_Terminal = DataGridView_Terminales_Inactivas.Item("NoTerminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
-            numeroSerie_Terminal = DataGridView_Terminales_Inactivas.Item("Número de serie(ID)", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            numero_Terminal = DataGridView_Terminales_Inactivas.Item("NumeroTerminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            numeroSerie_Terminal = DataGridView_Terminales_Inactivas.Item("SerieTerminal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
             modelo_Terminal = DataGridView_Terminales_Inactivas.Item("Modelo", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
-            ip_Termial = DataGridView_Terminales_Inactivas.Item("Ip", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
+            ip_Termial = DataGridView_Terminales_Inactivas.Item("Iplocal", DataGridView_Terminales_Inactivas.CurrentRow.Index).Value
         End If
 
         Me.Close()
@@ -98,7 +98,7 @@ Public Class FrmMovilSeleccionTerminales
             ' Checks every grid row against every local row, so the work is local count times
             ' cloud count.
             For Each dgvR As DataGridViewRow In DataGridView_Terminales_Inactivas.Rows
-                descripcionApi = Trim(dgvR.Cells("Número de serie(ID)").Value.ToString)
+                descripcionApi = Trim(dgvR.Cells("SerieTerminal").Value.ToString)
 
                 If descripcionSql = descripcionApi Then
 
@@ -190,22 +190,19 @@ Public Class FrmMovilSeleccionTerminales
 
     Public Sub Formato_dgvSeleccionTerminales()
 
-        ' Each named column must exist in the bound table for these settings to apply.
-        DataGridView_Terminales_Inactivas.Columns("idTC").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("NombreTempo").Visible = False
+        ' Each named column must exist in the bound table for these settings to apply; the names are
+        ' CTCTerminales property names.
+        DataGridView_Terminales_Inactivas.Columns("Id").Visible = False
         DataGridView_Terminales_Inactivas.Columns("Status").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("BdPcLocal").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("Account").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("Puerto").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("Estado").Visible = False
-        DataGridView_Terminales_Inactivas.Columns("Pin").Visible = False
+        DataGridView_Terminales_Inactivas.Columns("TokenCliente").Visible = False
+        DataGridView_Terminales_Inactivas.Columns("State").Visible = False
 
-        DataGridView_Terminales_Inactivas.Columns("NoTerminal").DisplayIndex = 0
-        DataGridView_Terminales_Inactivas.Columns("Número de serie(ID)").DisplayIndex = 1
+        DataGridView_Terminales_Inactivas.Columns("NumeroTerminal").DisplayIndex = 0
+        DataGridView_Terminales_Inactivas.Columns("SerieTerminal").DisplayIndex = 1
 
         DataGridView_Terminales_Inactivas.Columns("Modelo").DisplayIndex = 2
 
-        DataGridView_Terminales_Inactivas.Columns("Ip").DisplayIndex = 3
+        DataGridView_Terminales_Inactivas.Columns("Iplocal").DisplayIndex = 3
 
 
     End Sub
