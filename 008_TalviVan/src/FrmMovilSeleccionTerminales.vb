@@ -103,7 +103,10 @@ Public Class FrmMovilSeleccionTerminales
                 If descripcionSql = descripcionApi Then
 
                     If Not mostrarTodo Then
+                        Dim cm As CurrencyManager = CType(DataGridView_Terminales_Inactivas.BindingContext(DataGridView_Terminales_Inactivas.DataSource), CurrencyManager)
+                        cm.SuspendBinding()
                         DataGridView_Terminales_Inactivas.Rows(dgvR.Index).Visible = False
+                        cm.ResumeBinding()
                     Else
                         ' Only matching rows were ever hidden, so this restores the full list; the
                         ' yellow stays until the next reload rebinds the grid.
