@@ -49,6 +49,35 @@ Public Class NubeYFiltroTests
     End Sub
 
     ''' <summary>
+    ''' The mobile terminal picker, refreshed, lists the client's enrolled mobile terminals (type 2)
+    ''' and hides the one already stored locally (Terminales_Checadores, which the schema lacks).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaSeleccionDeTerminalesMovilesListaLasDelClienteSinLasLocales()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}], ""terminales"": [" &
+                                    "{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 2, ""NumeroTerminal"": 1}," &
+                                    "{""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 2, ""NumeroTerminal"": 2}," &
+                                    "{""Id"": 12, ""SerieTerminal"": ""T12"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1, ""NumeroTerminal"": 3}]}"),
+              frm As New TalviVan.FrmMovilSeleccionTerminales, visor As New System.Windows.Forms.Timer With {.Interval = 50}
+            ' A failed local query shows the error viewer, which is closed.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            _bd.Ejecutar("CREATE TABLE Terminales_Checadores (NumeroSerieID VARCHAR(50) NULL)")
+            _bd.Ejecutar("INSERT INTO Terminales_Checadores (NumeroSerieID) VALUES ('T11')")
+            IniciarSesionDeSerie(nube)
+            Try
+                frm.Show()
+                frm.tsbActualizarLista.PerformClick()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"T10"}, frm.DataGridView_Terminales_Inactivas.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("SerieTerminal").Value).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The stand-in on 008's S1 and S2 ports, and the session token taken by hand from the seed
     ''' user (the cloud sign-in's own credentials are hidden), as tries do.
     ''' </summary>
