@@ -91,9 +91,9 @@ Public Class FrmNubeSeleccionTerminales
         Me.Cursor = Cursors.WaitCursor
 
         Dim sql As String = String.Empty
-        sql = sql + SELECT_Extraccion("Numero, NumeroSerie, Modelo,Tipo_Conexion, Estado_Pantalla, [Ip-Host], Puerto, Descripcion, NumeroModulo, Timbre", "Terminal", "[Ip-Host]", modVariables.ini_Ad.NombreDelSistemaChecador)
+        sql = sql + SELECT_Extraccion(tabla_o_vista:="Terminal", campos:="Numero, NumeroSerie, Modelo,Tipo_Conexion, Estado_Pantalla, [Ip-Host], Puerto, Descripcion, NumeroModulo, Timbre", orden:="[Ip-Host]", nombresDeSistema:=modVariables.ini_Ad.NombreDelSistemaChecador)
 
-        dsTerminalesLocales = Obtener_dsDeSQL(sql, "Terminales", "Terminales", "Terminales", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
+        dsTerminalesLocales = Obtener_dsDeSQL(sql, "", "", "", modVariables.ini_Ad.NombreDelSistemaChecador, modVariables.ini_Ad.BaseDatosInstanciaTalviVan, True)
 
         Me.Cursor = Cursors.Default
     End Sub
