@@ -549,6 +549,35 @@ Public Class NubeYFiltroTests
     End Sub
 
     ''' <summary>
+    ''' The cloud terminal picker opened without a list to update hides the terminals whose number is
+    ''' already stored locally (Terminal, which the schema lacks).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaSeleccionDeTerminalesDeLaNubeOcultaLasGuardadasLocalmente()
+        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
+                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}], ""terminales"": [" &
+                                    "{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1, ""NumeroTerminal"": 1}," &
+                                    "{""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN"", ""TipoTerminal"": 1, ""NumeroTerminal"": 2}]}"),
+              frm As New TalviVan.FrmNubeSeleccionTerminales, visor As New System.Windows.Forms.Timer With {.Interval = 50}
+            ' A failed local query shows the error viewer, which is closed.
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            _bd.Ejecutar("CREATE TABLE Terminal (Numero INT NULL, NumeroSerie VARCHAR(50) NULL, Modelo VARCHAR(50) NULL, Tipo_Conexion VARCHAR(20) NULL, Estado_Pantalla VARCHAR(20) NULL," &
+                         " [Ip-Host] VARCHAR(50) NULL, Puerto VARCHAR(10) NULL, Descripcion VARCHAR(100) NULL, NumeroModulo INT NULL, Timbre VARCHAR(20) NULL)")
+            _bd.Ejecutar("INSERT INTO Terminal (Numero, NumeroSerie) VALUES (2, 'T11')")
+            IniciarSesionDeSerie(nube)
+            Try
+                frm.IniciarForma("tok-1", "NS-1")
+                frm.Show()
+            Finally
+                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
+                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
+            End Try
+            Xunit.Assert.Equal({"T10"}, frm.DataGridView_Terminales_Inactivas.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("SerieTerminal").Value).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A refused request (an expired session) returns no punches, not those of the terminal asked
     ''' before.
     ''' </summary>
