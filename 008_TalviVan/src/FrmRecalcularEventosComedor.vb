@@ -93,13 +93,13 @@ Public Class FrmRecalcularEventosComedor
 
             strSent_DSFuente = String.Empty
             strSent_DSFuente &= ""
-            ' UNION drops duplicate rows between the three parts. Tables(0) holds attendance,
+            ' The three statements come back as three tables: Tables(0) holds attendance,
             ' Tables(1) events and Tables(2) employees, and all three carry CveDeEmp and
             ' Seleccionado.
             strSent_DSFuente &= modLMDs.SELECT_Extraccion("A", " WHERE (E.IdEmpresa=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ") and (" & strReconstruyeDT_Evento_ENT_1 & ")" & gl_Ad.QueryEmpleados, "", ini_Ad.NombreDelSistemaChecador)
-            strSent_DSFuente &= " UNION "
+            strSent_DSFuente &= ";"
             strSent_DSFuente &= modLMDs.SELECT_Extraccion("B", " WHERE (E.IdEmpresa=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ") and (" & strReconstruyeDT_Evento_ENT_2 & ")" & gl_Ad.QueryEmpleados, "", ini_Ad.NombreDelSistemaChecador)
-            strSent_DSFuente &= " UNION "
+            strSent_DSFuente &= ";"
             strSent_DSFuente &= modLMDs.SELECT_Extraccion("B", " WHERE (E.IdEmpresa=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ") and (" & strReconstruyeDT_Evento_ENT_1 & ")" & gl_Ad.QueryEmpleados, "", ini_Ad.NombreDelSistemaChecador)
 
             dsAsistenciasYEventos = Obtener_dsDeSQL(strSent_DSFuente, "DataTable", "DataTable1", "DataTable2", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
