@@ -102,7 +102,7 @@ Public Class FrmRecalcularEventosComedor
             strSent_DSFuente &= ";"
             strSent_DSFuente &= modLMDs.SELECT_Extraccion("B", " WHERE (E.IdEmpresa=" & gl_Ad.IdEmpresaRegistradaSeleccionada & ") and (" & strReconstruyeDT_Evento_ENT_1 & ")" & gl_Ad.QueryEmpleados, "", ini_Ad.NombreDelSistemaChecador)
 
-            dsAsistenciasYEventos = Obtener_dsDeSQL(strSent_DSFuente, "DataTable", "DataTable1", "DataTable2", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
+            dsAsistenciasYEventos = Obtener_dsDeSQL(strSent_DSFuente, "", "", "", ini_Ad.NombreDelSistemaChecador, ini_Ad.BaseDatosInstanciaTalviVan, True)
 
             tsslNumeroTotalDeAsistencias.Text = dsAsistenciasYEventos.Tables(0).Rows.Count
             tsslNumeroTotalDeEventos.Text = Format(dsAsistenciasYEventos.Tables(1).Rows.Count, "#,##0")
