@@ -152,7 +152,7 @@ Partial Public Class FrmUsuarios
 
     End Sub
 
-    Private Sub ClearAndReselectUser(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPasswordUsuario.KeyPress
+    Private Sub ClearAndReselectUser(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         tsbSalir.Visible = False
         ' Clearing the flag before DesplegarUsuario lets that method's guard pass, so the current
         ' row is shown again.
