@@ -15,11 +15,11 @@ Partial Public Class FrmIntegracionEmpleados
     Dim _loadThread As Thread
 
     ''' <summary>
-    ''' This runs on the tsbGrabar click. It copies the fields of the grid's current row into the
-    ''' form, sets the status display and toolbar, then starts the photo load on a separate thread.
-    ''' With no current row, it blanks every field instead.
+    ''' This runs when the grid's current cell changes and after each reload. It copies the fields
+    ''' of the grid's current row into the form, sets the status display and toolbar, then starts
+    ''' the photo load on a separate thread. With no current row, it blanks every field instead.
     ''' </summary>
-    Private Sub LoadSelectedEmployee() Handles tsbGrabar.Click
+    Private Sub LoadSelectedEmployee()
 
         ''--------------- RECUPERAMOS LOS DATOS DEL EMPLEADO SELECCIONADO EN EL DATAGRIDVIEW S.Q.L
         If dgvEmpleadosSegunFiltro.CurrentRow IsNot Nothing And dgvEmpleadosSegunFiltro.RowCount > 0 Then
@@ -218,6 +218,14 @@ Partial Public Class FrmIntegracionEmpleados
             ClearMemory()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Save writes the employee being captured (a new one while NUEVO, otherwise a change) and,
+    ''' once it is written, returns to browsing with the list reloaded, as Cancel does.
+    ''' </summary>
+    Private Sub tsbGrabar_Click(sender As Object, e As EventArgs) Handles tsbGrabar.Click
+        If GrabacionExitosa(If(_currentFilter = "NUEVO", "Nuevo empleado", "Modificar empleado")) Then ReloadEmployeeList(sender, e)
     End Sub
 
 
