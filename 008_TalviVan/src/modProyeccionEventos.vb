@@ -322,10 +322,10 @@ Module modProyeccionEventos
                 ' Tracks the last employee given a header in the log, so each employee's header is
                 ' written once, before that employee's flagged rows.
                 Dim row_Evento_AnteriorIdEmpleado As Integer = -1
-                ' Sort is employee ascending, then end time descending (Desc applies only to the
-                ' end column). Each employee's windows are therefore walked from the latest end to
-                ' the earliest.
-                Dim dv_ProyeccionEventos As New DataView(dt_ProyeccionDeEventos, "", gl_key_idEmpleadoRegistrado & ", " & gl_key_FechaHoraTermina & " Desc", DataViewRowState.CurrentRows)
+                ' Sort is employee, then end time, both ascending. Each employee's windows are
+                ' therefore walked from the earliest end to the latest, so chained windows each start
+                ' after the latest time seen.
+                Dim dv_ProyeccionEventos As New DataView(dt_ProyeccionDeEventos, "", gl_key_idEmpleadoRegistrado & ", " & gl_key_FechaHoraTermina, DataViewRowState.CurrentRows)
                 Dim idPerfilRotativoActual As Integer = 1
 
                 Dim i_fechaUltimoEvento As DateTime
