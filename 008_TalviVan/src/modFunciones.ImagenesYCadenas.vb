@@ -344,7 +344,7 @@ Partial Module modFunciones
     End Function
     Public Sub My_REGEDIT()
         Try
-            Dim REG_Aplicacion$ = "SOFTWARE\PELVIBEX SL\TALVIVAN"
+            Dim REG_Aplicacion$ = "HKEY_LOCAL_MACHINE\SOFTWARE\PELVIBEX SL\TALVIVAN"
             Dim REG_Area$ = "APLICACION"
             Dim REG_AreaX64$ = "APLICACION_X64"
             Dim REG_Clave$ = "BBDD_ORIGEN_DEFECTO"
