@@ -327,4 +327,24 @@ Public Class ModulosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With no default database stored under the program's machine registry key, the default is
+    ''' taken from the application's value there.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaBaseDeDatosPorDefectoSeTomaDeLaAplicacionEnElRegistro()
+        Const sClave As String = "HKEY_LOCAL_MACHINE\SOFTWARE\PELVIBEX SL\TALVIVAN"
+        Microsoft.Win32.Registry.SetValue(sClave, "APLICACION", "TalviVanBD")
+        Try
+            Using visor As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+                visor.Start()
+                TalviVan.modFunciones.My_REGEDIT()
+            End Using
+            Xunit.Assert.Equal("TalviVanBD", Microsoft.Win32.Registry.GetValue(sClave, "BBDD_ORIGEN_DEFECTO", Nothing))
+        Finally
+            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\PELVIBEX SL", False)
+        End Try
+    End Sub
+
 End Class
