@@ -60,9 +60,7 @@ Module modInterfaz
                 If pSNC = 0 Then
                     strClaveTipoComida = "ENERO"
                 ElseIf pSNC >= 1 Then
-                    ' This is the same key as the pENC = 0, pEPC = 1 case, so the key alone cannot
-                    ' tell which case produced it.
-                    strClaveTipoComida = "COMIDA EXTRA 2"
+                    strClaveTipoComida = "COMIDA EXTRA 7"
                 End If
             End If
         End If
