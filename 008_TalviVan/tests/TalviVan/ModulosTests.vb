@@ -347,4 +347,13 @@ Public Class ModulosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each case of the meal counts has a key of its own: the seventh numbered extra meal is not
+    ''' the second's.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaSeptimaComidaExtraTieneSuPropiaClave()
+        Xunit.Assert.Equal("COMIDA EXTRA 7", TalviVan.modInterfaz.ObtenerClaveComida(2, 1, 1))
+    End Sub
+
 End Class
