@@ -210,6 +210,37 @@ Public Class FormulariosTests
     End Sub
 
     ''' <summary>
+    ''' Ticking the exclusion of overtime before the shift's entry time marks that column of the
+    ''' shift's settings, and not the one of the box for after its exit time.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaExclusionAntesDeLaEntradaVaASuColumna()
+        Dim dtAjustes As New DataTable
+        For Each sColumna As String In {"IdAjuste", "IdTurno", "IdEmpleado"}
+            dtAjustes.Columns.Add(sColumna, GetType(Integer))
+        Next
+        ' Every column the form writes for a shift.
+        For Each sColumna As String In ("Nombre MinutosToleradosRetardo_ToleranciaEntrada MinutosToleradosRetardo_DespuesSalida MinutosToleradosRetardo_AntesSalida " &
+                "MinutosToleradosRetardo_AntesEntradaComida MinutosToleradosRetardo_DespuesEntradaComida MinutosToleradosRetardo_AntesSalidaComida " &
+                "CriteriosNoFalta_ComidaAbierta CriteriosNoFalta_NoAplica MinutosExentosDeRetardo_InicioSeniaMinima MinutosExentosDeRetardo_FinSeniaMinima " &
+                "MinutosExentosDeRetardo_InicioDobletes MinutosExentosDeRetardo_FinDobletes MinutosExentosDeRetardo_InicioTriples MinutosExentosDeRetardo_FinTriples " &
+                "MaximoHorasExtrasEnUnDia MaximoHorasExtrasEnUnPeriodo IncidenciaHorasExtrasExcedentes MultiplosHorasExtras AplicarMultiplosDespues " &
+                "NoAplicarHorasExtras_AnterioresHet NoAplicarHorasExtras_ComidaNoRegistrada NoAplicarHorasExtras_EnDiaDeDescanso NoAplicarHorasExtras_EnDiasInhabiles " &
+                "MaximoNumeroRetardosParaNoAplicarFalta MinutosToleradosRetardo_AlEntrar MinutosToleradosFalta_AlEntrar MinutosToleradosRetardo_RegresoComida " &
+                "AplicarRetardoDeSAT FaltaSinSalidas FaltaSinChecadaDiaria ComisionDiasAntesMinutosRetardo ComisionDiasAntesMinutosRetardoComida").Split(" "c)
+            dtAjustes.Columns.Add(sColumna)
+        Next
+        dtAjustes.Rows.Add(1, 3, 0, "MATUTINO")
+        dtAjustes.AcceptChanges()
+        Using frmAjustes As New TalviVan.FrmHorariosAjustes
+            frmAjustes.chkHrExAntesHET.Checked = True
+            Dim rowTurno As DataRow = frmAjustes.ObtenerTabla_tbAjustes(-1, New String() {"", "MATUTINO"}, dtAjustes).Rows(0)
+            Xunit.Assert.True(CBool(rowTurno("NoAplicarHorasExtras_AnterioresHet")))
+            Xunit.Assert.False(CBool(rowTurno("AplicarMultiplosDespues")))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The save-by-level dialog keeps the user's choice of all employees and of every shift when
     ''' the user goes to another window and comes back before pressing Grabar; opened again, it
     ''' starts on the current employee.
