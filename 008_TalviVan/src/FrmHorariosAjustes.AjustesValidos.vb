@@ -177,8 +177,8 @@ Partial Public Class FrmHorariosAjustes
                         rowTurno("MultiplosHorasExtras") = txtMinsHE_Multiplos.Text
                         ' Each checkbox maps to the column named on its own line; keep these pairs
                         ' together when reordering.
-                        rowTurno("AplicarMultiplosDespues") = IIf(chkHrExAntesHET.Checked = True, True, False)
-                        rowTurno("NoAplicarHorasExtras_AnterioresHet") = IIf(chkHrExDespuesHST.Checked = True, True, False)
+                        rowTurno("AplicarMultiplosDespues") = IIf(chkHrExDespuesHST.Checked = True, True, False)
+                        rowTurno("NoAplicarHorasExtras_AnterioresHet") = IIf(chkHrExAntesHET.Checked = True, True, False)
                         rowTurno("NoAplicarHorasExtras_ComidaNoRegistrada") = IIf(chkHrExComidaNoReg.Checked = True, True, False)
                         rowTurno("NoAplicarHorasExtras_EnDiaDeDescanso") = IIf(chkHrExDiasDeDescanso.Checked = True, True, False)
                         rowTurno("NoAplicarHorasExtras_EnDiasInhabiles") = IIf(chkHrExDiasInhabiles.Checked = True, True, False)
