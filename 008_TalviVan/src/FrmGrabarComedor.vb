@@ -74,7 +74,7 @@ Public Class FrmGrabarComedor
         End Try
     End Sub
 
-    Private Sub FrmGrabarComedor_Load(sender As Object, e As EventArgs)
+    Private Sub FrmGrabarComedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         IniciarForma()
         TxtBuscarH.CharacterCasing = CharacterCasing.Upper
     End Sub
