@@ -82,6 +82,26 @@ Public Class AreasYNominaTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The save batch of the holidays screen stores the listed days, each with what it
+    ''' commemorates and its UUID, and keeps them once the batch ends (mend of FrmDiasInhabiles.vb).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LosDiasInhabilesDelCalendarioSeGuardan()
+        _bd.Ejecutar("DELETE FROM DiasInhabiles WHERE NombreIntervalo LIKE '%Calendario%'")
+        _bd.Ejecutar("INSERT INTO DiasInhabiles (idEmpresa, CodigoDelDiaInhabil, NombreIntervalo, DiaInhabil, FechaAJG, Descripcion, ClaveAuditoria, UUID) VALUES (26, '20240501', 'FechasCalendario', '20240501', 'DIA DEL TRABAJO', '20240501', '20240501', 'SI')")
+        Dim iUltimo As Integer = CInt(_bd.Consultar("SELECT MAX(Indice) FROM DiasInhabiles").Rows(0)(0))
+        Try
+            Using visor As System.Windows.Forms.Timer = CierraVisor(), frmDias As New TalviVan.FrmDiasInhabiles
+                frmDias.IniciarForma()
+                _bd.Ejecutar(frmDias.AFECTAR_DiasInhabiles())
+            End Using
+            Xunit.Assert.Equal({"DIA DEL TRABAJO SI"}, _bd.Consultar("SELECT FechaAJG, UUID FROM DiasInhabiles WHERE Indice > @Ultimo", "@Ultimo", iUltimo).Rows.Cast(Of DataRow).Select(Function(r) r("FechaAJG") & " " & r("UUID")).ToArray)
+        Finally
+            _bd.Ejecutar("DELETE FROM DiasInhabiles WHERE NombreIntervalo LIKE '%Calendario%'")
+        End Try
+    End Sub
+
     ''' <summary>The PIN window lists the active employees, by code.</summary>
     <Xunit.Fact>
     Public Sub ElCambioDePINListaLosEmpleadosActivos()
@@ -173,6 +193,37 @@ Public Class AreasYNominaTests
                                                                                                           api.tokenAut, api.InstanceID, api.Base_address, api.Primary_key, "13")).Result
             Xunit.Assert.Equal("Incidence-deleted", Mensaje(sBaja))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Copying an employee's rest days opens the copy window with the other employees to copy
+    ''' them to (mend of FrmDescansosRotativos.vb).
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaCopiaDeDescansosOfreceLosDemasEmpleados()
+        Dim ds As New DataSet
+        ds.Tables.Add().Columns.AddRange({New DataColumn("cds_IdEmpleado", GetType(Integer)), New DataColumn("cds_Fecha", GetType(Date))})
+        ds.Tables(0).Rows.Add(1, New Date(2024, 3, 5))
+        ds.Tables.Add().Columns.AddRange({New DataColumn("NombreGrupoEmpleado"), New DataColumn("ID", GetType(Integer)), New DataColumn("Nombre"), New DataColumn("AP"), New DataColumn("AM")})
+        For iEmpleado As Integer = 1 To 3
+            ds.Tables(1).Rows.Add("GENERAL", iEmpleado, "EMPLEADO " & iEmpleado, "", "")
+        Next
+        Dim listados As Integer() = {}
+        Using visor As System.Windows.Forms.Timer = CierraVisor(), reloj As New System.Windows.Forms.Timer With {.Interval = 50}, frmDescansos As New TalviVan.FrmDescansosRotativos
+            AddHandler reloj.Tick, Sub()
+                                       For Each frmCopia As TalviVan.FrmDescansosRotativos_Copiar In System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmDescansosRotativos_Copiar).ToList
+                                           listados = frmCopia.dgvEmpleados.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CInt(r.Cells("ID").Value)).ToArray
+                                           frmCopia.Close()
+                                       Next
+                                   End Sub
+            reloj.Start()
+            ' The data set IniciarForma reads (its users and access dates are not in the schema).
+            GetType(TalviVan.FrmDescansosRotativos).GetField("ds_cliente", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frmDescansos, ds)
+            frmDescansos.LlenarElGridDeEmpleados()
+            frmDescansos.Show()
+            frmDescansos.tsbCopiar.PerformClick()
+        End Using
+        Xunit.Assert.Equal({2, 3}, listados)
     End Sub
 
 End Class
