@@ -355,7 +355,7 @@ SalirForma:
             If Not Me.dicDescansosRotativos_Copy Is Nothing AndAlso Not Me.dicDescansosRotativos_Copy.IsDisposed Then
 
                 Dim iIdRegistro As Integer = dgvEmpleados.Item("ID", Me.dgvEmpleados.CurrentRow.Index).Value
-                Dim dtRegistroEmpleado As DataTable = New DataView(ds_cliente.Tables(1), "cds_IdEmpleado = " & iIdRegistro, Nothing, DataViewRowState.CurrentRows).ToTable()
+                Dim dtRegistroEmpleado As DataTable = New DataView(ds_cliente.Tables(1), "ID <> " & iIdRegistro, Nothing, DataViewRowState.CurrentRows).ToTable()
                 Me.dicDescansosRotativos_Copy.IniciarForma(dtRegistroEmpleado)
                 Me.dicDescansosRotativos_Copy.Text = "Copiar - " & dgvEmpleados.Item("Nombre", Me.dgvEmpleados.CurrentRow.Index).Value
                 Me.dicDescansosRotativos_Copy.ShowDialog()
@@ -377,8 +377,8 @@ SalirForma:
                         For Each rowEmp As DataGridViewRow In Me.dicDescansosRotativos_Copy.dgvEmpleados.SelectedRows
                             iIdRegGuardado = Me.dicDescansosRotativos_Copy.dgvEmpleados.Item("ID", rowEmp.Index).Value
 
-                            ' If the source employee is also selected as a target, its rows are
-                            ' deleted here and re-imported from the snapshot.
+                            ' The copy dialog lists only the other employees, so the rows deleted
+                            ' here are always a target's, replaced below from the snapshot.
                             If sModoImportacion = "Conservar" Then
                                 Dim rowsDescaso As DataRow() = ds_cliente.Tables(0).Select("cds_IdEmpleado = " & iIdRegGuardado)
                                 For Each row As DataRow In rowsDescaso
