@@ -314,7 +314,7 @@ Public Class FrmDiasInhabiles
         For i As Integer = 0 To (dgvDiasInhabiles.RowCount - 1)
             strSQL = strSQL & ";" &
                 vbCrLf & "INSERT INTO [DiasInhabiles] " &
-                vbCrLf & " ([CodigoDelDiaInhabil],[NombreIntervalo],[DiaInhabil],[FechaAJG],[Descripcion],[ClaveAuditoria])" &
+                vbCrLf & " ([CodigoDelDiaInhabil],[NombreIntervalo],[DiaInhabil],[FechaAJG],[Descripcion],[ClaveAuditoria],[UUID])" &
                 vbCrLf & "VALUES (" &
                 vbCrLf & Comilla & Comilla & "," & vbCrLf &
                 vbCrLf & Comilla & "FechasCalendario" & Comilla & "," & vbCrLf &
