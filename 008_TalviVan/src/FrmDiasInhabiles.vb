@@ -325,6 +325,7 @@ Public Class FrmDiasInhabiles
                 Comilla & dgvDiasInhabiles.Item("UUID", i).Value.ToString.Replace("'", "''") & Comilla & vbCrLf &
                 ")" & vbCrLf
         Next
+        strSQL = strSQL & ";" & vbCrLf & "Commit Transaction"
 
         Return strSQL
 
