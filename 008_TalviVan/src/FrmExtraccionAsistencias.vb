@@ -979,8 +979,8 @@ Finalizar:
         strMsg = String.Empty
         Dim Terminal As String = lstTeminalesCliente.FirstOrDefault(Function(f) f.SerieTerminal = NumeroSerie).Id
         Dim lstAsistencias = funcAsistencias.ObtenerAsistencias_TalviVan(Api_Resources.jwtoken, CInt(Terminal),
-                                             Format(DesdeHoras, "yyyy-MM-dd"),
-                                             Format(HastaHoras, "yyyy-MM-dd"))
+                                             Format(DesdeHoras, "yyyy-MM-dd HH:mm:ss"),
+                                             Format(HastaHoras, "yyyy-MM-dd HH:mm:ss"))
 
         If lstAsistencias IsNot Nothing Then
             Dim iC As Integer = 0
