@@ -258,7 +258,7 @@ Partial Public Class FrmInterfazIncidencias
         ' The "/" in the custom format takes the culture's date separator, so es-MX keeps slashes
         ' in "dd/MM/yyyy HH:mm". The culture stays changed for the rest of the application.
         My.Application.ChangeCulture("es-MX")
-        Ejecutar_Afectacion("Update Periodos Set PrdImpTiem='" & Now.ToString("dd/MM/yyyy HH:mm") & "'", ini_Ad.NombreDelSistemaDeNominas, _
+        Ejecutar_Afectacion("Update Periodos Set PrdImpTiem='" & Now.ToString("dd/MM/yyyy HH:mm") & "' Where IdPeriodo=" & LblIdPeriodo.Text, ini_Ad.NombreDelSistemaDeNominas, _
                             gl_Ad.BaseDeDatosSeleccionada, "ActivaTrigger", True)
     End Sub
 
