@@ -479,4 +479,22 @@ Public Class FormulariosTests
         dgvDias.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The users screen keeps what is typed in its password box: a key pressed there does not
+    ''' clear the form and reload the selected user.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub LaContrasenaQueSeEscribeEnUsuariosSeConserva()
+        Using respuestas As New Mensajes, frmUsuarios As New TalviVan.FrmUsuarios
+            frmUsuarios.Show()
+            System.Windows.Forms.Application.DoEvents()
+            frmUsuarios.txtUsuario.Text = "ANA"
+            frmUsuarios.txtPasswordUsuario.Text = "clave"
+            GetType(System.Windows.Forms.Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(frmUsuarios.txtPasswordUsuario, {New System.Windows.Forms.KeyPressEventArgs("e"c)})
+            Xunit.Assert.Equal("ANA", frmUsuarios.txtUsuario.Text)
+            Xunit.Assert.Equal("clave", frmUsuarios.txtPasswordUsuario.Text)
+        End Using
+    End Sub
+
 End Class
