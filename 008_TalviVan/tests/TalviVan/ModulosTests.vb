@@ -303,31 +303,6 @@ Public Class ModulosTests
     End Sub
 
     ''' <summary>
-    ''' Save on the employee capture keeps what was typed: it is not replaced by the grid's row. (The
-    ''' stand-in database has no save procedure, so the save reports its error and the capture stays
-    ''' open.) The program's connection values are put back afterwards.
-    ''' </summary>
-    <Xunit.Fact>
-    Public Sub GrabarLaCapturaDeUnEmpleadoConservaLoEscrito()
-        Dim anterior = TalviVan.modVariables.ini_Ad
-        Dim sCarpeta As String = TempoMantenimiento.modVariablesConexion.Carpeta
-        TalviVan.modVariables.ini_Ad = New VariablesDeIniciacion.nsVariablesDeIniciacion.csVariablesDeIniciacion
-        Try
-            Using bd As New BaseDeDatosDePrueba, frm As New TalviVan.FrmIntegracionEmpleados, visor As New System.Windows.Forms.Timer With {.Interval = 50}
-                AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
-                visor.Start()
-                frm.EstadoFrm(True)
-                frm.txtNombre.Text = "JUAN"
-                frm.tsbGrabar.PerformClick()
-                Xunit.Assert.Equal("JUAN", frm.txtNombre.Text)
-            End Using
-        Finally
-            TalviVan.modVariables.ini_Ad = anterior
-            TempoMantenimiento.modVariablesConexion.Carpeta = sCarpeta
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' With no default database stored under the program's machine registry key, the default is
     ''' taken from the application's value there.
     ''' </summary>

@@ -451,6 +451,23 @@ Public Class NubeYFiltroTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Save on the employee capture keeps what was typed: it is not replaced by the grid's row. (The
+    ''' stand-in database has no save procedure, so the save reports its error and the capture stays
+    ''' open.)
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub GrabarLaCapturaDeUnEmpleadoConservaLoEscrito()
+        Using frm As New TalviVan.FrmIntegracionEmpleados, visor As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler visor.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmVisorDeErrores).ToList.ForEach(Sub(f) f.Close())
+            visor.Start()
+            frm.EstadoFrm(True)
+            frm.txtNombre.Text = "JUAN"
+            frm.tsbGrabar.PerformClick()
+            Xunit.Assert.Equal("JUAN", frm.txtNombre.Text)
+        End Using
+    End Sub
+
     <Xunit.Fact>
     Public Sub UnEmpleadoRegistradoEnLaNubeQuedaEnLaListaDelClienteYSeModifica()
         Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1""}]," &
