@@ -44,7 +44,8 @@ Public Class ModulosTests
 
     ''' <summary>
     ''' A rotating profile is projected as one Entrada window over the whole shift, named from the
-    ''' event catalogue, in the columns the projection table is built with.
+    ''' event catalogue, in the columns the projection table is built with; the next night, chained
+    ''' to it, is not taken for a duplicate.
     ''' </summary>
     <Xunit.Fact>
     Public Sub UnPerfilRotativoSeProyectaComoUnaSolaVentanaDeEntrada()
@@ -86,49 +87,15 @@ Public Class ModulosTests
         Xunit.Assert.Equal(New Date(2024, 3, 4, 22, 0, 0), drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraInicia))
         Xunit.Assert.Equal(New Date(2024, 3, 5, 6, 0, 0).AddMilliseconds(999), drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraTermina))
         Xunit.Assert.Equal("2024-03-05 06:00:00", drVentana(TalviVan.modProyeccionEventos.gl_key_FechaHoraTermina_str))
-    End Sub
 
-    ''' <summary>
-    ''' Two nights of a rotating profile follow one another without overlapping, so neither window
-    ''' is marked as a possible duplicate (RDC) and no log is shown.
-    ''' </summary>
-    <Xunit.Fact>
-    Public Sub DosVentanasSeguidasDeUnEmpleadoNoSeMarcanComoDuplicadas()
-        Dim dtEmpleados As New DataTable
-        dtEmpleados.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idEmpleadoRegistrado, GetType(Integer))
-        dtEmpleados.Columns.Add(TalviVan.modProyeccionEventos.gl_key_IdDeEmpleado, GetType(String))
-        dtEmpleados.Rows.Add(7, "E-007")
-
-        Dim dtTurnos As New DataTable
-        For Each sColumna In {TalviVan.modProyeccionEventos.gl_key_idPeriodoHorario, TalviVan.modProyeccionEventos.gl_key_idHorarioMaestro, TalviVan.modProyeccionEventos.gl_key_idHorarioDetalle}
-            dtTurnos.Columns.Add(sColumna, GetType(Integer))
-        Next
-        For Each sColumna In {TalviVan.modProyeccionEventos.gl_key_fechaInicio, TalviVan.modProyeccionEventos.gl_key_fechaComida, TalviVan.modProyeccionEventos.gl_key_fechaTermina}
-            dtTurnos.Columns.Add(sColumna, GetType(Date))
-        Next
-        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_byPerfilRotativo, GetType(Boolean))
-        dtTurnos.Columns.Add(TalviVan.modProyeccionEventos.gl_key_byComidaRotativa, GetType(Boolean))
-        dtTurnos.Rows.Add(3, 11, 21, New Date(2024, 3, 4, 22, 0, 0), New Date(2024, 3, 5, 2, 0, 0), New Date(2024, 3, 5, 6, 0, 0), True, False)
+        ' The next night follows the first without overlapping: neither window is marked as a
+        ' possible duplicate (RDC), whose log would show.
         dtTurnos.Rows.Add(3, 11, 22, New Date(2024, 3, 5, 22, 0, 0), New Date(2024, 3, 6, 2, 0, 0), New Date(2024, 3, 6, 6, 0, 0), True, False)
-
-        Dim dtAjustes As New DataTable
-        dtAjustes.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idPeriodoHorario, GetType(Integer))
-        dtAjustes.Columns.Add(TalviVan.modProyeccionEventos.gl_key_idEmpleadoRegistrado, GetType(Integer))
-        dtAjustes.Rows.Add(3, 7)
-
-        Dim dtCatalogo As New DataTable
-        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Id_Evento, GetType(Integer))
-        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Evento, GetType(String))
-        dtCatalogo.Columns.Add(TalviVan.modProyeccionEventos.gl_key_Descripcion, GetType(String))
-        dtCatalogo.Rows.Add(1, "Entrada", "Entrada al turno")
-
-        Dim dtProyeccion As DataTable
         Using cierre As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler cierre.Tick, Sub() System.Windows.Forms.Application.OpenForms.OfType(Of TalviVan.FrmZKBitacoraEjecucionTerminales).ToList.ForEach(Sub(f) f.Close())
             cierre.Start()
             dtProyeccion = TalviVan.modProyeccionEventos.VerificarProyeccion(Nothing, dtEmpleados, dtTurnos, dtAjustes, dtCatalogo)
         End Using
-
         Xunit.Assert.Equal({"Entrada al turno", "Entrada al turno"}, dtProyeccion.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(TalviVan.modProyeccionEventos.gl_key_ConcurrenciaDeEventos))).ToArray)
     End Sub
 
