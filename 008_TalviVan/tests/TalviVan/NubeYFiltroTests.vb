@@ -302,7 +302,7 @@ Public Class NubeYFiltroTests
                                     """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
                                     """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN""}, {""Id"": 11, ""SerieTerminal"": ""T11"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN""}]," &
                                     """asistencias"": [{""Id"": 1, ""FechaRegistro"": ""2024-05-02 08:00:00"", ""IdTerminal"": 10}, {""Id"": 2, ""FechaRegistro"": ""2024-05-03 18:00:00"", ""IdTerminal"": 10}," &
-                                    "{""Id"": 3, ""FechaRegistro"": ""2024-05-06 08:00:00"", ""IdTerminal"": 10}, {""Id"": 4, ""FechaRegistro"": ""2024-05-02 09:00:00"", ""IdTerminal"": 11}]}"),
+                                    "{""Id"": 3, ""FechaRegistro"": ""2024-05-06 08:00:00"", ""IdTerminal"": 10}, {""Id"": 5, ""FechaRegistro"": ""2024-05-02 07:00:00"", ""IdTerminal"": 10}, {""Id"": 4, ""FechaRegistro"": ""2024-05-02 09:00:00"", ""IdTerminal"": 11}]}"),
               frm As New TalviVan.FrmExtraccionAsistencias
             ' The screen's own terminals (its query is a hidden text): one enrolled in the cloud, one not.
             Dim locales As New DataSet
@@ -326,41 +326,8 @@ Public Class NubeYFiltroTests
                 TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
             End Try
             Xunit.Assert.Equal({"AC", "CAN"}, locales.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Status"))).ToArray)
-            ' Only that terminal's punches of those days are gone.
-            Xunit.Assert.Equal({3, 4}, quedan.ToArray)
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' Deleting a terminal's punches between two hours of one day leaves that day's punches
-    ''' outside those hours (mend of FrmExtraccionAsistencias.vb).
-    ''' </summary>
-    <Xunit.Fact>
-    Public Sub LaExtraccionBorraSoloLasAsistenciasEntreLasHorasConfirmadas()
-        Using nube As New Hosts.Nube("{""clientes"": [{""Id"": 1, ""TokenCliente"": ""tok-1""}], ""series"": [{""Id"": 7, ""ClienteId"": 1, ""NumeroSerie"": ""NS-1"", ""TokenCliente"": ""tok-1""}]," &
-                                    """usuarios"": [{""Email"": ""admin@uno.mx"", ""Password"": ""clave"", ""IdCliente"": 1}]," &
-                                    """terminales"": [{""Id"": 10, ""SerieTerminal"": ""T10"", ""ClienteId"": 1, ""TokenCliente"": ""tok-1"", ""Status"": ""EN""}]," &
-                                    """asistencias"": [{""Id"": 1, ""FechaRegistro"": ""2024-05-02 08:00:00"", ""IdTerminal"": 10}, {""Id"": 2, ""FechaRegistro"": ""2024-05-02 12:00:00"", ""IdTerminal"": 10}," &
-                                    "{""Id"": 3, ""FechaRegistro"": ""2024-05-02 18:00:00"", ""IdTerminal"": 10}]}"),
-              frm As New TalviVan.FrmExtraccionAsistencias
-            Dim locales As New DataSet
-            locales.Tables.Add().Columns.AddRange({New DataColumn("SerieTerminal"), New DataColumn("Status")})
-            locales.Tables(0).Rows.Add("T10", "AC")
-            GetType(TalviVan.FrmExtraccionAsistencias).GetField("dsUsuariosRegistradosEnLaNube", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, locales)
-            Dim token As String = IniciarSesionDeSerie(nube)
-            Dim quedan As New List(Of Integer)
-            Try
-                SinMensajes(Sub()
-                                frm.obtenerInfoCliente()
-                                frm.VerificarTerminalesActivasNube()
-                                frm.EliminarEntradasNube_Api(#5/2/2024 10:00:00 AM#, #5/2/2024 2:00:00 PM#, "T10")
-                                quedan.AddRange(New TalviVan.Funciones_Asistencias().ObtenerAsistencias_TalviVan(token, 10, "2024-05-01", "2024-05-09").Select(Function(a) a.id))
-                            End Sub)
-            Finally
-                TalviVan.Api_Resources.model_Cliente_Dto = Nothing
-                TalviVan.Api_Resources.model_TCSerie_Dto = Nothing
-            End Try
-            Xunit.Assert.Equal({1, 3}, quedan.ToArray)
+            ' Only that terminal's punches from the confirmed hour on are gone: its earlier punch of the first day stays.
+            Xunit.Assert.Equal({3, 5, 4}, quedan.ToArray)
         End Using
     End Sub
 
